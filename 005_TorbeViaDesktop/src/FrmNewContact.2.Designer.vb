@@ -1,0 +1,49 @@
+Partial Class FrmNewContact
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents grbProduct1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraGroupBox5 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtName As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtContact_ID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents cboPosition As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents txtSID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtIDSort As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents ctMenuObject As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_Add As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_DEL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents cboDepartment As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents UltraGroupBox2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtEmail As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtFax As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPhone2 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPhone1 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cboDistrict As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents cboProvince As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents cboNation As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtAddress As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents cboType As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents UltraTabControl1 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents txtNote As System.Windows.Forms.RichTextBox
+    Friend WithEvents UltraTabPageControl6 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+End Class

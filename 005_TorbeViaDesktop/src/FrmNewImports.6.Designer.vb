@@ -1,0 +1,52 @@
+Partial Class FrmNewImports
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtTotalTax As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtEndTotal As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents txtPercent As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDiscount As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents GroupBottom As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents ctMenuProduct As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_View As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_AddNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PanelTitle As System.Windows.Forms.Panel
+    Friend WithEvents lblTitle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents PanelSearch As System.Windows.Forms.Panel
+    Friend WithEvents txtBarcode As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents LabelCurTotalDiscount As System.Windows.Forms.Label
+    Friend WithEvents LabelCurEndTotal As System.Windows.Forms.Label
+    Friend WithEvents LabelCurPercent As System.Windows.Forms.Label
+    Friend WithEvents LabelCurTax As System.Windows.Forms.Label
+    Friend WithEvents CollapsibleSplitter1 As NJFLib.Controls.CollapsibleSplitter
+    Friend WithEvents cboGroup As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtSymbolInvoice As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtInvoice As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents txtPrice As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents btnAdd As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cboObject As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents GroupCash As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents RToDeposit As System.Windows.Forms.RadioButton
+    Friend WithEvents RPayCash As System.Windows.Forms.RadioButton
+    Friend WithEvents UltraGroupBox2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents RCash As System.Windows.Forms.RadioButton
+    Friend WithEvents RPreCash As System.Windows.Forms.RadioButton
+    Friend WithEvents RDept As System.Windows.Forms.RadioButton
+    Friend WithEvents LinkPaymentTerm As System.Windows.Forms.LinkLabel
+    Friend WithEvents LabelCurMoney As System.Windows.Forms.Label
+    Friend WithEvents txtMoney As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPurchaseIDchar As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtChar As Infragistics.Win.UltraWinEditors.UltraTextEditor
+End Class

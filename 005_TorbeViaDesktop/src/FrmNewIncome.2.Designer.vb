@@ -1,0 +1,57 @@
+Partial Class FrmNewIncome
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents _Panel1_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents tbManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _Panel1_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Panel1_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Panel1_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents GroupDetail As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents TabOrder As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents LinkObject As System.Windows.Forms.LinkLabel
+    Friend WithEvents txtNumID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtSID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtIDSort As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtDateID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents dtPaymentDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cboObject As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents txtAddress As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPhone As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents LabelAddress As System.Windows.Forms.Label
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl7 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents txtNote As System.Windows.Forms.RichTextBox
+    Friend WithEvents UltraTabPageControl8 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents txtDateEdit As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtDateCreate As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtEditor As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtCreator As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents GroupOrder As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents GroupBottom1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents PanelTitle As System.Windows.Forms.Panel
+    Friend WithEvents lblTitle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Ulalttin As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LabelCurMoney As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents cboPaymentReason As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents RTransfer As System.Windows.Forms.RadioButton
+    Friend WithEvents RCash As System.Windows.Forms.RadioButton
+    Friend WithEvents cboPaymentDebt As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cboBank As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cboMethod As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents LinkBank As System.Windows.Forms.LinkLabel
+    Friend WithEvents LabelPayer As System.Windows.Forms.Label
+    Friend WithEvents txtPayer As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents chCalMultiCur As System.Windows.Forms.CheckBox
+    Friend WithEvents LabelCurDiscount As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,49 @@
+Partial Class FrmNewObject
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UltraTabControl1 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents grbProduct1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraGroupBox5 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtName As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtObjectID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents cboGroup As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents txtSID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtIDSort As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents ctMenuPic1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_AddPic1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_DeletePic1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctMenuPic2 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_AddPic2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_DeletePic2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctMenuPic3 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_AddPic3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_DeletePic3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chCustomer As System.Windows.Forms.CheckBox
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents chSupplier As System.Windows.Forms.CheckBox
+    Friend WithEvents cboEmployee As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents UltraGroupBox2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents txtTaxNo As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtEmail As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtFax As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPhone2 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPhone1 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cboDistrict As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cboProvince As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cboNation As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents txtAddress As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents pic1 As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents UltraTabPageControl6 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+End Class

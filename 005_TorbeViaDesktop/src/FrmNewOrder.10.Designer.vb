@@ -1,0 +1,49 @@
+Partial Class FrmNewOrder
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents LinkPaymentTerm As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents cboPaymentTerm As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cboTax As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents txtMPercent As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents RProduct As System.Windows.Forms.RadioButton
+    Friend WithEvents RNumber As System.Windows.Forms.RadioButton
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalTax As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtEndTotal As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lbDiscount As System.Windows.Forms.Label
+    Friend WithEvents txtPercent As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalDiscount As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents GroupBottom1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents ctMenuProduct As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_View As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PanelTitle As System.Windows.Forms.Panel
+    Friend WithEvents lblTitle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents PanelSearch As System.Windows.Forms.Panel
+    Friend WithEvents txtBarcode As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents txtQuantity As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents cboPrice As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents btnAdd As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents RProductName As System.Windows.Forms.RadioButton
+    Friend WithEvents RProductID As System.Windows.Forms.RadioButton
+    Friend WithEvents LabelCurTotalDiscount As System.Windows.Forms.Label
+    Friend WithEvents LabelCurEndTotal As System.Windows.Forms.Label
+    Friend WithEvents LabelCurPercent As System.Windows.Forms.Label
+    Friend WithEvents LabelCurTax As System.Windows.Forms.Label
+    Friend WithEvents CollapsibleSplitter1 As NJFLib.Controls.CollapsibleSplitter
+    Friend WithEvents cboGroup As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtSymbolInvoice As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtInvoice As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblInvoice As System.Windows.Forms.Label
+    Friend WithEvents TabProduct As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+End Class

@@ -1,0 +1,53 @@
+Partial Class FrmNewOrder
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GridService As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents lblPercent As System.Windows.Forms.Label
+    Friend WithEvents lblCommiss As System.Windows.Forms.Label
+    Friend WithEvents txtCommission As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents GroupOptPay As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents RCash As System.Windows.Forms.RadioButton
+    Friend WithEvents RDept As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupCash As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents RDeposit As System.Windows.Forms.RadioButton
+    Friend WithEvents RPreCash As System.Windows.Forms.RadioButton
+    Friend WithEvents RPayCash As System.Windows.Forms.RadioButton
+    Friend WithEvents txtMoney As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents LabelCurMoney As System.Windows.Forms.Label
+    Friend WithEvents UltraGroupBox2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents chConfirmDiscount As System.Windows.Forms.CheckBox
+    Friend WithEvents btnCalDiscount As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents GroupBottom2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents txtQuoteIDchar As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPurchaseIDchar As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents LabelCommission As System.Windows.Forms.Label
+    Friend WithEvents txt_m_Commission As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents GridDetailPayment As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents LableBottom As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblton As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents Panel13 As System.Windows.Forms.Panel
+    Friend WithEvents RCodeName As System.Windows.Forms.RadioButton
+    Friend WithEvents lbProduct As System.Windows.Forms.Label
+    Friend WithEvents Panel14 As System.Windows.Forms.Panel
+    Friend WithEvents txtFind1 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents ctMenuIncome As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_DelIncome As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_ViewIncome As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents txtMemo As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents GridUnit As Infragistics.Win.UltraWinGrid.UltraDropDown
+    Friend WithEvents grid As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents Panel16 As System.Windows.Forms.Panel
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cmbSerial As Infragistics.Win.UltraWinGrid.UltraCombo
+End Class

@@ -1,0 +1,4 @@
+Partial Class FrmNewOtherImport
+    Inherits System.Windows.Forms.Form
+
+End Class

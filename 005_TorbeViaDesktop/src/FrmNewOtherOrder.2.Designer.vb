@@ -1,0 +1,59 @@
+Partial Class FrmNewOtherOrder
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblTitle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents tbmanager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _Panel2_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Panel2_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Panel2_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Panel2_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents GroupBottom As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents CollapsibleSplitter1 As NJFLib.Controls.CollapsibleSplitter
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents UltraTabControl2 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents cboModeOrder As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents LinklbModeOrder As System.Windows.Forms.LinkLabel
+    Friend WithEvents cboObject As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents txtChar As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtInvoice As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents LinkEmployee As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkObject As System.Windows.Forms.LinkLabel
+    Friend WithEvents txtNumID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents cboEmployee As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents txtDateID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents dtDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtAddress As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPhone As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl7 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents txtNote As System.Windows.Forms.RichTextBox
+    Friend WithEvents UltraTabPageControl8 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents txtEditor As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtDateEdit As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtCreator As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtDateCreate As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents PanelSearch As System.Windows.Forms.Panel
+    Friend WithEvents txtBarcode As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents btnAdd As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+
+End Class

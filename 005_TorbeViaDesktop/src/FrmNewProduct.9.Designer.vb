@@ -1,0 +1,56 @@
+Partial Class FrmNewProduct
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents grbUnitDefault As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents ctMenuPic1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_AddPic1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_DeletePic1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctMenuPic2 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_AddPic2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_DeletePic2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctMenuPic3 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_AddPic3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_DeletePic3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LinkEndProduct As System.Windows.Forms.LinkLabel
+    Friend WithEvents chValid As System.Windows.Forms.CheckBox
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents chIsTax As System.Windows.Forms.CheckBox
+    Friend WithEvents _PanelDetail_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _PanelDetail_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _PanelDetail_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _PanelDetail_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents LinkGroup As System.Windows.Forms.LinkLabel
+    Friend WithEvents UltraTabPageControl6 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl7 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraGroupBox2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents GridProductStock As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UltraGroupBox7 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents GridOrder As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UltraGroupBox9 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents GridImport As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents cboObject As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents txt_fUnitPrice As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents chStock As System.Windows.Forms.CheckBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents UltraGroupBox12 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents txtNote As System.Windows.Forms.RichTextBox
+    Friend WithEvents UltraGroupBox3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents txtDateCreate As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtDateEdit As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents txtCreator As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents txtEditor As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents LabelBottom As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtDiscount As Infragistics.Win.UltraWinEditors.UltraTextEditor
+End Class

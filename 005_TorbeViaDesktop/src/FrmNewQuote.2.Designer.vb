@@ -1,0 +1,52 @@
+Partial Class FrmNewQuote
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UltraTabControl1 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtNumID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtSID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents ctMenuDiscount As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_Add As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_DEL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtOrdinal As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtCurrency As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents T_Layout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chkValid As System.Windows.Forms.CheckBox
+    Friend WithEvents dtpCreateDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents grpProductDetail As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents txtTotalDiscount As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtEndTotal As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents gridProduct As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents dtpValidDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtDateID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lnkEmployee As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkObject As System.Windows.Forms.LinkLabel
+    Friend WithEvents txtTotalTax As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents grid As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents grpListProduct As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtBarcode As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents btnAdd As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtNote As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtMPercent As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,49 @@
+Partial Class FrmNewQuote
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtPercent As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtDiscount As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents cboObject As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cboEmployee As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cboGroup As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents pnlMain As System.Windows.Forms.Panel
+    Friend WithEvents tbManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents pnlSearch As System.Windows.Forms.Panel
+    Friend WithEvents grpDetail As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents pnlMain_Fill_Panel As System.Windows.Forms.Panel
+    Friend WithEvents cboPrice As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents lnkPaymentTerm As System.Windows.Forms.LinkLabel
+    Friend WithEvents cboPaymentTerm As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cboTax As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents txtQuantity As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents txtAddress As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPhone As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents lblTitle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents txtDateEdit As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtDateCreate As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtEditor As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtCreator As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents ctMenuProduct As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_View As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LabelCurEndTotal As System.Windows.Forms.Label
+    Friend WithEvents LabelCurTotalDiscount As System.Windows.Forms.Label
+    Friend WithEvents LabelCurPercent As System.Windows.Forms.Label
+    Friend WithEvents LabelCurTax As System.Windows.Forms.Label
+    Friend WithEvents LabelBottom As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LabelCount As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents lblton As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+End Class

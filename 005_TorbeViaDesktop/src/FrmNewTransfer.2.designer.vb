@@ -1,0 +1,54 @@
+Partial Class FrmNewTransfer
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents _Panel1_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents tbManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _Panel1_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Panel1_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Panel1_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents GroupDetail As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraTabControl2 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents txtNumID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtSID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtIDSort As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtDateID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents dtOrderDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cboStoreDes As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl7 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents txtNote As System.Windows.Forms.RichTextBox
+    Friend WithEvents UltraTabPageControl8 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents txtDateEdit As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtDateCreate As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtEditor As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtCreator As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents GroupListProduct As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents cboStoreSource As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents grbProductDetail As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents GridUnit As Infragistics.Win.UltraWinGrid.UltraDropDown
+    Friend WithEvents grid As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents ctMenuProduct As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_VIEW As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ThôngTinĐơnĐặtHàngGầnĐâyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PanelTitle As System.Windows.Forms.Panel
+    Friend WithEvents lblTitle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents PanelSearch As System.Windows.Forms.Panel
+    Friend WithEvents txtQuantity As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblTon As System.Windows.Forms.Label
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents btnAdd As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents CollapsibleSplitter1 As NJFLib.Controls.CollapsibleSplitter
+End Class

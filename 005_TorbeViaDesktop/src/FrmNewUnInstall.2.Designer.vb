@@ -1,0 +1,57 @@
+Partial Class FrmNewUnInstall
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents _Panel1_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents tbManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _Panel1_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Panel1_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Panel1_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents GroupDetail As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraTabPageControl6 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents btnCopy2 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents txtDeliverableAddress As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtPayableAddress As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents btnCopy1 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cboStore As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents RProduct As System.Windows.Forms.RadioButton
+    Friend WithEvents RNumber As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBottom1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents PanelTitle As System.Windows.Forms.Panel
+    Friend WithEvents lblTitle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents PanelSearch As System.Windows.Forms.Panel
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents GridUnit As Infragistics.Win.UltraWinGrid.UltraDropDown
+    Friend WithEvents Grid As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UltraTabControl2 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents txtDateID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents dt_DayMonth As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtSID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtIDSort As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents txtMemo As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents LinkEmployee As System.Windows.Forms.LinkLabel
+    Friend WithEvents txtNumID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents cboEmployee As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl8 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents txtDateCreate As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtDateEdit As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtCreator As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtEditor As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraTabPageControl7 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents btnAdd As Infragistics.Win.Misc.UltraButton
+End Class

@@ -1,0 +1,54 @@
+Partial Class FrmObject
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ctMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_Add As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_ViewEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_DEL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Export As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Import As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Search As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Nghiepvu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Grid As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents T_Print As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KháchHàngToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NhàCungCấpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents LabelBottom As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents _Panel2_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents tbManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _Panel2_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Panel2_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Panel2_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents T_Layout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPurchaseImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOrderreturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOutcome As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuQuote As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPurchaseOrder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOrder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuImportreturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuIncome As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_SelectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents T_Refresh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bntSendHQ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SendHQAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SendHQNoneSend As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SendHQSelect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bntDownloadHQ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnMultiObject As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents T_SentSMS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_SendEmail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Dinhtuyen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_ResetPwd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_UpdateNameEng As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_UpdatePriceLevel As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,53 @@
+Partial Class FrmProduct
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ctMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_Add As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_DEL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Export As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Import As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Search As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Task As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Task_UpdatePrice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Grid As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents T_Print As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents LabelBottom As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents tbManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _Panel2_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Panel2_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Panel2_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Panel2_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents T_Layout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents GridMaterial As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents T_View As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MuaHàngToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BánHàngToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_ChuyenKho As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_DatMuaHang As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_NhapHang As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Baogia As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_DatBanHang As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_XuatBan As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_SelectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents T_Refresh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bntDownloadHQ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bntUploadHQ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_UpdateCode2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_UpdateInfo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_ChangeCode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_ChangeName As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_ChangePurchase As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_ChangePrice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CKMuaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CKBánToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GhiChúMuaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GhiChúBánToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

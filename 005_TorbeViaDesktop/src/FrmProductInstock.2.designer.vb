@@ -1,0 +1,56 @@
+Partial Class FrmProductInstock
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbStore As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cboGroup As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents lbLow As System.Windows.Forms.Label
+    Friend WithEvents lbOver As System.Windows.Forms.Label
+    Friend WithEvents UltraGroupBox2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents ctMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_Export As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Search As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Pictonvuot As System.Windows.Forms.PictureBox
+    Friend WithEvents Grid As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents Pictonduoi As System.Windows.Forms.PictureBox
+    Friend WithEvents LinkKhoHang As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkNhomHang As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cboState As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
+    Friend WithEvents T_Add As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Del As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_View As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents T_SelectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Refresh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents T_Task As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_UpdatePrice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Order As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Quote As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_NewPurchaseOrder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_NewOrder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Import As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_NewPurchaseImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_NewImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_TranStore As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_Layout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents lbKho As System.Windows.Forms.Label
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents GridDetail As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents GridExport As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents bntPrint As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents optViewProXuatNhap As System.Windows.Forms.RadioButton
+    Friend WithEvents optViewAll As System.Windows.Forms.RadioButton
+End Class

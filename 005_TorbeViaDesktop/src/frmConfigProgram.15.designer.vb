@@ -1,0 +1,5 @@
+Partial Class frmConfigProgram
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents TxtLenOb As System.Windows.Forms.TextBox
+End Class

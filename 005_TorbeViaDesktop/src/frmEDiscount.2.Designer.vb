@@ -1,0 +1,49 @@
+Partial Class frmEDiscount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents lblTitle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LabelBottom As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2_Fill_Panel As System.Windows.Forms.Panel
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents GridEmp As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtDSMax As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtDSMin As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents cboCycle As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtCommis As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents btnRemove As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnAdd As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents PanelGroupPro As System.Windows.Forms.Panel
+    Friend WithEvents GridGroupPro As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents btnAddDM As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cboGroupDis2 As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cboGroupDis As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents ctMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_Del As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctMenu2 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_Del2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctMenu3 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_AddGroupPro As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctMenu4 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents T_DelGroupPro As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents btnDelDisGroup As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnAddDisGroup As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents T_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents PanelGroupDiscount As System.Windows.Forms.Panel
+    Friend WithEvents GridGroupDis As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmNewInMaintenance_Supplier
+    Inherits System.Windows.Forms.Form
+
+End Class

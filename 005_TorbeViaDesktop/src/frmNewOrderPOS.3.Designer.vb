@@ -1,0 +1,4 @@
+Partial Class frmNewOrderPOS
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmNewOutMaintenance
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmReportOfImport
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents dtTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cmbGroup As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents CmbObject As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cmbProduct As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cmbUnit As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbUnitExt As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents chAll As System.Windows.Forms.CheckBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtnDay As System.Windows.Forms.TextBox
+    Friend WithEvents cmbComp As System.Windows.Forms.ComboBox
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Groupboxdk As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents bntPrint As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents bntRefresh As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents lstFunc As System.Windows.Forms.ListBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents pic1 As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblPicvidu As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblOpenfile As System.Windows.Forms.LinkLabel
+    Friend WithEvents cboObjectGroup As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents chLack As System.Windows.Forms.CheckBox
+    Friend WithEvents chFinish As System.Windows.Forms.CheckBox
+    Friend WithEvents LinkNhomNCC As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnFinSupplier As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents LinkNCC As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnFinNCC As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents LinkProduct As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnFinProduct As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents LinkGroupProduct As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnFinGroupPro As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnMultiObject As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cboType As System.Windows.Forms.ComboBox
+    Friend WithEvents bntSelectOptPro As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents lbStat As System.Windows.Forms.Label
+    Friend WithEvents cboStat As System.Windows.Forms.ComboBox
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmReportOfOrder
+    Inherits System.Windows.Forms.Form
+
+End Class

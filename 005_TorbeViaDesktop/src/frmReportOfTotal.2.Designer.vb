@@ -1,0 +1,50 @@
+Partial Class frmReportOfTotal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents dtTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cmbGroup As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents CmbObject As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cmbProduct As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cmbUnit As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelUnit As System.Windows.Forms.Label
+    Friend WithEvents cmbUnitExt As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents chAll As System.Windows.Forms.CheckBox
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Groupboxdk As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents bntPrint As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents bntRefresh As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents pic1 As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lstFunc As System.Windows.Forms.ListBox
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents chOther As System.Windows.Forms.CheckBox
+    Friend WithEvents chReturn As System.Windows.Forms.CheckBox
+    Friend WithEvents lblPicvidu As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblOpenfile As System.Windows.Forms.LinkLabel
+    Friend WithEvents cboObjectGroup As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cboEmployee As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents LinkObject As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkNhomKH As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnFinNhomKH As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnFinCustomer As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents LinkProduct As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnFinProduct As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents LinkGroupProduct As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnFinGroupPro As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents LinkNhanVien As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnFinNhanVien As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnFinGroup1 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents chkHideInReport As System.Windows.Forms.CheckBox
+    Friend WithEvents CboTypeReport As System.Windows.Forms.ComboBox
+    Friend WithEvents PanObject As System.Windows.Forms.Panel
+    Friend WithEvents PanProduct As System.Windows.Forms.Panel
+End Class

@@ -1,0 +1,61 @@
+Partial Class frmSearchCus
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents cboCus As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents cboVar2 As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents dtFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cboOperator As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents dtTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cboCol As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents UltraTabControl1 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents cboTable As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents lblTo As System.Windows.Forms.Label
+    Friend WithEvents lblFrom As System.Windows.Forms.Label
+    Friend WithEvents UltraGroupBox2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents btnExcel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnSave As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnSearch As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnRefresh As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnRemove As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnAdd As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cboCondition As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Grid As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents radOr As System.Windows.Forms.RadioButton
+    Friend WithEvents radAnd As System.Windows.Forms.RadioButton
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtMoney As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lstQuery As System.Windows.Forms.ListView
+    Friend WithEvents lstQuery2 As System.Windows.Forms.ListView
+    Friend WithEvents btnDel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnResearch As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents tabQuery As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents ctMenu As System.Windows.Forms.ContextMenuStrip
+
+    Friend WithEvents T_Refresh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T_SelectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents T_Layout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents T_Export As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnOldResult As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lstTable As System.Windows.Forms.ListView
+    Friend WithEvents cboVar2_Normal As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblAppearAddr As Infragistics.Win.Misc.UltraLabel
+End Class
