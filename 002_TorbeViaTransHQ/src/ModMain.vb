@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports TorbeVia.DAL
 Imports TorbeVia.BLL
 Imports TorbeVia.TransHQ.WebServiceHQ
-Module ModMain
+Public Module ModMain
     Public m_KetNoiActivate As String = ""
     Public m_CoSoActivate As Integer
     ''' <summary>
@@ -46,5 +46,23 @@ Module ModMain
 
     Public m_TuNgayHT As DateTime
     Public m_DenNgayHT As DateTime
+
+    ''' <summary>The ClsUpload built last; each ClsUpload sets it to itself.</summary>
+    Public clUpload As ClsUpload
+    ''' <summary>Functions whose head-office record count differs from this store's (CheckDataDiff).</summary>
+    Public tbDatadiff As DataTable
+    ''' <summary>
+    ''' When True, data taken from head office also overwrites the codes (IDs shown to users) of
+    ''' records that already exist here; when False they keep their local codes.
+    ''' </summary>
+    Public m_UpdateCodeSystem As Boolean = False
+
+    ''' <summary>
+    ''' ExpReplace when Exp is DBNull, else Exp itself (Nothing is returned as is).
+    ''' </summary>
+    Public Function IsNull(ByVal Exp As Object, ByVal ExpReplace As Object) As Object
+        If IsDBNull(Exp) Then Return ExpReplace
+        Return Exp
+    End Function
 
 End Module

@@ -425,4 +425,23 @@ Partial Public Class DAL_ReportOfOrder
         Dim d As New DAL_ReportOfStore
         Return d.getListReport()
     End Function
+
+    ''' <summary>
+    ''' Revenue per customer in fromDate..toDate: sales total, goods returned and what is left.
+    ''' maChiNhanh above 0 keeps one branch. Largest revenue first.
+    ''' </summary>
+    Public Function rptTotalRevenue(ByVal CPUID As String, ByVal fromDate As Date, ByVal toDate As Date, ByVal maChiNhanh As Integer) As DataTable
+        Dim sql As String = "Select ob.s_Object_ID as Object_Code,ob.s_Name as Object_Name,count(*) as NumOrder,sum(v.m_OrderTotal) as Total"
+        sql &= " ,isnull(max(r.Total),0) as TotalReturn,sum(v.m_OrderTotal)-isnull(max(r.Total),0) as Revenue"
+        sql &= " from v_FullOrder v JOIN Ls_Objects ob ON v.s_ObjectID=ob.s_ID"
+        sql &= " LEFT JOIN (Select s_Object_ID,sum(m_ImportTotal) as Total from ls_ImportReturns"
+        sql &= "   where dt_ImportDate>=@fromDate AND dt_ImportDate<@toDate"
+        If maChiNhanh > 0 Then sql &= " AND Machinhanh=@MaChiNhanh"
+        sql &= "   Group by s_Object_ID) r ON r.s_Object_ID=v.s_ObjectID"
+        sql &= " where v.dt_OrderDate>=@fromDate AND v.dt_OrderDate<@toDate"
+        If maChiNhanh > 0 Then sql &= " AND v.Machinhanh=@MaChiNhanh"
+        sql &= " Group by ob.s_Object_ID,ob.s_Name Order by Revenue desc"
+        Return getTableSQL(sql, New SqlParameter("@fromDate", fromDate.Date), New SqlParameter("@toDate", toDate.Date.AddDays(1)),
+                           New SqlParameter("@MaChiNhanh", maChiNhanh))
+    End Function
 End Class

@@ -528,7 +528,7 @@ Public Class ClsUti
         End If
         Temp = CURR.ToString
         DSSAU = ""
-        der = InStr(Temp, ".", 1)
+        der = InStr(Temp, ".", CompareMethod.Text)
 
         If der > 0 Then
             SNGUYEN = Mid(Temp, 1, der - 1)
@@ -571,7 +571,7 @@ Public Class ClsUti
         End If
         Temp = CURR.ToString
         DSSAU = ""
-        der = InStr(Temp, ".", 1)
+        der = InStr(Temp, ".", CompareMethod.Text)
 
         If der > 0 Then
             SNGUYEN = Mid(Temp, 1, der - 1)
@@ -627,7 +627,7 @@ Public Class ClsUti
         End If
         Temp = CURR.ToString
         DSSAU = ""
-        der = InStr(Temp, ".", 1)
+        der = InStr(Temp, ".", CompareMethod.Text)
 
         If der > 0 Then
             SNGUYEN = Mid(Temp, 1, der - 1)

@@ -241,7 +241,7 @@ Partial Public Class DALLS_Order
                     dtOrder.s_OrderID = m.s_ID
                 Next
 
-                If det.UPDATEDB(sqlDetail, m.arrDetail, m.rightNorvoFen, cn) = False Then
+                If det.UPDATEDB(sqlDetail, m.arrDetail, m.rightXuanAm, cn) = False Then
                     cn.Rollback()
                     Return False
                 End If
@@ -252,7 +252,7 @@ Partial Public Class DALLS_Order
                 For Each dtOrder As Model.MPR_OrderDetail In m.arrService
                     dtOrder.s_OrderID = m.s_ID
                 Next
-                If det.UPDATEDB(sqlDetail, m.arrService, m.rightNorvoFen, cn) = False Then
+                If det.UPDATEDB(sqlDetail, m.arrService, m.rightXuanAm, cn) = False Then
                     cn.Rollback()
                     Return False
                 End If

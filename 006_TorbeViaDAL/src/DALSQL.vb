@@ -251,7 +251,7 @@ Public Class DALSQL
         m_isWriteLog = True
         If ConnectString2WebReport = "" Then
             ' The default path is used only when no path has been set before.
-            If sPathFileConfig = "" Then sPathFileConfig = Application.StartupPath + "\Config.dat"
+            If sPathFileConfig = "" Then sPathFileConfig = IO.Path.Combine(Application.StartupPath, "Config.dat")
             ser = ""
             db = ""
             uid = ""

@@ -370,7 +370,7 @@ Public Class DALSQL_MOBILE
     ''' column. An unmapped number leaves both empty. Types 1 and 5 both carry a PurchaseOrders
     ''' label but point to different tables.
     ''' </summary>
-    Private Function getTableColumn(ByVal iTypeNumber) As String()
+    Friend Shared Function getTableColumn(ByVal iTypeNumber) As String()
         Dim tblColumn As String() = New String(1) {}
         Dim tbl As String = "", col As String = ""
         Select Case iTypeNumber

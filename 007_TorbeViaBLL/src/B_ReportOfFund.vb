@@ -59,11 +59,11 @@ Public Class B_ReportOfFund
    End Function
 
    Public Function rptDetailOtherOutcome_giaPhuc(ByVal CPUID As String, ByVal fromDate As DateTime, ByVal toDate As DateTime, ByVal MethodID As String, ByVal MethodGroup As String) As DataTable
-       Return cls.rptDetailOtherOutcome_giaPhuc(CPUID, fromDate, toDate, MethodID, MethodGroup)
+       Return cls.rptDetailOtherOutcome_priviRio(CPUID, fromDate, toDate, MethodID, MethodGroup)
    End Function
 
    Public Function rptDetailOtherIncome_giaPhuc(ByVal CPUID As String, ByVal fromDate As DateTime, ByVal toDate As DateTime, ByVal MethodID As String, ByVal MethodGroup As String) As DataTable
-       Return cls.rptDetailOtherIncome_giaPhuc(CPUID, fromDate, toDate, MethodID, MethodGroup)
+       Return cls.rptDetailOtherIncome_priviRio(CPUID, fromDate, toDate, MethodID, MethodGroup)
    End Function
 
    Public Function rptDetailOtherIncome(ByVal CPUID As String, ByVal fromDate As DateTime, ByVal toDate As DateTime, ByVal MethodID As String, ByVal MethodGroup As String, ByVal i_Type As Integer, ByVal maChiNhanh As Integer) As DataTable

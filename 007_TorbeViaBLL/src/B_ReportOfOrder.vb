@@ -208,7 +208,7 @@ Public Class B_ReportOfOrder
     ''' returned to the caller's variable.
     ''' </summary>
     Public Function rptChitietbanhang_Cailu(ByVal CPUID As String, ByVal Object_ID As String, ByVal fromDate As Date, ByVal toDate As Date, ByRef noconlai As Double) As DataSet
-        Return cls.rptChitietbanhang_Cailu(CPUID, Object_ID, fromDate, toDate, noconlai)
+        Return cls.rptChitietbanhang_Elmedor(CPUID, Object_ID, fromDate, toDate, noconlai)
     End Function
 #End Region
 
