@@ -71,7 +71,7 @@ Partial Public Class FrmDiscount_ProductSub
         End If
     End Sub
     Private Sub Security()
-        Dim f As MFuncRight = getPermitFunc(m_UIDLogin, 34)
+        Dim f As Model.MFuncRight = getPermitFunc(m_UIDLogin, 34)
         If f.R = False Then
             ShowMsg(m_MsgNotPermitUseThisFun, m_MsgCaption)
             Me.Close()
@@ -91,7 +91,7 @@ Partial Public Class FrmDiscount_ProductSub
         T_Export.Visible = QuyenExportExcel
     End Sub
     Private Sub LoadLang()
-        clsLang.FormatLang(Me.m_Lang, New ContextMenuStrip() {ctMenu}, Nothing, New UltraToolbarsManager() {tbManager}, Nothing, Nothing, Nothing, Me, Nothing)
+        clsLang.FormatLang(m_Lang, New ContextMenuStrip() {ctMenu}, Nothing, New UltraToolbarsManager() {tbManager}, Nothing, Nothing, Nothing, Me, Nothing)
     End Sub
     Private Sub FormatLang()
         Dim tbnap As UltraToolbarsManager() = New UltraToolbarsManager() {tbManager}

@@ -51,7 +51,7 @@ Public Class FrmDiscount_Product_LevelSub
     ''' Passing Nothing opens the dialog in add mode. Returns the same object it was given (Nothing
     ''' in add mode), with edits applied to it directly.
     ''' </summary>
-    Public Function ShowDialog(ByVal dlevel As MPR_Discount_ProductDetail_Level) As MPR_Discount_ProductDetail_Level
+    Public Overloads Function ShowDialog(ByVal dlevel As MPR_Discount_ProductDetail_Level) As MPR_Discount_ProductDetail_Level
         dislevel = dlevel
         If Not dlevel Is Nothing Then fEdit = True
         If fEdit Then
@@ -64,7 +64,7 @@ Public Class FrmDiscount_Product_LevelSub
         MyBase.ShowDialog()
         Return dislevel
     End Function
-    Public Function ShowDialog(ByVal ID As String) As String
+    Public Overloads Function ShowDialog(ByVal ID As String) As String
         IDD = ID
         MyBase.ShowDialog()
         ' IDD is not changed anywhere else in this class, so the given ID comes back as passed.
@@ -75,7 +75,7 @@ Public Class FrmDiscount_Product_LevelSub
     ''' The caller reads ss to learn whether any tier was added. The returned string is always
     ''' empty.
     ''' </summary>
-    Public Function ShowDialog(ByRef ss As Boolean) As String
+    Public Overloads Function ShowDialog(ByRef ss As Boolean) As String
         MyBase.ShowDialog()
         ss = sSelect
         Return ""

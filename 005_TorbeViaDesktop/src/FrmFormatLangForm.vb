@@ -151,7 +151,7 @@ Public Class FrmFormatLangForm
     ''' Any array may be Nothing, and that kind of item is then skipped. frm must not be Nothing,
     ''' since its name keys every row.
     ''' </summary>
-    Public Sub New(ByVal AContextMenuStrip As ContextMenuStrip(), ByVal AMenuStrip As MenuStrip(), ByVal aToolbar As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager(), ByVal aExplorer As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar(), ByVal aUltraStatusBar As Infragistics.Win.UltraWinStatusBar.UltraStatusBar(), ByVal aToolTip As ToolTip(), ByVal frm As Form, Optional ByVal aSDToolBar() As TD.SandBar.ToolBar = Nothing)
+    Public Sub New(Optional ByVal AContextMenuStrip As ContextMenuStrip() = Nothing, Optional ByVal AMenuStrip As MenuStrip() = Nothing, Optional ByVal aToolbar As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager() = Nothing, Optional ByVal aExplorer As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar() = Nothing, Optional ByVal aUltraStatusBar As Infragistics.Win.UltraWinStatusBar.UltraStatusBar() = Nothing, Optional ByVal aToolTip As ToolTip() = Nothing, Optional ByVal frm As Form = Nothing, Optional ByVal aSDToolBar() As TD.SandBar.ToolBar = Nothing)
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
         arrSDToolBar = aSDToolBar

@@ -1012,9 +1012,9 @@ Public Class FrmImports
 
             Select Case nCase
                 Case 0
-                    Return clsUploadHQ.UploadImport(TransHQ.ClsUpload.CaseSend.sendAll, "")
+                    Return clsUploadHQ.UploadImport(TransHQ.ClsUpload.CaseSend.All, "")
                 Case 1
-                    Return clsUploadHQ.UploadImport(TransHQ.ClsUpload.CaseSend.sendNone, "")
+                    Return clsUploadHQ.UploadImport(TransHQ.ClsUpload.CaseSend.NoneSend, "")
                 Case 2
 
                     Dim sID As String = ""
@@ -1025,7 +1025,7 @@ Public Class FrmImports
                     If Grid.Selected.Rows.Count > 1 Then
                         For i As Integer = 0 To Grid.Selected.Rows.Count - 1
                             sID = CType(Grid.Selected.Rows(i).Cells("s_ID").Value, String)
-                            If Not clsUploadHQ.UploadImport(TransHQ.ClsUpload.CaseSend.sendSelect, sID) Then
+                            If Not clsUploadHQ.UploadImport(TransHQ.ClsUpload.CaseSend.OneNumber, sID) Then
                                 Return False
                             End If
                         Next
@@ -1034,7 +1034,7 @@ Public Class FrmImports
                         Return True
                     End If
                     sID = CType(aRow.Cells("s_ID").Value, String)
-                    Return clsUploadHQ.UploadImport(TransHQ.ClsUpload.CaseSend.sendSelect, sID)
+                    Return clsUploadHQ.UploadImport(TransHQ.ClsUpload.CaseSend.OneNumber, sID)
             End Select
         End If
         Return True

@@ -70,7 +70,7 @@ Public Class FrmNewBank
             If Me.compareObjectEdit(m_Edit, Nothing) = True Then Bcheck = True
         End If
         If Bcheck = True Then
-            kq = Me.ShowMsgYesNoCancel(m_MsgAskSaveBeforeExit, m_MsgCaption)
+            kq = ShowMsgYesNoCancel(m_MsgAskSaveBeforeExit, m_MsgCaption)
             Select Case kq
                 Case DialogResult.Yes
                     ' A failed save keeps the dialog open, so the entered data is not lost.

@@ -5,7 +5,6 @@ Imports TorbeVia.Ulti
 Partial Public Class FrmNewContact
     Inherits System.Windows.Forms.Form
 
-    Private Property cls As BContacts
 
 #Region "Save"
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click

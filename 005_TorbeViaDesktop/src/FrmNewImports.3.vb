@@ -242,8 +242,8 @@ Partial Public Class FrmNewImports
         ' Saved widths of 100 or less, including an unset zero, are ignored and the designer width
         ' is kept.
         If My.Settings.W_Import > 100 Then Me.GroupListProduct.Width = My.Settings.W_Import
-        AddHandler cboGroup.KeyUp, AddressOf HotKeyCombo
-        AddHandler cboGroup.AfterCloseUp, AddressOf AutoCloseUp
+        AddHandler cboGroup.KeyUp, AddressOf Ultracombo_KeyUp
+        AddHandler cboGroup.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
         Me.Ch2.Checked = My.Settings.Ch2_Import
         ChangeLayOutFilter()
         If Not fPageLoad Then

@@ -266,7 +266,7 @@ Partial Public Class FrmNewImports
         If m_isSendHQ Then
             If clsUploadHQ Is Nothing Then clsUploadHQ = New TransHQ.ClsUpload(m_Srv, m_UID, m_PWD, m_DB)
 
-            SendHQ = clsUploadHQ.UploadImport(TransHQ.ClsUpload.CaseSend.Bao, ID)
+            SendHQ = clsUploadHQ.UploadImport(TransHQ.ClsUpload.CaseSend.OneNumber, ID)
             If SendHQ Then insertTblDownload()
         End If
     End Function

@@ -7,10 +7,6 @@ Partial Public Class FrmNewImports
 #Region "khai bao bien BL"
 #End Region
 
-    ''' <summary>
-    ''' Win32 call used to inject a key press into the input stream.
-    ''' </summary>
-    Declare Sub keybd_event Lib "user32" Alias "keybd_event" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Int32, ByVal dwExtraInfo As Int32)
 
 
 #Region "Kiem tra thong tin sua"

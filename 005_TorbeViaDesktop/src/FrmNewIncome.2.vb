@@ -45,7 +45,7 @@ Partial Public Class FrmNewIncome
     Dim FormatTotalRow As String = "#,##0"
     Dim sSelect As String = ""
     Dim fEdit As Boolean = False
-    Dim f_ObjectID As String = ""
+    Friend f_ObjectID As String = ""
     Dim _IsDuyet As Boolean = False
     Private Sub LoadLang()
         clsLang.FormatLang(m_Lang, New ContextMenuStrip() {ctMenu}, Nothing, New UltraToolbarsManager() {tbManager}, Nothing, Nothing, Nothing, Me, Nothing)
@@ -191,7 +191,7 @@ Partial Public Class FrmNewIncome
         Me.Text = Formtitle
         Me.Icon = My.Resources.TorbeVia_logo
         Call Security()
-        AddHandler grid.KeyDown, AddressOf cx
+        AddHandler grid.KeyDown, AddressOf GridKeyDown2
 
         ' An empty txtSID means a new record; otherwise the existing income is loaded.
         If txtSID.Text = "" Then 'nhap tu ban

@@ -38,7 +38,7 @@ Partial Public Class FrmNewIncome
         'Bank
         cboBank.DisplayMember = "s_Name"
         cboBank.ValueMember = "s_ID"
-        Dim dt As DataTable = oBan.getListBank()
+        Dim dt As DataTable = b.getListBank()
         'Add Bank ""
         If m_Lang <> 1 Then
             ' When m_Lang is not 1, the row with s_ID '-1' gets m_AddNew as its s_Bank_ID.
@@ -75,7 +75,7 @@ Partial Public Class FrmNewIncome
         'Loại thu
         cboMethodParent.DisplayMember = "s_Name"
         cboMethodParent.ValueMember = "i_ID"
-        cboMethodParent.DataSource = oBan.getListOtherIncome("", ModMain.m_s_TransCurrInc, 1, True)
+        cboMethodParent.DataSource = b.getListOtherIncome("", ModMain.m_s_TransCurrInc, 1, True)
         If cboMethodParent.DataSource IsNot Nothing Then
             ' The second row is activated when there is more than one row; row 0 is not
             ' preselected.
@@ -87,7 +87,7 @@ Partial Public Class FrmNewIncome
         'Unit
         cboCurrency.DisplayMember = "s_Name"
         cboCurrency.ValueMember = "i_ID"
-        cboCurrency.DataSource = oBan.getListCurrency()
+        cboCurrency.DataSource = b.getListCurrency()
 
         Dim objPay As New BPaymentOrder()
         dt = objPay.getListTypeCard()
@@ -256,7 +256,7 @@ Partial Public Class FrmNewIncome
             If cboObject.Value IsNot Nothing Then
                 s_ObjectID = cboObject.Value
             End If
-            grid.DataSource = oBan.getListOrder(TranID, s_ObjectID)
+            grid.DataSource = b.getListOrder(TranID, s_ObjectID)
         End If
 
 
@@ -290,7 +290,7 @@ Partial Public Class FrmNewIncome
 
     'Bán hàng
     Private Sub LoadInfo(ByVal SID As String)
-        Dim ls As MLS_Income = oBan.getInfo(SID)
+        Dim ls As MLS_Income = b.getInfo(SID)
         mOld = ls
         ' The discount table and combos are built before the null check, so the form is usable
         ' even when no record is found.
@@ -428,7 +428,7 @@ Partial Public Class FrmNewIncome
         End If
 
         If cboPaymentReason.SelectedIndex = 0 Then
-            grid.DataSource = oBan.getListOrder(ls.s_ID, ls.s_Object_ID)
+            grid.DataSource = b.getListOrder(ls.s_ID, ls.s_Object_ID)
         End If
         txtNumID.Focus()
         txtNumID.SelectAll()
@@ -468,7 +468,7 @@ Partial Public Class FrmNewIncome
 
         Dim TranID As String = txtSID.Text
         Dim ObjectID As String = cboObject.Value
-        Dim tienGoiDau As Double = oBan.getTienGoiDau(TranID, ObjectID)
+        Dim tienGoiDau As Double = b.getTienGoiDau(TranID, ObjectID)
         '---------Tổng Nợ------------------
         tb = ModMain.GetDebt(ObjectID)
         ' The first row is read as the payable amount and the second as the receivable amount.

@@ -8,8 +8,6 @@ Imports TorbeVia.Ulti
 Partial Public Class FrmNewIncome
     Inherits System.Windows.Forms.Form
 
-    Private Property b As BLL.BIncome
-    Private Property bout As BLL.BOutcome
     ''' <summary>
     ''' Returns True only when every check passes. It may also rewrite txtNumID, fill empty amount
     ''' boxes with 0, regenerate the receipt number, and set conlai, choose and nType for the save

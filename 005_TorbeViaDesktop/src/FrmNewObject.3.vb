@@ -3,8 +3,6 @@ Imports TorbeVia.Model
 Partial Public Class FrmNewObject
     Inherits System.Windows.Forms.Form
 
-    Private f_SecA As Boolean
-    Private f_SecD As Boolean
 
     Private Sub b__errorRaise(ByVal messege As String) Handles b._errorRaise
         MsgBox(messege, MsgBoxStyle.Critical)

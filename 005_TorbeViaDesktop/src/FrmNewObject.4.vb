@@ -114,7 +114,7 @@ Partial Public Class FrmNewObject
         Dim Result As Boolean = True
         If m_isSendHQ = True Then
             If clsUploadHQ Is Nothing Then clsUploadHQ = New TransHQ.ClsUpload(m_Srv, m_UID, m_PWD, m_DB)
-            Result = clsUploadHQ.UploadObject(TransHQ.ClsUpload.CaseSend.HQ, ID)
+            Result = clsUploadHQ.UploadObject(TransHQ.ClsUpload.CaseSend.OneNumber, ID)
             If Result = True Then insertTblDownload()
         End If
         Return Result

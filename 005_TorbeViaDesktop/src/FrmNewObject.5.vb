@@ -262,10 +262,10 @@ Partial Public Class FrmNewObject
     End Sub
 
     ''' <summary>
-    ''' This has no Handles clause, so only GridContact_DoubleClick calls it. fExit is ByRef and
+    ''' Handles GridContact.MouseDown; GridContact_DoubleClick also calls it. fExit is ByRef and
     ''' tells that caller whether the click missed a real row.
     ''' </summary>
-    Private Sub GridContact_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs, Optional ByRef fExit As Boolean = False)
+    Private Sub GridContact_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs, Optional ByRef fExit As Boolean = False) Handles GridContact.MouseDown
         T_AddC.Visible = True
         T_DelC.Visible = True
         T_EditC.Visible = True

@@ -5,12 +5,6 @@ Imports TorbeVia.Ulti
 Partial Public Class FrmNewObject
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Set to True after the debt tab has loaded. Nothing shown here resets it, so the figures are
-    ''' not refreshed while the form stays open.
-    ''' </summary>
-    Dim fLoadDebt As Boolean
-    Private Property b As BObject
 
     ''' <summary>
     ''' Every amount goes through the same currency format string, so changing m_strFormatCur
@@ -312,7 +306,7 @@ Partial Public Class FrmNewObject
     Private Sub GridAddress_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles GridAddress.InitializeLayout
         e.Layout.Bands(0).Columns("Object_ID").Hidden = True
         e.Layout.Bands(0).Columns("STT").Hidden = True
-        clsuf.FormatGridFromDB(Me.Name, sender, _TYPE_OBJ)
+        clsuf.FormatGridFromDB(Me.Name, sender, m_Lang)
     End Sub
 
     Private Sub GridAddress_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridAddress.KeyDown

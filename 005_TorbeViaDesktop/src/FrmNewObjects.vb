@@ -4,7 +4,7 @@ Partial Public Class FrmNewObject
     Inherits Form
 
     Public Sub LoadInfo(Byval SID As String)
-        Dim M_DB As TorbeVia.Model.MLS_Objects = BO.getInfo(SID, True)
+        Dim M_DB As TorbeVia.Model.MLS_Objects = b.getInfo(SID, True)
         ' An empty s_ID means no record was found. The form is left untouched.
         If M_DB.s_ID = "" Then Return
 
@@ -42,12 +42,12 @@ Partial Public Class FrmNewObject
 
             ' The box is locked only when the check returns True and the box is ticked. An
             ' unticked box stays editable.
-            If BO.CheckHide_Cus(txtSID.Text) Then
+            If b.CheckHide_Cus(txtSID.Text) Then
                 If chCustomer.Checked Then
                     chCustomer.Enabled = False
                 End If
             End If
-            If BO.CheckHide_Sup(txtSID.Text) Then
+            If b.CheckHide_Sup(txtSID.Text) Then
                 If chSupplier.Checked Then
                     chSupplier.Enabled = False
                 End If

@@ -262,8 +262,13 @@ Partial Public Class FrmNewOrder
         If Not m_isSendHQ Then Return result
 
         If clsUploadHQ Is Nothing Then clsUploadHQ = New TransHQ.ClsUpload(m_Srv, m_UID, m_PWD, m_DB)
-        result = clsUploadHQ.UploadOrder(TransHQ.ClsUpload.CaseSend.Add, ID)
+        result = clsUploadHQ.UploadOrder(TransHQ.ClsUpload.CaseSend.OneNumber, ID)
         Return result
+    End Function
+    Private Function SendHQ_Income(ByVal ID As String) As Boolean
+        If Not m_isSendHQ Then Return True
+        If clsUploadHQ Is Nothing Then clsUploadHQ = New TransHQ.ClsUpload(m_Srv, m_UID, m_PWD, m_DB)
+        Return clsUploadHQ.UploadIncome(ID, True)
     End Function
 #Region "Check update detail "
     ''' <summary>

@@ -3,8 +3,6 @@ Partial Public Class FrmNewOrder
     Inherits System.Windows.Forms.Form
 
 #Region "properties"
-    Private Property b() As TorbeVia.BLL.BOrder
-    Private Property clsOb() As TorbeVia.BLL.BObject
 #End Region
 
 

@@ -74,7 +74,7 @@ Partial Public Class FrmNewOrder
             Panel16.Visible = True
             cmbSerial.DisplayMember = "SerialNO"
             cmbSerial.Value = "SerialNO"
-            cmbSerial.DataSource = objBLL.GetSerialInstock(_ID, s_id, _store_id)
+            cmbSerial.DataSource = b.GetSerialInstock(_ID, s_id, _store_id)
             If cmbSerial.Rows.Count > 0 Then
                 cmbSerial.Rows(0).Selected = True
             End If
@@ -109,7 +109,7 @@ Partial Public Class FrmNewOrder
             strObject = cboObject.Value
         End If
         If showText Then
-            lblPriceNearest.Text = objBLL.Load_PriceNear(Product_ID, strObject, m_strFormatCur, m_SysCur, _dtNear, _PriceNear, _DisNear, _QtyNear, _DisNear2)
+            lblPriceNearest.Text = b.Load_PriceNear(Product_ID, strObject, m_strFormatCur, m_SysCur, _dtNear, _PriceNear, _DisNear, _QtyNear, _DisNear2)
         End If
 
     End Sub

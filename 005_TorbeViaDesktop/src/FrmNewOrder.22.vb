@@ -173,7 +173,7 @@ Partial Public Class FrmNewOrder
         ' The commission base is the discount box value, less txtMPercent unless commission counts
         ' before discount. For example, 1,000,000 less 100,000 at 5% gives 900,000 × 5 / 100 =
         ' 45,000.
-        If m_SysCommissionBeforeDiscount Then
+        If mbc.b_SysCommission Then
             MoneyHH = dFocusOnControl
         Else
             MoneyHH = dFocusOnControl - dMPercent

@@ -10,10 +10,13 @@ Partial Class FrmNewOrder
 
 #Region "Bien form"
 
-    Dim phaithu As Decimal = 0
-    Dim phaitra As Decimal = 0
-    Dim m_thanhtoangannhat As Decimal = 0
     Dim fChangeObject As Boolean = False
+    Dim f_ViewHisSale As Boolean = False
+    Public IsViewButtonSAVE As Boolean = False
+    Private Enum Enm_KeyEnter
+        Product = 0
+        Quantity = 1
+    End Enum
 
 #End Region
     Private WithEvents cboCurrentLayout As Infragistics.Win.UltraWinToolbars.ComboBoxTool
@@ -348,8 +351,8 @@ Partial Class FrmNewOrder
         If My.Settings.M_Order = True Then
             Me.WindowState = FormWindowState.Maximized
         End If
-        AddHandler cboGroup.AfterCloseUp, AddressOf dx
-        AddHandler cboNVGiao.AfterCloseUp, AddressOf dy
+        AddHandler cboGroup.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
+        AddHandler cboNVGiao.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
         Ch2.Checked = My.Settings.Ch2_Order
         PanelGiaBQ.Visible = mbc.ViewPriceBQ
         ChangeLayOutFilter()

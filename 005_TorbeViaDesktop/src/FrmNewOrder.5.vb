@@ -146,7 +146,7 @@ Partial Public Class FrmNewOrder
     Private Sub ThutraTime(ByVal sID As String, ByVal Thu As Double, ByVal day As Date, ByVal IDSort As Integer)
         ' Nothing is looked up when no customer is selected.
         If cboObject.Value Is Nothing Then Exit Sub
-        Dim dtk As DataTable = _ClsOrder.getDebt(sID, cboObject.Value, day, IDSort)
+        Dim dtk As DataTable = b.getDebt(sID, cboObject.Value, day, IDSort)
         If dtk IsNot Nothing Then
             If dtk.Rows.Count > 0 Then
                 Thu = CDec(ModMain.IsNull(dtk.Rows(0)("Debt"), 0))
@@ -159,20 +159,20 @@ Partial Public Class FrmNewOrder
             ShowMsgMultiLang("Đây là phiếu xuất bán ở counter !", 1334)
             Exit Sub
         End If
-        Dim x As TorbeVia.Model.MLS_Order = _ClsOrder.getInfo(_ID, False, False)
+        Dim x As TorbeVia.Model.MLS_Order = b.getInfo(_ID, False, False)
 
         ' The commission payment check runs only for an order that already has an ID.
         If _ID <> "" Then
 
             Dim strSophieuHH As String = ""
-            If _ClsOrder.checkChiHH(_ID, strSophieuHH) Then
+            If b.checkChiHH(_ID, strSophieuHH) Then
                 ShowMsgMultiLang("Phiếu đã được chi tiền hoa hồng :" & strSophieuHH & ", không hiệu chỉnh được!", 1335)
                 Exit Sub
 
             End If
         End If
 
-        Dim strSophietu As String = _ClsOrder.LaySophieuthu(_ID)
+        Dim strSophietu As String = b.LaySophieuthu(_ID)
         Dim sChung_tu As String = ""
         Dim strMessages As String = ""
         ' The blocking checks run in order: receipt, goods return, commission payment, deposit.
@@ -186,21 +186,21 @@ Partial Public Class FrmNewOrder
             End If
             ShowMsg(strMessages, m_MsgCaption)
         Else
-            If _ClsOrder.CheckTraHang(_ID, sChung_tu) Then
+            If b.CheckTraHang(_ID, sChung_tu) Then
                 strMessages = "Phiếu xuất hàng: [" & x.s_Order_ID & "] đã phát sinh " & sChung_tu & ".Không được hiệu chỉnh !"
                 If Not m_Lang = 1 Then
                     strMessages = clsLang.getLang(m_Lang, 489) & ": [" & x.s_Order_ID & "] " & clsLang.getLang(m_Lang, 495) & ": [" & sChung_tu & "]." & clsLang.getLang(m_Lang, 289)
                 End If
                 ShowMsg(strMessages, m_MsgCaption)
             Else
-                If _ClsOrder.checkDelete2(_ID) Then
+                If b.checkDelete2(_ID) Then
                     strMessages = "Phiếu xuất hàng: [" & x.s_Order_ID & "] đã phát sinh phiếu chi tiền hoa hồng." & vbCrLf & " Không được hiệu chỉnh !"
                     If Not m_Lang = 1 Then
                         strMessages = clsLang.getLang(m_Lang, 489) & ": [" & x.s_Order_ID & "] " & clsLang.getLang(m_Lang, 1341) & ": [" & sChung_tu & "]." & clsLang.getLang(m_Lang, 289)
                     End If
                     ShowMsg(strMessages, m_MsgCaption)
                 Else
-                    If _ClsOrder.checkPrepay(_ID, strSophietu) Then
+                    If b.checkPrepay(_ID, strSophietu) Then
                         strMessages = "Phiếu xuất hàng: [" & x.s_Order_ID & "] có liên quan đến phiếu thu đặt cọc." & vbCrLf & " Không được hiệu chỉnh !"
                         If Not m_Lang = 1 Then
                             strMessages = clsLang.getLang(m_Lang, 489) & ": [" & x.s_Order_ID & "] " & clsLang.getLang(m_Lang, 1342) & ": [" & sChung_tu & "]." & clsLang.getLang(m_Lang, 289)
@@ -227,7 +227,7 @@ Partial Public Class FrmNewOrder
             If Not f_SecPrintOrder Then
                 If Not _ID = "" Then
 
-                    Dim sUserCreate = _ClsOrder.getUserCreate(sIDOld)
+                    Dim sUserCreate = b.getUserCreate(sIDOld)
                     ' Without the print permission flag, only the user who created a saved order
                     ' may print it. The comparison ignores case and surrounding spaces.
                     If Not sUserCreate.Trim.ToLower = m_UIDLogin.Trim.ToLower Then
@@ -263,14 +263,14 @@ Partial Public Class FrmNewOrder
                 ' When notDebt.txt exists, the previous-debt and remaining-deposit figures stay 0
                 ' on the printout.
                 If Not IO.File.Exists("notDebt.txt") Then
-                    No_truoc = _ClsOrder.nophieucu(sIDOld, No_truoc_Tong)
-                    No_truoc2 = _ClsOrder.nophieucu2(sIDOld)
-                    Qua_han = _ClsOrder.GoidauConlai(sIDOld)
+                    No_truoc = b.nophieucu(sIDOld, No_truoc_Tong)
+                    No_truoc2 = b.nophieucu2(sIDOld)
+                    Qua_han = b.GoidauConlai(sIDOld)
                 End If
                 Dim sMCCQTHue As String = FindMCCQThue(sIDOld)
                 ' The unit conversion data is filled before the report parameters are set and the
                 ' report is printed.
-                _ClsOrder.FillQuidoiDVT(sIDOld, 1)
+                b.FillQuidoiDVT(sIDOld, 1)
                 rpt.SetParameter(objrpt, m_CompanyName.ToUpper, sMCCQTHue, mC.s_SysCur.ToUpper, mC.i_FormatCur, sIDOld.Trim, mC.i_FormatNum, No_truoc, No_truoc2, Qua_han)
                 ' Prints i_Countprint copies. A value of zero or less prints nothing, but the
                 ' print counter is still updated.
@@ -390,15 +390,15 @@ Partial Public Class FrmNewOrder
         ' price table. When applying prices is off, no configuration is passed.
         If mbc.b_ApplyPrice Then
             If mbc.b_PriceObGroup Then
-                dt = clspl.getPrice_Case(strObjectGroup_ID, strProduct_ID, BPriceLevel.CauHinhMucGia.Nhom_Khach_Hang, bExistsPriceLevel)
+                dt = clspl.getPrice_Case(strObjectGroup_ID, strProduct_ID, BPriceLevel.CauHinhMucGia.TheoNhomKhachHang, bExistsPriceLevel)
             ElseIf mbc.b_PriceLevel_Order Then
-                dt = clspl.getPrice_Case(strObject_ID, strProduct_ID, BPriceLevel.CauHinhMucGia.Mac_Dinh, bExistsPriceLevel)
+                dt = clspl.getPrice_Case(strObject_ID, strProduct_ID, BPriceLevel.CauHinhMucGia.TheoPhieuXuat, bExistsPriceLevel)
                 boolPriceObject = True
             ElseIf mbc.b_PriceObject Then
-                dt = clspl.getPrice_Case(strObject_ID, strProduct_ID, BPriceLevel.CauHinhMucGia.Khach_Hang, bExistsPriceLevel)
+                dt = clspl.getPrice_Case(strObject_ID, strProduct_ID, BPriceLevel.CauHinhMucGia.TheoKhachHang, bExistsPriceLevel)
 
             Else
-                dt = clspl.getPrice_Case(strObject_ID, strProduct_ID, BPriceLevel.CauHinhMucGia.Bang_Gia, bExistsPriceLevel)
+                dt = clspl.getPrice_Case(strObject_ID, strProduct_ID, BPriceLevel.CauHinhMucGia.TheoHangHoa, bExistsPriceLevel)
             End If
         Else
 

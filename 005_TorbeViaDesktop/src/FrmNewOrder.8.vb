@@ -16,8 +16,6 @@ Partial Public Class FrmNewOrder
     Inherits System.Windows.Forms.Form
 
 #Region "Khai báo"
-    Private Property clsPro() As BProduct
-    Private Property clsOb() As BObject
 #End Region
 
     Private Sub ImportMulti000()

@@ -11,7 +11,7 @@ Partial Class FrmNewOrder
     ''' Private rather than Friend, so unlike the surrounding controls the toolbars manager cannot
     ''' be reached from outside this form.
     ''' </summary>
-    Private WithEvents tbManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents tbManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
     Friend WithEvents GridStoreKM As Infragistics.Win.UltraWinGrid.UltraDropDown
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents RFromDeposit As System.Windows.Forms.RadioButton

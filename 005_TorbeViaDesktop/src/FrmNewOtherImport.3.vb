@@ -75,8 +75,8 @@ Partial Public Class FrmNewOtherImport
         ' restore collapsed.
         If My.Settings.W_OImport > 100 Then Panel4.Width = My.Settings.W_OImport
         ' These handlers are attached in code, so they are added once per load.
-        AddHandler cboGroup.KeyUp, AddressOf fc
-        AddHandler cboGroup.AfterCloseUp, AddressOf fd
+        AddHandler cboGroup.KeyUp, AddressOf Ultracombo_KeyUp
+        AddHandler cboGroup.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
         Ch2.Checked = My.Settings.Ch2_OImport
         ChangeLayOutFilter()
 

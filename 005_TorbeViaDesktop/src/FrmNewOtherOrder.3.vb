@@ -104,8 +104,8 @@ Partial Public Class FrmNewOtherOrder
         If My.Settings.M_OOrder = True Then Me.WindowState = FormWindowState.Maximized
         ' Saved widths of 100 or less are ignored and the panel keeps its designer width.
         If My.Settings.W_OOrder > 100 Then Panel3.Width = My.Settings.W_OOrder
-        AddHandler cboGroup.KeyUp, AddressOf CboGroup_KeyUp
-        AddHandler cboGroup.AfterCloseUp, AddressOf CboGroup_AfterCloseUp
+        AddHandler cboGroup.KeyUp, AddressOf Ultracombo_KeyUp
+        AddHandler cboGroup.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
         Ch2.Checked = My.Settings.Ch2_OOrder : ChangeLayOutFilter()
         ' When fPageLoad is set, PageLoad is left to the caller so it does not run twice.
         If fPageLoad = False Then PageLoad()

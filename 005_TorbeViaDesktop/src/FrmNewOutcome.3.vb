@@ -90,7 +90,7 @@ Partial Public Class FrmNewOutcome
         Me.Icon = My.Resources.TorbeVia_logo
         Security()
         AddHandler grid.KeyDown, AddressOf Me.grid_KeyDown
-        AddHandler GridCommission.KeyDown, AddressOf Me.GridCommission_KeyDown
+        AddHandler GridCommission.KeyDown, AddressOf Me.grid_KeyDown
 
         LabelCurMoney.Text = m_SysCur
         LabelCurDiscount.Text = m_SysCur

@@ -78,7 +78,7 @@ Partial Public Class FrmNewPriceLevel
             cboType.SelectedIndex = 1
         End If
 
-        AddHandler grProduct.KeyDown, AddressOf XP 
+        AddHandler grProduct.KeyDown, AddressOf GridKeyDown2 
     End Sub
     Private Sub Security()
 

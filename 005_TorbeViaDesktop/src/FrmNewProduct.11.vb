@@ -8,7 +8,6 @@ Partial Public Class FrmNewProduct
 
 #Region " CLS "
 
-    Private Property cls As BProduct
 
 
 #End Region

@@ -11,8 +11,6 @@ Imports TorbeVia.BLL
 Partial Public Class FrmNewProduct
     Inherits System.Windows.Forms.Form
 
-    Dim cls As New BProduct
-    Dim b As New BPublic
     ''' <summary>
     ''' caseType picks the calling form: 0 imports, 1 order, 2 quote. DirectCast throws if frm is
     ''' not of the matching type.
@@ -70,7 +68,7 @@ Partial Public Class FrmNewProduct
     Dim m_NoteTemp As String = "Mã sản phẩm: " & vbCr & "Tên sản phẩm: " & vbCr & "Xuất xứ: " & vbCr & "Nhà sản xuất: " & vbCr & "Cấu tạo: " & vbCr & "Đặc tính: " & vbCr & "Công dụng: " & vbCr & "Thời gian bảo hành: " & vbCr & "Nguyên giá: " & vbCr & "%giảm giá: " & vbCr & "Giá giảm: "
     Dim showDAL As Boolean = False
     Dim keySelect As String = ""
-    Dim IsCopy As Boolean = False
+    Friend IsCopy As Boolean = False
     Dim caseType As Integer = 0
     Dim s_GroupPro As String = ""
     Dim _Supplier_ID As String = ""

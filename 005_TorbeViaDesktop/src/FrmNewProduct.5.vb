@@ -307,7 +307,7 @@ Partial Public Class FrmNewProduct
                 End If
                 ' insertTblDownload runs only when the upload succeeds. A failed upload does not
                 ' turn the save into a failure.
-                If clsUploadHQ.UploadProduct(TransHQ.ClsUpload.CaseSend.DM_ProductHH, data.s_ID) Then
+                If clsUploadHQ.UploadProduct(TransHQ.ClsUpload.CaseSend.OneNumber, data.s_ID) Then
                     insertTblDownload()
                 End If
             End If

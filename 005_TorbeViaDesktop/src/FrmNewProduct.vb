@@ -81,8 +81,8 @@ Partial Public Class FrmNewProduct
     ''' the old object and attaches them to the new one. Setting either to Nothing stops its events
     ''' reaching this form.
     ''' </summary>
-    Dim WithEvents cls As BProduct
-    Dim WithEvents b As BPublic
+    Dim WithEvents cls As New BProduct
+    Dim WithEvents b As New BPublic
     ''' <summary>
     ''' These child-form references start as Nothing, so each must be created or checked before use.
     ''' </summary>

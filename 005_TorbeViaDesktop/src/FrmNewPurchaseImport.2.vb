@@ -45,7 +45,7 @@ Partial Public Class FrmNewPurchaseImport
     Dim FormatTotalRow As String = "#,##0"
     Dim OrderID As String = ""
     Dim OrderIDReturn As String = ""
-    Dim flagEdit As Boolean = False, flagCopy As Boolean = False, fAddProduct As Boolean = False, f_SecA As Boolean = False, f_SecE As Boolean = False, f_CellUpdate As Boolean = True, fTextChange As Boolean = False, fPageload As Boolean = False
+    Friend flagEdit As Boolean = False, flagCopy As Boolean = False, fAddProduct As Boolean = False, f_SecA As Boolean = False, f_SecE As Boolean = False, f_CellUpdate As Boolean = True, fTextChange As Boolean = False, fPageload As Boolean = False
     Dim sIDOld As String = "", sNumberIDOld As String = ""
     Dim iLock As Integer = 1
     Dim m_oldStateID As Integer = 0, s_ID As String = ""
@@ -158,8 +158,8 @@ Partial Public Class FrmNewPurchaseImport
         If My.Settings.W_PImport > 100 Then
             GroupListProduct.Width = My.Settings.W_PImport
         End If
-        AddHandler cboGroup.KeyUp, AddressOf cu
-        AddHandler cboGroup.AfterCloseUp, AddressOf cv
+        AddHandler cboGroup.KeyUp, AddressOf Ultracombo_KeyUp
+        AddHandler cboGroup.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
 
         Ch2.Checked = My.Settings.Ch2_PImport
         ChangeLayOutFilter()

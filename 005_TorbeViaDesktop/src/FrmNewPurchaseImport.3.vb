@@ -230,7 +230,7 @@ Partial Public Class FrmNewPurchaseImport
         Me.cboPaymentTerm.DisplayMember = "s_Name"
         Me.cboPaymentTerm.ValueMember = "s_ID"
 
-        Me.cboPaymentTerm.DataSource = bPaymentTerm.getListPaymentTerm()
+        Me.cboPaymentTerm.DataSource = b.getListPaymentTerm()
         If Me.cboPaymentTerm.Rows.Count > 1 Then
             ' Row 1 is activated only when nothing is chosen or the add-new row (-1) is chosen, so
             ' an existing choice is kept.
@@ -280,7 +280,7 @@ Partial Public Class FrmNewPurchaseImport
                 txtDateCreate.Text = ""
                 txtDateEdit.Text = ""
                 txtEditor.Text = ""
-            Case LoadModes.LoadCopy
+            Case LoadModes.LoadCopyPurchaseImport
         End Select
         SubTotal()
     End Sub
@@ -434,8 +434,8 @@ Partial Public Class FrmNewPurchaseImport
         If fAddProduct Then Exit Sub
         Dim dtb As DataTable
         Select Case LoadMode
-            Case LoadModes.LoadEdit, LoadModes.LoadNew, LoadModes.LoadCopy
-                dtb = bPOrDetail.getTable(OrderID)
+            Case LoadModes.LoadEdit, LoadModes.LoadNew, LoadModes.LoadCopyPurchaseImport
+                dtb = b.getTable(OrderID)
                 Me.grid.DataSource = dtb
         End Select
     End Sub

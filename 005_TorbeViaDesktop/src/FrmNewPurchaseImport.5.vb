@@ -241,7 +241,7 @@ Partial Public Class FrmNewPurchaseImport
         Dim rs As Boolean = True
         If m_isSendHQ Then
             If clsUploadHQ Is Nothing Then clsUploadHQ = New TransHQ.ClsUpload(m_Srv, m_UID, m_PWD, m_DB)
-            rs = clsUploadHQ.UploadPurchaseImport(TransHQ.ClsUpload.CaseSend.Insertpo, ID)
+            rs = clsUploadHQ.UploadPurchaseImport(TransHQ.ClsUpload.CaseSend.OneNumber, ID)
             If rs Then
                 insertTblDownload()
             End If

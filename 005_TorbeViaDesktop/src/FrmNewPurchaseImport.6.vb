@@ -9,8 +9,6 @@ Imports System.Linq
 Partial Public Class FrmNewPurchaseImport
     Inherits System.Windows.Forms.Form
 
-    Dim s_ID As String
-    Dim iKeyTax As Integer
 
 #Region "Combo"
     ''' <summary>

@@ -5,7 +5,6 @@ Imports TorbeVia.Model
 Partial Public Class FrmNewPurchaseImport
     Inherits System.Windows.Forms.Form
 
-    Dim f_CellUpdate As Boolean
 
 #Region "Procduct name grid"
     Private Sub grid_AfterCellUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles grid.AfterCellUpdate

@@ -1,6 +1,7 @@
 Imports TorbeVia.BLL
 Imports TorbeVia.Model
 Imports TorbeVia.Ulti
+Imports System.Convert
 Partial Public Class FrmNewPurchaseOrder
     Inherits System.Windows.Forms.Form
 

@@ -34,7 +34,6 @@ Partial Public Class FrmNewPurchaseOrder
     ''' </summary>
     Private objectName, Debts, fCodeFilter, phone, CusFilter, PlaceOfBirth As String
     Private f_Show As Boolean = False
-    Private WithEvents clspl As New BPriceLevel
 #Region "param"
     ''' <summary>
     ''' All four are String and start as Nothing.

@@ -177,8 +177,8 @@ Partial Public Class FrmNewPurchaseOrder
         If My.Settings.W_OrderPurchase > 100 Then
             Me.GroupListProduct.Width = My.Settings.W_OrderPurchase
         End If
-        AddHandler cboGroup.KeyUp, AddressOf eg
-        AddHandler cboGroup.AfterCloseUp, AddressOf eh
+        AddHandler cboGroup.KeyUp, AddressOf Ultracombo_KeyUp
+        AddHandler cboGroup.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
         Ch2.Checked = My.Settings.Ch2_OrderPurchase
         ChangeLayOutFilter()
         ' PageLoad sets fPageLoad at its end, so it runs only once per instance.
@@ -364,18 +364,18 @@ Partial Public Class FrmNewPurchaseOrder
         If ModMain.mbc.b_ApplyPrice = True Then
             With ModMain.mbc
                 If .b_PriceObGroup = True Then
-                    dt = clspl.getPrice_Case(sObjGrID, s_ProID, BLL.BPriceLevel.CauHinhMucGia.ObjectGroup, bExistsPriceLevel)
+                    dt = clspl.getPrice_Case(sObjGrID, s_ProID, BLL.BPriceLevel.CauHinhMucGia.TheoNhomKhachHang, bExistsPriceLevel)
                 ElseIf .b_PriceLevel_Order = True Then
-                    dt = clspl.getPrice_Case(sObjID, s_ProID, BLL.BPriceLevel.CauHinhMucGia.OrderNumber, bExistsPriceLevel)
+                    dt = clspl.getPrice_Case(sObjID, s_ProID, BLL.BPriceLevel.CauHinhMucGia.TheoPhieuXuat, bExistsPriceLevel)
                     chkLevel = True
                 ElseIf .b_PriceObject = True Then
-                    dt = clspl.getPrice_Case(sObjID, s_ProID, BLL.BPriceLevel.CauHinhMucGia.Customer, bExistsPriceLevel)
+                    dt = clspl.getPrice_Case(sObjID, s_ProID, BLL.BPriceLevel.CauHinhMucGia.TheoKhachHang, bExistsPriceLevel)
                 Else
-                    dt = clspl.getPrice_Case(sObjID, s_ProID, BLL.BPriceLevel.CauHinhMucGia.APP, bExistsPriceLevel)
+                    dt = clspl.getPrice_Case(sObjID, s_ProID, BLL.BPriceLevel.CauHinhMucGia.TheoHangHoa, bExistsPriceLevel)
                 End If
             End With
         Else
-            dt = clspl.getPrice_Case(sObjID, s_ProID, BLL.BPriceLevel.CauHinhMucGia.NotApp, bExistsPriceLevel)
+            dt = clspl.getPrice_Case(sObjID, s_ProID, BLL.BPriceLevel.CauHinhMucGia.KhongApDung, bExistsPriceLevel)
         End If
         ' With no table, the combo keeps its previous list and fChangeObject is not reset.
         If dt Is Nothing Then Exit Sub

@@ -4,8 +4,6 @@ Imports TorbeVia.BLL
 Partial Public Class FrmNewPurchaseOrder
     Inherits System.Windows.Forms.Form
 
-    Private Property b() As BPurchaseOrder
-    Private Property bPro() As BProduct
     ''' <summary>
     ''' This builds the order from the controls. It also writes 0 into blank percent boxes and
     ''' updates each grid line's unit ID and conversion.
@@ -113,12 +111,21 @@ Partial Public Class FrmNewPurchaseOrder
         o.arrService = ar2
         Return o
     End Function
+    ''' <summary>With SendNotify on, a new order is announced to the Report Now clients; a failed push is ignored.</summary>
+    Private Sub PublicNotifyDonhang(ByVal s_ID As String)
+        If Not mbc.SendNotify Then Exit Sub
+        Try
+            Dim ws As New wwwnotify.Service1
+            ws.PushNotity2AllAsync("Đơn đặt hàng mới: " & s_ID, "DonHang", "YOUR_SERVICE_PASSWORD")
+        Catch ex As Exception
+        End Try
+    End Sub
     Private Function SendHQ(ByVal ID As String) As Boolean
         ' When HQ sync is off this returns True, so no failure message is shown.
         SendHQ = True
         If m_isSendHQ Then
             If clsUploadHQ Is Nothing Then clsUploadHQ = New TransHQ.ClsUpload(m_Srv, m_UID, m_PWD, m_DB)
-            SendHQ = clsUploadHQ.UploadPurchaseOrder(TransHQ.ClsUpload.CaseSend.Order, ID)
+            SendHQ = clsUploadHQ.UploadPurchaseOrder(TransHQ.ClsUpload.CaseSend.OneNumber, ID)
             ' The download table is recorded only after a successful upload.
             If SendHQ Then insertTblDownload()
         End If

@@ -6,7 +6,6 @@ Imports System.Windows.Forms
 Partial Public Class FrmNewPurchaseOrder
     Inherits System.Windows.Forms.Form
 
-    Private Property b As BPurchaseOrder
 
     'kiem tra su thay doi cua chi tiet don dat hang
     Private Function CompareChange(ByVal m As MLS_PurchaseOrder) As String

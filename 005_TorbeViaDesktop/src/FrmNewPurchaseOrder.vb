@@ -31,7 +31,7 @@ Partial Public Class FrmNewPurchaseOrder
     ''' toolbars can no longer dock on that edge.
     ''' </summary>
     Private WithEvents _Panel1_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-    Private WithEvents tbManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents tbManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
     Private WithEvents _Panel1_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
     Private WithEvents _Panel1_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
     Private WithEvents _Panel1_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
@@ -141,7 +141,6 @@ Partial Public Class FrmNewPurchaseOrder
     Friend WithEvents T_AddImage As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents T_ViewImage As System.Windows.Forms.ToolStripMenuItem
 
-    Dim phaitra As Decimal
     ''' <summary>
     ''' Windows API import that injects a keystroke into the system input stream. The key goes to
     ''' whichever window has focus at that moment, not necessarily this form, and every key-down

@@ -39,7 +39,7 @@ Partial Public Class FrmNewQuote
     Private sNumberIDOld As String = ""
     Private flagEdit As Boolean = False
     Protected keySelect As String = ""
-    Private flagCopy As Boolean = False
+    Friend flagCopy As Boolean = False
     Private clspl As New BPriceLevel
     Private s_ID As String = ""
     Private OrderID As String = ""
@@ -48,13 +48,6 @@ Partial Public Class FrmNewQuote
     Private phaitra As Decimal = 0
 
     Private fChangeObject As Boolean = False
-    Private Enum LoadModes
-        LoadNew
-        LoadEdit
-        LoadCopy
-        LoadCopyPurchaseOrder
-        LoadCopyOrder
-    End Enum
 
 #Region "Form"
     Public Sub New()
@@ -185,6 +178,13 @@ Partial Public Class FrmNewQuote
     Private Sub cboGroup_ResetAfterCloseUp(ByVal sender As Object, ByVal e As System.EventArgs)
         cboGroup.DropDownRows = 10
     End Sub
+    Private Sub TimDanhMuc(ByVal s As String)
+        If Not cboGroup.IsDroppedDown Then cboGroup.ToggleDropdown()
+        FilterOwnerCombo(cboGroup, "")
+    End Sub
+    Private Function Get_MaxInt(ByVal s As String) As Integer
+        Return CInt(Val(s))
+    End Function
 
     Private Sub LoadInfo_V2(ByVal OrderID As String, ByVal LoadMode As LoadModes)
         ' Formats and lookup lists load before any mode-specific data is placed into the controls.
@@ -207,7 +207,7 @@ Partial Public Class FrmNewQuote
             ' flagEdit False makes F2 keep the form open after saving. The fields below are reset
             ' so the copy does not carry the source quote's number, status, dates or creator and
             ' editor details.
-            Case LoadModes.LoadCopy  'copy báo giá
+            Case LoadModes.LoadCopyQuote  'copy báo giá
 
                 flagEdit = False
                 LoadEditInfo(OrderID)

@@ -140,7 +140,7 @@ Partial Public Class FrmNewQuote
         If fAddProduct Then
         Else
             Select Case LoadMode
-                Case LoadModes.LoadNew, LoadModes.LoadEdit, LoadModes.LoadCopy
+                Case LoadModes.LoadNew, LoadModes.LoadEdit, LoadModes.LoadCopyQuote
                     grid.DataSource = b.getDetail(OrderID)
                 Case LoadModes.LoadCopyPurchaseOrder
                     ' The copy modes start from the detail table for OrderID and append the source

@@ -7,8 +7,6 @@ Imports System.Drawing
 Partial Public Class FrmNewQuote
     Inherits System.Windows.Forms.Form
 
-    Private Property bo As BOrder
-    Private Property bPro As BProduct
 
     Private Sub ValueForGrid()
         Dim dt As DataTable = bo.getListUnitSale

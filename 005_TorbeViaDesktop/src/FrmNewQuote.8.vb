@@ -106,7 +106,7 @@ Partial Public Class FrmNewQuote
             If clsUploadHQ Is Nothing Then
                 clsUploadHQ = New ClsUpload(m_Srv, m_UID, m_PWD, m_DB)
             End If
-            kq = clsUploadHQ.UploadQuote(TransHQ.ClsUpload.CaseSend.BaoGia, ID)
+            kq = clsUploadHQ.UploadQuote(TransHQ.ClsUpload.CaseSend.OneNumber, ID)
             If kq Then
                 insertTblDownload()
             End If
@@ -339,18 +339,18 @@ Partial Public Class FrmNewQuote
         If mbc.b_ApplyPrice Then
             With mbc
                 If .b_PriceObGroup Then
-                    dt = clspl.getPrice_Case(s_ObjectGroup_ID, s_ProductID, BPriceLevel.CauHinhMucGia.KhachHangNhom, bExistsPriceLevel)
+                    dt = clspl.getPrice_Case(s_ObjectGroup_ID, s_ProductID, BPriceLevel.CauHinhMucGia.TheoNhomKhachHang, bExistsPriceLevel)
                 ElseIf .b_PriceLevel_Order Then
-                    dt = clspl.getPrice_Case(s_ObjectID, s_ProductID, BPriceLevel.CauHinhMucGia.MucGiaCuaPhieu, bExistsPriceLevel)
+                    dt = clspl.getPrice_Case(s_ObjectID, s_ProductID, BPriceLevel.CauHinhMucGia.TheoPhieuXuat, bExistsPriceLevel)
                     isPriceLevelOrder = True
                 ElseIf .b_PriceObject Then
-                    dt = clspl.getPrice_Case(s_ObjectID, s_ProductID, BPriceLevel.CauHinhMucGia.ChonMucGiaThuCong, bExistsPriceLevel)
+                    dt = clspl.getPrice_Case(s_ObjectID, s_ProductID, BPriceLevel.CauHinhMucGia.TheoKhachHang, bExistsPriceLevel)
                 Else
-                    dt = clspl.getPrice_Case(s_ObjectID, s_ProductID, BPriceLevel.CauHinhMucGia.TatCa, bExistsPriceLevel)
+                    dt = clspl.getPrice_Case(s_ObjectID, s_ProductID, BPriceLevel.CauHinhMucGia.TheoHangHoa, bExistsPriceLevel)
                 End If
             End With
         Else
-            dt = clspl.getPrice_Case(s_ObjectID, s_ProductID, BPriceLevel.CauHinhMucGia.KhongChon, bExistsPriceLevel)
+            dt = clspl.getPrice_Case(s_ObjectID, s_ProductID, BPriceLevel.CauHinhMucGia.KhongApDung, bExistsPriceLevel)
         End If
         ' When nothing comes back, the combo keeps its old list and fChangeObject is not reset.
         If dt Is Nothing Then Exit Sub

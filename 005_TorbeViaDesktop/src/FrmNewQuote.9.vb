@@ -9,10 +9,6 @@ Partial Public Class FrmNewQuote
 
 #End Region
 
-    ''' <summary>
-    ''' Used to send a Tab keystroke (virtual key 9) when Enter is pressed in a combo.
-    ''' </summary>
-    Public Declare Ansi Sub keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Integer, ByVal dwExtraInfo As Integer)
 
     Public Sub PageLoad()
         If m_Lang <> 1 Then LoadLang()
@@ -113,7 +109,7 @@ Partial Public Class FrmNewQuote
 
 
     Private Sub SubTotalVAT_Dis()
-        SubTotalVAT_Dis(iLock, iKeyTax, txtTotalDiscount, txtPercent, txtMPercent, cboTax, txtTotalTax, txtEndTotal, FormatTotal)
+        ModMain.SubTotalVAT_Dis(iLock, iKeyTax, txtTotalDiscount, txtPercent, txtMPercent, cboTax, txtTotalTax, txtEndTotal, FormatTotal)
     End Sub
     Private Sub SubTotalVAT_Dis1()
         Dim SubT As Decimal = 0

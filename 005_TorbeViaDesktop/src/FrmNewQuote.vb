@@ -50,11 +50,6 @@ Partial Public Class FrmNewQuote
     Friend WithEvents T_AddProduct As System.Windows.Forms.ToolStripMenuItem
 
     ''' <summary>
-    ''' The $ type character makes all three of these String. They start as Nothing, not as an empty
-    ''' string, until they are assigned.
-    ''' </summary>
-    Dim FormatPrice$, FormatTotal$, FormatTotalRow$
-    ''' <summary>
     ''' loadMode is Public so the caller can set it. Until it is set, it holds the zero value of
     ''' LoadModes.
     ''' </summary>

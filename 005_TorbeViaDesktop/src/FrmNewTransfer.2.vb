@@ -148,8 +148,8 @@ Partial Public Class FrmNewTransfer
 
         If (Not m_Lang = 1) Then LoadLang()
         'Them su kien chon nhom
-        AddHandler cboGroup.KeyUp, AddressOf fi
-        AddHandler cboGroup.AfterCloseUp, AddressOf fj
+        AddHandler cboGroup.KeyUp, AddressOf Ultracombo_KeyUp
+        AddHandler cboGroup.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
 
         If My.Settings.M_Trans = True Then
             Me.WindowState = FormWindowState.Maximized

@@ -264,7 +264,7 @@ Partial Public Class FrmNewTransfer
         If bCancel Then Exit Sub
         AddMultiProduct(False)
     End Sub
-    Private Sub GridProduct_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs, Optional ByRef bCancel As Boolean = False)
+    Private Sub GridProduct_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs, Optional ByRef bCancel As Boolean = False) Handles GridProduct.MouseDown
         ' Only the right button opens the menu. The menu always appears, but "view" is disabled
         ' unless the pointer is over a data row, and that row is activated so the menu acts on it.
         If Not (e.Button = Windows.Forms.MouseButtons.Right) Then Exit Sub

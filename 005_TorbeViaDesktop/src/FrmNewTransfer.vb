@@ -30,11 +30,6 @@ Imports TorbeVia.Barcode
 
 #Region "Variable"
     ''' <summary>
-    ''' WithEvents applies to all three variables in this statement, so events of b, clsp and bPro
-    ''' can each be bound with Handles. Each stays Nothing until it is assigned.
-    ''' </summary>
-    Friend WithEvents b As BTrans, clsp As BPublic, bPro As BProduct
-    ''' <summary>
     ''' In VB.NET both variables in the list take the declared type, so dW and dH are both Long.
     ''' </summary>
     Dim dW As Long, dH As Long

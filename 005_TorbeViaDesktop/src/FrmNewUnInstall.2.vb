@@ -10,7 +10,6 @@ Partial Public Class FrmNewUnInstall
     End Sub
 
 #Region "Khai Bao Bien"
-    Dim sNumberIDOld As String
 #End Region
 
 #Region "Form Event"

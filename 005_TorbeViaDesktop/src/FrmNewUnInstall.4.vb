@@ -67,10 +67,10 @@ Partial Public Class FrmNewUnInstall
     End Sub
 
     ''' <summary>
-    ''' Not wired to the MouseDown event. Grid_DoubleClick calls it. fExit is set when the point is
+    ''' Handles Grid.MouseDown; Grid_DoubleClick also calls it. fExit is set when the point is
     ''' not on a real data row, so headers and blank space never expand or collapse.
     ''' </summary>
-    Private Sub Grid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs, Optional ByRef fExit As Boolean = False)
+    Private Sub Grid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs, Optional ByRef fExit As Boolean = False) Handles Grid.MouseDown
         Dim uiElement As Infragistics.Win.UIElement = Grid.DisplayLayout.UIElement.ElementFromPoint(e.Location)
         If uiElement Is Nothing Then Exit Sub
         Dim row As UltraGridRow = CType(uiElement.GetContext(GetType(Infragistics.Win.UltraWinGrid.UltraGridRow)), Infragistics.Win.UltraWinGrid.UltraGridRow)

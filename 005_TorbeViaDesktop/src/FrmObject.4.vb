@@ -10,7 +10,6 @@ Partial Public Class FrmObject
     Inherits System.Windows.Forms.Form
 
 #Region "Property"
-    Private Property cls As BObject
 #End Region
 
 #Region "Menu Event"
@@ -86,9 +85,9 @@ Partial Public Class FrmObject
         End If
         Select Case nCase
             Case 0 'All
-                SendHQ = clsUploadHQ.UploadObject(ClsUpload.CaseSend.SendAll, "")
+                SendHQ = clsUploadHQ.UploadObject(ClsUpload.CaseSend.All, "")
             Case 1 'Not sent
-                SendHQ = clsUploadHQ.UploadObject(ClsUpload.CaseSend.OnlyNone, "")
+                SendHQ = clsUploadHQ.UploadObject(ClsUpload.CaseSend.NoneSend, "")
             Case 2 ' selected
                 Dim sID As String = ""
                 Dim drActive As UltraGridRow = Grid.ActiveRow
@@ -99,14 +98,14 @@ Partial Public Class FrmObject
                     For i As Integer = 0 To Grid.Selected.Rows.Count - 1
                         If SendHQ Then
                             sID = Grid.Selected.Rows(i).Cells("s_ID").Value
-                            SendHQ = clsUploadHQ.UploadObject(ClsUpload.CaseSend.OnlySelect, sID)
+                            SendHQ = clsUploadHQ.UploadObject(ClsUpload.CaseSend.OneNumber, sID)
                         End If
                     Next
                 Else
                     ' No active row counts as success, but returning here skips insertTblDownload.
                     If drActive Is Nothing Then Return True
                     sID = drActive.Cells("s_ID").Value
-                    SendHQ = clsUploadHQ.UploadObject(ClsUpload.CaseSend.OnlySelect, sID)
+                    SendHQ = clsUploadHQ.UploadObject(ClsUpload.CaseSend.OneNumber, sID)
                 End If
         End Select
         ' insertTblDownload runs only when every upload in the chosen case succeeded. An unmatched

@@ -11,7 +11,6 @@ Partial Public Class FrmObject
     Inherits System.Windows.Forms.Form
 
 #Region "Khai Báo"
-    Private Property cls As BObject
 #End Region
 
 #Region "Nhập từ file"

@@ -101,10 +101,10 @@ Partial Public Class FrmOrder
         cboGroup.DataSource = tblgr
         If cboGroup.Rows.Count > 0 Then cboGroup.Rows(0).Activated = True
 
-        AddHandler cboGroup.KeyUp, AddressOf cboGroup_KeyUp
-        AddHandler cboGroup.AfterCloseUp, AddressOf cboGroup_afterUp
-        AddHandler cboObject.KeyUp, AddressOf cboObject_KeyUp
-        AddHandler cboObject.AfterCloseUp, AddressOf cboObject_afterUp
+        AddHandler cboGroup.KeyUp, AddressOf Ultracombo_KeyUp
+        AddHandler cboGroup.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
+        AddHandler cboObject.KeyUp, AddressOf Ultracombo_KeyUp
+        AddHandler cboObject.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
         ' The time filter starts at its second entry when isShowAll is set, otherwise at the
         ' first.
         If mbc.isShowAll Then

@@ -1,4 +1,3 @@
-Imports CrystalDecisions
 Imports TorbeVia.BLL
 Imports System.Linq
 Imports CrystalDecisions.CrystalReports

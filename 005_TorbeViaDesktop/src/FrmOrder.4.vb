@@ -61,7 +61,7 @@ Partial Public Class FrmOrder
                     Dim empName As String = (New BLL.BEmployees).getName(tmp)
                     ' The cell changes only after the store reports success, so the grid never
                     ' shows an unsaved employee. row.Update commits the edit to the bound row.
-                    If clsDelivery.UpdateNvGiao(s_ID, tbl, empName) Then
+                    If b.UpdateNvGiao(s_ID, tbl, empName) Then
                         row.Cells("nvgiao").Value = empName
                         row.Update()
                     End If
@@ -252,7 +252,7 @@ Partial Public Class FrmOrder
                 Exit Sub
             End If
             Dim s_OrderID As String = CType(row.Cells("s_ID").Value, String)
-            Dim tienCL As Double = clsDelivery.TienconlaiChuathu(s_OrderID)
+            Dim tienCL As Double = b.TienconlaiChuathu(s_OrderID)
             If tienCL <= 0.0R Then
                 ShowMsgMultiLang("Phiếu xuất hàng đã thanh toán hoặc đã cấn trừ công nợ trả hàng!", 1420)
                 Exit Sub
@@ -266,9 +266,9 @@ Partial Public Class FrmOrder
             'delivery processing
             For Each r As UltraGridRow In Grid.Selected.Rows
                 Dim s_ID As String = CType(r.Cells("s_ID").Value, String)
-                Dim tienCL As Double = clsDelivery.TienconlaiChuathu(s_ID)
+                Dim tienCL As Double = b.TienconlaiChuathu(s_ID)
                 If tienCL > 0.0R Then
-                    Dim Info As MLS_Order = clsDelivery.getInfo(s_ID, False, False)
+                    Dim Info As MLS_Order = b.getInfo(s_ID, False, False)
                     Dim EmployeeID As String = m_EmpLogin
                     ' Falls back to the order's own employee when no employee is logged in.
                     If EmployeeID = "" Then EmployeeID = Info.s_EmployeeID
@@ -318,7 +318,7 @@ Partial Public Class FrmOrder
 
         ' The order date is passed with the status: True marks delivered here, False in
         ' T_NoDelivery.
-        Dim bl As Boolean = clsDelivery.UpdateDelivery2(s_OrderID, CType(row.Cells("dt_OrderDate").Value, DateTime), True)
+        Dim bl As Boolean = b.UpdateDelivery2(s_OrderID, CType(row.Cells("dt_OrderDate").Value, DateTime), True)
         If Not bl Then
             ShowMsgMultiLang("Quá trình cập nhập phát sinh lỗi, kiểm tra và thức hiện lại!", 1421)
         Else
@@ -332,7 +332,7 @@ Partial Public Class FrmOrder
         Dim s_OrderID As String = row.Cells("s_ID").Value.ToString
         If Not CheckOrderIsIncome(s_OrderID, "") Then Exit Sub
 
-        Dim bl As Boolean = clsDelivery.UpdateDelivery2(s_OrderID, CType(row.Cells("dt_OrderDate").Value, DateTime), False)
+        Dim bl As Boolean = b.UpdateDelivery2(s_OrderID, CType(row.Cells("dt_OrderDate").Value, DateTime), False)
         If Not bl Then
             ShowMsgMultiLang("Quá trình cập nhập phát sinh lỗi, kiểm tra và thức hiện lại!", 1421)
         Else
@@ -345,7 +345,7 @@ Partial Public Class FrmOrder
         Dim row As UltraGridRow = Grid.ActiveRow
         If row Is Nothing OrElse row.Index = -1 Then Exit Sub
         Dim debt As Double = 0
-        Dim tb As DataTable = clsDelivery.getDebt(CType(row.Cells("s_ID").Value, String), CType(row.Cells("s_ObjectID").Value, String), CType(row.Cells("dt_OrderDate").Value, Date), CType(row.Cells("i_IDSort").Value, Integer))
+        Dim tb As DataTable = b.getDebt(CType(row.Cells("s_ID").Value, String), CType(row.Cells("s_ObjectID").Value, String), CType(row.Cells("dt_OrderDate").Value, Date), CType(row.Cells("i_IDSort").Value, Integer))
         If Not tb Is Nothing Then
             ' Old debt is the sum of the first two rows' Debt, with null counted as 0. For
             ' example, rows of 1500 and null give 1500. Fewer than two rows leave debt at 0, and 0
@@ -354,7 +354,7 @@ Partial Public Class FrmOrder
                 debt = CDbl(CDec(IsNull(tb.Rows(0)("Debt"), 0)) + CDec(IsNull(tb.Rows(1)("Debt"), 0)))
             End If
         End If
-        Dim bl As Boolean = clsDelivery.UpdateDebtOld(CType(row.Cells("s_ID").Value, String), debt)
+        Dim bl As Boolean = b.UpdateDebtOld(CType(row.Cells("s_ID").Value, String), debt)
         If bl Then
             ShowMsgMultiLang("Đã cập nhập xong nợ cũ!", 1422)
         Else
@@ -384,12 +384,12 @@ Partial Public Class FrmOrder
         End If
         Dim s_ID As String
         Select Case nCase
-            ' Case 0 sends with CaseSend.all, case 1 with CaseSend.none, case 2 sends the selected
+            ' Case 0 sends with CaseSend.All, case 1 with CaseSend.NoneSend, case 2 sends the selected
             ' orders. Any other value returns True without sending.
             Case 0
-                Return clsUploadHQ.UploadOrder(TransHQ.ClsUpload.CaseSend.all, "")
+                Return clsUploadHQ.UploadOrder(TransHQ.ClsUpload.CaseSend.All, "")
             Case 1
-                Return clsUploadHQ.UploadOrder(TransHQ.ClsUpload.CaseSend.none, "")
+                Return clsUploadHQ.UploadOrder(TransHQ.ClsUpload.CaseSend.NoneSend, "")
             Case 2
                 s_ID = ""
                 Dim row As UltraGridRow = Grid.ActiveRow
@@ -399,7 +399,7 @@ Partial Public Class FrmOrder
                     For i As Integer = 0 To Grid.Selected.Rows.Count - 1
                         s_ID = CType(Grid.Selected.Rows(i).Cells("s_ID").Value, String)
                         'send to header Headquarters
-                        If Not clsUploadHQ.UploadOrder(TransHQ.ClsUpload.CaseSend.select_, s_ID) Then Return False
+                        If Not clsUploadHQ.UploadOrder(TransHQ.ClsUpload.CaseSend.OneNumber, s_ID) Then Return False
                     Next
                     Return True
                 End If
@@ -408,7 +408,7 @@ Partial Public Class FrmOrder
                 If row Is Nothing Then Return True
                 s_ID = CType(row.Cells("s_ID").Value, String)
                 'send to header Headquarters
-                Return clsUploadHQ.UploadOrder(TransHQ.ClsUpload.CaseSend.select_, s_ID)
+                Return clsUploadHQ.UploadOrder(TransHQ.ClsUpload.CaseSend.OneNumber, s_ID)
         End Select
         Return True
     End Function
@@ -549,7 +549,7 @@ Partial Public Class FrmOrder
             Next
         End If
         ' The period index is offset by m_IndexFilterAll before it is passed on.
-        Dim tbl As DataTable = clsDelivery.getListExport(cboTime.SelectedIndex + m_IndexFilterAll, dtFrom.Value, dtTo.Value, m_UIDLogin, tmp)
+        Dim tbl As DataTable = b.getListExport(cboTime.SelectedIndex + m_IndexFilterAll, dtFrom.Value, dtTo.Value, m_UIDLogin, tmp)
         If Not tbl Is Nothing Then
             Dim f As New frmDataView(tbl, "getListExport_Sale", "Export hàng xuất bán")
             f.Show()

@@ -11,7 +11,6 @@ Imports Microsoft.Office.Interop
 Partial Public Class FrmOrder
     Inherits System.Windows.Forms.Form
 
-    Private Property b As BOrder
 
 #Region "Duyet phieu"
     ''' <summary>

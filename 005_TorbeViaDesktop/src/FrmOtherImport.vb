@@ -586,7 +586,7 @@ sp:
         End If
     End Function
     ''' <summary>
-    ''' nCase 0 sends all slips, 1 sends CaseSend.None, and 2 sends the selected slips or the active
+    ''' nCase 0 sends all slips, 1 sends CaseSend.NoneSend, and 2 sends the selected slips or the active
     ''' one. Returns True when HQ sending is off.
     ''' </summary>
     Private Function SendHQ(ByVal nCase As Integer) As Boolean
@@ -594,9 +594,9 @@ sp:
             If clsUploadHQ Is Nothing Then clsUploadHQ = New TransHQ.ClsUpload(m_Srv, m_UID, m_PWD, m_DB)
             Select Case nCase
                 Case 0
-                    Return clsUploadHQ.UploadOtherImport(TransHQ.ClsUpload.CaseSend.AllCase, "")
+                    Return clsUploadHQ.UploadOtherImport(TransHQ.ClsUpload.CaseSend.All, "")
                 Case 1
-                    Return clsUploadHQ.UploadOtherImport(TransHQ.ClsUpload.CaseSend.None, "")
+                    Return clsUploadHQ.UploadOtherImport(TransHQ.ClsUpload.CaseSend.NoneSend, "")
                 Case 2
                     Dim s As String = "", row As Infragistics.Win.UltraWinGrid.UltraGridRow = Grid.ActiveRow
                     If Grid.Selected.Rows.Count > 1 Then
@@ -604,7 +604,7 @@ sp:
                         ' Slips sent before the failure stay sent.
                         For i As Integer = 0 To Grid.Selected.Rows.Count - 1
                             s = Grid.Selected.Rows(i).Cells("s_ID").Value
-                            If Not clsUploadHQ.UploadOtherImport(TransHQ.ClsUpload.CaseSend.Select, s) Then Return False
+                            If Not clsUploadHQ.UploadOtherImport(TransHQ.ClsUpload.CaseSend.OneNumber, s) Then Return False
                         Next
                         Return True
                     Else
@@ -612,7 +612,7 @@ sp:
                         ' reports success.
                         If row Is Nothing Then Return True
                         s = row.Cells("s_ID").Value
-                        Return clsUploadHQ.UploadOtherImport(TransHQ.ClsUpload.CaseSend.Select, s)
+                        Return clsUploadHQ.UploadOtherImport(TransHQ.ClsUpload.CaseSend.OneNumber, s)
                     End If
             End Select
         End If

@@ -576,7 +576,7 @@ Public Class FrmOtherOrder
       If clsUploadHQ Is Nothing Then clsUploadHQ = New ClsUpload(m_Srv, m_UID, m_PWD, m_DB)
       Select Case nCase
         Case 0 : Return clsUploadHQ.UploadOrderOther(ClsUpload.CaseSend.All, "")
-        Case 1 : Return clsUploadHQ.UploadOrderOther(ClsUpload.CaseSend.No, "")
+        Case 1 : Return clsUploadHQ.UploadOrderOther(ClsUpload.CaseSend.NoneSend, "")
         Case 2
           Dim tmp_s As String = ""
           Dim row As UltraGridRow = Grid.ActiveRow
@@ -585,7 +585,7 @@ Public Class FrmOtherOrder
           If Grid.Selected.Rows.Count > 1 Then
             For i As Integer = 0 To Grid.Selected.Rows.Count - 1
               tmp_s = CStr(Grid.Selected.Rows(i).Cells("s_ID").Value)
-              If Not clsUploadHQ.UploadOrderOther(ClsUpload.CaseSend.One, tmp_s) Then
+              If Not clsUploadHQ.UploadOrderOther(ClsUpload.CaseSend.OneNumber, tmp_s) Then
                 Return False
               End If
             Next
@@ -594,7 +594,7 @@ Public Class FrmOtherOrder
             Return True
           End If
           tmp_s = CStr(row.Cells("s_ID").Value)
-          Return clsUploadHQ.UploadOrderOther(ClsUpload.CaseSend.One, tmp_s)
+          Return clsUploadHQ.UploadOrderOther(ClsUpload.CaseSend.OneNumber, tmp_s)
       End Select
     End If
     Return True

@@ -60,8 +60,8 @@ Partial Public Class FrmProductInstock
         If (Not m_Lang = 1) Then
             LoadLang()
         End If
-        AddHandler cboGroup.KeyUp, AddressOf GroupTxtChanged
-        AddHandler cboGroup.AfterCloseUp, AddressOf GrouplValueChanged
+        AddHandler cboGroup.KeyUp, AddressOf Ultracombo_KeyUp
+        AddHandler cboGroup.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
         SetInfoTitle(Me, UltraLabel1.Text)
         UltraGroupBox2.ContentAreaAppearance.BorderColor = m_sysColor
         Pictonvuot.BackColor = My.Settings.MaxColor

@@ -991,10 +991,10 @@ Public Class FrmPurchaseImport
             Dim sID As String = ""
             Select Case nCase
                 Case 0
-                    SendHQ = clsUploadHQ.UploadPurchaseImport(TransHQ.ClsUpload.CaseSend.ALL, "")
+                    SendHQ = clsUploadHQ.UploadPurchaseImport(TransHQ.ClsUpload.CaseSend.All, "")
 
                 Case 1
-                    SendHQ = clsUploadHQ.UploadPurchaseImport(TransHQ.ClsUpload.CaseSend.NoSend, "")
+                    SendHQ = clsUploadHQ.UploadPurchaseImport(TransHQ.ClsUpload.CaseSend.NoneSend, "")
 
                 Case 2
                     Dim r As UltraGridRow = Grid.ActiveRow
@@ -1004,7 +1004,7 @@ Public Class FrmPurchaseImport
                             ' skipped, and the result stays False.
                             If SendHQ Then
                                 sID = CType(Grid.Selected.Rows(i).Cells("s_ID").Value, String)
-                                If Not clsUploadHQ.UploadPurchaseImport(TransHQ.ClsUpload.CaseSend.SelectSend, sID) Then
+                                If Not clsUploadHQ.UploadPurchaseImport(TransHQ.ClsUpload.CaseSend.OneNumber, sID) Then
                                     SendHQ = False
                                 End If
                             End If
@@ -1014,7 +1014,7 @@ Public Class FrmPurchaseImport
                         ' With no active row nothing is sent, and the result stays True.
                         If Not r Is Nothing Then
                             sID = CStr(r.Cells("s_ID").Value)
-                            SendHQ = clsUploadHQ.UploadPurchaseImport(TransHQ.ClsUpload.CaseSend.SelectSend, sID)
+                            SendHQ = clsUploadHQ.UploadPurchaseImport(TransHQ.ClsUpload.CaseSend.OneNumber, sID)
                         End If
                     End If
 

@@ -936,7 +936,7 @@ Public Class FrmPurchaseOrder
                 Case 0
                     Return clsUploadHQ.UploadPurchaseOrder(TransHQ.ClsUpload.CaseSend.All, "")
                 Case 1
-                    Return clsUploadHQ.UploadPurchaseOrder(TransHQ.ClsUpload.CaseSend.NotSend, "")
+                    Return clsUploadHQ.UploadPurchaseOrder(TransHQ.ClsUpload.CaseSend.NoneSend, "")
                 Case 2
                     Dim S_ID As String = ""
                     Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow = Grid.ActiveRow
@@ -944,7 +944,7 @@ Public Class FrmPurchaseOrder
                     If Grid.Selected.Rows.Count > 1 Then
                         For i As Integer = 0 To Grid.Selected.Rows.Count - 1
                             S_ID = CStr(Grid.Selected.Rows(i).Cells("s_ID").Value)
-                            If clsUploadHQ.UploadPurchaseOrder(TransHQ.ClsUpload.CaseSend.SelectedItem, S_ID) = False Then
+                            If clsUploadHQ.UploadPurchaseOrder(TransHQ.ClsUpload.CaseSend.OneNumber, S_ID) = False Then
                                 Return False
                             End If
                         Next
@@ -954,7 +954,7 @@ Public Class FrmPurchaseOrder
                         ' though nothing was uploaded.
                         If row Is Nothing Then Return True
                         S_ID = CStr(row.Cells("s_ID").Value)
-                        Return clsUploadHQ.UploadPurchaseOrder(TransHQ.ClsUpload.CaseSend.SelectedItem, S_ID)
+                        Return clsUploadHQ.UploadPurchaseOrder(TransHQ.ClsUpload.CaseSend.OneNumber, S_ID)
                     End If
             End Select
         End If

@@ -637,8 +637,8 @@ Public Class FrmQuote
         If m_isSendHQ Then
             If clsUploadHQ Is Nothing Then clsUploadHQ = New TorbeVia.TransHQ.ClsUpload(m_Srv, m_UID, m_PWD, m_DB)
             Select Case nCase
-                Case 0 : Return clsUploadHQ.UploadQuote(TransHQ.ClsUpload.CaseSend.SendAll, "")
-                Case 1 : Return clsUploadHQ.UploadQuote(TransHQ.ClsUpload.CaseSend.SendItemNoSend, "")
+                Case 0 : Return clsUploadHQ.UploadQuote(TransHQ.ClsUpload.CaseSend.All, "")
+                Case 1 : Return clsUploadHQ.UploadQuote(TransHQ.ClsUpload.CaseSend.NoneSend, "")
                 Case 2
                     Dim s_ID As String = ""
                     Dim r As UltraGridRow = Grid.ActiveRow
@@ -646,7 +646,7 @@ Public Class FrmQuote
                         Dim i As Integer
                         For i = 0 To Grid.Selected.Rows.Count - 1
                             s_ID = Grid.Selected.Rows(i).Cells("s_ID").Value
-                            If Not clsUploadHQ.UploadQuote(TransHQ.ClsUpload.CaseSend.SendItemSelect, s_ID) Then
+                            If Not clsUploadHQ.UploadQuote(TransHQ.ClsUpload.CaseSend.OneNumber, s_ID) Then
                                 Return False
                             End If
                         Next
@@ -654,7 +654,7 @@ Public Class FrmQuote
                     Else
                         If r Is Nothing Then Return True
                         s_ID = r.Cells("s_ID").Value
-                        Return clsUploadHQ.UploadQuote(TransHQ.ClsUpload.CaseSend.SendItemSelect, s_ID)
+                        Return clsUploadHQ.UploadQuote(TransHQ.ClsUpload.CaseSend.OneNumber, s_ID)
                     End If
             End Select
 

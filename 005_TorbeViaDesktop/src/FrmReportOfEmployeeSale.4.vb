@@ -6,8 +6,8 @@ Partial Public Class FrmReportOfEmployeeSale
     Private Sub FrmReportOfEmployeeSale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.BackColor = m_sysColor
         Me.lstFunc.BackColor = m_sysColor
-        AddHandler Me.cmbProduct.AfterCloseUp, AddressOf cmbProduct_AfterCloseUp
-        AddHandler Me.cmbProduct.KeyUp, AddressOf cmbProduct_KeyUp
+        AddHandler Me.cmbProduct.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
+        AddHandler Me.cmbProduct.KeyUp, AddressOf Ultracombo_KeyUp
 
         Me.dtTo.Value = Now
         ' Defaults to the first day of the current month: on the 17th, AddDays(1 - 17) moves back

@@ -370,7 +370,7 @@ Partial Public Class FrmReportOfEmployeeSale
                 ' shows the open-file error.
                 If lstFunc.SelectedValue = 1196 Then
                     Dim arrStr() As String = IsNull(arrDr(0).Item("PathFile"), "").ToString.Split(New Char() {";"c})
-                    If Not m_b_isEProgressive Then
+                    If Not mbc.b_isEProgressive Then
                         strfile = arrStr(0)
                     Else
                         strfile = arrStr(1)

@@ -26,6 +26,16 @@ Public Class frmScheduleEmail
         If fPageLoad = False Then Exit Sub
         txtMsg.Text = CreateShortCut(ChCreateShortCut.Checked)
     End Sub
+    Private Function CreateShortCut(ByVal bCreate As Boolean) As String
+        Try
+            Dim Key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
+            If bCreate Then Key.SetValue("ScheduleEmail", Application.ExecutablePath) Else Key.DeleteValue("ScheduleEmail", False)
+            Key.Close()
+            Return ""
+        Catch ex As Exception
+            Return ex.Message
+        End Try
+    End Function
 
     'When a form is closed, the FormClosing event is fired, and then the Closing event, 
     'the FormClosed event and finally the Closed event.  To stop the form from closing

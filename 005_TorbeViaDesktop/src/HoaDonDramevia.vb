@@ -6,6 +6,10 @@ Public Class HoaDonDramevia
     Private WithEvents b As New BLL.B_VAT()
     Private WithEvents bOrd As New BLL.BOrder()
     Dim PwdSV As String = "YOUR_SERVICE_PASSWORD"
+    Dim mUserDramevia As New M_Authen With {.taxcode = If(mbc.Acc <> "", mbc.Acc, mbc.s_TaxNo), .username = mbc.UID, .password = mbc.Pwd}
+    Private Function StringIsNothing(ByVal s As String) As String
+        Return If(s, "")
+    End Function
     Private Sub b__errorRaise(ByVal messege As String) Handles b._errorRaise, bOrd._errorRaise
         ShowMsg(messege, "Thông báo")
     End Sub

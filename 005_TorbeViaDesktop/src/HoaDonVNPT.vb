@@ -15,6 +15,7 @@ Imports TorbeVia.Ulti
 Public Class HoaDonVNPT
     Private WithEvents b As New B_VAT
     Private WithEvents bOrd As New BOrder
+    Private www2 As New wsv2.PublishService
     ''' <summary>
     ''' One handler serves the error events of both business objects, so their errors reach the user
     ''' the same way.

@@ -38,6 +38,10 @@ Public Class HoadonVietTel
         End If
         mUser.UserPass = mbc.UID & ":" & mbc.Pwd
     End Sub
+    ''' <summary>Milliseconds since 1970-01-01 UTC, the form the service takes dates in.</summary>
+    Private Function Tomilisecond(ByVal d As Date) As String
+        Return CLng((d.ToUniversalTime() - New Date(1970, 1, 1, 0, 0, 0, DateTimeKind.Utc)).TotalMilliseconds).ToString()
+    End Function
 
     ''' <summary>
     ''' Issues one stored invoice to the service. Returns True only after the issued result is

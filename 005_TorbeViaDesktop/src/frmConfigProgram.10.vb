@@ -475,10 +475,10 @@ Partial Class frmConfigProgram
     End Sub
 
     ''' <summary>
-    ''' This is not wired to an event; the double-click handler calls it. fExit is set to True when
+    ''' Handles Grid1.MouseDown; the double-click handler also calls it. fExit is set to True when
     ''' the point hits a grid element that is not a valid data row.
     ''' </summary>
-    Private Sub Grid1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs, Optional ByRef fExit As Boolean = False)
+    Private Sub Grid1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs, Optional ByRef fExit As Boolean = False) Handles Grid1.MouseDown
         Dim element As Infragistics.Win.UIElement = Grid1.DisplayLayout.UIElement.ElementFromPoint(e.Location)
         If element Is Nothing Then Exit Sub
 

@@ -325,6 +325,17 @@ Partial Public Class frmConfigProgram
         End Try
 
     End Function
+    ''' <summary>The stored logo gets the same 400x300 caps as ImageResize.</summary>
+    Private Function ResizeImage(ByVal arr As Byte()) As Byte()
+        Using ms As New MemoryStream(arr), objImage As Image = Image.FromStream(ms)
+            If objImage.Width <= 400 AndAlso objImage.Height <= 300 Then Return arr
+            Dim fmt As System.Drawing.Imaging.ImageFormat = objImage.RawFormat
+            Using objBitmap As New Bitmap(objImage, Math.Min(objImage.Width, 400), Math.Min(objImage.Height, 300)), msOut As New MemoryStream()
+                objBitmap.Save(msOut, fmt)
+                Return msOut.ToArray()
+            End Using
+        End Using
+    End Function
     ''' <summary>
     ''' Saves in the image's own RawFormat so the stored bytes keep the original encoding.
     ''' </summary>

@@ -67,7 +67,7 @@ Partial Public Class frmEDiscount
             End If
             ' sFormat decides whether range amounts show as plain numbers or as currency when a
             ' tier row is loaded into txtDSMin/txtDSMax.
-            If m_b_isEDiscount = True Then
+            If mbc.b_isEDiscount = True Then
                 sFormat = m_strFormatNum
             Else
                 sFormat = m_strFormatCur

@@ -665,9 +665,9 @@ Public Class frmImportReturns
             If clsUploadHQ Is Nothing Then clsUploadHQ = New ClsUpload(m_Srv, m_UID, m_PWD, m_DB)
             Select Case nCase
                 Case 0
-                    Return clsUploadHQ.UploadImportReturn(ClsUpload.CaseSend.CaseAll, "")
+                    Return clsUploadHQ.UploadImportReturn(ClsUpload.CaseSend.All, "")
                 Case 1
-                    Return clsUploadHQ.UploadImportReturn(ClsUpload.CaseSend.CaseNone, "")
+                    Return clsUploadHQ.UploadImportReturn(ClsUpload.CaseSend.NoneSend, "")
                 Case 2
                     Dim s_ID As String = ""
                     Dim row As UltraGridRow = Grid.ActiveRow
@@ -676,7 +676,7 @@ Public Class frmImportReturns
                     If Grid.Selected.Rows.Count > 1 Then
                         For ii As Integer = 0 To Grid.Selected.Rows.Count - 1
                             s_ID = Grid.Selected.Rows(ii).Cells("s_ID").Value
-                            If Not clsUploadHQ.UploadImportReturn(ClsUpload.CaseSend.CaseSelect, s_ID) Then Return False
+                            If Not clsUploadHQ.UploadImportReturn(ClsUpload.CaseSend.OneNumber, s_ID) Then Return False
                         Next
                         Return True
                     Else
@@ -685,7 +685,7 @@ Public Class frmImportReturns
                         If row Is Nothing Then Return True
                         ' With one row or none selected, it is the active row that is sent.
                         s_ID = row.Cells("s_ID").Value
-                        Return clsUploadHQ.UploadImportReturn(ClsUpload.CaseSend.CaseSelect, s_ID)
+                        Return clsUploadHQ.UploadImportReturn(ClsUpload.CaseSend.OneNumber, s_ID)
                     End If
             End Select
         End If

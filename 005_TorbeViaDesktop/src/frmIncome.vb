@@ -80,7 +80,7 @@ Public Class FrmIncome
         ' ToolValueChanged, whose Filter call exits while the grid has no data source.
         cboReason.SelectedIndex = My.Settings.FilterForGrid_Income_State
         If m_Lang <> 1 Then LoadLang()
-        Me.SetInfoTitle(UltraLabel1.Text)
+        SetInfoTitle(Me, UltraLabel1.Text)
         fPageLoad = True
     End Sub
     ''' <summary>

@@ -72,7 +72,7 @@ Public Class frmList_HQ
             ID = row.Cells("s_ID").Value
             ' Sends one row per call and stops at the first failure. Rows uploaded before it have
             ' already gone.
-            If clsUploadHQ.UploadObject(ClsUpload.CaseSend.AllID, ID) = False Then
+            If clsUploadHQ.UploadObject(ClsUpload.CaseSend.OneNumber, ID) = False Then
                 ShowMsgMultiLang("Không gửi được dữ liệu !", 1008)
                 ' Message 1008 is shown once and the remaining rows are not tried.
                 Return False
@@ -92,7 +92,7 @@ Public Class frmList_HQ
         While drv.MoveNext
             row = drv.Current
             ID = row.Cells("s_ID").Value
-            If clsUploadHQ.UploadImport(ClsUpload.CaseSend.AllID, ID) = False Then
+            If clsUploadHQ.UploadImport(ClsUpload.CaseSend.OneNumber, ID) = False Then
                 ShowMsgMultiLang("Không gửi được dữ liệu !", 1008)
                 Return False
             End If
@@ -111,7 +111,7 @@ Public Class frmList_HQ
         While drv.MoveNext
             row = drv.Current
             ID = row.Cells("s_ID").Value
-            If clsUploadHQ.UploadOtherImport(ClsUpload.CaseSend.AllID, ID) = False Then
+            If clsUploadHQ.UploadOtherImport(ClsUpload.CaseSend.OneNumber, ID) = False Then
                 ShowMsgMultiLang("Không gửi được dữ liệu !", 1008)
                 Return False
             End If
@@ -131,7 +131,7 @@ Public Class frmList_HQ
         While drv.MoveNext
             row = drv.Current
             ID = row.Cells("s_ID").Value
-            If clsUploadHQ.UploadImportReturn(ClsUpload.CaseSend.AllID, ID) = False Then
+            If clsUploadHQ.UploadImportReturn(ClsUpload.CaseSend.OneNumber, ID) = False Then
                 ShowMsgMultiLang("Không gửi được dữ liệu !", 1008)
                 Return False
             End If
@@ -150,7 +150,7 @@ Public Class frmList_HQ
         While drv.MoveNext
             row = drv.Current
             ID = row.Cells("s_ID").Value
-            If clsUploadHQ.UploadOrder(ClsUpload.CaseSend.AllID, ID) = False Then
+            If clsUploadHQ.UploadOrder(ClsUpload.CaseSend.OneNumber, ID) = False Then
                 ShowMsgMultiLang("Không gửi được dữ liệu !", 1008)
                 Return False
             End If
@@ -169,7 +169,7 @@ Public Class frmList_HQ
         While drv.MoveNext
             row = drv.Current
             ID = row.Cells("s_ID").Value
-            If clsUploadHQ.UploadOrderOther(ClsUpload.CaseSend.AllID, ID) = False Then
+            If clsUploadHQ.UploadOrderOther(ClsUpload.CaseSend.OneNumber, ID) = False Then
                 ShowMsgMultiLang("Không gửi được dữ liệu !", 1008)
                 Return False
             End If
@@ -189,7 +189,7 @@ Public Class frmList_HQ
         While drv.MoveNext
             row = drv.Current
             ID = row.Cells("s_ID").Value
-            If clsUploadHQ.UploadOrderReturn(ClsUpload.CaseSend.AllID, ID) = False Then
+            If clsUploadHQ.UploadOrderReturn(ClsUpload.CaseSend.OneNumber, ID) = False Then
                 ShowMsgMultiLang("Không gửi được dữ liệu !", 1008)
                 Return False
             End If

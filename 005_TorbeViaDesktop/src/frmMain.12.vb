@@ -22,7 +22,6 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
 #Region "Khai bao bien"
-    Private Property bPL As BPublic
 #End Region
 
     ''' <summary>

@@ -8,11 +8,11 @@ Partial Public Class frmMyDeskConfig
 #Region "UltraGrid1 Selection"
 
     ''' <summary>
-    ''' There is no Handles clause; the result is reported through fExit. It only ever sets fExit to
+    ''' Handles Grid1.MouseDown; the result is reported through fExit. It only ever sets fExit to
     ''' True, so the caller must pass it in as False. A point over no grid element returns without
     ''' touching fExit.
     ''' </summary>
-    Private Sub Grid1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs, Optional ByRef fExit As Boolean = False)
+    Private Sub Grid1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs, Optional ByRef fExit As Boolean = False) Handles Grid1.MouseDown
         Dim IU As Infragistics.Win.UIElement = CType(Me.Grid1.DisplayLayout.UIElement, Infragistics.Win.UIElement).ElementFromPoint(e.Location)
 
         If IU Is Nothing Then Exit Sub

@@ -41,22 +41,22 @@ Partial Public Class frmNewImportReturns
                 If .b_PriceObGroup Then
                     ' Group pricing is keyed by the customer's group ID, not the customer ID, so
                     ' all customers in a group share these prices.
-                    dt = clspl.getPrice_Case(s_ObjectGroup_ID, s_Pro_ID, BPriceLevel.CauHinhMucGia.PriceOG, bExistsPriceLevel)
+                    dt = clspl.getPrice_Case(s_ObjectGroup_ID, s_Pro_ID, BPriceLevel.CauHinhMucGia.TheoNhomKhachHang, bExistsPriceLevel)
                 ElseIf .b_PriceLevel_Order Then
-                    dt = clspl.getPrice_Case(s_Object_ID, s_Pro_ID, BPriceLevel.CauHinhMucGia.PriceLevelOrder, bExistsPriceLevel)
+                    dt = clspl.getPrice_Case(s_Object_ID, s_Pro_ID, BPriceLevel.CauHinhMucGia.TheoPhieuXuat, bExistsPriceLevel)
                     ' Only this branch binds the combo to price levels by name and ID instead of
                     ' raw prices.
                     ra = True
                 Else
                     If .b_PriceObject Then
-                        dt = clspl.getPrice_Case(s_Object_ID, s_Pro_ID, BPriceLevel.CauHinhMucGia.PriceObject, bExistsPriceLevel)
+                        dt = clspl.getPrice_Case(s_Object_ID, s_Pro_ID, BPriceLevel.CauHinhMucGia.TheoKhachHang, bExistsPriceLevel)
                     Else
-                        dt = clspl.getPrice_Case(s_Object_ID, s_Pro_ID, BPriceLevel.CauHinhMucGia.PriceLevelOrder, bExistsPriceLevel)
+                        dt = clspl.getPrice_Case(s_Object_ID, s_Pro_ID, BPriceLevel.CauHinhMucGia.TheoPhieuXuat, bExistsPriceLevel)
                     End If
                 End If
             End With
         Else
-            dt = clspl.getPrice_Case(s_Object_ID, s_Pro_ID, BPriceLevel.CauHinhMucGia.Price, bExistsPriceLevel)
+            dt = clspl.getPrice_Case(s_Object_ID, s_Pro_ID, BPriceLevel.CauHinhMucGia.KhongApDung, bExistsPriceLevel)
         End If
         If dt Is Nothing Then
 

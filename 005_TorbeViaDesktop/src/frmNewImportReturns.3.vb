@@ -214,8 +214,8 @@ Partial Public Class frmNewImportReturns
         ' Widths of 100 or less, including an unset value of 0, are ignored so the product panel
         ' never opens collapsed.
         If My.Settings.W_ImportReturn > 100 Then Me.GroupListProduct.Width = My.Settings.W_ImportReturn
-        AddHandler cboGroup.KeyUp, AddressOf dv
-        AddHandler cboGroup.AfterCloseUp, AddressOf dw
+        AddHandler cboGroup.KeyUp, AddressOf Ultracombo_KeyUp
+        AddHandler cboGroup.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
         My.Settings.Ch2_ImportReturn = Ch2.Checked
         ChangeLayOutFilter()
         ' PageLoad may already have been called by the opener before the form is shown. This keeps

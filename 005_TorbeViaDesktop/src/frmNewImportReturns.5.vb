@@ -14,6 +14,7 @@ Imports TorbeVia.TransHQ.Desktop.Client
 
 Partial Public Class frmNewImportReturns
     Inherits System.Windows.Forms.Form
+    Private Const VK_TAB As Byte = 9
 
 #Region "Add Sản Phẩm"
     Public Sub AddProduct(ByVal Product_ID As String, ByVal Qty As Double, ByVal Price As Double, ByVal IsSubTotal As Boolean, ByVal isFocusQty As Boolean, Optional ByVal fPer As Double = 0, Optional ByVal mPer As Double = 0, Optional ByVal Note As String = "", Optional ByVal Unit As String = "", Optional ByVal IsImport As Boolean = False, Optional ByVal fPer2 As Double = 0)

@@ -154,7 +154,7 @@ Partial Public Class frmNewImportReturns
                 ' The uploader is created on first use and reused afterwards.
                 clsUploadHQ = New TorbeVia.TransHQ.ClsUpload(m_Srv, m_UID, m_PWD, m_DB)
             End If
-            Return clsUploadHQ.UploadImportReturn(TorbeVia.TransHQ.ClsUpload.CaseSend.CaseAdd, ID)
+            Return clsUploadHQ.UploadImportReturn(TorbeVia.TransHQ.ClsUpload.CaseSend.OneNumber, ID)
         End If
         ' With head-office sending turned off, the upload counts as successful.
         Return True

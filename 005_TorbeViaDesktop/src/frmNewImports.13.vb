@@ -4,6 +4,10 @@ Partial Public Class FrmNewImports
     Inherits System.Windows.Forms.Form
 
 #Region "Nhập Excel"
+    Dim strInfo As String = "Thông báo"
+    Private Sub FileNotExist(ByVal sFile As String)
+        ShowMsg("Không tìm thấy đường dẫn file(" & sFile & ")", strInfo)
+    End Sub
     Private Sub ImportMulti()
         Try
             Dim Sophieu As Integer

@@ -12,7 +12,6 @@ Imports System.ComponentModel
 Partial Public Class frmNewInMaintenance
     Inherits System.Windows.Forms.Form
 
-    Private Property bo As BObject
 
     ''' <summary>
     ''' Commits pending cell edits first, so the loop sees the values just typed.

@@ -31,7 +31,7 @@ Partial Public Class frmNewInMaintenance_Supplier
     ''' </summary>
     Private Sub frmNewInMaintenance_Supplier_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetInfoTitle(Me, "")
-        AddHandler grid.KeyDown, AddressOf ck
+        AddHandler grid.KeyDown, AddressOf GridKeyDown2
         If txtSID.Text = "" Then
             dtDaymonth.Value = ngayserver()
             cboState.SelectedIndex = 0
@@ -69,7 +69,7 @@ Partial Public Class frmNewInMaintenance_Supplier
     ''' Hit-tests the point in e against the product grid. CheckExpandMask is set when the point is
     ''' not on the active data row, which tells the caller to ignore the click.
     ''' </summary>
-    Private Sub GridProduct_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs, Optional ByRef CheckExpandMask As Boolean = False)
+    Private Sub GridProduct_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs, Optional ByRef CheckExpandMask As Boolean = False) Handles GridProduct.MouseDown
         Dim myUIE As Infragistics.Win.UltraWinGrid.UltraGridUIElement = GridProduct.DisplayLayout.UIElement
         Dim UiElement As Infragistics.Win.UIElement = myUIE.ElementFromPoint(New System.Drawing.Point(e.X, e.Y))
         Dim Row As Infragistics.Win.UltraWinGrid.UltraGridRow = CType(UiElement.GetContext(GetType(Infragistics.Win.UltraWinGrid.UltraGridRow)), Infragistics.Win.UltraWinGrid.UltraGridRow)

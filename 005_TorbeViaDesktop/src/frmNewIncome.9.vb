@@ -5,11 +5,6 @@ Imports TorbeVia.Ulti
 Partial Public Class FrmNewIncome
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' This object is used to reload the object, income-type and bank lists after a record is
-    ''' added.
-    ''' </summary>
-    Private Property b As BIncome
 
     Private Sub GridPayment_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles GridPayment.InitializeLayout
         ' This flag makes the layout apply only once per form. Any later InitializeLayout, such as

@@ -51,11 +51,11 @@ Partial Public Class frmNewIncomeTotal
         cboBank.ValueMember = "s_ID"
         cboBank.DataSource = bIc.getListBank()
         cboEmployee.AutoEdit = False
-        AddHandler cboEmployee.KeyUp, AddressOf cz
-        AddHandler cboEmployee.AfterCloseUp, AddressOf db
+        AddHandler cboEmployee.KeyUp, AddressOf Ultracombo_KeyUp
+        AddHandler cboEmployee.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
         cboEmp.AutoEdit = False
-        AddHandler cboEmp.KeyUp, AddressOf dc
-        AddHandler cboEmp.AfterCloseUp, AddressOf de
+        AddHandler cboEmp.KeyUp, AddressOf Ultracombo_KeyUp
+        AddHandler cboEmp.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
         lblCur.Text = m_SysCur
         dtTo.Value = Now()
         ' Start of the current month, e.g. if today is the 17th, AddDays(1 - 17) = AddDays(-16)
@@ -71,15 +71,15 @@ Partial Public Class frmNewIncomeTotal
         If GridR.DataSource Is Nothing Then
             GridR.DataSource = New List(Of MPR_OrderTotalDetail)
         End If
-        AddHandler GridR.KeyDown, AddressOf df
+        AddHandler GridR.KeyDown, AddressOf GridKeyDown2
         ' cboEmployee and cboEmp now carry two KeyUp and two AfterCloseUp handlers each, and all
         ' of them run.
-        AddHandler cboEmployee.KeyUp, AddressOf dg
-        AddHandler cboEmployee.AfterCloseUp, AddressOf dh
-        AddHandler cboEmp.KeyUp, AddressOf di
-        AddHandler cboEmp.AfterCloseUp, AddressOf dj
-        AddHandler cboPhieutong.KeyUp, AddressOf dk
-        AddHandler cboPhieutong.AfterCloseUp, AddressOf dl
+        AddHandler cboEmployee.KeyUp, AddressOf Ultracombo_KeyUp
+        AddHandler cboEmployee.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
+        AddHandler cboEmp.KeyUp, AddressOf Ultracombo_KeyUp
+        AddHandler cboEmp.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
+        AddHandler cboPhieutong.KeyUp, AddressOf Ultracombo_KeyUp
+        AddHandler cboPhieutong.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
         LoadListOrder()
         If m_Lang <> 1 Then LoadLang()
         Grid.Text = clsLang.getLang(m_Lang, 1607)
@@ -142,7 +142,7 @@ Partial Public Class frmNewIncomeTotal
         GridR.DisplayLayout.Override.RowAlternateAppearance.BackColor = m_sysColor
         e.Layout.Bands(0).Columns("CK").CellClickAction = CellClickAction.Edit
         e.Layout.Bands(0).Columns("Bank_ID").ValueList = cboBank
-        e.Layout.Bands(0).Columns("Bank_ID").Style = ColumnStyle.DropDownList
+        e.Layout.Bands(0).Columns("Bank_ID").Style = Infragistics.Win.UltraWinGrid.ColumnStyle.DropDownList
         e.Layout.Bands(0).Columns("Bank_ID").CellClickAction = CellClickAction.RowSelect
         ' Sizes the bank drop-down to match its column.
         cboBank.Width = e.Layout.Bands(0).Columns("Bank_ID").Width

@@ -162,27 +162,27 @@ Partial Public Class FrmNewOrder
         End If
         If _ID <> "" Then
             Dim sPT As String
-            sPT = clsp.LaySophieuthu(_ID)
+            sPT = b.LaySophieuthu(_ID)
             If sPT <> "" Then
                 ShowMsg("Phiếu đã thu tiền tại phiếu: " & sPT, "Thông báo")
                 CheckOK = False : Exit Function
             End If
-            If clsp.checkPrepay(_ID, sPT) Then
+            If b.checkPrepay(_ID, sPT) Then
                 If m_Lang = 1 Then ShowMsg("Phiếu xuất hàng có liên quan đến phiếu thu đặt cọc : " & sPT, m_MsgCaption) Else ShowMsg(clsLang.getLang(m_Lang, 1413) & "(" & sPT & ")", m_MsgCaption)
                 CheckOK = False : Exit Function
             End If
             Dim spc As String
             spc = ""
-            If clsp.checkChiHH(_ID, sPT) Then
+            If b.checkChiHH(_ID, sPT) Then
                 If m_Lang = 1 Then ShowMsg("Phiếu đã phát sinh phiếu chi hoa hồng : " & sPT, m_MsgCaption) Else ShowMsg(clsLang.getLang(m_Lang, 1414) & "(" & sPT & ")", m_MsgCaption)
                 CheckOK = False : Exit Function
             End If
-            If clsp.CheckTraHang(_ID, sPT) Then
+            If b.CheckTraHang(_ID, sPT) Then
                 If m_Lang = 1 Then ShowMsg("Phiếu đã phát sinh trả hàng tại phiếu: " & sPT, m_MsgCaption) Else ShowMsg(clsLang.getLang(m_Lang, 1416) & "(" & sPT & ")", m_MsgCaption)
                 ' Exit Function without assigning the result returns False, the Boolean default.
                 Exit Function
             End If
-            If clsp.checkChiHH(_ID, sPT) Then
+            If b.checkChiHH(_ID, sPT) Then
                 If m_Lang = 1 Then ShowMsg("Phiếu đã phát sinh chi tiền hoa hồng: " & sPT & "'", m_MsgCaption) Else ShowMsg(clsLang.getLang(m_Lang, 498) & "(" & sPT & ")", m_MsgCaption)
                 Exit Function
             End If
@@ -291,7 +291,7 @@ Partial Public Class FrmNewOrder
         ' The credit limit applies only when the customer has a currency and a non-zero
         ' m_DebtLimit.
         If IsNull(cboObject.ActiveRow.Cells("s_Currency").Value, "") <> "" AndAlso IsNull(cboObject.ActiveRow.Cells("m_DebtLimit").Value, 0) <> 0 Then
-            Dim dtblCur = clsp.getListCurrency()
+            Dim dtblCur = b.getListCurrency()
             ' Single quotes are doubled so the value cannot break the DataTable.Select filter.
             Dim rowsCoutomer() = dtblCur.Select("IDKH_s='" & LabelCurEndTotal.Text.ToString.Replace("'", "''") & "'")
             Dim rowsCoutomerDB() = dtblCur.Select("i_ID='" & cboObject.ActiveRow.Cells("s_Currency").Value.ToString.Replace("'", "''") & "'")
@@ -350,7 +350,7 @@ Partial Public Class FrmNewOrder
             End If
         End If
         ' Only new slips are checked. The key is NumID-DateID.
-        If _ID = "" AndAlso clsp.CheckDulicate(txtNumID.Text & "-" & txtDateID.Text, _ID) Then 'Kiem tra co bi trung so phieu ko
+        If _ID = "" AndAlso b.CheckDulicate(txtNumID.Text & "-" & txtDateID.Text, _ID) Then 'Kiem tra co bi trung so phieu ko
             ' With f_EditNumber the user must answer Yes before a new number is generated.
             ' Otherwise it is replaced without asking.
             If f_EditNumber Then

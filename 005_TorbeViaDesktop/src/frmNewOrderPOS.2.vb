@@ -410,7 +410,7 @@ Partial Public Class frmNewOrderPOS
         Return True
     End Function
 
-    Private Sub FocusGrid(ByVal colName As String)
+    Private Sub FocusGrid(Optional ByVal colName As String = "")
         ' Any failure, including an empty grid, is ignored and focus is left as it is.
         Try
             grid.DisplayLayout.RowScrollRegions(0).Scroll(RowScrollAction.LastRow)

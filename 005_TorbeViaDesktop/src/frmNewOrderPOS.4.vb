@@ -3,7 +3,6 @@ Imports TorbeVia.BLL
 Partial Public Class frmNewOrderPOS
     Inherits System.Windows.Forms.Form
 
-    Private Property b As BLL.BOrder
 
     ''' <summary>
     ''' Builds a Vietnamese log sentence of what changed between the saved and edited order: header

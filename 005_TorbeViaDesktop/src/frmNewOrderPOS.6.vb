@@ -392,7 +392,7 @@ Partial Public Class frmNewOrderPOS
         strKey = "Xoa"
         e.Layout.Bands(0).Columns(strKey).Hidden = False
         e.Layout.Bands(0).Columns(strKey).Header.Caption = ""
-        e.Layout.Bands(0).Columns(strKey).Style = ColumnStyle.Button
+        e.Layout.Bands(0).Columns(strKey).Style = Infragistics.Win.UltraWinGrid.ColumnStyle.Button
         e.Layout.Bands(0).Columns(strKey).ButtonDisplayStyle = ButtonDisplayStyle.Always
         e.Layout.Bands(0).Columns(strKey).CellButtonAppearance.Cursor = Cursors.Hand
         e.Layout.Bands(0).Columns(strKey).CellButtonAppearance.ImageHAlign = HAlign.Center
@@ -401,7 +401,7 @@ Partial Public Class frmNewOrderPOS
 
         strKey = "s_Unit"
         e.Layout.Bands(0).Columns(strKey).Hidden = False
-        e.Layout.Bands(0).Columns(strKey).Style = ColumnStyle.DropDownValidate
+        e.Layout.Bands(0).Columns(strKey).Style = Infragistics.Win.UltraWinGrid.ColumnStyle.DropDownValidate
         e.Layout.Bands(0).Columns(strKey).ValueList = gridUnitKM
         e.Layout.Bands(0).Columns(strKey).CellClickAction = CellClickAction.CellSelect
 

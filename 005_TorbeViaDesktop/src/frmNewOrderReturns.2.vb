@@ -172,8 +172,8 @@ Partial Public Class frmNewOrderReturns
         If My.Settings.M_OrderReturn = True Then Me.WindowState = FormWindowState.Maximized
         ' Widths of 100 or less are not restored.
         If My.Settings.W_OrderReturn > 100 Then GroupListProduct.Width = My.Settings.W_OrderReturn
-        AddHandler cboGroup.KeyUp, AddressOf cs
-        AddHandler cboGroup.AfterCloseUp, AddressOf ct
+        AddHandler cboGroup.KeyUp, AddressOf Ultracombo_KeyUp
+        AddHandler cboGroup.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
         Ch2.Checked = My.Settings.Ch2_OrderReturn
         ChangeLayOutFilter()
 

@@ -5,9 +5,6 @@ Imports Infragistics.Win.UltraWinGrid
 Partial Public Class frmNewOrderReturns
     Inherits System.Windows.Forms.Form
 
-    Private Property b As BLL.BOrderReturns
-    Private Property bObject As BLL.BObject
-    Private Property bPro As BLL.BProduct
 
 
 #Region "load du lieu"

@@ -11,9 +11,6 @@ Imports Infragistics.Win.UltraWinTabControl
 Partial Public Class frmNewOrderReturns
     Inherits System.Windows.Forms.Form
 
-    Private Property b() As BOrderReturns
-    Private Property clsp() As BPublic
-    Private Property bPro() As BProduct
 #Region "Function-Sub"
 
     ''' <summary>

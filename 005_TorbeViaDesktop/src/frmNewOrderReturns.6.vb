@@ -4,7 +4,6 @@ Partial Public Class frmNewOrderReturns
     Inherits System.Windows.Forms.Form
 
 #Region "Khai báo các biến và khai báo truyền tham số nếu có"
-    Public Declare Sub keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Integer, ByVal dwExtraInfo As Integer)
 
 #End Region
 
@@ -25,7 +24,7 @@ Partial Public Class frmNewOrderReturns
         If m_isSendHQ Then
             ' The upload object is created on first use and reused after that.
             If clsUploadHQ Is Nothing Then clsUploadHQ = New TransHQ.ClsUpload(m_Srv, m_UID, m_PWD, m_DB)
-            r_return = clsUploadHQ.UploadOrderReturn(TransHQ.ClsUpload.CaseSend.Add, ID)
+            r_return = clsUploadHQ.UploadOrderReturn(TransHQ.ClsUpload.CaseSend.OneNumber, ID)
             If r_return Then
                 insertTblDownload()
             End If

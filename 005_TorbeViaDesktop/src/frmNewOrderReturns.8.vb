@@ -77,12 +77,12 @@ Partial Public Class frmNewOrderReturns
                 ' Setting fcboOject before rebinding makes cboObject_InitializeLayout hide and
                 ' resize the columns again.
                 fcboOject = True
-                cboObject.DataSource = bObject.getListObject
+                cboObject.DataSource = LoadObject()
             End If
             cboObject.Value = iID
         Else
             fcboOject = True
-            cboObject.DataSource = bObject.getListObject
+            cboObject.DataSource = LoadObject()
         End If
     End Sub
     Private Sub LinkEmployee_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinkEmployee.Click
@@ -192,7 +192,7 @@ Ass:
                 ' txtIDSort must hold a number here, or the conversion throws. The second
                 ' getIDItem argument picks the direction: 0 first, 1 previous, 2 next, 3 last.
                 Dim iIDSort As Double = txtIDSort.Text
-                Dim strID As String = bObjectExp.getIDItem(iIDSort, 0)
+                Dim strID As String = b.getIDItem(iIDSort, 0)
                 If strID <> "" Then
                     ClearInfo()
                     LoadInfo(strID)
@@ -209,7 +209,7 @@ Ass:
                 End If
             Case "btnPre"
                 Dim iIDSort As Double = txtIDSort.Text
-                Dim strID As String = bObjectExp.getIDItem(iIDSort, 1)
+                Dim strID As String = b.getIDItem(iIDSort, 1)
                 If strID <> "" Then
                     ClearInfo()
                     LoadInfo(strID)
@@ -224,7 +224,7 @@ Ass:
                 End If
             Case "btnNext"
                 Dim iIDSort As Double = txtIDSort.Text
-                Dim strID As String = bObjectExp.getIDItem(iIDSort, 2)
+                Dim strID As String = b.getIDItem(iIDSort, 2)
                 If strID <> "" Then
                     ClearInfo()
                     LoadInfo(strID)
@@ -240,7 +240,7 @@ Ass:
                 End If
             Case "btnLast"
                 Dim iIDSort As Double = txtIDSort.Text
-                Dim strID As String = bObjectExp.getIDItem(iIDSort, 3)
+                Dim strID As String = b.getIDItem(iIDSort, 3)
                 If strID <> "" Then
                     ClearInfo()
                     LoadInfo(strID)
@@ -291,7 +291,7 @@ Ass:
         If Not cboObject Is Nothing AndAlso chSelectImport.Checked Then
             cboImport.DisplayMember = "s_Import_ID"
             cboImport.ValueMember = "s_ID"
-            cboImport.DataSource = bImport.getListImport(cboObject.Value, txtSID.Text)
+            cboImport.DataSource = b.getListImport(cboObject.Value, txtSID.Text)
         Else
             cboImport.DataSource = Nothing
         End If

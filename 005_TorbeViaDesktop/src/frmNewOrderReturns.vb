@@ -42,7 +42,7 @@ Partial Public Class frmNewOrderReturns
     ''' right. Each area is named after its panel and edge.
     ''' </summary>
     Private WithEvents _Panel1_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
-    Private WithEvents tbManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents tbManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
     Private WithEvents _Panel1_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
     Private WithEvents _Panel1_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
     Private WithEvents _Panel1_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
@@ -59,20 +59,10 @@ Partial Public Class frmNewOrderReturns
     Private WithEvents T_AddImage As System.Windows.Forms.ToolStripMenuItem
 
     ''' <summary>
-    ''' Both names are String because they share one As clause. They stay Nothing until assigned.
-    ''' </summary>
-    Private sNumberIDOld As String
-    ''' <summary>
-    ''' A DateTime field defaults to DateTime.MinValue until it is assigned. Code that compares
-    ''' against it sees that value before the first load.
-    ''' </summary>
-    Private dtOLDDate As DateTime
-    ''' <summary>
     ''' Declare statements default to Public access, so this import is callable from outside the
     ''' form. keybd_event pushes a synthesized key stroke into the input stream of whichever window
     ''' has focus, so the target depends on focus at the moment of the call.
     ''' </summary>
     Declare Sub keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Integer, ByVal dwExtraInfo As Integer)
-    Private nKeyPress As Integer
 
 End Class

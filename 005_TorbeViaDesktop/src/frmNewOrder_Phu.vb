@@ -17,7 +17,7 @@ Partial Public Class FrmNewOrder
             Select Case cseLoad
                 Case 0 'loadinfo
                     If mHQ Is Nothing Then
-                        m = bor.getInfo(SID, True, False)
+                        m = b.getInfo(SID, True, False)
                     Else
                         m = mHQ
                     End If
@@ -31,10 +31,10 @@ Partial Public Class FrmNewOrder
                     _ID = SID
                     dtOLDDate = m.dt_OrderDate
                 Case 1 'quoteinfo
-                    m = bor.getQuoteInfo(SID)
+                    m = b.getQuoteInfo(SID)
                     isCopy = True
                 Case 2 'purchaseinfo
-                    m = bor.getPurchaseInfo(SID, isCopyfromPurchase)
+                    m = b.getPurchaseInfo(SID, isCopyfromPurchase)
                     isCopy = True
             End Select
             ' A missing document or an empty s_ID leaves the form untouched, with no message.
@@ -79,7 +79,7 @@ Partial Public Class FrmNewOrder
                 End If
 
             End If
-            Me.GridDetailPayment.DataSource = bor.getInfoIncomeDetailPayment(SID)
+            Me.GridDetailPayment.DataSource = b.getInfoIncomeDetailPayment(SID)
             tbManager.Tools("btnFirst").SharedProps.Visible = True
             tbManager.Tools("btnPre").SharedProps.Visible = True
             tbManager.Tools("btnNext").SharedProps.Visible = True

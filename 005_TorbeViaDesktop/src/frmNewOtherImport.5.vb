@@ -234,7 +234,7 @@ Partial Public Class FrmNewOtherImport
             If clsUploadHQ Is Nothing Then
                 clsUploadHQ = New TransHQ.ClsUpload(m_Srv, m_UID, m_PWD, m_DB)
             End If
-            kq = clsUploadHQ.UploadOtherImport(TransHQ.ClsUpload.CaseSend.Add, ID)
+            kq = clsUploadHQ.UploadOtherImport(TransHQ.ClsUpload.CaseSend.OneNumber, ID)
             If kq = True Then
                 ' The download record is written only after a successful upload.
                 insertTblDownload()

@@ -44,8 +44,8 @@ Partial Public Class frmNewOutMaintenance
     Private Sub frmNewOutMaintenance_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         SetInfoTitle(Me)
-        AddHandler grid.KeyDown, AddressOf ch
-        AddHandler GridRep.KeyDown, AddressOf ci
+        AddHandler grid.KeyDown, AddressOf GridKeyDown2
+        AddHandler GridRep.KeyDown, AddressOf GridKeyDown2
 
         ' An empty txtSID means a new record. LoadInfo fills txtSID and the combos itself, and a
         ' set cboObject.DataSource means the combos are already loaded, so neither is loaded

@@ -13,12 +13,16 @@ Partial Public Class FrmNewPurchaseImport
         LoadEdit = 1
         LoadCopyPurchaseImport = 2
     End Enum
+    Public Enum EmptyList
+        EviewListEmpty = 0
+        EviewFull = 1
+    End Enum
 #End Region
 
 #Region "Private members"
-    Private Property b() As BPR_PurchaseImport
-    Private Property bObject() As BObject
-
+    Private components As System.ComponentModel.IContainer
+    Public loadMode As LoadModes
+    Declare Sub keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Integer, ByVal dwExtraInfo As Integer)
 #End Region
 
 #Region "Load Data"

@@ -574,8 +574,8 @@ Public Class frmOrderReturns
         If ModMain.m_isSendHQ Then
             If clsUploadHQ Is Nothing Then clsUploadHQ = New ClsUpload(m_Srv, m_UID, m_PWD, m_DB)
             Select Case nCase
-                Case 0 : Return clsUploadHQ.UploadOrderReturn(ClsUpload.CaseSend.SendAll, "")
-                Case 1 : Return clsUploadHQ.UploadOrderReturn(ClsUpload.CaseSend.NoSend, "")
+                Case 0 : Return clsUploadHQ.UploadOrderReturn(ClsUpload.CaseSend.All, "")
+                Case 1 : Return clsUploadHQ.UploadOrderReturn(ClsUpload.CaseSend.NoneSend, "")
                 Case 2
                     Dim s_ID As String = ""
                     Dim rw As UltraGridRow = Grid.ActiveRow
@@ -584,7 +584,7 @@ Public Class frmOrderReturns
                     If Me.Grid.Selected.Rows.Count > 1 Then
                         For i As Integer = 0 To Grid.Selected.Rows.Count - 1
                             s_ID = CStr(Grid.Selected.Rows(i).Cells("s_ID").Value)
-                            If Not clsUploadHQ.UploadOrderReturn(ClsUpload.CaseSend.Select, s_ID) Then Return False
+                            If Not clsUploadHQ.UploadOrderReturn(ClsUpload.CaseSend.OneNumber, s_ID) Then Return False
                         Next
                         Return True
                     Else
@@ -592,7 +592,7 @@ Public Class frmOrderReturns
                         ' success.
                         If rw Is Nothing Then Return True
                         s_ID = CStr(rw.Cells("s_ID").Value)
-                        Return clsUploadHQ.UploadOrderReturn(ClsUpload.CaseSend.Select, s_ID)
+                        Return clsUploadHQ.UploadOrderReturn(ClsUpload.CaseSend.OneNumber, s_ID)
                     End If
             End Select
         End If

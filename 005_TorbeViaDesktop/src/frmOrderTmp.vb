@@ -405,7 +405,7 @@ Public Class frmOrderTmp
             Exit Sub
         Else
             ' Prints only the active row, whatever else is selected.
-            PrintOrderTemp(acRow.Cells("s_ID").Value)
+            PrintOrder(acRow.Cells("s_ID").Value, True)
         End If
 
     End Sub

@@ -437,7 +437,7 @@ Partial Public Class frmReportOfOrder
             ' The group list is reloaded only when the picked ID is missing. The "select all" row
             ' with an empty s_ID is put back at index 0 so it stays first, matching filters that
             ' treat s_ID='' as all.
-            Dim rows() = cboObjectGroup.DataSource.Select("s_ID='" & sID.Replace("'", "''") & "'")
+            Dim rows() As DataRow = cboObjectGroup.DataSource.Select("s_ID='" & sID.Replace("'", "''") & "'")
             If rows.Length = 0 Then
                 dt = cls.getList
                 If Not IsNothing(dt) Then
@@ -522,7 +522,7 @@ Partial Public Class frmReportOfOrder
         If sID <> "" Then 'Nap lai combo
             ' Reloads and puts the empty-ID "select all" row back at index 0, as for customer
             ' groups.
-            Dim rows() = cmbGroup.DataSource.Select("s_ID='" & sID.Replace("'", "''") & "'")
+            Dim rows() As DataRow = cmbGroup.DataSource.Select("s_ID='" & sID.Replace("'", "''") & "'")
             If rows.Length = 0 Then
                 dt = cls.getList
                 If Not IsNothing(dt) Then

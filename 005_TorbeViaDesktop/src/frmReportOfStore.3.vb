@@ -449,8 +449,8 @@ Partial Public Class frmReportOfStore
 
         ' The supplier handlers are attached here instead of with Handles. Attaching them again
         ' would make each event run more than once.
-        AddHandler cboSupplier.KeyUp, AddressOf cboSupplier_KeyUp
-        AddHandler cboSupplier.AfterCloseUp, AddressOf cboSupplier_AfterCloseUp
+        AddHandler cboSupplier.KeyUp, AddressOf Ultracombo_KeyUp
+        AddHandler cboSupplier.AfterCloseUp, AddressOf Ultracombo_AfterCloseUp
         If m_Lang <> 1 Then
             LoadLang()
         End If

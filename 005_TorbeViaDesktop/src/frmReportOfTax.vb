@@ -350,8 +350,8 @@ Public Class frmReportOfTax
                     CboObject.Focus()
                     Exit Sub
                 End If
-                ' Only this report also receives m_TaxNo.
-                dt = clsTax.rptThongKeHD_PX_CT(m_TaxNo, m_CPUID, strObjectGroup, strObjects, dtFrom.Value, dtTo.Value)
+                ' Only this report also receives the company tax number.
+                dt = clsTax.rptThongKeHD_PX_CT(mbc.s_TaxNo, m_CPUID, strObjectGroup, strObjects, dtFrom.Value, dtTo.Value)
                 If isView Then
                     Dim frmV As New frmDataView(dt, "rptThongKeHD_PX_CT", intForm)
                     With frmV.UltraLabel1

@@ -7,7 +7,6 @@ Imports System.Threading
 Partial Public Class frmReportOfTotal
     Inherits System.Windows.Forms.Form
 
-    Private Property cls() As BLL.B_ReportOfTotal
 
 #Region "Hang hoa - Combo hang hoa"
     Private Sub cmbProduct_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbProduct.KeyUp

@@ -69,11 +69,11 @@ Partial Public Class frmSMS
         tbsend = b.getListSMSSend(ChAll.Checked, dtTo.Value, dtTo.Value)
         GridSendSMS.DataSource = tbsend
         GridFormSMS.DataSource = b.getListFormSMS
-        AddHandler GridFormSMS.KeyDown, AddressOf bs
+        AddHandler GridFormSMS.KeyDown, AddressOf GridKeyDown2
         LoadCombo()
         NewInfo()
-        AddHandler Grid.KeyDown, AddressOf bt
-        AddHandler GridInfo.KeyDown, AddressOf bu
+        AddHandler Grid.KeyDown, AddressOf GridKeyDown2
+        AddHandler GridInfo.KeyDown, AddressOf GridKeyDown2
         Security()
         Money()
     End Sub

@@ -121,6 +121,11 @@ Partial Public Class frmSMS
             InitWebService()
         End If
     End Sub
+    Private Sub InitWebService()
+        www.AllowAutoRedirect = True
+        www.Url = mCfSMS.addressHost
+        www.Timeout = 1800000
+    End Sub
 
 
     Private Sub ChAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChAll.CheckedChanged

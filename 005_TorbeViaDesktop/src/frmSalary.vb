@@ -247,7 +247,7 @@ Public Class frmSalary
         Else
             strEmp = ""
         End If
-        dt = clsbReport.rptPayroll(dtMonth.Value.Year, dtMonth.Value.Month, strEmp)
+        dt = clsbReport.rptPayroll(dtMonth.Value.Year, dtMonth.Value.Month, strEmp, False)
         ' Both reports receive the first day of the selected month.
         d = DateSerial(dtMonth.Value.Year, dtMonth.Value.Month, 1)
         rpt = clsrpt.InitReport(Application.StartupPath & sPath(0), True)

@@ -65,7 +65,7 @@ Partial Public Class frmSearchCus
         Me.Text = UltraLabel1.Text
 
         LoadCombo()
-        Grid.DataSource = b.getListQuerySearch(Nothing, Nothing, BObject.TypeSearch.TypeSearchAll, s, True, False)
+        Grid.DataSource = b.getListQuerySearch(Nothing, Nothing, BObject.TypeSearch.Customer, s, True, False)
 
         Security()
         If m_Lang <> 1 Then
@@ -93,7 +93,7 @@ Partial Public Class frmSearchCus
 
         cboTable.DisplayMember = "s_tblName"
         cboTable.ValueMember = "s_ID"
-        cboTable.DataSource = b.getListTaskSearch(BObject.TypeSearch.TypeSearchAll)
+        cboTable.DataSource = b.getListTaskSearch(BObject.TypeSearch.Customer)
 
         cboCondition.DisplayMember = "s_Name"
         cboCondition.ValueMember = "s_ID"
@@ -239,7 +239,7 @@ Partial Public Class frmSearchCus
 
         Try
             tb = Nothing
-            tb = b.getListQuerySearch(pSql, p, BObject.TypeSearch.TypeSearchAll, s, False, c)
+            tb = b.getListQuerySearch(pSql, p, BObject.TypeSearch.Customer, s, False, c)
             If tb IsNot Nothing Then
                 Grid.DataSource = tb
                 clsuf.FormatGridFromDB(Me.Name, Grid, m_Lang)
@@ -253,7 +253,7 @@ Partial Public Class frmSearchCus
                 sTable = strTbl
 
             Else
-                Grid.DataSource = b.getListQuerySearch(Nothing, Nothing, BObject.TypeSearch.TypeSearchAll, s, True, False)
+                Grid.DataSource = b.getListQuerySearch(Nothing, Nothing, BObject.TypeSearch.Customer, s, True, False)
                 clsuf.FormatGridFromDB(Me.Name, Grid, m_Lang)
             End If
 

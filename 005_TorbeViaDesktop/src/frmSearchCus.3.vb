@@ -6,7 +6,6 @@ Imports TorbeVia.Ulti.ClsFormatUltraGrid
 Partial Public Class frmSearchCus
     Inherits System.Windows.Forms.Form
 
-    Private Property b() As TorbeVia.BLL.BObject
 
 #Region "Code"
     Private Function CheckOK() As Boolean
@@ -396,7 +395,7 @@ Partial Public Class frmSearchCus
                 tb = Nothing
                 ' For the "-1" type, bIsAll is True and tbName is not set in this call, so it
                 ' keeps whatever the last lookup left in it.
-                tb = b.getListDuLieuSoSanh(tbName, colName, TorbeVia.BLL.BObject.TypeSearch.all, bIsAll)
+                tb = b.getListDuLieuSoSanh(tbName, colName, TorbeVia.BLL.BObject.TypeSearch.Customer, bIsAll)
                 If Not tb Is Nothing Then
                     ' Group, district and province columns show s_Name but keep the id as the
                     ' value. s_name keeps s_ID as the value. Any other column uses itself for

@@ -153,7 +153,7 @@ Public Class frmSearchOption
             'Gán tên bảng đúng bằng tên trong CSDL để load
             id = id.Replace("-", String.Empty)
             Grid.Name = id
-            clsuf.SaveInfoFormatUltraGrid(Me.Name, Grid)
+            clsuf.SaveInfoFormatUltraGrid(Me.Name, Grid, False)
         End If
 
         ShowMsgInfoMultiLang("Lưu thành công!", 951)

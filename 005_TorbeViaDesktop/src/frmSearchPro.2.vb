@@ -9,10 +9,7 @@ Partial Public Class frmSearchPro
 #Region "Biến cục bộ"
     Private Const s_SearchFile As String = "SearchPro"
 
-    Private tb As DataTable
 
-    Private s, sID, sCode, _
-            sDisplay, sTable As String
 #End Region
 
 #Region "Form"
@@ -25,7 +22,7 @@ Partial Public Class frmSearchPro
         Me.BackColor = m_sysColor
         Me.Text = UltraLabel1.Text
         LoadCombo()
-        Grid.DataSource = b.getListQuerySearch(Nothing, Nothing, BObject.TypeSearch.No, s)
+        Grid.DataSource = b.getListQuerySearch(Nothing, Nothing, BObject.TypeSearch.Product, s)
         clsuf.FormatGridFromDB(Me.Name, Grid, m_Lang)
         Security()
 
@@ -49,7 +46,7 @@ Partial Public Class frmSearchPro
 
         cboTable.DisplayMember = "s_tblName"
         cboTable.ValueMember = "s_ID"
-        cboTable.DataSource = b.getListTaskSearch(BObject.TypeSearch.No)
+        cboTable.DataSource = b.getListTaskSearch(BObject.TypeSearch.Product)
 
         cboCondition.DisplayMember = "s_Name"
         cboCondition.ValueMember = "s_ID"
@@ -199,7 +196,7 @@ Partial Public Class frmSearchPro
         If cboTable.Value = "-1" Then isLoad = True
         Try
             tb = Nothing
-            tb = b.getListQuerySearch(sSplitSQL, sSplit, BObject.TypeSearch.No, s, , isLoad)
+            tb = b.getListQuerySearch(sSplitSQL, sSplit, BObject.TypeSearch.Product, s, , isLoad)
             If tb Is Nothing = False Then
                 Grid.DataSource = tb
                 clsuf.FormatGridFromDB(Me.Name, Grid, m_Lang)
@@ -210,7 +207,7 @@ Partial Public Class frmSearchPro
                 sDisplay = strDisplay
                 Me.sTable = sTable
             Else
-                Grid.DataSource = b.getListQuerySearch(Nothing, Nothing, BObject.TypeSearch.No, s, True)
+                Grid.DataSource = b.getListQuerySearch(Nothing, Nothing, BObject.TypeSearch.Product, s, True)
                 clsuf.FormatGridFromDB(Me.Name, Grid, m_Lang)
             End If
         Catch ex As Exception

@@ -3,10 +3,6 @@ Imports Infragistics.Win.UltraWinGrid
 Partial Public Class frmSearchPro
     Inherits System.Windows.Forms.Form
 
-    Private colName As String
-    Private sCode As String
-    Private sDisplay As String
-    Private sTable As String
 
     ''' <summary>
     ''' Opens the document behind the active result row in its own form, locked for viewing: Save is

@@ -4,8 +4,6 @@ Partial Public Class frmSearchPro
     Inherits System.Windows.Forms.Form
 
 #Region "Variable"
-    Private tbName As String
-    Private fGrid As Boolean
 
 #End Region
 
@@ -101,7 +99,7 @@ Partial Public Class frmSearchPro
             colName = cboCol.SelectedRow.Cells("ColID").Value.ToString.ToLower
             ' If the lookup returns Nothing, cboVar2 keeps its previous list and binding.
             tb = Nothing
-            tb = b.getListDuLieuSoSanh(tbName, colName, BObject.TypeSearch.ObjID_Valued, is_s_order_id)
+            tb = b.getListDuLieuSoSanh(tbName, colName, BObject.TypeSearch.Product, is_s_order_id)
             If tb Is Nothing = False Then
                 ' A product group shows its name but stores the group id. s_name shows the name
                 ' but stores s_ID. Any other column shows and stores its own value.

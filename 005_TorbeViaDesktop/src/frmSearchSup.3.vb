@@ -351,7 +351,7 @@ Partial Public Class frmSearchSup
 
             colName = cboCol.SelectedRow.Cells("ColID").Value.ToString.ToLower
             tb = Nothing
-            tb = b.getListDuLieuSoSanh(tbName, colName, BLL.BObject.TypeSearch.ListData, lblInvoice)
+            tb = b.getListDuLieuSoSanh(tbName, colName, BLL.BObject.TypeSearch.Supplier, lblInvoice)
             If Not tb Is Nothing Then
                 If colName = "s_productgroupid" Then
                     cboVar2.DisplayMember = "s_Name"
@@ -391,7 +391,7 @@ Partial Public Class frmSearchSup
 
     End Sub
 
-    Private Sub Grid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs, Optional ByRef fExit As Boolean = False)
+    Private Sub Grid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs, Optional ByRef fExit As Boolean = False) Handles Grid.MouseDown
 
         Dim activeRow As UltraGridRow = Me.Grid.ActiveRow
         Dim uiElementLayout As Infragistics.Win.UltraWinGrid.UltraGridUIElement = Me.Grid.DisplayLayout.UIElement

@@ -35,7 +35,7 @@ Partial Public Class frmServicesPS
         End If
         ' Merging needs the same product, unit and unit price. The price is compared on PriceTax
         ' when mbc.IsPriceVAT is set, and on Price otherwise.
-        If mSumProVat Then
+        If mbc.isSumQty Then
             Dim rowS As DataRow()
             If Not mbc.IsPriceVAT Then
                 ' Single quotes are doubled because the values sit inside quoted literals of a

@@ -1,4 +1,0 @@
-Partial Class FrmNewOtherImport
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,0 +1,18 @@
+Namespace My
+
+    Partial Friend Class MyApplication
+
+        Public Sub New()
+            MyBase.New(Global.Microsoft.VisualBasic.ApplicationServices.AuthenticationMode.Windows)
+            Me.IsSingleInstance = False
+            Me.EnableVisualStyles = True
+            Me.SaveMySettingsOnExit = True
+            Me.ShutdownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
+        End Sub
+
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.TorbeVia.Desktop.My.Forms.frmMain
+            Global.TorbeVia.Desktop.ModMain.fr_Main = Global.TorbeVia.Desktop.My.Forms.frmMain
+        End Sub
+    End Class
+End Namespace

@@ -1,4 +1,0 @@
-Partial Class frmNewInMaintenance_Supplier
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class frmNewOrderPOS
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class frmNewOutMaintenance
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class frmReportOfOrder
-    Inherits System.Windows.Forms.Form
-
-End Class
