@@ -270,7 +270,7 @@ Partial Public Class FrmNewOrder
         Else
             ' The price and both discounts come from the price level, the customer group and the
             ' customer.
-            Dim row As MPriceLevel = GetPriceLevel(_myProduct.s_ID, sLevel_ID, sObjectGroup_ID, sObject_ID)
+            Dim row As MProduct = GetPriceLevel(_myProduct.s_ID, sLevel_ID, sObjectGroup_ID, sObject_ID)
             AddProduct(_myProduct.s_ID, "", Qty, CType(row.m_UnitPrice, Double), False, False, row.f_Discount, 0, "", False, row.f_Discount2)
             Return True
         End If

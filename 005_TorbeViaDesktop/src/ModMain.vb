@@ -305,17 +305,17 @@ Public Module ModMain
         If s = "" Then Return Text
         Return s
     End Function
-    Public Sub ShowMsgMultiLang(ByVal Msg As String, Optional ByVal ID As Integer = 0)
-        ShowMsg(TextMultiLang(m_Lang, Msg, ID), m_MsgCaption)
+    Public Sub ShowMsgMultiLang(ByVal Msg As String, Optional ByVal mCode As Integer = 0)
+        ShowMsg(TextMultiLang(m_Lang, Msg, mCode), m_MsgCaption)
     End Sub
-    Public Sub ShowMsgInfoMultiLang(ByVal Msg As String, ByVal ID As Integer)
-        ShowMsgInfo(TextMultiLang(m_Lang, Msg, ID), m_MsgCaption)
+    Public Sub ShowMsgInfoMultiLang(ByVal Msg As String, ByVal mCode As Integer)
+        ShowMsgInfo(TextMultiLang(m_Lang, Msg, mCode), m_MsgCaption)
     End Sub
-    Public Function ShowMsgMultiLangYesNo(ByVal Msg As String, ByVal ID As Integer) As DialogResult
-        Return ShowMsgYesNo(TextMultiLang(m_Lang, Msg, ID), m_MsgCaption)
+    Public Function ShowMsgMultiLangYesNo(ByVal Msg As String, ByVal mCode As Integer) As DialogResult
+        Return ShowMsgYesNo(TextMultiLang(m_Lang, Msg, mCode), m_MsgCaption)
     End Function
-    Public Function ShowMsgMultiLangYesNoCancel(ByVal Msg As String, ByVal ID As Integer) As DialogResult
-        Return ShowMsgYesNoCancel(TextMultiLang(m_Lang, Msg, ID), m_MsgCaption)
+    Public Function ShowMsgMultiLangYesNoCancel(ByVal Msg As String, ByVal mCode As Integer) As DialogResult
+        Return ShowMsgYesNoCancel(TextMultiLang(m_Lang, Msg, mCode), m_MsgCaption)
     End Function
     Public Sub SetInfoTitle(ByVal frm As Form, Optional ByVal Title As String = "")
         If Title = "" Then
@@ -951,6 +951,16 @@ Public Module ModMain
             End If
         End If
         dt.DefaultView.RowFilter = String.Join(" AND ", f.ToArray)
+    End Sub
+    ''' <summary>As FilterProductNew; the first box searches the names instead of the codes when ByName.</summary>
+    Public Sub FilterProduct(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal txtBarcode As Infragistics.Win.UltraWinEditors.UltraTextEditor, _
+                             ByVal txtFind1 As Infragistics.Win.UltraWinEditors.UltraTextEditor, ByVal txtFind2 As Infragistics.Win.UltraWinEditors.UltraTextEditor, _
+                             ByVal ByName As Boolean, ByVal fTextChange As Boolean)
+        If Not ByName Then
+            FilterProductNew(grid, txtBarcode, txtFind1, txtFind2, fTextChange, False)
+        Else
+            FilterProductNew(grid, txtBarcode, txtFind2, txtFind1, fTextChange, False)
+        End If
     End Sub
     ''' <summary>Edits pending in the grid go into its data before totals are counted.</summary>
     Public Sub UpdateDataGrid(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGrid)
