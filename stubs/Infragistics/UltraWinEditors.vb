@@ -30,6 +30,15 @@ Namespace Infragistics.Win.UltraWinEditors
             MyBase.OnTextChanged(e)
             RaiseEvent ValueChanged(Me, EventArgs.Empty)
         End Sub
+        ' A text box takes no transparent back colour; such a colour leaves its own.
+        Public Overrides Property BackColor As Color
+            Get
+                Return MyBase.BackColor
+            End Get
+            Set(v As Color)
+                If v.A = 255 OrElse v = Color.Empty Then MyBase.BackColor = v
+            End Set
+        End Property
         Public Property Value As Object
             Get
                 Return Text

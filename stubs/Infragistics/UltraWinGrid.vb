@@ -436,6 +436,13 @@ Namespace Infragistics.Win.UltraWinGrid
         Inherits UIElement
     End Class
 
+    Public Class EmptyRowSettings
+        Public Property ShowEmptyRows As Boolean
+    End Class
+    Public Class AddNewBox
+        Public Property BorderStyle As UIElementBorderStyle
+    End Class
+
     Public Class UltraGridLayout
         Friend Grid As UltraGridBase
         Private _app As Appearance, _fit As AutoFitStyle
@@ -501,9 +508,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property RowConnectorColor As Color
         Public Property UseFixedHeaders As Boolean
         Public Property ColumnChooserEnabled As DefaultableBoolean
-        Public Property EmptyRowSettings As Object
+        Public ReadOnly Property EmptyRowSettings As New EmptyRowSettings
         Public Property Scrollbars As Integer
-        Public Property AddNewBox As Object
+        Public ReadOnly Property AddNewBox As New AddNewBox
         Public Property Key As String = ""
         Public Sub Reset()
         End Sub

@@ -120,7 +120,7 @@ Namespace Infragistics.Win.UltraWinToolbars
         Friend Sub Sync()
             Dim img = ImageOf()
             For Each it In Items
-                it.Text = _cap : it.Visible = _vis : it.Enabled = _en : it.ToolTipText = _tip
+                it.Text = _cap : it.Visible = _vis : it.Enabled = _en : it.ToolTipText = If(_tip <> "", _tip, _cap)
                 If TypeOf it Is ToolStripLabel OrElse TypeOf it Is ToolStripButton OrElse TypeOf it Is ToolStripMenuItem OrElse TypeOf it Is ToolStripDropDownButton Then
                     it.Image = img
                     If TypeOf it IsNot ToolStripMenuItem Then it.DisplayStyle = If(img Is Nothing, ToolStripItemDisplayStyle.Text, If(_style = ToolDisplayStyle.ImageOnlyOnToolbars, ToolStripItemDisplayStyle.Image, If(_style = ToolDisplayStyle.TextOnlyAlways, ToolStripItemDisplayStyle.Text, ToolStripItemDisplayStyle.ImageAndText)))

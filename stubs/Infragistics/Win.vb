@@ -226,7 +226,10 @@ Namespace Infragistics.Win
         ' Hands colours, font, alignment and image to a control.
         Public Sub ToControl(c As Control)
             If c Is Nothing Then Return
-            If _back <> Color.Empty Then c.BackColor = _back
+            If _back <> Color.Empty Then
+                ' A control that takes no transparent back colour keeps its own.
+                Try : c.BackColor = _back : Catch ex As ArgumentException : End Try
+            End If
             If _fore <> Color.Empty Then c.ForeColor = _fore
             Dim f = FontData.ToFont(c.Font)
             If f IsNot Nothing Then c.Font = f
