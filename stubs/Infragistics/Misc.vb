@@ -45,6 +45,14 @@ Namespace Infragistics.Win.Misc
     Public Class UltraLabel
         Inherits Label
         Implements ISupportInitialize
+        Public Shadows Property Padding As Size
+            Get
+                Return New Size(MyBase.Padding.Left, MyBase.Padding.Top)
+            End Get
+            Set(v As Size)
+                MyBase.Padding = New Padding(v.Width, v.Height, v.Width, v.Height)
+            End Set
+        End Property
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit

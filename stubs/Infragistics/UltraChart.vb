@@ -172,8 +172,8 @@ Namespace Infragistics.Win.UltraWinChart
         Public ReadOnly Property Tooltips As New TooltipsAppearance
         Public ReadOnly Property ColorModel As New ColorAppearance
         Public ReadOnly Property Effects As New EffectsAppearance
-        Public ReadOnly Property PieChart As New PieChartAppearance
-        Public ReadOnly Property LineChart As New LineChartAppearance
+        Public Property PieChart As New PieChartAppearance
+        Public Property LineChart As New LineChartAppearance
         Public ReadOnly Property ColumnChart As New ChartTypeAppearance
         Public ReadOnly Property BarChart As New ChartTypeAppearance
         Public ReadOnly Property PieChart3D As New PieChartAppearance
@@ -245,6 +245,12 @@ Namespace Infragistics.Win.UltraWinChart
             If labelCol IsNot Nothing Then
                 For i = 0 To t.Rows.Count - 1 : g.DrawString(t.Rows(i)(labelCol).ToString(), Font, Brushes.Black, plot.Left + slot * i, plot.Bottom + 2) : Next
             End If
+        End Sub
+        Public Sub PrintChart(printer As PrinterSettings, page As PageSettings)
+            Using doc As New PrintDocument With {.PrinterSettings = printer, .DefaultPageSettings = page}
+                AddHandler doc.PrintPage, Sub(s, e) Draw(e.Graphics, e.MarginBounds)
+                doc.Print()
+            End Using
         End Sub
         Public Sub PrintChart()
             Using doc As New PrintDocument

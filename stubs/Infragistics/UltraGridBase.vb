@@ -605,7 +605,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
         Public Function GetEnumerator() As RowEnumerator
-            Return New RowEnumerator(AllRows())
+            Return New UltraGridRow.RowEnumerator(AllRows())
         End Function
         Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
             Return GetEnumerator()
@@ -685,6 +685,12 @@ Namespace Infragistics.Win.UltraWinGrid
     End Class
 
     Public Class UltraGridRow
+        Public Shadows Class RowEnumerator
+            Inherits Global.Infragistics.Win.UltraWinGrid.RowEnumerator
+            Friend Sub New(list As IEnumerable(Of UltraGridRow))
+                MyBase.New(list)
+            End Sub
+        End Class
         Friend ReadOnly Grid As UltraGridBase, VRow As DataGridViewRow, FixedItem As Object, Parent As UltraGridRow
         Private ReadOnly bandRef As UltraGridBand
         Private _app, _cellApp As Appearance
@@ -1143,7 +1149,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Return r.Selected
         End Function
         Public Function GetEnumerator() As RowEnumerator
-            Return New RowEnumerator(List())
+            Return New UltraGridRow.RowEnumerator(List())
         End Function
         Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
             Return GetEnumerator()

@@ -204,6 +204,9 @@ Namespace Infragistics.Win.UltraWinToolbars
         Public Sub New(key As String)
             MyBase.New(key)
         End Sub
+        Public Sub New(key As String, group As String)
+            MyBase.New(key)
+        End Sub
         Public Property Checked As Boolean
             Get
                 Return _checked
