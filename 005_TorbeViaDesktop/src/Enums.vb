@@ -63,6 +63,9 @@ End Enum
 Public Enum NumFunctions
     LevelProductDef = 70
 End Enum
+Public Enum FunctionID
+    Incoming = 38
+End Enum
 
 ''' <summary>Help topics for OpenHelp.</summary>
 Public Enum eHelpTopic

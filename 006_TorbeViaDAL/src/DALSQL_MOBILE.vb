@@ -370,7 +370,7 @@ Public Class DALSQL_MOBILE
     ''' column. An unmapped number leaves both empty. Types 1 and 5 both carry a PurchaseOrders
     ''' label but point to different tables.
     ''' </summary>
-    Friend Shared Function getTableColumn(ByVal iTypeNumber) As String()
+    Public Shared Function getTableColumn(ByVal iTypeNumber) As String()
         Dim tblColumn As String() = New String(1) {}
         Dim tbl As String = "", col As String = ""
         Select Case iTypeNumber
@@ -437,6 +437,11 @@ Public Class DALSQL_MOBILE
             Case 20  'ImportReturnTotal
                 col = "s_OrderTotal_ID"
                 tbl = "Ls_ImportReturnTotal"
+            Case 21 : tbl = "Ls_InMaintenance" : col = "NumberId"
+            Case 22 : tbl = "Ls_OutMaintenance" : col = "NumberId"
+            Case 23 : tbl = "Ls_InMaintenance_Supplier" : col = "NumberId"
+            Case 24 : tbl = "Ls_OutMaintenance_Supplier" : col = "NumberId"
+            Case 25 : tbl = "Ls_HoachtoanTamUng" : col = "Number_ID"
         End Select
         tblColumn(0) = tbl
         tblColumn(1) = col

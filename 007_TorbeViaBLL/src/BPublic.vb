@@ -61,37 +61,6 @@ Public Class BPublic
         NotEmployeeInDatabase = 1231
     End Enum
 
-    ''' <summary>
-    ''' Table and number column of each numbering type, the same map DALSQL_MOBILE.getTableColumn
-    ''' keeps inside the data layer.
-    ''' </summary>
-    Private Shared Function TableOf(ByVal iType As Integer) As String()
-        Select Case iType
-            Case 0 : Return {"ls_Imports", "s_Import_ID"}
-            Case 1 : Return {"ls_PurchaseImports", "s_Order_ID"}
-            Case 2 : Return {"ls_OrderReturns", "s_Order_ID"}
-            Case 3 : Return {"ls_Outcome", "s_NumberID"}
-            Case 4 : Return {"v_fullorder", "s_Order_ID"}
-            Case 5 : Return {"ls_PurchaseOrders", "s_Order_ID"}
-            Case 6 : Return {"ls_ImportReturns", "s_Import_ID"}
-            Case 7 : Return {"ls_Income", "s_NumberID"}
-            Case 8 : Return {"ls_Quote", "s_Order_ID"}
-            Case 9 : Return {"LS_Trans", "s_NumberID"}
-            Case 10 : Return {"Ls_Order_Other", "s_Order_ID"}
-            Case 11 : Return {"Ls_Import_Other", "s_Import_ID"}
-            Case 12 : Return {"Ls_Objects", "s_Object_ID"}
-            Case 13 : Return {"Ls_Products", "s_Product_ID"}
-            Case 14 : Return {"Ls_OrderTotal", "s_OrderTotal_ID"}
-            Case 15 : Return {"Ls_Import_EndProduct", "s_Number_ID"}
-            Case 16 : Return {"Ls_Export_EndProduct", "s_Number_ID"}
-            Case 17 : Return {"Ls_CheckOrders", "s_Order_ID"}
-            Case 18 : Return {"Ls_TransCurr", "s_NumberID"}
-            Case 19 : Return {"Ls_IncomeTotal", "Number_ID"}
-            Case 20 : Return {"Ls_ImportReturnTotal", "s_OrderTotal_ID"}
-        End Select
-        Return Nothing
-    End Function
-
 #Region "Numbers and codes"
     ''' <summary>{next number, suffix} for a numbering type; two empty strings when it has no setting.</summary>
     Public Function getNumberID(ByVal iType As Integer, ByVal dayMonth As Date) As String()
@@ -100,8 +69,8 @@ Public Class BPublic
 
     ''' <summary>s_ID of the document of type iType whose number is NumberID; "" when there is none.</summary>
     Public Function getNumberSID(ByVal iType As Integer, ByVal NumberID As String) As String
-        Dim t() As String = TableOf(iType)
-        If t Is Nothing Then Return ""
+        Dim t() As String = DALSQL_MOBILE.getTableColumn(iType)
+        If t(0) = "" Then Return ""
         Dim tb As DataTable = cls.getTableSQL("Select top 1 s_ID from [" & t(0) & "] where [" & t(1) & "]=@n", New SqlParameter("@n", NumberID))
         If tb Is Nothing OrElse tb.Rows.Count = 0 Then Return ""
         Return tb.Rows(0)(0).ToString
@@ -109,8 +78,8 @@ Public Class BPublic
 
     ''' <summary>True when the documents of this type already reach the record limit (limit 0: none).</summary>
     Public Function CheckLimitRecord(ByVal iType As Integer, ByVal iLimit As Integer) As Boolean
-        Dim t() As String = TableOf(iType)
-        If t Is Nothing OrElse iLimit <= 0 Then Return False
+        Dim t() As String = DALSQL_MOBILE.getTableColumn(iType)
+        If t(0) = "" OrElse iLimit <= 0 Then Return False
         Dim tb As DataTable = cls.getTableSQL("Select count(*) as C from [" & t(0) & "]")
         If tb Is Nothing Then Return True
         Return CInt(tb.Rows(0)(0)) >= iLimit
