@@ -6,6 +6,12 @@
 CREATE PROCEDURE sp_Delete_ImportDetails @s_Import_ID nvarchar(50)
 AS
 BEGIN
+  UPDATE PR_Product_Store SET f_CurInstock = f_CurInstock - d.Q
+  FROM (SELECT s_Product_ID, s_Store_ID, SUM(f_Quantity*f_Convert) AS Q FROM PR_ImportDetail
+        WHERE s_Import_ID=@s_Import_ID GROUP BY s_Product_ID, s_Store_ID) d
+  WHERE PR_Product_Store.s_Product_ID=d.s_Product_ID AND PR_Product_Store.s_Store_ID=d.s_Store_ID
+  UPDATE pr_PurchaseImportDetails SET f_QuantityReceive = ISNULL(f_QuantityReceive,0) - dt.f_Quantity*dt.f_Convert/pr_PurchaseImportDetails.f_Convert
+  FROM PR_ImportDetail dt WHERE pr_PurchaseImportDetails.s_ID=dt.s_Purchase_ID AND dt.s_Import_ID=@s_Import_ID
   DELETE FROM PR_ImportDetail WHERE s_Import_ID = @s_Import_ID
 END
 GO
@@ -20,7 +26,7 @@ GO
 CREATE PROCEDURE sp_Delete_Import @s_ID nvarchar(50)
 AS
 BEGIN
-  DELETE FROM PR_ImportDetail WHERE s_Import_ID = @s_ID
+  EXEC sp_Delete_ImportDetails @s_ID
   DELETE FROM LS_Imports WHERE s_ID = @s_ID
 END
 GO

@@ -351,3 +351,10 @@ BEGIN
   FROM LS_Products WHERE b_Visible = 1 ORDER BY s_Name
 END
 GO
+-- DALPR_MakeProduct.VB
+CREATE PROCEDURE sp_Delete_MakeProduct @Product_ID nvarchar(50)
+AS
+BEGIN
+  DELETE FROM PR_MakeProduct WHERE s_Product_ID = @Product_ID
+END
+GO

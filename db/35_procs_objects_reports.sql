@@ -185,7 +185,7 @@ BEGIN
   GROUP BY w.s_Employee_ID
   UPDATE PR_Salary SET
     n_Shift = (SELECT COUNT(*) FROM V_Work4day v WHERE v.s_Employee_ID = PR_Salary.s_Employee_ID AND v.i_Year = PR_Salary.i_Year AND v.i_Month = PR_Salary.i_Month AND v.V = N'C'),
-    m_FixSalary = ISNULL((SELECT CASE WHEN ISNULL(e.i_NofDay, 0) = 0 THEN e.m_Salary ELSE e.m_Salary / e.i_NofDay END
+    m_FixSalary = ISNULL((SELECT CASE WHEN ISNULL(e.i_NofDay, 0) = 0 THEN e.m_BasicSalary ELSE e.m_BasicSalary / e.i_NofDay END
       FROM LS_Employees e WHERE e.s_ID = PR_Salary.s_Employee_ID), 0),
     m_Sales = ISNULL((SELECT SUM(o.m_Ordertotal) FROM V_FullOrder o WHERE o.s_EmployeeID = PR_Salary.s_Employee_ID
       AND YEAR(o.dt_OrderDate) = PR_Salary.i_Year AND MONTH(o.dt_OrderDate) = PR_Salary.i_Month), 0)

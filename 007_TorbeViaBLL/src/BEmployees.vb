@@ -83,20 +83,26 @@ Public Class BEmployees
             "b_Sex", "dt_DOB", "dt_DaysToWork", "dt_Holidays", "s_Reason", "m_BasicSalary", "i_NofDay", "m_SalaryOf", "s_Currency1",
             "s_Currency2", "b_IsActive", "b_IsSales", "s_UserCreate", "dt_Create", "s_UserEdit", "dt_LastUpdate"}
         Dim p As New List(Of SqlParameter) From {New SqlParameter("@s_ID", m.s_ID)}
+        Dim vals As New List(Of String)
         For Each c As String In cols
-            p.Add(New SqlParameter With {.ParameterName = "@" & c, .Value = GetType(MLS_Employees).GetProperty(c).GetValue(m, Nothing)})
+            Dim v As Object = GetType(MLS_Employees).GetProperty(c).GetValue(m, Nothing)
+            ' The model's "no date" (1900) is stored as NULL: a null dt_Holidays means still working.
+            If TypeOf v Is Date AndAlso CDate(v).Year = 1900 Then vals.Add("NULL") : Continue For
+            p.Add(New SqlParameter With {.ParameterName = "@" & c, .Value = v})
+            vals.Add("@" & c)
         Next
         ' The query helpers send a missing value as "", which a picture column refuses, so without a
         ' photo the column is left out (kept on update, empty on insert).
         If m.im_Photo IsNot Nothing Then
             p.Add(New SqlParameter("@im_Photo", SqlDbType.Image) With {.Value = m.im_Photo})
             cols = cols.Concat({"im_Photo"}).ToArray
+            vals.Add("@im_Photo")
         End If
         Dim sql As String
         If isNew Then
-            sql = "Insert into Ls_Employees(s_ID," & String.Join(",", cols) & ") values(@s_ID,@" & String.Join(",@", cols) & ")"
+            sql = "Insert into Ls_Employees(s_ID," & String.Join(",", cols) & ") values(@s_ID," & String.Join(",", vals) & ")"
         Else
-            sql = "Update Ls_Employees set " & String.Join(",", cols.Select(Function(c) c & "=@" & c))
+            sql = "Update Ls_Employees set " & String.Join(",", cols.Select(Function(c, i) c & "=" & vals(i)))
             sql &= If(byCode, ",s_ID=@s_ID where s_Employee_ID=@s_Employee_ID", " where s_ID=@s_ID")
         End If
         Return cls.execSQL(sql, p.ToArray)

@@ -170,7 +170,7 @@ Public Class TdsConnection
         r.U16()
         Dim ps As New List(Of RpcParam)
         While r.Pos < m.Length
-            Dim p As New RpcParam With {.Name = r.Str(r.B())}
+            Dim p As New RpcParam With {.Name = r.Str(r.B()).Trim()}
             p.Output = (r.B() And 1) <> 0
             p.Value = r.TypedValue(p.Type)
             ps.Add(p)
