@@ -244,6 +244,9 @@ Public Module ModMain
     Public m_PathDelFirst As String = "("
     Public m_PathDelLast As String = ")"
     Public m_isEmptyList As Integer = 0
+    Public m_Upload2HQ As Boolean = False
+    ''' <summary>Changing the VAT rate of a service invoice recalculates its line prices.</summary>
+    Public m_ReCalPriceVAT As Boolean = True
     Public QuyenExportExcel As Boolean = False
     Public mCfSMS As MConfigSMS
     Public mCfEmail As M_ConfigEmail
@@ -261,6 +264,7 @@ Public Module ModMain
     Public m_SendHQFail As String = "Không gửi được dữ liệu lên trung tâm!"
     Public m_DataRelation As String = "Dữ liệu đang được sử dụng"
     Public m_PhanquyenInphieuxuat As String = "Bạn không có quyền in phiếu xuất!"
+    Public m_MsgAskSAveBeforeChange As String = "Dữ liệu đã thay đổi. Bạn có muốn lưu trước khi chuyển sang phiếu khác không?"
 #End Region
 
 #Region "Objects"
@@ -274,8 +278,9 @@ Public Module ModMain
     Public fr_Main As Object
     Public frm_Chat As New frmChat
     Public www As New ServiceSMS.ServiceTransSMS
-    Public www1 As New RentarelVNPT.UploadDH_VNPT
-    Public www3 As New RentarelVNPT.UploadDH_VNPT
+    Public www1 As New wsv1.BusinessService
+    Public www3 As New wsv3.PortalService
+    Public wwwVT As New wwwHDDTViettel.WebServiceViettel
     Public wwwDramevia As New wwwHDDTDramevia.Service1
     ''' <summary>Invoices whose tax-office code is still to be fetched (s_ID, sKey, SoHieuHD); frmMain works through it.</summary>
     Public tbNumberDownloadMCCQ As DataTable
@@ -1023,6 +1028,130 @@ Public Module ModMain
         End If
         Return m
     End Function
+    ''' <summary>
+    ''' Records the receipt (phiếu thu) of money taken for a sales slip, as the slip screens do:
+    ''' numbered for its date, the amount applied to the slip less what goes to deposit
+    ''' (PrepayNext); iKind 2 is a deposit receipt, which is not applied to the slip.
+    ''' </summary>
+    Public Function ThucHienThuTien(ByVal item As MLS_Order, ByVal Employee_ID As String, ByVal dDate As Date, ByVal Amount As Decimal, ByVal isCash As Boolean, _
+                                    ByVal iKind As Integer, ByVal Bank_ID As String, ByVal sNote As String, ByVal PrepayNext As Decimal, ByVal sRef As String) As Boolean
+        Dim m As New MLS_Income
+        Dim NumberID() As String = New TorbeVia.BLL.BPublic().getNumberID(TorbeVia.BLL.BPublic.TypeNumber.Incomes, dDate)
+        m.s_NumberID = NumberID(0) & "-" & NumberID(1)
+        m.s_Order_ID = item.s_ID
+        m.dt_DayMonth = dDate
+        m.b_isCash = isCash
+        m.s_PaymentReason = m_PaymentIncome
+        m.i_PaymentDebt = iKind
+        m.s_Object_ID = item.s_ObjectID
+        m.m_Total = Amount
+        m.m_PrepayNext = PrepayNext
+        m.s_Word = clsu.convertMoney(Amount, m_SysCurChar)
+        m.s_Note = If(sNote <> "", sNote, "Thu tiền từ phiếu xuất hàng số " & item.s_Order_ID)
+        m.s_Creator = m_UIDLogin
+        m.s_Editor = m_UIDLogin
+        m.b_isCashFromOrder = True
+        m.s_EmployeeID = IsNull(Employee_ID, "").ToString
+        If Bank_ID <> "" Then m.s_Bank_ID = Bank_ID
+        Dim x As New MPR_IncomePaymentType
+        x.m_Total = Amount
+        x.m_Exchange = getExchangeCurr(m_KeySysCur)
+        x.i_Currency = m_KeySysCur
+        m.arrIncomePaymentType = New List(Of MPR_IncomePaymentType) From {x}
+        Dim arr As New List(Of MPR_NumberIncome)
+        If iKind <> 2 Then
+            Dim n As New MPR_NumberIncome
+            n.s_IncomeID = ""
+            n.s_NumberID = item.s_ID
+            n.m_Total = Amount - PrepayNext
+            arr.Add(n)
+        End If
+        m.arrNumberIncome = arr
+        If Not New TorbeVia.BLL.BIncome().UPDATEDB(m) Then Return False
+        UpdateEvent(m_UIDLogin, m.s_Note, TypeEvents.Add, "", "")
+        Return True
+    End Function
+    ''' <summary>The sales slip exists (V_FullOrder), so it can be printed; otherwise a message.</summary>
+    Public Function CheckOrderIsIncome(ByVal ID As String, ByVal Order_ID As String) As Boolean
+        Dim dt As DataTable = New TorbeVia.DAL.DALSQL().getTableSQL("Select TOP 1 s_ID from V_FullOrder where s_ID=@ID", New SqlParameter("@ID", IsNull(ID, "").ToString))
+        If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then Return True
+        ShowMsgMultiLang("Không tìm thấy phiếu xuất " & Order_ID & "!", 0)
+        Return False
+    End Function
+    ''' <summary>The labels to print (TorbeVia.Barcode.Form1): per product the three text lines and how many.</summary>
+    Public Function createTableBarcode() As DataTable
+        Dim tb As New DataTable
+        tb.Columns.Add("ProductID")
+        tb.Columns.Add("V1")
+        tb.Columns.Add("V2")
+        tb.Columns.Add("V3")
+        tb.Columns.Add("Qty", GetType(Double))
+        Return tb
+    End Function
+    Public Sub FillStrucBarcode(ByVal tb As DataTable, ByVal Product_ID As String, ByVal Qty As Double, ByVal V1 As String, ByVal V2 As String, ByVal V3 As String)
+        tb.Rows.Add(Product_ID, V1, V2, V3, Qty)
+    End Sub
+    ''' <summary>The columns chosen for the three label lines (tblColBar, in order); "" when fewer are chosen.</summary>
+    Public Sub ColPrintBar(ByRef Col1 As String, ByRef Col2 As String, ByRef Col3 As String)
+        Col1 = "" : Col2 = "" : Col3 = ""
+        Dim dt As DataTable = New TorbeVia.BLL.B_ConfigProgram().getCol_Bar()
+        If dt Is Nothing Then Exit Sub
+        If dt.Rows.Count > 0 Then Col1 = dt.Rows(0)("ID").ToString
+        If dt.Rows.Count > 1 Then Col2 = dt.Rows(1)("ID").ToString
+        If dt.Rows.Count > 2 Then Col3 = dt.Rows(2)("ID").ToString
+    End Sub
+    ''' <summary>The products of a group (and branch) for the report screens, with an "all" or "new" row on top when asked for.</summary>
+    Public Function DanhSachHangHoaReport(ByVal AddRow As OptionAddOrNew, ByVal Group_ID As String, ByVal Branch_ID As String) As DataTable
+        Dim dt As DataTable = New TorbeVia.BLL.BProduct().GetList4Report(IsNull(Group_ID, "").ToString, IsNull(Branch_ID, "").ToString)
+        If dt IsNot Nothing AndAlso AddRow <> OptionAddOrNew.None Then
+            Dim r As DataRow = dt.NewRow
+            r("s_ID") = If(AddRow = OptionAddOrNew.SelectAll, "-1", "0")
+            r("s_Name") = If(AddRow = OptionAddOrNew.SelectAll, m_SelectAll, m_AddNew)
+            dt.Rows.InsertAt(r, 0)
+        End If
+        Return dt
+    End Function
+    ''' <summary>Customers or suppliers (FilterObject) for a combo, with a "new" row on top when asked for.</summary>
+    Public Function getListObject(ByVal Group_ID As String, ByVal Filter As FilterObject, ByVal AddRow As AddNewRowObject) As DataTable
+        Dim dt As DataTable = New TorbeVia.BLL.BObject().getList(Filter <> FilterObject.Supplier)
+        If dt IsNot Nothing AndAlso Group_ID <> "" AndAlso dt.Columns.Contains("s_ObjectGroup_ID") Then
+            dt.DefaultView.RowFilter = "s_ObjectGroup_ID='" & Group_ID.Replace("'", "''") & "'"
+            dt = dt.DefaultView.ToTable
+        End If
+        If dt IsNot Nothing AndAlso AddRow = AddNewRowObject.AddNew_New Then
+            Dim r As DataRow = dt.NewRow
+            r("s_ID") = "0"
+            r("s_Name") = m_AddNew
+            dt.Rows.InsertAt(r, 0)
+        End If
+        Return dt
+    End Function
+    ''' <summary>The delivery routes (Ls_Router).</summary>
+    Public ReadOnly Property getListRouter() As DataTable
+        Get
+            Return New TorbeVia.DAL.DALSQL_MOBILE().getListRouter()
+        End Get
+    End Property
+    ''' <summary>Prints a sales slip through the print screen.</summary>
+    Public Sub PrintOrder(ByVal s_ID As String, ByVal isView As Boolean)
+        Dim f As New frmPrint_New("", s_ID)
+        f.ShowDialog("ChungTuBanHang")
+    End Sub
+    ''' <summary>Prints a VAT invoice (Ls_DanhsachHD) through the print screen of its sales slip.</summary>
+    Public Sub InHoadon(ByVal ID As String, ByVal sType As String)
+        Dim dt As DataTable = New TorbeVia.DAL.DALSQL().getTableSQL("Select TOP 1 OrderID from Ls_DanhsachHD where s_ID=@ID", New SqlParameter("@ID", IsNull(ID, "").ToString))
+        If dt Is Nothing OrElse dt.Rows.Count = 0 OrElse IsNull(dt.Rows(0)(0), "").ToString = "" Then
+            ShowMsgMultiLang("Không tìm thấy phiếu xuất của hóa đơn!", 0)
+            Exit Sub
+        End If
+        Dim f As New frmPrint_New("", dt.Rows(0)(0).ToString)
+        f.ShowDialog("ChungTuBanHang")
+    End Sub
+    ''' <summary>Prints a total receipt through the print screen of receipts.</summary>
+    Public Sub InPhieuThuTong(ByVal ID As String)
+        Dim f As New frmPrint_New("", ID)
+        f.ShowDialog("IncomeVotes")
+    End Sub
     Public Function getInfoDebtObject(ByVal Object_ID As Object, ByVal isCustomer As Boolean) As InfoDebtObject
         Dim info As New InfoDebtObject
         Dim dt As DataTable = New TorbeVia.DAL.DAL_Public().getInfoDebtObject(Object_ID, isCustomer, ngayserver())
@@ -1087,7 +1216,7 @@ Public Module ModMain
     Public Function GetMCCQThueByFkeys(ByVal sKey As String, ByVal SoHieuHD As String) As MProduct
         Dim m As New MProduct
         Try
-            Dim s As String = www1.GetMCCQThueByFkeys(mbc.s_TaxNo, mbc.Acc, mbc.PwdAcc, "", mbc.UID, mbc.Pwd, SoHieuHD, sKey)
+            Dim s As String = New RentarelVNPT.UploadDH_VNPT().GetMCCQThueByFkeys(mbc.s_TaxNo, mbc.Acc, mbc.PwdAcc, "", mbc.UID, mbc.Pwd, SoHieuHD, sKey)
             If s Is Nothing OrElse s = "" Then Return m
             If s.StartsWith("ERR") Then
                 m.s_Note = s
