@@ -2136,7 +2136,11 @@ CREATE TABLE [PR_OrderDetails_1] (
   [s_PurchaseID] nvarchar(50),
   [s_Store_ID] nvarchar(50),
   [s_Unit] nvarchar(255),
-  [s_Unit_ID] nvarchar(50)
+  [s_Unit_ID] nvarchar(50),
+  [dtNear] datetime,
+  [PriceNear] float DEFAULT 0,
+  [DisNear] float DEFAULT 0,
+  [QtyNear] float DEFAULT 0
 )
 GO
 

@@ -352,11 +352,22 @@ GO
 CREATE TABLE [TmpQuidoiDVT] (
   [Detail_ID] nvarchar(50),
   [dtCreate] datetime DEFAULT GETDATE(),
-  [Ex] float DEFAULT 0,
   [Number_ID] nvarchar(50),
-  [Q] float DEFAULT 0,
-  [Qty] float DEFAULT 0,
-  [U] bit DEFAULT 0
+  [Q1] float DEFAULT 0,
+  [U1] nvarchar(255),
+  [Ex1] float DEFAULT 0,
+  [Q2] float DEFAULT 0,
+  [U2] nvarchar(255),
+  [Ex2] float DEFAULT 0,
+  [Q3] float DEFAULT 0,
+  [U3] nvarchar(255),
+  [Ex3] float DEFAULT 0,
+  [Q4] float DEFAULT 0,
+  [U4] nvarchar(255),
+  [Ex4] float DEFAULT 0,
+  [Q5] float DEFAULT 0,
+  [U5] nvarchar(255),
+  [Ex5] float DEFAULT 0
 )
 GO
 
