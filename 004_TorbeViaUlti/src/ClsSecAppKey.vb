@@ -506,7 +506,7 @@ Public Class ClsSecAppKey
         End Try
     End Function
 
-    Private Function CheckAppServer() As Boolean
+    Public Function CheckAppServer() As Boolean
         Dim dt As DataTable = getTableSQL("Select top 1 * from tmp_duphongdulieu")
         If dt Is Nothing OrElse dt.Rows.Count = 0 Then Return False
         If Not dt.Columns.Contains("s1") Then Return False

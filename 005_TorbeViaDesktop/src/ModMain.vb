@@ -459,6 +459,7 @@ Public Module ModMain
     ''' <summary>The licence key the AppServer wrote into the database must still be valid.</summary>
     Public Function CheckAppServer() As Boolean
         Dim c As New TorbeVia.Ulti.ClsSecAppKey
+        If Not c.CheckAppServer() Then Return False
         m_CPUID = c.GetCPUID()
         Return Not String.IsNullOrEmpty(m_CPUID)
     End Function
