@@ -3,7 +3,7 @@
 
 CREATE TABLE [LS_Banks] (
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
-  [i_Currency] int DEFAULT 0,
+  [i_Currency] nvarchar(50),
   [i_Ordinal] int DEFAULT 0,
   [m_Balance] money DEFAULT 0,
   [m_Begin] money DEFAULT 0,
@@ -63,7 +63,7 @@ CREATE TABLE [LS_Contacts] (
 GO
 
 CREATE TABLE [LS_ContactType] (
-  [i_ID] int DEFAULT 0,
+  [i_ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
   [s_Name] nvarchar(255),
   [s_Note] nvarchar(max)
 )
@@ -87,8 +87,8 @@ CREATE TABLE [Ls_Counter] (
 GO
 
 CREATE TABLE [LS_Currency] (
+  [i_ID] nvarchar(50) NOT NULL PRIMARY KEY,
   [b_IsSys] bit DEFAULT 0,
-  [i_ID] int DEFAULT 0,
   [m_Begin] money DEFAULT 0,
   [m_Exchange] money DEFAULT 0,
   [m_Instock] money DEFAULT 0,
@@ -100,7 +100,7 @@ CREATE TABLE [LS_Currency] (
 GO
 
 CREATE TABLE [LS_Department] (
-  [i_ID] int DEFAULT 0,
+  [i_ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
   [s_Name] nvarchar(255),
   [s_Note] nvarchar(max)
 )
@@ -355,8 +355,8 @@ CREATE TABLE [Ls_Objects] (
 GO
 
 CREATE TABLE [LS_OtherIncome] (
+  [i_ID] nvarchar(50) NOT NULL PRIMARY KEY,
   [b_HideInReport] bit DEFAULT 0,
-  [i_ID] int DEFAULT 0,
   [s_name] nvarchar(255),
   [s_note] nvarchar(max),
   [s_Uplevel] nvarchar(255),
@@ -377,9 +377,9 @@ CREATE TABLE [LS_OtherOutcome] (
 GO
 
 CREATE TABLE [LS_PaymentImport] (
+  [i_ID] nvarchar(50) NOT NULL PRIMARY KEY,
   [b_Customer] bit DEFAULT 0,
   [b_Supplier] bit DEFAULT 0,
-  [i_ID] int DEFAULT 0,
   [s_Name] nvarchar(255),
   [s_Note] nvarchar(max),
   [IDKH_s] nvarchar(255),
@@ -388,9 +388,9 @@ CREATE TABLE [LS_PaymentImport] (
 GO
 
 CREATE TABLE [Ls_PaymentOrder] (
+  [i_ID] nvarchar(50) NOT NULL PRIMARY KEY,
   [b_Customer] bit DEFAULT 0,
   [b_Supplier] bit DEFAULT 0,
-  [i_ID] int DEFAULT 0,
   [s_Name] nvarchar(255),
   [s_Note] nvarchar(max),
   [IDKH_s] nvarchar(255),
@@ -411,7 +411,7 @@ CREATE TABLE [LS_PaymentTerm] (
 GO
 
 CREATE TABLE [LS_Position] (
-  [i_ID] int DEFAULT 0,
+  [i_ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
   [s_Name] nvarchar(255),
   [s_Note] nvarchar(max)
 )

@@ -981,6 +981,7 @@ GO
 CREATE TABLE [Ls_Orders] (
   [i_IDSort] int IDENTITY(1,1) NOT NULL,
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
+  [b_Col1] bit DEFAULT 0,
   [b_Delivery] bit DEFAULT 0,
   [b_isCash] bit DEFAULT 0,
   [b_isCashAll] bit DEFAULT 0,
@@ -1066,6 +1067,7 @@ GO
 CREATE TABLE [Ls_Orders_1] (
   [i_IDSort] int IDENTITY(1,1) NOT NULL,
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
+  [b_Col1] bit DEFAULT 0,
   [b_Delivery] bit DEFAULT 0,
   [b_isCash] bit DEFAULT 0,
   [b_isCashAll] bit DEFAULT 0,
@@ -1402,8 +1404,10 @@ CREATE TABLE [Ls_Quote] (
 GO
 
 CREATE TABLE [LS_Report] (
+  [FormName] nvarchar(255),
   [ID] nvarchar(50),
   [Image] image,
+  [Name] nvarchar(255),
   [Ordinal] int DEFAULT 0
 )
 GO
@@ -1891,7 +1895,7 @@ GO
 CREATE TABLE [PR_IncomePaymentType] (
   [i_IDSort] int IDENTITY(1,1) NOT NULL,
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
-  [i_Currency] int DEFAULT 0,
+  [i_Currency] nvarchar(50),
   [m_Exchange] money DEFAULT 0,
   [m_Total] money DEFAULT 0,
   [s_Income_ID] nvarchar(50),
@@ -2097,7 +2101,11 @@ CREATE TABLE [PR_OrderDetails] (
   [s_PurchaseID] nvarchar(50),
   [s_Store_ID] nvarchar(50),
   [s_Unit] nvarchar(255),
-  [s_Unit_ID] nvarchar(50)
+  [s_Unit_ID] nvarchar(50),
+  [DisNear] float DEFAULT 0,
+  [dtNear] datetime,
+  [PriceNear] float DEFAULT 0,
+  [QtyNear] float DEFAULT 0
 )
 GO
 
@@ -2137,9 +2145,9 @@ CREATE TABLE [PR_OrderDetails_1] (
   [s_Store_ID] nvarchar(50),
   [s_Unit] nvarchar(255),
   [s_Unit_ID] nvarchar(50),
+  [DisNear] float DEFAULT 0,
   [dtNear] datetime,
   [PriceNear] float DEFAULT 0,
-  [DisNear] float DEFAULT 0,
   [QtyNear] float DEFAULT 0
 )
 GO
@@ -2166,7 +2174,7 @@ GO
 CREATE TABLE [PR_OutcomePaymentType] (
   [i_IDSort] int IDENTITY(1,1) NOT NULL,
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
-  [i_Currency] int DEFAULT 0,
+  [i_Currency] nvarchar(50),
   [m_Exchange] money DEFAULT 0,
   [m_Total] money DEFAULT 0,
   [s_Note] nvarchar(max),
@@ -2668,13 +2676,18 @@ CREATE TABLE [His_OrderDetails] (
   [s_PurchaseID] nvarchar(50),
   [s_Store_ID] nvarchar(50),
   [s_Unit] nvarchar(255),
-  [s_Unit_ID] nvarchar(50)
+  [s_Unit_ID] nvarchar(50),
+  [DisNear] float DEFAULT 0,
+  [dtNear] datetime,
+  [PriceNear] float DEFAULT 0,
+  [QtyNear] float DEFAULT 0
 )
 GO
 
 CREATE TABLE [His_Orders] (
   [i_IDSort] int,
   [s_ID] nvarchar(50) NOT NULL,
+  [b_Col1] bit DEFAULT 0,
   [b_Delivery] bit DEFAULT 0,
   [b_isCash] bit DEFAULT 0,
   [b_isCashAll] bit DEFAULT 0,

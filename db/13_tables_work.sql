@@ -352,22 +352,22 @@ GO
 CREATE TABLE [TmpQuidoiDVT] (
   [Detail_ID] nvarchar(50),
   [dtCreate] datetime DEFAULT GETDATE(),
+  [Ex1] float DEFAULT 0,
+  [Ex2] float DEFAULT 0,
+  [Ex3] float DEFAULT 0,
+  [Ex4] float DEFAULT 0,
+  [Ex5] float DEFAULT 0,
   [Number_ID] nvarchar(50),
   [Q1] float DEFAULT 0,
-  [U1] nvarchar(255),
-  [Ex1] float DEFAULT 0,
   [Q2] float DEFAULT 0,
-  [U2] nvarchar(255),
-  [Ex2] float DEFAULT 0,
   [Q3] float DEFAULT 0,
-  [U3] nvarchar(255),
-  [Ex3] float DEFAULT 0,
   [Q4] float DEFAULT 0,
-  [U4] nvarchar(255),
-  [Ex4] float DEFAULT 0,
   [Q5] float DEFAULT 0,
-  [U5] nvarchar(255),
-  [Ex5] float DEFAULT 0
+  [U1] nvarchar(255),
+  [U2] nvarchar(255),
+  [U3] nvarchar(255),
+  [U4] nvarchar(255),
+  [U5] nvarchar(255)
 )
 GO
 

@@ -8,6 +8,21 @@ INSERT INTO tblVersion (i_Version, s_Version_Name) VALUES (1, N'')
 GO
 INSERT INTO tblConfig (i_ID, s_CompanyName, s_SysCur, i_FormatCur, i_FormatNum, i_Countprint, i_QtyPrint, ShowIncomeOnOrder, s_Version_Data) VALUES (1, N'', N'VND', 0, 2, 1, 1, 1, N'')
 GO
+-- The books frmCloseBook locks, one per document type (BPublic.TypeNumber) the screens check.
+INSERT INTO LS_CloseBook (ID, Name, valid, toDate, Note) VALUES (N'0', N'Nhập hàng', 0, NULL, N'')
+INSERT INTO LS_CloseBook (ID, Name, valid, toDate, Note) VALUES (N'1', N'Đơn đặt hàng nhập', 0, NULL, N'')
+INSERT INTO LS_CloseBook (ID, Name, valid, toDate, Note) VALUES (N'2', N'Xuất trả hàng', 0, NULL, N'')
+INSERT INTO LS_CloseBook (ID, Name, valid, toDate, Note) VALUES (N'3', N'Phiếu chi', 0, NULL, N'')
+INSERT INTO LS_CloseBook (ID, Name, valid, toDate, Note) VALUES (N'4', N'Bán hàng', 0, NULL, N'')
+INSERT INTO LS_CloseBook (ID, Name, valid, toDate, Note) VALUES (N'5', N'Đơn đặt hàng', 0, NULL, N'')
+INSERT INTO LS_CloseBook (ID, Name, valid, toDate, Note) VALUES (N'6', N'Nhập hàng trả lại', 0, NULL, N'')
+INSERT INTO LS_CloseBook (ID, Name, valid, toDate, Note) VALUES (N'7', N'Phiếu thu', 0, NULL, N'')
+INSERT INTO LS_CloseBook (ID, Name, valid, toDate, Note) VALUES (N'8', N'Báo giá', 0, NULL, N'')
+INSERT INTO LS_CloseBook (ID, Name, valid, toDate, Note) VALUES (N'9', N'Chuyển kho', 0, NULL, N'')
+INSERT INTO LS_CloseBook (ID, Name, valid, toDate, Note) VALUES (N'10', N'Xuất khác', 0, NULL, N'')
+INSERT INTO LS_CloseBook (ID, Name, valid, toDate, Note) VALUES (N'11', N'Nhập khác', 0, NULL, N'')
+INSERT INTO LS_CloseBook (ID, Name, valid, toDate, Note) VALUES (N'15', N'Lắp ráp', 0, NULL, N'')
+GO
 INSERT INTO LS_Currency (i_ID, IDKH_s, s_Name, m_Exchange, m_Instock, m_Begin, OrderNo_i, b_IsSys, s_Note) VALUES (1, N'VND', N'Việt Nam đồng', 1, 0, 0, 1, 1, N'')
 GO
 INSERT INTO tblIndexOrders (s_Ind, dt_FromDate, dt_toDate) VALUES (N'1', '2000-01-01', '2099-12-31 23:59:59')

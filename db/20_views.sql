@@ -432,7 +432,7 @@
 
 -- V_FullOrder: every order partition, with the partition name in s_TableName (DALEvent.vb)
 CREATE VIEW V_FullOrder AS
-SELECT o.*, CAST(0 AS bit) AS b_Col1, o.[s_ObjectID] AS s_Object_ID, ob.[s_ObjectGroup_ID], N'Ls_Orders_1' AS s_TableName
+SELECT o.*, o.[s_ObjectID] AS s_Object_ID, ob.[s_ObjectGroup_ID], N'Ls_Orders_1' AS s_TableName
 FROM Ls_Orders_1 o LEFT JOIN LS_Objects ob ON o.s_ObjectID = ob.s_ID
 GO
 -- V_FullOrderDetails: the lines of every order partition (DALEvent.vb)
@@ -463,7 +463,8 @@ GO
 -- V_DailySaleDetail: sale lines per day (DAL_ReportOfOrder.vb)
 CREATE VIEW V_DailySaleDetail AS
 SELECT o.s_ID, o.s_Order_ID, o.dt_OrderDate, o.s_ObjectID, o.ObjectName, o.s_EmployeeID, d.i_Ordinal AS IDSort, d.s_Product_ID,
-  d.Product_IDchar, d.Product_Name, d.UnitName AS s_Unit, d.f_Quantity, d.f_Convert, d.m_Price, d.f_Discount, d.m_Discount, d.m_Total
+  d.Product_IDchar, d.Product_Name, d.UnitName AS s_Unit, d.f_Quantity, d.f_Convert, d.m_Price, d.f_Discount, d.m_Discount, d.m_Total,
+  CAST(0 AS int) AS STT, d.m_Total AS SubTotal, CAST(0 AS float) AS Giavon, CAST(0 AS float) AS Tongvon, CAST(0 AS float) AS Loinhuan, CAST(0 AS float) AS tile
 FROM V_FullOrder o JOIN V_OrderDetail d ON d.s_OrderID = o.s_ID
 GO
 -- V_NoidungHoadon: invoice contents of the orders (DALLS_Order.4.vb)
@@ -1016,22 +1017,22 @@ FROM V_FullOrder o JOIN V_OrderDetail d ON d.s_OrderID = o.s_ID LEFT JOIN LS_Obj
 GO
 -- V_rptListOrder: orders of the day (DAL_ReportOfOrder.vb)
 CREATE VIEW V_rptListOrder AS
-SELECT o.s_ID, o.dt_OrderDate AS dtDate, o.s_Order_ID AS NumberID, ob.s_Name AS ObjectName, o.m_Ordertotal AS Total, o.s_Note AS Note, o.s_EmployeeID
+SELECT o.s_ID, o.dt_OrderDate AS dtDate, o.s_Order_ID AS NumberID, ob.s_Name AS ObjectName, o.m_Ordertotal AS Total, o.s_Note AS Note, o.s_EmployeeID, CAST(0 AS int) AS STT
 FROM V_FullOrder o LEFT JOIN LS_Objects ob ON o.s_ObjectID = ob.s_ID
 GO
 -- V_rptListIncome: receipts of the day (DAL_ReportOfOrder.vb)
 CREATE VIEW V_rptListIncome AS
-SELECT i.s_ID, i.dt_DayMonth AS dtDate, i.s_NumberID AS NumberID, ob.s_Name AS ObjectName, i.m_Total AS Total, i.s_Note AS Note, i.s_Bank_ID
+SELECT i.s_ID, i.dt_DayMonth AS dtDate, i.s_NumberID AS NumberID, ob.s_Name AS ObjectName, i.m_Total AS Total, i.s_Note AS Note, i.s_Bank_ID, CAST(0 AS int) AS STT
 FROM LS_Income i LEFT JOIN LS_Objects ob ON i.s_Object_ID = ob.s_ID
 GO
 -- V_rptListImport: imports of the day (DAL_ReportOfOrder.vb)
 CREATE VIEW V_rptListImport AS
-SELECT i.s_ID, i.dt_ImportDate AS dtDate, i.s_Import_ID AS NumberID, ob.s_Name AS ObjectName, i.m_ImportTotal AS Total, i.s_Note AS Note, i.s_EmployeeID
+SELECT i.s_ID, i.dt_ImportDate AS dtDate, i.s_Import_ID AS NumberID, ob.s_Name AS ObjectName, i.m_ImportTotal AS Total, i.s_Note AS Note, i.s_EmployeeID, CAST(0 AS int) AS STT
 FROM LS_Imports i LEFT JOIN LS_Objects ob ON i.s_Object_ID = ob.s_ID
 GO
 -- V_rptListOutcome: payments of the day (DAL_ReportOfOrder.vb)
 CREATE VIEW V_rptListOutcome AS
-SELECT o.s_ID, o.dt_DayMonth AS dtDate, o.s_NumberID AS NumberID, ob.s_Name AS ObjectName, o.m_Total AS Total, o.s_Note AS Note, o.s_Bank_ID
+SELECT o.s_ID, o.dt_DayMonth AS dtDate, o.s_NumberID AS NumberID, ob.s_Name AS ObjectName, o.m_Total AS Total, o.s_Note AS Note, o.s_Bank_ID, CAST(0 AS int) AS STT
 FROM LS_Outcome o LEFT JOIN LS_Objects ob ON o.s_Object_ID = ob.s_ID
 GO
 -- V_Fund: cash and bank ledger: [331] money in, [131] money out; cash rows have no BankID_Key; TC is the payment reason (1 other income/outcome) (DAL_ReportofFund.vb)
@@ -1142,7 +1143,7 @@ UNION ALL SELECT w.s_ID, w.s_Employee_ID, e.s_Name, w.i_Year, w.i_Month, 31 AS i
 GO
 -- V_Salary: payroll rows with the employee and the balance carried from earlier months (DAL_ReportOfEmployee.vb)
 CREATE VIEW V_Salary AS
-SELECT s.*, e.s_Employee_ID AS Employee_ID, e.s_Name AS Employee_Name, e.dt_Holidays,
+SELECT s.*, e.s_Employee_ID AS Employee_ID, e.s_Name AS Employee_Name, ISNULL(e.dt_Holidays, CAST('9999-12-31' AS datetime)) AS dt_Holidays,
   CASE WHEN ISNULL(e.i_NofDay, 0) = 0 THEN CAST(1 AS bit) ELSE CAST(0 AS bit) END AS isBasis,
   CASE WHEN ISNULL(s.m_Sales, 0) <> 0 THEN CAST(1 AS bit) ELSE CAST(0 AS bit) END AS isSales,
   ISNULL((SELECT SUM(p.m_Salary - p.m_Borrow - p.m_PaySalary) FROM PR_Salary p WHERE p.s_Employee_ID = s.s_Employee_ID AND p.i_Year * 12 + p.i_Month < s.i_Year * 12 + s.i_Month), 0) AS m_LastMonth

@@ -410,6 +410,8 @@ GO
 CREATE PROCEDURE sp_Delete_PurchaseOrder @s_ID nvarchar(50)
 AS
 BEGIN
+  UPDATE LS_Quote SET s_Status = N'Đang báo giá', i_Status = 0
+  WHERE s_ID IN (SELECT s_Quote_ID FROM LS_PurchaseOrders WHERE s_ID = @s_ID)
   DELETE FROM PR_PurchaseOrderDetails WHERE s_OrderID = @s_ID
   DELETE FROM LS_PurchaseOrders WHERE s_ID = @s_ID
 END

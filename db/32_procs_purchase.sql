@@ -165,6 +165,10 @@ GO
 CREATE PROCEDURE sp_Delete_ImportDetails_Other @s_Import_ID nvarchar(50)
 AS
 BEGIN
+  UPDATE PR_Product_Store SET f_CurInstock = f_CurInstock - d.Q
+  FROM (SELECT s_Product_ID, s_Store_ID, SUM(f_Quantity*f_Convert) AS Q FROM PR_ImportDetail_Other
+        WHERE s_Import_ID=@s_Import_ID GROUP BY s_Product_ID, s_Store_ID) d
+  WHERE PR_Product_Store.s_Product_ID=d.s_Product_ID AND PR_Product_Store.s_Store_ID=d.s_Store_ID
   DELETE FROM PR_ImportDetail_Other WHERE s_Import_ID = @s_Import_ID
 END
 GO
@@ -182,7 +186,7 @@ GO
 CREATE PROCEDURE sp_Delete_Import_Other @s_ID nvarchar(50)
 AS
 BEGIN
-  DELETE FROM PR_ImportDetail_Other WHERE s_Import_ID = @s_ID
+  EXEC sp_Delete_ImportDetails_Other @s_ID
   DELETE FROM LS_Import_Other WHERE s_ID = @s_ID
 END
 GO

@@ -358,3 +358,12 @@ BEGIN
   DELETE FROM PR_MakeProduct WHERE s_Product_ID = @Product_ID
 END
 GO
+-- DALPR_MakeProduct.VB: the materials of one product with their code and name (FrmEndProduct)
+CREATE PROCEDURE sp_getInfo_MakeProduct @Product_ID nvarchar(50)
+AS
+BEGIN
+  SELECT m.*, p.s_Product_ID AS ProductIDchar, p.s_Name, p.s_Unit
+  FROM PR_MakeProduct m LEFT JOIN LS_Products p ON p.s_ID = m.s_Product_ID_1
+  WHERE m.s_Product_ID = @Product_ID ORDER BY m.i_IDSort
+END
+GO

@@ -537,6 +537,8 @@ Partial Public Class frmMain
         'ToolBar1
         '
         Me.ToolBar1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.ToolBar1.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.HorizontalStackWithOverflow
+        Me.ToolBar1.Size = New System.Drawing.Size(1000, 25)
         Me.ToolBar1.Name = "ToolBar1"
         Me.ToolBar1.Text = "ToolBar1"
         Me.ToolBar1.Buttons.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnPre, Me.btnHome, Me.btnNext, Me.btnDanhMuc, Me.btnKhoHang, Me.btnMuaHang, Me.btnBanHang, Me.btnTienTe, Me.btnNhanVien, Me.btnBaoCao, Me.bntHD, Me.bntTheThanhvien, Me.bntSCBH, Me.btnHeThong, Me.btnTroGiup, Me.btnThoat})

@@ -162,7 +162,7 @@ Public Class DALLS_Trans
         If ADDProductStore(cn, m.s_Product_ID, m.s_StoreSource, ck) = False Then
             Return False
         End If
-        If ADDProductStore(cn, m.s_Product_ID, m.s_StoreDes, ck) = False Then
+        If ADDProductStore(cn, m.s_Product_ID, m.s_StoreDes, "") = False Then
             Return False
         End If
         If m.s_ID = "" Then

@@ -387,7 +387,7 @@ Public Class BPublic
                                   {"nhapkhac", "Ls_Import_Other"}, {"xuatkhac", "Ls_Order_Other"}, {"phieuthu", "Ls_Income"}, {"phieuchi", "Ls_Outcome"}}
         Dim ds As New DataSet
         For i As Integer = 0 To kinds.GetUpperBound(0)
-            Dim tb As DataTable = cls.getTableSQL("Select cast(0 as bit) as IsSelect,* from [" & kinds(i, 1) & "] where isnull(IsDuyet,0)=0")
+            Dim tb As DataTable = cls.getTableSQL("Select cast(0 as bit) as IsSelect,* from [" & kinds(i, 1) & "] where isnull(" & If(kinds(i, 1) = "V_FullOrder", "b_Col1", "IsDuyet") & ",0)=0")
             If tb Is Nothing Then Return Nothing
             tb.TableName = kinds(i, 0)
             ds.Tables.Add(tb)

@@ -234,7 +234,17 @@ Namespace Infragistics.Win.UltraWinTabbedMdi
         Public Sub New(c As IContainer)
             c?.Add(Me)
         End Sub
+        Private _parent As Form
+        ' The children show as tabs filling the parent: none stays maximized, where Mono's MDI fights their Dock.
         Public Property MdiParent As Form
+            Get
+                Return _parent
+            End Get
+            Set(v As Form)
+                _parent = v
+                If v IsNot Nothing Then AddHandler v.MdiChildActivate, Sub(s, e) If v.ActiveMdiChild?.WindowState = FormWindowState.Maximized Then v.ActiveMdiChild.WindowState = FormWindowState.Normal
+            End Set
+        End Property
         Public Property Enabled As Boolean = True
         Public Property ViewStyle As Integer
         Public Property Appearance As New Appearance

@@ -634,6 +634,24 @@ Public Class Session
                 If d.Command = DbccCommand.CheckIdent AndAlso d.Literals.Count >= 3 AndAlso CLng(Scalar1("SELECT count(*) FROM sqlite_master WHERE name='sqlite_sequence'")) > 0 Then
                     Exec1("UPDATE sqlite_sequence SET seq=@v0 WHERE name=@v1", Conv("bigint", Eval(d.Literals(2).Value, ctx), Nothing, ""), CStr(Eval(d.Literals(0).Value, ctx)).Trim("["c, "]"c))
                 End If
+            Case TypeOf st Is BackupDatabaseStatement
+                ' BACKUP DATABASE ... TO DISK=file: a copy of the database file, replacing an older one
+                Dim file = CStr(Conv("nvarchar", Eval(DirectCast(st, BackupDatabaseStatement).Devices(0).PhysicalDevice, ctx), Nothing, ""))
+                If IO.File.Exists(file) Then IO.File.Delete(file)
+                Exec1("VACUUM INTO @v0", file)
+            Case TypeOf st Is RestoreStatement
+                ' RESTORE DATABASE ... FROM DISK=file: the copy's pages written over the database
+                Dim file = CStr(Conv("nvarchar", Eval(DirectCast(st, RestoreStatement).Devices(0).PhysicalDevice, ctx), Nothing, ""))
+                If Not IO.File.Exists(file) Then Throw New TsqlError(3201, "Cannot open backup device '" & file & "'.")
+                Using src As New SqliteConnection("Data Source=" & file & ";Mode=ReadOnly;Pooling=False")
+                    src.Open()
+                    src.BackupDatabase(Cn)
+                End Using
+                SyncLock Db
+                    LoadCols()
+                    Db.Procs.Clear()
+                End SyncLock
+            Case TypeOf st Is AlterDatabaseSetStatement
             Case TypeOf st Is DeclareCursorStatement
                 Dim d = DirectCast(st, DeclareCursorStatement)
                 ctx.Cursors(d.Name.Value) = Tuple.Create(d.CursorDefinition.Select, CType(Nothing, List(Of Object())))

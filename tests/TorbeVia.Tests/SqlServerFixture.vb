@@ -16,6 +16,7 @@ Public Class SqlServerFixture
     Public ReadOnly Property DataFolder As String
     Public ReadOnly Property ConnectionString As String
     Private ReadOnly proc As Process
+    Private ReadOnly dll As String, scripts As String
     Private ReadOnly output As New StringBuilder
 
     ''' <summary>What the stand-in printed so far (script errors of the database creation among it).</summary>
@@ -33,7 +34,7 @@ Public Class SqlServerFixture
             root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
             If root Is Nothing Then Throw New InvalidOperationException("TorbeVia.sln not found above the test folder.")
         End While
-        Dim dll = Path.Combine(root, "stubs", "SqlServer", "bin", "Debug", "net10.0", "SqlServer.dll")
+        dll = Path.Combine(root, "stubs", "SqlServer", "bin", "Debug", "net10.0", "SqlServer.dll")
         If Not File.Exists(dll) Then dll = Path.Combine(root, "stubs", "SqlServer", "bin", "Release", "net10.0", "SqlServer.dll")
         If Not File.Exists(dll) Then Throw New InvalidOperationException("Build stubs/SqlServer first: " & dll & " is missing.")
 
@@ -42,9 +43,8 @@ Public Class SqlServerFixture
         Port = DirectCast(l.LocalEndpoint, IPEndPoint).Port
         l.Stop()
         DataFolder = Path.Combine(Path.GetTempPath(), "torbevia-sql-" & Guid.NewGuid().ToString("N"))
-        Dim scripts = Directory.GetFiles(Path.Combine(root, "db"), "*.sql").OrderBy(Function(f) Path.GetFileName(f), StringComparer.Ordinal)
-        Dim args = """" & dll & """ --port " & Port & " --data """ & DataFolder & """ --init TorbeVia " &
-            String.Join(" ", scripts.Select(Function(f) """" & f & """"))
+        scripts = String.Join(" ", Directory.GetFiles(Path.Combine(root, "db"), "*.sql").OrderBy(Function(f) Path.GetFileName(f), StringComparer.Ordinal).Select(Function(f) """" & f & """"))
+        Dim args = """" & dll & """ --port " & Port & " --data """ & DataFolder & """ --init TorbeVia " & scripts
         Dim psi As New ProcessStartInfo("dotnet", args) With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .CreateNoWindow = True}
         proc = Process.Start(psi)
@@ -68,6 +68,18 @@ Public Class SqlServerFixture
         Loop
         ConnectionString = "data source=127.0.0.1," & Port & ";initial catalog=TorbeVia;user id=sa;password=sa"
     End Sub
+
+    ''' <summary>Creates one more database from db/*.sql beside TorbeVia (the running stand-in serves it too); returns its connection string.</summary>
+    Public Function AddDatabase(ByVal name As String) As String
+        Using p = Process.Start(New ProcessStartInfo("dotnet", """" & dll & """ --data """ & DataFolder & """ --init " & name & " " & scripts & " --exit") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .CreateNoWindow = True})
+            Dim err = p.StandardError.ReadToEndAsync()
+            p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            If Not File.Exists(Path.Combine(DataFolder, name.ToLowerInvariant() & ".db")) Then Throw New InvalidOperationException("Database " & name & " not created: " & err.Result)
+        End Using
+        Return ConnectionString.Replace("initial catalog=TorbeVia", "initial catalog=" & name)
+    End Function
 
     Private Sub Collect(sender As Object, e As DataReceivedEventArgs)
         If e.Data Is Nothing Then Return

@@ -1,0 +1,138 @@
+Imports System.Configuration
+Imports System.Data.SqlClient
+Imports TorbeVia.BLL
+Imports TorbeVia.DAL
+Imports TorbeVia.Model
+Imports TorbeVia.TransHQ
+
+' The jobs that talk to outside servers, run through the program's own code against the stand-ins (issue 11).
+<Collection("SqlServer")>
+Public Class ServersTests
+    Inherits DbTestBase
+    Implements IClassFixture(Of ServersFixture)
+
+    Private ReadOnly Srv As ServersFixture
+
+    Public Sub New(ByVal fx As SqlServerFixture, ByVal srv As ServersFixture)
+        MyBase.New(fx)
+        Me.Srv = srv
+    End Sub
+
+    ''' <summary>Desktop's My.Settings (a Friend class), whose values the program reads.</summary>
+    Private Shared Function DesktopSettings() As ApplicationSettingsBase
+        Dim t = GetType(TorbeVia.Desktop.ClsMailSender).Assembly.GetType("TorbeVia.Desktop.My.MySettings")
+        Return CType(t.GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
+    End Function
+
+    ''' <summary>Points the DAL at database db (the Config.dat every DAL object reads), stores the head-office address and
+    ''' store code in its tblConfig row as frmConfigProgram does, and starts the sync as the program does.</summary>
+    Private Function Branch(ByVal db As String, ByVal store As String) As ClsUpload
+        Dim b As New SqlConnectionStringBuilder(Fx.ConnectionString)
+        Dim d As New DALSQL With {.Server = b.DataSource, .Database = db, .UserName = b.UserID, .Password = b.Password}
+        d.SaveConfig()
+        Dim bc As New B_ConfigProgram
+        Dim cfg = bc.getInfo()
+        cfg.URLHQ = Srv.WebUrl & "Service.asmx"
+        cfg.StoreID = store
+        Assert.True(bc.UPDATEDB(cfg))
+        Return New ClsUpload(b.DataSource, b.UserID, b.Password, db)
+    End Function
+
+    <Fact>
+    Public Sub HeadOffice_CustomerUploadedFromOneBranchArrivesInAnother()
+        Fx.AddDatabase("Branch2")
+        Try
+            Dim up = Branch("TorbeVia", "CH1")
+            Assert.Equal("CH1", TorbeVia.TransHQ.ModMain.m_StoreID)
+            Assert.True(up.CheckStore())
+            Dim id = NewObject("KH-HQ1")
+            Assert.True(up.UploadObject(ClsUpload.CaseSend.NoneSend), Srv.Log)
+
+            Dim down = Branch("Branch2", "CH2")
+            Assert.Equal("", New BObject().getInfo(id, False).s_ID)
+            Assert.True(down.DownLoadObject(), Srv.Log)
+            Dim o = New BObject().getInfo(id, False)
+            Assert.Equal("KH-HQ1", o.s_Object_ID)
+            Assert.Equal("Khách KH-HQ1", o.s_Name)
+        Finally
+            Branch("TorbeVia", "CH1")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Mail_SentWithTheUsersMailSettingsArrivesAsEmlFile()
+        Dim bc As New B_ConfigEmail
+        Assert.True(bc.UpdateDB(New M_ConfigEmail With {.UID = "admin", .Email = "shop@example.com", .Pwd = "x", .smtp = "127.0.0.1"}))
+        DesktopSettings()("Port") = Srv.MailPort.ToString()
+        DesktopSettings()("EnableSsl") = False
+        ' As frmNewMail.SendMail: the user's mail row, the port and SSL settings.
+        Dim mCf = bc.GetInfo(ModFunction.m_UIDLogin)
+        Dim s = DesktopSettings()
+        Dim rs = New TorbeVia.Desktop.ClsMailSender().SendMailConfig(mCf.Email, mCf.Pwd, CBool(s("EnableSsl")), "khach@example.com", "Bao gia thang 12", "Noi dung", mCf.smtp, "", "", Nothing, CInt(s("Port")))
+        Assert.Equal("ok", rs)
+        Dim eml = File.ReadAllText(Directory.GetFiles(Srv.MailFolder, "*.eml").Single())
+        Assert.Contains("khach@example.com", eml)
+        Assert.Contains("Bao gia thang 12", eml)
+    End Sub
+    <Fact>
+    Public Sub Sms_MessageSentIsRecordedAndChargedToTheBalance()
+        Dim b As New B_SMS
+        Assert.True(b.UpdateConfig(New MConfigSMS With {.addressHost = Srv.WebUrl & "ServiceTransSMS.asmx", .UID = ServersFixture.SmsId, .PIN = ServersFixture.SmsPin, .TypeCode = 1}))
+        Dim cf = b.getInfoConfig()
+        TorbeVia.Desktop.ModMain.mCfSMS = cf
+        ' The proxy takes its address from its setting, as ModMain's www is made.
+        DesktopSettings()("TorbeVia_Desktop_ServiceSMS_ServiceTransSMS") = cf.addressHost
+        ' (Through reflection and late binding: the test project has no System.Web.Services reference.)
+        Dim fld = GetType(TorbeVia.Desktop.ModMain).GetField("www")
+        fld.SetValue(Nothing, Activator.CreateInstance(fld.FieldType))
+        Dim www As Object = fld.GetValue(Nothing)
+        ' As FrmNewSMS.SendSMS and frmSMS.Money.
+        Assert.NotEqual("-1", www.CheckClient(cf.UID, cf.PIN))
+        Dim rs As DataSet = www.SendSMS(cf.UID, cf.PIN, "0912345678", "Cam on quy khach", cf.TypeCode)
+        Assert.Equal("200", rs.Tables(0).Rows(0)("Code").ToString())
+        Assert.True(b.InsertHisSMS("", "Khách SMS", "0912345678", "Cam on quy khach", cf.TypeCode, ModFunction.m_UIDLogin))
+        Assert.Contains(b.getListSMSSend(True, Now, Now).Rows.Cast(Of DataRow), Function(r) r("Phone").ToString() = "0912345678")
+        Dim acc As DataSet = www.GetInfoAccount(cf.UID, cf.PIN, Now, Now)
+        Dim balance = CDbl(acc.Tables(0).Rows(0)("Balance"))
+        Assert.True(balance < ServersFixture.SmsBalance, balance.ToString())
+        Assert.Equal("-1", www.CheckClient(cf.UID, "wrong"))
+    End Sub
+
+    <Fact>
+    Public Sub Licence_ConnectFromTheLoginIsRefused()
+        Assert.True(Srv.LicenceStarted, "udp 1074 is taken: " & Srv.Log)
+        ' As FrmLogin: its key client on 1075 (UTF-16), then 'connect' through ModMain.SendMessageSRV to the server address setting.
+        Dim got As New Threading.ManualResetEventSlim
+        Dim client As New getDataSocket.Rentarel.Client With {.ClientPort = 1075, .Encode = getDataSocket.Rentarel.EncodingType.Unicode}
+        AddHandler client.AfterReceive, Sub(s, e) got.Set()
+        client.Start()
+        Try
+            DesktopSettings()("ServerAddress") = "127.0.0.1"
+            Dim server = CStr(DesktopSettings()("ServerAddress"))
+            TorbeVia.Desktop.ModMain.SendMessageSRV("127.0.0.1;connect;" & TorbeVia.Desktop.ModMain.m_sVesion, server)
+            Assert.True(got.Wait(10000), Srv.Log)
+            Dim sKey = client.Message.Split(";"c)
+            Assert.True(sKey.Length > 1)
+            Assert.NotEqual("OK", sKey(0))
+            Assert.NotEqual("", sKey(0))
+        Finally
+            client.Stop()
+        End Try
+    End Sub
+    <Fact>
+    Public Sub EInvoice_VnptInvoicePublishedGetsItsNumber()
+        Dim b As New B_VAT
+        Dim iv As New M_Hoadon With {.s_ID = "", .SoHieuHD = "AA/26E", .Object_Name = "Khách HĐ", .Company = "Công ty A", .MST = "",
+            .PayMent = "Tiền mặt", .NgayHoadon = Now, .VAT = 10, .TotalNoneTax = 100000, .TotalTax = 110000, .m_VAT = 10000, .UserCreate = "admin",
+            .ArrDetail = New List(Of M_ChitietHoadon) From {New M_ChitietHoadon With {.Product_ID = "SP-HD", .Product_Name = "Hàng HĐ", .Unit = "Cái", .Qty = 2, .Price = 50000, .Total = 100000, .STT = 1}}}
+        Assert.True(b.UPDATEDB(iv), LastError())
+        ' The service address from its setting (read when the proxy is made); account and template from the config row.
+        DesktopSettings()("TorbeVia_Desktop_www2_PublishService") = Srv.WebUrl & "PublishService.asmx"
+        Dim mbc = TorbeVia.Desktop.ModMain.mbc
+        mbc.s_iItem = "1/001" : mbc.Acc = "acc" : mbc.PwdAcc = "x" : mbc.UID = "srv" : mbc.Pwd = "x"
+        Assert.True(New TorbeVia.Desktop.HoaDonVNPT().Upload(b.getInfo(iv.s_ID, True)), Srv.Log)
+        Dim back = b.getInfo(iv.s_ID, False)
+        Assert.True(back.IsUpload)
+        Assert.Matches("^\d{7}$", back.SoHD)
+    End Sub
+End Class
