@@ -432,7 +432,7 @@ Public Class DALSQL_MOBILE
                 col = "s_NumberID"
                 tbl = "Ls_TransCurr"
             Case 19  'IncomeTotal
-                col = "Number_ID"
+                col = "s_Number_ID"
                 tbl = "Ls_IncomeTotal"
             Case 20  'ImportReturnTotal
                 col = "s_OrderTotal_ID"
