@@ -563,6 +563,8 @@ Public Module ModMain
     Public Sub LoadVariablesGlobally()
         mbc = New TorbeVia.BLL.B_ConfigProgram().getInfo()
         If mbc Is Nothing Then mbc = New MConfigProgram
+        mCfSMS = New TorbeVia.BLL.B_SMS().getInfoConfig()
+        If mCfSMS IsNot Nothing AndAlso mCfSMS.addressHost <> "" Then www.Url = mCfSMS.addressHost
         m_strFormatCur = FormatString(mbc.i_FormatCur)
         m_strFormatNum = FormatString(mbc.i_FormatNum)
         m_SysCur = IsNull(mbc.s_SysCur, "").ToString
