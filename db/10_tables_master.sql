@@ -309,7 +309,6 @@ CREATE TABLE [Ls_Objects] (
   [b_Valid] bit DEFAULT 0,
   [dt_Create] datetime DEFAULT GETDATE(),
   [dt_DateSend] datetime,
-  [dt_DayMonth] datetime,
   [dt_LastUpdate] datetime,
   [f_Discount] float DEFAULT 0,
   [f_DiscountProduct] float DEFAULT 0,
@@ -454,7 +453,6 @@ CREATE TABLE [Ls_Products] (
   [b_Visible] bit DEFAULT 0,
   [dt_Create] datetime DEFAULT GETDATE(),
   [dt_LastUpdate] datetime,
-  [f_ConvertedQuantity] float DEFAULT 0,
   [f_Discount] float DEFAULT 0,
   [f_Discount2] float DEFAULT 0,
   [f_DiscountBuy] float DEFAULT 0,
@@ -492,7 +490,8 @@ CREATE TABLE [Ls_Products] (
   [IsMobi] bit DEFAULT 0,
   [isSerial] bit DEFAULT 0,
   [ItemCode] nvarchar(50),
-  [NameEng] nvarchar(255)
+  [NameEng] nvarchar(255),
+  [dt_DateSend] datetime
 )
 GO
 
@@ -614,6 +613,7 @@ CREATE TABLE [PR_Discount_ProductDetail_Enclose] (
 GO
 
 CREATE TABLE [PR_Discount_ProductDetail_EncloseSub] (
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
   [f_EncloseQuantity] float DEFAULT 0,
   [s_DiscountDetail_ID] nvarchar(50),
@@ -682,6 +682,7 @@ CREATE TABLE [PR_DiscountDetail_Enclose] (
 GO
 
 CREATE TABLE [PR_DiscountDetail_EncloseSub] (
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
   [f_Quantity] float DEFAULT 0,
   [s_DiscountDetail_ID] nvarchar(50),

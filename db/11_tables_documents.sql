@@ -580,6 +580,15 @@ CREATE TABLE [Ls_DanhsachHD] (
   [Phone] nvarchar(255),
   [RelatedUnitCode] nvarchar(50),
   [reservationCode] nvarchar(50),
+  [s1] nvarchar(255),
+  [s2] nvarchar(255),
+  [s3] nvarchar(255),
+  [s4] nvarchar(255),
+  [s5] nvarchar(255),
+  [s6] nvarchar(255),
+  [s7] nvarchar(255),
+  [s8] nvarchar(255),
+  [s9] nvarchar(255),
   [s10] nvarchar(255),
   [s11] nvarchar(255),
   [s12] nvarchar(255),
@@ -1065,6 +1074,16 @@ CREATE TABLE [Ls_Orders] (
 GO
 
 CREATE TABLE [Ls_Orders_1] (
+  [b_Col2] bit DEFAULT 0,
+  [d1] datetime,
+  [d2] datetime,
+  [d3] datetime,
+  [iState] int DEFAULT 0,
+  [Reason] nvarchar(max),
+  [ObjID] nvarchar(50),
+  [ObjectNameVAT] nvarchar(255),
+  [AddressVAT] nvarchar(max),
+  [MSTVAT] nvarchar(255),
   [i_IDSort] int IDENTITY(1,1) NOT NULL,
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
   [b_Col1] bit DEFAULT 0,
@@ -1404,6 +1423,7 @@ CREATE TABLE [Ls_Quote] (
 GO
 
 CREATE TABLE [LS_Report] (
+  [PathFile] nvarchar(max),
   [FormName] nvarchar(255),
   [ID] nvarchar(50),
   [Image] image,
@@ -1563,6 +1583,7 @@ CREATE TABLE [Pr_ExportDetail_Materials] (
 GO
 
 CREATE TABLE [PR_HisEvent_OrderDetails] (
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [b_isFix] bit DEFAULT 0,
   [b_isPromotion] bit DEFAULT 0,
   [f_Col1] float DEFAULT 0,
@@ -1619,6 +1640,7 @@ CREATE TABLE [PR_HisEventImportDetail] (
 GO
 
 CREATE TABLE [PR_HisEventImportDetail_Other] (
+  [i_IDsort] int IDENTITY(1,1) NOT NULL,
   [dt_OverDate] datetime,
   [f_Convert] float DEFAULT 0,
   [f_QD1] float DEFAULT 0,
@@ -1640,6 +1662,7 @@ CREATE TABLE [PR_HisEventImportDetail_Other] (
 GO
 
 CREATE TABLE [PR_HisEventOrderDetail_Other] (
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [f_Convert] float DEFAULT 0,
   [f_QD1] float DEFAULT 0,
   [f_QD2] float DEFAULT 0,
@@ -1709,6 +1732,7 @@ CREATE TABLE [PR_HisEventPurchaseImportDetails] (
 GO
 
 CREATE TABLE [PR_HisEventPurchaseOrderDetails] (
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [f_Convert] float DEFAULT 0,
   [f_Discount] float DEFAULT 0,
   [f_Discount2] float DEFAULT 0,
@@ -1757,6 +1781,7 @@ CREATE TABLE [PR_HisEventQuote] (
 GO
 
 CREATE TABLE [PR_HisEventTransDetails] (
+  [i_IDsort] int IDENTITY(1,1) NOT NULL,
   [b_IsUpdate] bit DEFAULT 0,
   [f_Exchange] float DEFAULT 0,
   [f_QD1] float DEFAULT 0,

@@ -150,7 +150,7 @@ CREATE TABLE [rptNumber] (
   [IDSort] int DEFAULT 0,
   [Instock] float DEFAULT 0,
   [InstockBegin] float DEFAULT 0,
-  [KeyNumber] int DEFAULT 0,
+  [KeyNumber] nvarchar(50),
   [Machinhanh] int DEFAULT 0,
   [nDay] int DEFAULT 0,
   [nDayOver] int DEFAULT 0,

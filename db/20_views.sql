@@ -467,10 +467,10 @@ SELECT o.s_ID, o.s_Order_ID, o.dt_OrderDate, o.s_ObjectID, o.ObjectName, o.s_Emp
   CAST(0 AS int) AS STT, d.m_Total AS SubTotal, CAST(0 AS float) AS Giavon, CAST(0 AS float) AS Tongvon, CAST(0 AS float) AS Loinhuan, CAST(0 AS float) AS tile
 FROM V_FullOrder o JOIN V_OrderDetail d ON d.s_OrderID = o.s_ID
 GO
--- V_NoidungHoadon: invoice contents of the orders (DALLS_Order.4.vb)
+-- V_NoidungHoadon: invoice contents of the orders, one row (xtype 1) per order line (DALLS_Order.4.vb)
 CREATE VIEW V_NoidungHoadon AS
 SELECT o.s_ID, o.s_Order_ID AS SoCT, o.dt_OrderDate, o.s_ObjectID, d.Product_IDchar, d.Product_Name, d.UnitName AS s_Unit,
-  d.f_Quantity, d.m_Price, d.f_VAT, d.m_Total
+  d.f_Quantity, d.m_Price, d.f_VAT, d.m_Total, o.dt_OrderDate AS NgayCT, 1 AS xtype, d.i_Ordinal
 FROM V_FullOrder o JOIN V_OrderDetail d ON d.s_OrderID = o.s_ID
 GO
 -- V_Phieuxuatkho: issue vouchers for the order totals (DALLS_OrderTotal.vb)
@@ -618,7 +618,7 @@ GO
 CREATE VIEW V_NumberIncomeNew AS
 SELECT o.s_ID AS NumberID, o.s_ID, o.s_ID AS OrderID, o.s_Order_ID, o.s_Order_ID AS Order_ID, o.s_Order_ID AS Number_ID, o.s_ObjectID AS Object_ID, o.s_ObjectID AS ObjectID,
   o.s_ObjectID, o.dt_OrderDate AS DayMonth, o.dt_OrderDate AS dt_DayMonth, o.m_Ordertotal AS Total, o.m_Ordertotal AS m_Total, o.i_IDSort,
-  ob.s_Name, ob.s_Address, ob.s_Phone1, CAST(0 AS bit) AS b_IsDebt, CAST(0 AS bit) AS b_isSys, 1 AS Type_ID,
+  ob.s_Name, ob.s_Address, ob.s_Phone1, CAST(0 AS bit) AS b_IsDebt, CAST(0 AS bit) AS b_isSys, 1 AS Type_ID, ISNULL((SELECT t.i_DayNum FROM LS_PaymentTerm t WHERE t.s_ID = o.i_TermID), 0) AS i_DayNum,
   o.m_Ordertotal - ISNULL((SELECT SUM(n.m_Total) FROM PR_NumberIncome n WHERE n.s_NumberID = o.s_ID), 0)
     - ISNULL((SELECT SUM(p.m_Pay) FROM PR_OrderImportReturnPay p WHERE p.OrderID = o.s_ID), 0) AS TotalNew
 FROM V_FullOrder o LEFT JOIN LS_Objects ob ON o.s_ObjectID = ob.s_ID
@@ -636,7 +636,7 @@ GO
 -- V_NumberOutcomeNew: imports with what is still owed to the supplier (TotalNew) (DALLS_Outcome.vb)
 CREATE VIEW V_NumberOutcomeNew AS
 SELECT i.s_ID AS NumberID, i.s_ID, i.s_ID AS ImportID, i.s_Import_ID, i.s_Import_ID AS s_Order_ID, i.s_Import_ID AS Number_ID, i.s_Object_ID AS Object_ID, i.s_Object_ID AS ObjectID,
-  i.dt_ImportDate AS DayMonth, i.m_ImportTotal AS Total, i.m_ImportTotal AS m_OrderTotal, CAST(0 AS bit) AS b_IsDebt,
+  i.dt_ImportDate AS DayMonth, i.m_ImportTotal AS Total, i.m_ImportTotal AS m_OrderTotal, CAST(0 AS bit) AS b_IsDebt, ISNULL((SELECT t.i_DayNum FROM LS_PaymentTerm t WHERE t.s_ID = i.PaymentTermID_s), 0) AS i_DayNum,
   ISNULL((SELECT SUM(p.m_Pay) FROM PR_ImportOrderReturnPay p WHERE p.ImportID = i.s_ID), 0) AS m_Pay,
   i.m_ImportTotal - ISNULL((SELECT SUM(n.m_Total) FROM PR_NumberOutcome n WHERE n.s_NumberID = i.s_ID), 0)
     - ISNULL((SELECT SUM(p.m_Pay) FROM PR_ImportOrderReturnPay p WHERE p.ImportID = i.s_ID), 0) AS TotalNew
@@ -650,14 +650,14 @@ FROM V_FullOrder o WHERE ISNULL(o.m_Commission, 0) <> 0
 GO
 -- V_Income: receipts with names (DALLS_Income.vb)
 CREATE VIEW V_Income AS
-SELECT i.*, ob.s_Object_ID AS ObjectID, ob.s_Name AS ObjectName, ob.s_ObjectGroup_ID, e.s_Name AS EmployeeName, oi.s_Name AS ItemName,
+SELECT i.*, ob.s_Object_ID AS ObjectID, ob.s_Name AS ObjectName, ob.s_ObjectGroup_ID, e.s_Name AS EmployeeName, oi.s_Name AS ItemName, oi.s_Name AS OtherIncomeName, i.dt_DayMonth AS DayMonth, i.s_NumberID AS Sophieu,
   CASE WHEN ISNULL(i.s_Bank_ID, '') = '' THEN N'Tiền mặt' ELSE b.s_Name END AS PhuongthucCN
 FROM LS_Income i LEFT JOIN LS_Objects ob ON i.s_Object_ID = ob.s_ID LEFT JOIN LS_Employees e ON i.s_EmployeeID = e.s_ID
   LEFT JOIN LS_OtherIncome oi ON i.i_Item_ID = oi.i_ID LEFT JOIN LS_Banks b ON i.s_Bank_ID = b.s_ID
 GO
 -- V_Outcome: payments with names (DALLS_Outcome.vb)
 CREATE VIEW V_Outcome AS
-SELECT o.*, ob.s_Object_ID AS ObjectID, ob.s_Name AS ObjectName, ob.s_ObjectGroup_ID, e.s_Name AS EmployeeName, oo.s_Name AS ItemName,
+SELECT o.*, ob.s_Object_ID AS ObjectID, ob.s_Name AS ObjectName, ob.s_ObjectGroup_ID, e.s_Name AS EmployeeName, oo.s_Name AS ItemName, oo.s_Name AS Method, ob.s_Name AS [Object], o.dt_DayMonth AS DayMonth, o.s_NumberID AS Sophieu,
   CASE WHEN ISNULL(o.s_Bank_ID, '') = '' THEN N'Tiền mặt' ELSE b.s_Name END AS PhuongthucCN
 FROM LS_Outcome o LEFT JOIN LS_Objects ob ON o.s_Object_ID = ob.s_ID LEFT JOIN LS_Employees e ON o.s_EmployeeID = e.s_ID
   LEFT JOIN LS_OtherOutcome oo ON o.i_Item_ID = oo.s_ID LEFT JOIN LS_Banks b ON o.s_Bank_ID = b.s_ID
@@ -717,12 +717,15 @@ GO
 CREATE VIEW V_ImportDetailDownload AS
 SELECT d.* FROM PR_ImportDetail d JOIN LS_Imports i ON d.s_Import_ID = i.s_ID WHERE ISNULL(i.s_IDFromHQ, '') <> ''
 GO
--- V_SerialNO: serial numbers received and not yet sold (QImport left) (DALLS_Order.6.vb)
+-- V_SerialNO: serial-number movements: ID the document, Manghiepvu NH import (QImport) or XH sale (QOrder, the serial in the order line's s_Col2); a serial is in stock when its QImport - QOrder is 1 (DALLS_Order.6.vb, DALLs_Imports.vb)
 CREATE VIEW V_SerialNO AS
-SELECT d.SerialNO, d.s_ID, i.s_ID AS s_Import_ID, i.s_Import_ID AS NumberID, i.dt_ImportDate AS dayMonth, i.s_Object_ID, d.s_Product_ID AS Product_ID, d.s_Store_ID AS Store_ID,
-  d.f_Quantity * d.f_Convert - ISNULL((SELECT SUM(o.f_Quantity * o.f_Convert) FROM V_FullOrderDetails o WHERE o.s_Product_ID = d.s_Product_ID AND o.s_Store_ID = d.s_Store_ID AND o.s_Col2 = d.SerialNO), 0) AS QImport,
-  d.f_Quantity, d.f_Convert, d.m_Price AS m_UnitPurchase, d.f_Quantity * d.m_Price AS m_Total, CAST(NULL AS nvarchar(50)) AS s_GiftID, CAST(0 AS float) AS m_Value
+SELECT i.s_ID AS ID, N'NH' AS Manghiepvu, d.SerialNO, d.s_ID, i.s_ID AS s_Import_ID, i.s_Import_ID AS NumberID, i.dt_ImportDate AS dayMonth, i.s_Object_ID, d.s_Product_ID AS Product_ID, d.s_Store_ID AS Store_ID,
+  d.f_Quantity * d.f_Convert AS QImport, CAST(0 AS float) AS QOrder, d.f_Quantity, d.f_Convert, d.m_Price AS m_UnitPurchase, d.f_Quantity * d.m_Price AS m_Total, CAST(NULL AS nvarchar(50)) AS s_GiftID, CAST(0 AS float) AS m_Value
 FROM PR_ImportDetail d JOIN LS_Imports i ON d.s_Import_ID = i.s_ID WHERE ISNULL(d.SerialNO, '') <> ''
+UNION ALL
+SELECT o.s_ID, N'XH', d.s_Col2, d.s_ID, NULL, o.s_Order_ID, o.dt_OrderDate, o.s_ObjectID, d.s_Product_ID, d.s_Store_ID,
+  0, d.f_Quantity * d.f_Convert, d.f_Quantity, d.f_Convert, d.m_Price, d.f_Quantity * d.m_Price, NULL, 0
+FROM V_FullOrderDetails d JOIN V_FullOrder o ON d.s_OrderID = o.s_ID WHERE ISNULL(d.s_Col2, '') <> ''
 GO
 -- V_ImportReturns: customer returns with names (DALLS_ImportReturns.vb)
 CREATE VIEW V_ImportReturns AS
@@ -982,12 +985,12 @@ FROM PR_Discount_ProductDetailSub d JOIN LS_Discount_ProductSub ls ON d.s_Discou
 GO
 -- V_Discount_ProductDetail_EncloseSub: supplier programme free items (DALLS_Discount_ProductSub.vb)
 CREATE VIEW V_Discount_ProductDetail_EncloseSub AS
-SELECT e.*, CAST(0 AS int) AS i_Ordinal, p.s_Product_ID AS s_EncloseProduct_IDchar, p.s_Name AS Product_Name, d.s_Discount_ID
+SELECT e.*, p.s_Product_ID AS s_EncloseProduct_IDchar, p.s_Name AS Product_Name, d.s_Discount_ID
 FROM PR_Discount_ProductDetail_EncloseSub e LEFT JOIN LS_Products p ON e.s_EncloseProduct_ID = p.s_ID LEFT JOIN PR_Discount_ProductDetailSub d ON e.s_DiscountDetail_ID = d.s_ID
 GO
 -- V_DiscountDetail_EncloseSub: supplier revenue programme free items (DALLS_DiscountSub.vb)
 CREATE VIEW V_DiscountDetail_EncloseSub AS
-SELECT e.*, CAST(0 AS int) AS i_Ordinal, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, d.s_Discount_ID
+SELECT e.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, d.s_Discount_ID
 FROM PR_DiscountDetail_EncloseSub e LEFT JOIN LS_Products p ON e.s_Product_ID = p.s_ID LEFT JOIN PR_DiscountDetailSub d ON e.s_DiscountDetail_ID = d.s_ID
 GO
 -- V_Enclose: product programme thresholds: i_Case 1 free quantity of the same product, 2 other free products, 3 discount levels (DALLS_Discount_Product.vb)
@@ -1229,21 +1232,21 @@ SELECT h.*, ob.s_Object_ID AS ObjectID, ob.s_Name AS ObjName, ob.s_ObjectGroup_I
 GO
 -- V_HisEvent_OrderDetail: snapshot lines with product (DALEvent.vb)
 CREATE VIEW V_HisEvent_OrderDetail AS
-SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, CAST(0 AS int) AS i_Ordinal FROM PR_HisEvent_OrderDetails d LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID
+SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name FROM PR_HisEvent_OrderDetails d LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID
 GO
 -- V_HisEventPurchaseOrderDetail: snapshot lines with product (DALEvent.vb)
 CREATE VIEW V_HisEventPurchaseOrderDetail AS
-SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, CAST(0 AS int) AS i_Ordinal FROM PR_HisEventPurchaseOrderDetails d LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID
+SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name FROM PR_HisEventPurchaseOrderDetails d LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID
 GO
 -- V_HisEventTranDetail: snapshot lines with product (DALEvent.vb)
 CREATE VIEW V_HisEventTranDetail AS
-SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, CAST(0 AS int) AS i_IDsort FROM PR_HisEventTransDetails d LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID
+SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name FROM PR_HisEventTransDetails d LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID
 GO
 -- V_HisEventOrderDetail_Other: snapshot lines with product (DALEvent.vb)
 CREATE VIEW V_HisEventOrderDetail_Other AS
-SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, CAST(0 AS int) AS i_Ordinal FROM PR_HisEventOrderDetail_Other d LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID
+SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name FROM PR_HisEventOrderDetail_Other d LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID
 GO
 -- V_HisEventImportDetail_Other: snapshot lines with product (DALEvent.vb)
 CREATE VIEW V_HisEventImportDetail_Other AS
-SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, CAST(0 AS int) AS i_IDsort FROM PR_HisEventImportDetail_Other d LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID
+SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name FROM PR_HisEventImportDetail_Other d LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID
 GO

@@ -201,3 +201,13 @@ BEGIN
   ORDER BY v.Employee_Name
 END
 GO
+-- BPublic.RepairtViewDebt (FrmConfigProgram, after the settings are saved): the debt views read the
+-- documents at query time, so nothing is rebuilt; reading them once checks they still compile.
+CREATE PROCEDURE sp_RepairtViewDebt
+AS
+BEGIN
+  DECLARE @n int
+  SELECT @n = COUNT(*) FROM V_Debt
+  SELECT @n = COUNT(*) FROM V_DebtCommission
+END
+GO

@@ -74,6 +74,7 @@ Public Class Session
         "CREATE TABLE IF NOT EXISTS __cols(tbl TEXT COLLATE NOCASE, name TEXT COLLATE NOCASE, type TEXT, colid INT, ident INT);" &
         "CREATE VIEW IF NOT EXISTS sysobjects AS SELECT name, id, xtype, xtype AS type, 1 AS uid, crdate, 0 AS parent_obj FROM __objs;" &
         "CREATE VIEW IF NOT EXISTS syscolumns AS SELECT c.name AS name, o.id AS id, c.colid AS colid, c.colid AS colorder, c.type AS typename, 1 AS isnullable FROM __cols c JOIN __objs o ON o.name = c.tbl;" &
+        "CREATE VIEW IF NOT EXISTS ""sys.tables"" AS SELECT name, id AS object_id, crdate AS create_date FROM __objs WHERE xtype = 'U';" &
         "CREATE VIEW IF NOT EXISTS ""INFORMATION_SCHEMA.TABLES"" AS SELECT 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE xtype WHEN 'U' THEN 'BASE TABLE' ELSE 'VIEW' END AS TABLE_TYPE FROM __objs WHERE xtype IN ('U','V');" &
         "CREATE VIEW IF NOT EXISTS ""INFORMATION_SCHEMA.COLUMNS"" AS SELECT 'dbo' AS TABLE_SCHEMA, tbl AS TABLE_NAME, name AS COLUMN_NAME, colid AS ORDINAL_POSITION, CASE WHEN instr(type,'(')>0 THEN substr(type,1,instr(type,'(')-1) ELSE type END AS DATA_TYPE FROM __cols;" &
         "CREATE VIEW IF NOT EXISTS ""INFORMATION_SCHEMA.ROUTINES"" AS SELECT name AS ROUTINE_NAME, CASE xtype WHEN 'P' THEN 'PROCEDURE' ELSE 'FUNCTION' END AS ROUTINE_TYPE, def AS ROUTINE_DEFINITION FROM __objs WHERE xtype IN ('P','FN');"
@@ -108,6 +109,7 @@ Public Class Session
             End Using
         End Using
         Db.Cols("sysobjects") = {"name nvarchar", "id int", "xtype nvarchar", "type nvarchar", "uid int", "crdate datetime", "parent_obj int"}.Select(Function(c) New ColDef(c.Split(" "c)(0), c.Split(" "c)(1))).ToList()
+        Db.Cols("sys.tables") = {"name nvarchar", "object_id int", "create_date datetime"}.Select(Function(c) New ColDef(c.Split(" "c)(0), c.Split(" "c)(1))).ToList()
     End Sub
 
     ''' <summary>Columns of a table, view, #temp table or table variable; Nothing when unknown.</summary>

@@ -29,6 +29,7 @@ Public Class Translator
     Public Shared Function TableName(o As SchemaObjectName) As String
         Dim n = o.BaseIdentifier.Value
         If o.SchemaIdentifier IsNot Nothing AndAlso o.SchemaIdentifier.Value.Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase) Then Return "INFORMATION_SCHEMA." & n.ToUpperInvariant()
+        If o.SchemaIdentifier IsNot Nothing AndAlso o.SchemaIdentifier.Value.Equals("sys", StringComparison.OrdinalIgnoreCase) Then Return "sys." & n.ToLowerInvariant()
         Return n
     End Function
 
@@ -201,7 +202,9 @@ Public Class Translator
             Case TypeOf t Is QualifiedJoin
                 Dim j = DirectCast(t, QualifiedJoin)
                 Dim kind = Select_(j.QualifiedJoinType)
-                Return TableRef(j.FirstTableReference) & " " & kind & " " & TableRef(j.SecondTableReference) & " ON " & Bool(j.SearchCondition)
+                Dim second = TableRef(j.SecondTableReference) ' a join nested on the right (A JOIN B JOIN C ON .. ON ..) keeps its own ON
+                If TypeOf j.SecondTableReference Is JoinTableReference Then second = "(" & second & ")"
+                Return TableRef(j.FirstTableReference) & " " & kind & " " & second & " ON " & Bool(j.SearchCondition)
             Case TypeOf t Is UnqualifiedJoin
                 Dim j = DirectCast(t, UnqualifiedJoin)
                 If j.UnqualifiedJoinType <> UnqualifiedJoinType.CrossJoin Then Throw New TsqlError(102, "CROSS/OUTER APPLY is not supported by the SQL Server stand-in.")
@@ -507,6 +510,9 @@ Public Class Translator
                     n = n.Substring(n.LastIndexOf("."c) + 1).Trim("["c, "]"c)
                     r = "(SELECT id FROM __objs WHERE name=" & Lit(n) & ")"
                 End If
+            Case "objectproperty" ' the one property the code asks: TableHasIdentity
+                If Not CStr(DirectCast(ps(1), StringLiteral).Value).Equals("TableHasIdentity", StringComparison.OrdinalIgnoreCase) Then Throw New TsqlError(195, "OBJECTPROPERTY '" & CStr(DirectCast(ps(1), StringLiteral).Value) & "' is not supported by the SQL Server stand-in.")
+                t = "int" : r = "(SELECT count(*) > 0 FROM __cols c JOIN __objs o ON o.name = c.tbl WHERE o.id = " & Expr(ps(0), Nothing) & " AND c.ident <> 0)"
             Case "db_name"
                 t = "nvarchar" : r = Lit(IO.Path.GetFileNameWithoutExtension(S.Cn.DataSource))
             Case "user_name", "suser_sname", "suser_name", "current_user", "host_name", "app_name"

@@ -39,7 +39,7 @@ Public Class ServersTests
     End Function
 
     <Fact>
-    Public Sub HeadOffice_CustomerUploadedFromOneBranchArrivesInAnother()
+    Public Sub HeadOffice_CustomerAndProductUploadedFromOneBranchArriveInAnother()
         Fx.AddDatabase("Branch2")
         Try
             Dim up = Branch("TorbeVia", "CH1")
@@ -47,6 +47,8 @@ Public Class ServersTests
             Assert.True(up.CheckStore())
             Dim id = NewObject("KH-HQ1")
             Assert.True(up.UploadObject(ClsUpload.CaseSend.NoneSend), Srv.Log)
+            Dim pid = NewProduct("SP-HQ1", "Lon", "Thùng", 24)
+            Assert.True(up.UploadProduct(ClsUpload.CaseSend.NoneSend), Srv.Log)
 
             Dim down = Branch("Branch2", "CH2")
             Assert.Equal("", New BObject().getInfo(id, False).s_ID)
@@ -54,6 +56,10 @@ Public Class ServersTests
             Dim o = New BObject().getInfo(id, False)
             Assert.Equal("KH-HQ1", o.s_Object_ID)
             Assert.Equal("Khách KH-HQ1", o.s_Name)
+            Assert.True(down.DownloadProduct(), Srv.Log)
+            Dim p = New BProduct().getInfo(pid, True)
+            Assert.Equal("SP-HQ1", p.s_Product_ID)
+            Assert.Equal(24.0, p.ArrUnit.Single(Function(u) u.s_Unit = "Thùng").f_ConvertedQuantity)
         Finally
             Branch("TorbeVia", "CH1")
         End Try
