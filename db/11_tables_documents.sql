@@ -1513,7 +1513,8 @@ CREATE TABLE [PR_ChitietHoadon] (
   [STT] int DEFAULT 0,
   [Total] money DEFAULT 0,
   [TotalTax] money DEFAULT 0,
-  [Unit] nvarchar(255)
+  [Unit] nvarchar(255),
+  [Discount] money DEFAULT 0
 )
 GO
 
@@ -2387,7 +2388,8 @@ CREATE TABLE [PR_salary] (
   [s_Employee_ID] nvarchar(50),
   [dayMonth] datetime,
   [isBasis] bit DEFAULT 0,
-  [n_Shift] int DEFAULT 0
+  [n_Shift] int DEFAULT 0,
+  [s_Note] nvarchar(max)
 )
 GO
 

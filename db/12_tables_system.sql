@@ -250,9 +250,14 @@ CREATE TABLE [tblSecTemp] (
 GO
 
 CREATE TABLE [tblSoHieuVNPT] (
+  [ID] int IDENTITY(1,1) NOT NULL,
   [Kyhieu] nvarchar(255),
   [Mauso] nvarchar(255),
-  [tructhuoc] nvarchar(255)
+  [tructhuoc] nvarchar(255),
+  [s1] nvarchar(255),
+  [s2] nvarchar(255),
+  [s3] nvarchar(255),
+  [IsMST] bit DEFAULT 0
 )
 GO
 

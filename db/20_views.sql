@@ -444,7 +444,7 @@ CREATE VIEW V_OrderDetail AS
 SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, p.s_Specification, p.s_Quantification, p.s_Color,
   p.f_taxVAT, p.s_NoteImport, p.s_NoteOrder, p.b_IsService, p.s_ProductGroupID, pa.i_Grossweight, pa.i_Netweight, st.s_Name AS StoreName,
   ISNULL(u.s_Unit, d.s_Unit) AS UnitName, d.f_Col1 AS f_QD1, d.f_Col2 AS f_QD2, d.f_Col3 AS f_QD3, d.f_Col4 AS f_QD4, d.f_Col5 AS f_QD5,
-  d.s_Col5 AS QuidoiDVT, d.f_Quantity * (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) * (1 - ISNULL(d.f_Discount2, 0) / 100) AS m_Total, o.s_ObjectID AS Object_ID, o.dt_OrderDate, o.s_Order_ID, o.s_EmployeeID,
+  d.s_Col5 AS QuidoiDVT, d.f_Quantity * (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) * (1 - ISNULL(d.f_Discount2, 0) / 100) AS m_Total, (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) * (1 - ISNULL(d.f_Discount2, 0) / 100) AS GiasauCK, o.s_ObjectID AS Object_ID, o.dt_OrderDate, o.s_Order_ID, o.s_EmployeeID,
   p.s_ProductGroupID AS GroupKey
 FROM V_FullOrderDetails d LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID LEFT JOIN PR_Package pa ON p.s_ID = pa.s_Product_ID
   LEFT JOIN LS_Stores st ON d.s_Store_ID = st.s_ID LEFT JOIN PR_Product_Units u ON d.s_Unit = u.s_ID LEFT JOIN V_FullOrder o ON d.s_OrderID = o.s_ID
@@ -815,9 +815,9 @@ SELECT t.s_ID, t.s_NumberID, t.s_NumberID AS s_Order_ID, t.s_NumberID AS s_Impor
 GO
 -- V_PurchaseOrders: customer purchase orders with names (DALLS_PurchaseOrder.vb)
 CREATE VIEW V_PurchaseOrders AS
-SELECT po.*, ob.s_Object_ID AS ObjectID, ob.s_Name AS ObjName, ob.s_ObjectGroup_ID, e.s_Name AS EmployeeName, q.s_Order_ID AS QuoteID, t.s_Name AS TermName
+SELECT po.*, ob.s_Object_ID AS ObjectID, ob.s_Name AS ObjName, ob.s_ObjectGroup_ID, e.s_Name AS EmployeeName, q.s_Order_ID AS QuoteID, t.s_Name AS TermName, ph.Pos
 FROM LS_PurchaseOrders po LEFT JOIN LS_Objects ob ON po.s_Object_ID = ob.s_ID LEFT JOIN LS_Employees e ON po.s_EmployeeID = e.s_ID
-  LEFT JOIN LS_Quote q ON po.s_Quote_ID = q.s_ID LEFT JOIN LS_PaymentTerm t ON po.i_TermID = t.s_ID
+  LEFT JOIN LS_Quote q ON po.s_Quote_ID = q.s_ID LEFT JOIN LS_PaymentTerm t ON po.i_TermID = t.s_ID LEFT JOIN Pr_Order_Photo ph ON ph.OrderId = po.s_ID
 GO
 -- V_FullInfoPurchaseOrder: customer purchase orders for printing (DALLS_PurchaseOrder.vb)
 CREATE VIEW V_FullInfoPurchaseOrder AS
@@ -1149,7 +1149,8 @@ CREATE VIEW V_Salary AS
 SELECT s.*, e.s_Employee_ID AS Employee_ID, e.s_Name AS Employee_Name, ISNULL(e.dt_Holidays, CAST('9999-12-31' AS datetime)) AS dt_Holidays,
   CASE WHEN ISNULL(e.i_NofDay, 0) = 0 THEN CAST(1 AS bit) ELSE CAST(0 AS bit) END AS isBasis,
   CASE WHEN ISNULL(s.m_Sales, 0) <> 0 THEN CAST(1 AS bit) ELSE CAST(0 AS bit) END AS isSales,
-  ISNULL((SELECT SUM(p.m_Salary - p.m_Borrow - p.m_PaySalary) FROM PR_Salary p WHERE p.s_Employee_ID = s.s_Employee_ID AND p.i_Year * 12 + p.i_Month < s.i_Year * 12 + s.i_Month), 0) AS m_LastMonth
+  ISNULL((SELECT SUM(p.m_Salary - p.m_Borrow - p.m_PaySalary) FROM PR_Salary p WHERE p.s_Employee_ID = s.s_Employee_ID AND p.i_Year * 12 + p.i_Month < s.i_Year * 12 + s.i_Month), 0) AS m_LastMonth,
+  ISNULL((SELECT SUM(p.m_Salary - p.m_Borrow - p.m_PaySalary) FROM PR_Salary p WHERE p.s_Employee_ID = s.s_Employee_ID AND p.i_Year * 12 + p.i_Month <= s.i_Year * 12 + s.i_Month), 0) AS m_Instock
 FROM PR_Salary s LEFT JOIN LS_Employees e ON s.s_Employee_ID = e.s_ID
 GO
 -- V_Thekho_Thethanhvien: member card points and turnover: orders add, returns and gift exchanges take away (DAL_Thethanhvien.vb)

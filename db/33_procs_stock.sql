@@ -286,7 +286,8 @@ GO
 CREATE PROCEDURE sp_getListDetail_Trans @s_ID nvarchar(50)
 AS
 BEGIN
-  SELECT d.*, t.s_StoreSource FROM PR_TransDetails d JOIN LS_Trans t ON d.s_NumberID = t.s_ID
+  SELECT d.*, t.s_StoreSource, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name FROM PR_TransDetails d JOIN LS_Trans t ON d.s_NumberID = t.s_ID
+  LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID
   WHERE d.s_NumberID = @s_ID ORDER BY d.i_IDSort
 END
 GO

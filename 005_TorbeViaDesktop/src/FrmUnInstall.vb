@@ -125,7 +125,7 @@ Public Class FrmUnInstall
         ' The active voucher ID is read before rebinding so the same voucher can be reactivated
         ' after a refresh.
         If Not Grid.DataSource Is Nothing Then
-            If Not Grid.ActiveRow Is Nothing AndAlso Grid.ActiveRow.Index <> -1 And Not Grid.ActiveRow.Cells Is Nothing Then
+            If Not Grid.ActiveRow Is Nothing AndAlso Grid.ActiveRow.Index <> -1 AndAlso Not Grid.ActiveRow.Cells Is Nothing Then
                 ID = Grid.ActiveRow.Cells("s_ID").Value
             End If
         End If

@@ -340,7 +340,7 @@ Public Module ModMain
     ''' <summary>Each call switches the wait state on or off; while on, the main window's status shows Msg.</summary>
     Public Sub ShowHideLoading(ByVal Msg As String)
         Application.UseWaitCursor = Not Application.UseWaitCursor
-        If fr_Main IsNot Nothing Then fr_Main.UltraStatusBar1.Panels("HelpText").Text = If(Application.UseWaitCursor, Msg, "")
+        If fr_Main IsNot Nothing Then CType(fr_Main, frmMain).UltraStatusBar1.Panels("HelpText").Text = If(Application.UseWaitCursor, Msg, "")
         Application.DoEvents()
     End Sub
     Public Sub ClearMemoryUses()
@@ -874,6 +874,7 @@ Public Module ModMain
             dt.PrimaryKey = Nothing
             Dim r As DataRow = dt.NewRow
             r("s_ID") = If(AddRow = OptionAddOrNew.SelectAll, "-1", "0")
+            r("s_Product_ID") = ""
             r("s_Name") = If(AddRow = OptionAddOrNew.SelectAll, m_SelectAll, m_AddNew)
             dt.Rows.InsertAt(r, 0)
         End If

@@ -282,6 +282,8 @@ Partial Public Class frmMain
                 OpenItem(135, False, Function() New frmReportKhachmuanhieu)
             Case "bntTKHangBanChay"
                 OpenItem(136, False, Function() New frmReportSaleProduct)
+            Case "bntTKNgoiThanhPhamRC"
+                OpenItem(138, False, Function() New FrmReportOfNXT2)
             Case "rptbieudodoanhsonhom"
                 OpenItem(139, False, Function() New frmBieudonhom)
             Case "rptbieudosokhachhang"
@@ -346,6 +348,8 @@ Partial Public Class frmMain
                 OpenItem(84, True, Function() New FrmImportData)
             Case "Importmdb"
                 OpenItem(85, True, Function() New frmImportFromBMS)
+            Case "UpdateInstore"
+                If CheckSecurity(86, Add) Then RepairTransStore() Else ShowMsg(m_MsgNotPermitUseThisFun, m_MsgCaption)
             Case "CloseBook"
                 OpenItem(48, True, Function() New frmCloseBook)
             Case "Ketso"

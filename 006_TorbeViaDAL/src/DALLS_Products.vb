@@ -399,6 +399,7 @@ Public Class DALLS_Products : Inherits DALSQL
         Dim sql As String = "Select cast(0 as bit) as IsSelect,BranchName=br.s_Name, g.s_ProductGroup_ID as GroupID,g.s_Name as GroupName"
         sql += ",ls.*"
         sql += ",ROW_NUMBER() Over(Order by ls.s_ID asc)as STT"
+        sql += ",FullName=ls.s_Product_ID+' '+ls.NameEng,FullNameEn=ls.NameEng"
         If ViewInstock Then
             sql += " ,pr.Qty as f_CurInstock"
         Else

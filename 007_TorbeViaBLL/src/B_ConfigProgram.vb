@@ -51,7 +51,7 @@ Public Class B_ConfigProgram
 
     ''' <summary>Payment items; the first row ("-1") asks for a new one.</summary>
     Public Function getListOtherOutcome() As DataTable
-        Return WithAddRow(cls.getTableSQL("Select s_ID,s_Name from LS_OtherOutcome Order by s_Name"), "s_ID")
+        Return WithAddRow(cls.getTableSQL("Select s_ID,s_IDKH,s_Name from LS_OtherOutcome Order by s_Name"), "s_ID")
     End Function
     ''' <summary>Receipt items; the first row ("-1") asks for a new one.</summary>
     Public Function getListOtherIncome() As DataTable
@@ -78,15 +78,16 @@ Public Class B_ConfigProgram
     End Sub
 
     Public Function getSoHieuVNPT() As DataTable
-        Return cls.getTableSQL("Select Kyhieu,Mauso,tructhuoc from tblSoHieuVNPT Order by Kyhieu")
+        Return cls.getTableSQL("Select ID,Kyhieu,Mauso,tructhuoc,s1,s2,s3,IsMST from tblSoHieuVNPT Order by Kyhieu")
     End Function
     ''' <summary>Replaces the e-invoice series with the grid's rows (rows without a series are skipped).</summary>
     Public Sub UpdateSoHieuVNPT(ByVal tb As DataTable)
         If tb Is Nothing OrElse Not cls.execSQL("Delete from tblSoHieuVNPT") Then Exit Sub
         For Each r As DataRow In tb.Rows
             If r.RowState = DataRowState.Deleted OrElse cls.IsNull(r("Kyhieu"), "").ToString = "" Then Continue For
-            cls.execSQL("Insert into tblSoHieuVNPT(Kyhieu,Mauso,tructhuoc) values(@k,@m,@t)", New SqlParameter("@k", r("Kyhieu")),
-                        New SqlParameter("@m", cls.IsNull(r("Mauso"), "")), New SqlParameter("@t", cls.IsNull(r("tructhuoc"), "")))
+            cls.execSQL("Insert into tblSoHieuVNPT(Kyhieu,Mauso,tructhuoc,s1,s2,s3,IsMST) values(@k,@m,@t,@s1,@s2,@s3,@mst)", New SqlParameter("@k", r("Kyhieu")),
+                        New SqlParameter("@m", cls.IsNull(r("Mauso"), "")), New SqlParameter("@t", cls.IsNull(r("tructhuoc"), "")), New SqlParameter("@s1", cls.IsNull(r("s1"), "")),
+                        New SqlParameter("@s2", cls.IsNull(r("s2"), "")), New SqlParameter("@s3", cls.IsNull(r("s3"), "")), New SqlParameter("@mst", cls.IsNull(r("IsMST"), False)))
         Next
     End Sub
 

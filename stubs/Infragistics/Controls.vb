@@ -174,6 +174,8 @@ Namespace Infragistics.Win.UltraWinTabControl
             rebuilding = True
             Dim sel = Strip.SelectedTab
             Try
+                ' Nothing selected while the pages go: Mono's TabControl would otherwise keep a selected page it no longer has.
+                Strip.SelectedIndex = -1
                 Strip.TabPages.Clear()
                 For Each t In Tabs.Where(Function(x) x.Visible) : Strip.TabPages.Add(t.Page) : Next
                 If sel IsNot Nothing AndAlso Strip.TabPages.Contains(sel) Then Strip.SelectedTab = sel

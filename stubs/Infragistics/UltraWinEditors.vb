@@ -131,6 +131,15 @@ Namespace Infragistics.Win.UltraWinEditors
                 If i < 0 AndAlso MyBase.DropDownStyle <> ComboBoxStyle.DropDownList Then Text = If(v Is Nothing OrElse IsDBNull(v), "", v.ToString())
             End Set
         End Property
+        ' An index past the items is ignored, so a handler may pick the first item of a list not filled yet.
+        Public Overrides Property SelectedIndex As Integer
+            Get
+                Return MyBase.SelectedIndex
+            End Get
+            Set(v As Integer)
+                If v < MyBase.Items.Count Then MyBase.SelectedIndex = v
+            End Set
+        End Property
         Public Shadows Property DropDownStyle As DropDownStyle
             Get
                 Return If(MyBase.DropDownStyle = ComboBoxStyle.DropDownList, DropDownStyle.DropDownList, DropDownStyle.DropDown)

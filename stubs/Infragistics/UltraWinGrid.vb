@@ -667,11 +667,14 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Sub AddRange(cols As Object())
             For Each c As UltraGridColumn In cols : c.Band = Band : List.Add(c) : Next
         End Sub
-        Public Function GetEnumerator() As IEnumerator(Of UltraGridColumn) Implements IEnumerable(Of UltraGridColumn).GetEnumerator
+        Public Function GetEnumerator() As ColumnEnumerator
+            Return New ColumnEnumerator(List)
+        End Function
+        Private Function GetEnumerator2() As IEnumerator(Of UltraGridColumn) Implements IEnumerable(Of UltraGridColumn).GetEnumerator
             Return List.ToList().GetEnumerator()
         End Function
         Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return GetEnumerator()
+            Return GetEnumerator2()
         End Function
     End Class
 
