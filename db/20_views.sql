@@ -618,7 +618,7 @@ GO
 CREATE VIEW V_NumberIncomeNew AS
 SELECT o.s_ID AS NumberID, o.s_ID, o.s_ID AS OrderID, o.s_Order_ID, o.s_Order_ID AS Order_ID, o.s_Order_ID AS Number_ID, o.s_ObjectID AS Object_ID, o.s_ObjectID AS ObjectID,
   o.s_ObjectID, o.dt_OrderDate AS DayMonth, o.dt_OrderDate AS dt_DayMonth, o.m_Ordertotal AS Total, o.m_Ordertotal AS m_Total, o.i_IDSort,
-  ob.s_Name, ob.s_Address, ob.s_Phone1, CAST(0 AS bit) AS b_IsDebt, CAST(0 AS bit) AS b_isSys, 1 AS Type_ID, ISNULL((SELECT t.i_DayNum FROM LS_PaymentTerm t WHERE t.s_ID = o.i_TermID), 0) AS i_DayNum,
+  ob.s_Name, ob.s_Address, ob.s_Phone1, o.s_Note, CAST(0 AS bit) AS b_IsDebt, CAST(0 AS bit) AS b_isSys, 1 AS Type_ID, ISNULL((SELECT t.i_DayNum FROM LS_PaymentTerm t WHERE t.s_ID = o.i_TermID), 0) AS i_DayNum,
   o.m_Ordertotal - ISNULL((SELECT SUM(n.m_Total) FROM PR_NumberIncome n WHERE n.s_NumberID = o.s_ID), 0)
     - ISNULL((SELECT SUM(p.m_Pay) FROM PR_OrderImportReturnPay p WHERE p.OrderID = o.s_ID), 0) AS TotalNew
 FROM V_FullOrder o LEFT JOIN LS_Objects ob ON o.s_ObjectID = ob.s_ID
@@ -636,7 +636,7 @@ GO
 -- V_NumberOutcomeNew: imports with what is still owed to the supplier (TotalNew) (DALLS_Outcome.vb)
 CREATE VIEW V_NumberOutcomeNew AS
 SELECT i.s_ID AS NumberID, i.s_ID, i.s_ID AS ImportID, i.s_Import_ID, i.s_Import_ID AS s_Order_ID, i.s_Import_ID AS Number_ID, i.s_Object_ID AS Object_ID, i.s_Object_ID AS ObjectID,
-  i.dt_ImportDate AS DayMonth, i.m_ImportTotal AS Total, i.m_ImportTotal AS m_OrderTotal, CAST(0 AS bit) AS b_IsDebt, ISNULL((SELECT t.i_DayNum FROM LS_PaymentTerm t WHERE t.s_ID = i.PaymentTermID_s), 0) AS i_DayNum,
+  i.dt_ImportDate AS DayMonth, i.m_ImportTotal AS Total, i.m_ImportTotal AS m_OrderTotal, i.s_Note, CAST(0 AS bit) AS b_IsDebt, ISNULL((SELECT t.i_DayNum FROM LS_PaymentTerm t WHERE t.s_ID = i.PaymentTermID_s), 0) AS i_DayNum,
   ISNULL((SELECT SUM(p.m_Pay) FROM PR_ImportOrderReturnPay p WHERE p.ImportID = i.s_ID), 0) AS m_Pay,
   i.m_ImportTotal - ISNULL((SELECT SUM(n.m_Total) FROM PR_NumberOutcome n WHERE n.s_NumberID = i.s_ID), 0)
     - ISNULL((SELECT SUM(p.m_Pay) FROM PR_ImportOrderReturnPay p WHERE p.ImportID = i.s_ID), 0) AS TotalNew
@@ -877,8 +877,9 @@ SELECT v.*, v.dt_CreateDate AS dt_OrderDate FROM V_Quote v
 GO
 -- V_QuoteDetail: quote lines (DALLS_Quote.vb)
 CREATE VIEW V_QuoteDetail AS
-SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, p.s_Specification, p.s_Quantification, p.s_Color, pa.i_Grossweight, pa.i_Netweight,
-  ISNULL(u.s_Unit, d.s_Unit) AS UnitName, d.f_Quantity * (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) * (1 - ISNULL(d.f_Discount2, 0) / 100) AS m_Total
+SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, p.s_Product_ID AS ProductID, p.s_Name AS ProductName, p.s_Specification, p.s_Quantification, p.s_Color, pa.i_Grossweight, pa.i_Netweight,
+  ISNULL(u.s_Unit, d.s_Unit) AS UnitName, d.f_Quantity * (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) * (1 - ISNULL(d.f_Discount2, 0) / 100) AS m_Total,
+  d.f_Quantity * (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) * (1 - ISNULL(d.f_Discount2, 0) / 100) AS ProTotal
 FROM PR_Quote d LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID LEFT JOIN PR_Package pa ON p.s_ID = pa.s_Product_ID LEFT JOIN PR_Product_Units u ON d.s_Unit = u.s_ID
 GO
 -- V_SearchQuote: search rows (DALLS_Objects.vb)

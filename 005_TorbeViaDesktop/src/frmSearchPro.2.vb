@@ -22,7 +22,7 @@ Partial Public Class frmSearchPro
         Me.BackColor = m_sysColor
         Me.Text = UltraLabel1.Text
         LoadCombo()
-        Grid.DataSource = b.getListQuerySearch(Nothing, Nothing, BObject.TypeSearch.Product, s)
+        Grid.DataSource = b.getListQuerySearch(Nothing, Nothing, BObject.TypeSearch.Product, s, True)
         clsuf.FormatGridFromDB(Me.Name, Grid, m_Lang)
         Security()
 
