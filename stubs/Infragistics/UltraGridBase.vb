@@ -533,26 +533,9 @@ Namespace Infragistics.Win.UltraWinGrid
 
     ' ---------------------------------------------------------------- rows and cells
     Public Class RowEnumerator
-        Implements IEnumerator
-        Private ReadOnly inner As IEnumerator
+        Inherits RowEnumeratorBase(Of UltraGridRow)
         Friend Sub New(list As IEnumerable(Of UltraGridRow))
-            inner = list.ToList().GetEnumerator()
-        End Sub
-        Public ReadOnly Property Current As UltraGridRow
-            Get
-                Return DirectCast(inner.Current, UltraGridRow)
-            End Get
-        End Property
-        Private ReadOnly Property Current1 As Object Implements IEnumerator.Current
-            Get
-                Return inner.Current
-            End Get
-        End Property
-        Public Function MoveNext() As Boolean Implements IEnumerator.MoveNext
-            Return inner.MoveNext()
-        End Function
-        Public Sub Reset() Implements IEnumerator.Reset
-            inner.Reset()
+            MyBase.New(list)
         End Sub
     End Class
 
