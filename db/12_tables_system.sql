@@ -387,8 +387,8 @@ CREATE TABLE [tblConfig] (
   [kytusoluong] int DEFAULT 0,
   [Quidoisoluong] int DEFAULT 0,
   [sokytumahang] int DEFAULT 0,
-  [i_TimeAlertDown] decimal(18,2) DEFAULT 0,
-  [IntervalAlertDOB] decimal(18,2) DEFAULT 0,
+  [i_TimeAlertDown] decimal(18,2) DEFAULT 1,
+  [IntervalAlertDOB] decimal(18,2) DEFAULT 1,
   [AlertDOB] decimal(18,2) DEFAULT 0,
   [VATDefault] float DEFAULT 0,
   [Quidoidiem] float DEFAULT 0,
@@ -444,7 +444,7 @@ CREATE TABLE [tblConfigNumber] (
   [s_Prefix] nvarchar(20),
   [s_Format] nvarchar(20),
   [i_PositionPrefix] int DEFAULT 0,
-  [s_Note] nvarchar(255)
+  [s_TypeNumber] nvarchar(255)
 )
 GO
 CREATE TABLE [tblIndexOrders] (

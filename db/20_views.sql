@@ -682,14 +682,16 @@ GO
 -- V_ImportDetails: import lines with product and line total (DALLs_Imports.vb)
 CREATE VIEW V_ImportDetails AS
 SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, p.s_Specification, p.s_Quantification, p.s_Color, p.s_ProductGroupID AS GroupKey,
-  pa.i_Grossweight, pa.i_Netweight, ISNULL(u.s_Unit, d.s_Unit) AS UnitName, d.m_Price AS m_OriPrice, d.f_Quantity * (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) * (1 - ISNULL(d.f_Discount2, 0) / 100) AS m_Total, i.s_Object_ID AS Object_ID, i.dt_ImportDate
+  pa.i_Grossweight, pa.i_Netweight, ISNULL(u.s_Unit, d.s_Unit) AS UnitName, d.m_Price AS m_OriPrice, d.f_Quantity * (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) * (1 - ISNULL(d.f_Discount2, 0) / 100) AS m_Total, i.s_Object_ID AS Object_ID, i.dt_ImportDate, st.s_Name AS Store_Name
 FROM PR_ImportDetail d JOIN LS_Imports i ON d.s_Import_ID = i.s_ID LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID
-  LEFT JOIN PR_Package pa ON p.s_ID = pa.s_Product_ID LEFT JOIN PR_Product_Units u ON d.s_Unit = u.s_ID
+  LEFT JOIN PR_Package pa ON p.s_ID = pa.s_Product_ID LEFT JOIN PR_Product_Units u ON d.s_Unit = u.s_ID LEFT JOIN LS_Stores st ON d.s_Store_ID = st.s_ID
 GO
 -- V_Imports: imports with supplier, employee and store names (DALLs_Imports.vb)
 CREATE VIEW V_Imports AS
-SELECT i.*, ob.s_Object_ID AS MaNCC, ob.s_Name AS ObjName, ob.s_ObjectGroup_ID, e.s_Name AS EmployeeName, st.s_Name AS StoreName
+SELECT i.*, i.dt_ImportDate AS ImportDate, ob.s_Object_ID AS MaNCC, ob.s_Name AS ObjName, ob.s_ObjectGroup_ID, e.s_Name AS EmployeeName, st.s_Name AS StoreName
+  , CASE WHEN pd.m_Paid > 0 AND pd.m_Paid >= i.m_ImportTotal THEN N'yes' WHEN pd.m_Paid > 0 THEN N'yesno' ELSE N'no' END AS isDebt
 FROM LS_Imports i LEFT JOIN LS_Objects ob ON i.s_Object_ID = ob.s_ID LEFT JOIN LS_Employees e ON i.s_EmployeeID = e.s_ID LEFT JOIN LS_Stores st ON i.s_Store_ID = st.s_ID
+  LEFT JOIN (SELECT s_Import_ID, SUM(m_Total) AS m_Paid FROM Ls_Outcome GROUP BY s_Import_ID) pd ON pd.s_Import_ID = i.s_ID
 GO
 -- V_FullInfoImport: import lines with header, for printing (DALLs_Imports.vb)
 CREATE VIEW V_FullInfoImport AS
@@ -843,7 +845,7 @@ FROM LS_PurchaseImports pi LEFT JOIN LS_Objects ob ON pi.s_Object_ID = ob.s_ID L
 GO
 -- V_PurchaseImportDetails: supplier order lines (DALLS_PurchaseImport.vb)
 CREATE VIEW V_PurchaseImportDetails AS
-SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, p.s_Specification, p.s_Quantification, p.s_Color, pa.i_Grossweight, pa.i_Netweight,
+SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, p.s_Product_ID AS ProductID, p.s_Name AS ProductName, p.s_Specification, p.s_Quantification, p.s_Color, pa.i_Grossweight, pa.i_Netweight,
   ISNULL(u.s_Unit, d.s_Unit) AS UnitName, d.f_Quantity * (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) AS m_Total,
   d.f_Quantity * (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) AS ProTotal, d.m_Price / NULLIF(d.f_Convert, 0) AS OriginalPrice
 FROM PR_PurchaseImportDetails d LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID LEFT JOIN PR_Package pa ON p.s_ID = pa.s_Product_ID LEFT JOIN PR_Product_Units u ON d.s_Unit = u.s_ID
@@ -1170,11 +1172,18 @@ SELECT h.*, h.NgayHoaDon AS dt_Date FROM LS_DanhsachHD h WHERE ISNULL(h.IsDel, 0
 GO
 -- V_DanhsachHoadonDramevia: e-invoice headers for the invoice service (DAL_VAT.vb)
 CREATE VIEW V_DanhsachHoadonDramevia AS
-SELECT h.*, h.STT AS i_Ordinal, h.OrderID AS Number_ID FROM LS_DanhsachHD h
+SELECT h.*, h.STT AS i_Ordinal, h.OrderID AS Number_ID, h.SoHieuHD AS InvSeries, h.NgayHoaDon AS dtUpload, e.s_Name AS EmpName,
+  h.Company AS CompanyVAT, h.Object_Name AS ObjectNameVAT, h.Email AS EmailVAT, h.Phone AS PhoneVAT, h.Address AS AddressVAT, h.MST AS TaxCodeVAT,
+  o.s_Order_ID, h.m_Discount AS Discount,
+  g.reservationCode AS OrgInvTemplateNo, g.SoHD AS OrgInvNo, g.SoHieuHD AS OrgInvSeries, g.NgayHoaDon AS OrgInvDate
+FROM LS_DanhsachHD h LEFT JOIN V_FullOrder o ON h.OrderID = o.s_ID LEFT JOIN LS_Employees e ON o.s_EmployeeID = e.s_ID
+  LEFT JOIN LS_DanhsachHD g ON h.HisID = g.s_ID
 GO
 -- V_ChitietHoadonDramevia: e-invoice lines for the invoice service (DAL_VAT.vb)
 CREATE VIEW V_ChitietHoadonDramevia AS
-SELECT d.*, d.STT AS i_Ordinal FROM PR_ChitietHoadon d
+SELECT d.*, d.STT AS i_Ordinal, d.Product_ID AS ProID, d.Product_Name AS ProName, d.Qty AS f_Quantity, d.Price AS m_Price,
+  d.Discount AS m_TotalDis, d.Total AS TotalAfDis, d.TotalTax AS m_Total
+FROM PR_ChitietHoadon d
 GO
 -- v_PhieuTiepNhanBHBT_ChuaTra: warranty intake lines not yet returned to the customer (DAL_InMaintenance.vb)
 CREATE VIEW v_PhieuTiepNhanBHBT_ChuaTra AS

@@ -55,7 +55,7 @@ Public Class B_ConfigProgram
     End Function
     ''' <summary>Receipt items; the first row ("-1") asks for a new one.</summary>
     Public Function getListOtherIncome() As DataTable
-        Return WithAddRow(cls.getTableSQL("Select cast(i_ID as nvarchar(50)) as i_ID,s_Name from LS_OtherIncome Order by s_Name"), "i_ID")
+        Return WithAddRow(cls.getTableSQL("Select cast(i_ID as nvarchar(50)) as i_ID,IDKH,s_Name from LS_OtherIncome Order by s_Name"), "i_ID")
     End Function
     Public ReadOnly Property getListObject() As DataTable
         Get

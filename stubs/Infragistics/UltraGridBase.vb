@@ -155,7 +155,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Finally
                 binding = False
             End Try
-            RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(DisplayLayout))
+            If _ds IsNot Nothing Then RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(DisplayLayout)) ' no source, no band to lay out
             FireInitializeRows()
             OnBound()
         End Sub

@@ -14,21 +14,20 @@ Public Class DesktopTests
     Private ReadOnly errors As New List(Of String)
     Private ReadOnly dialogs As New List(Of String)
     Private ReadOnly closing As New HashSet(Of Form)
-    ' Tools that open no screen: a setting switch, a reset, the exit.
-    Private Shared ReadOnly NoScreen As String() = {"bntScanBarcode", "bntResetAllIdentiy", "btnExit"}
+    ' Tools that open no screen: a setting switch, a reset, the exit; items whose screen the program doesn't hold (only shown or hidden by right).
+    Private Shared ReadOnly NoScreen As String() = {"bntScanBarcode", "bntResetAllIdentiy", "btnExit", "frmTransCurr", "bntListnhanlaibaohanh", "bntTKKhachKoMuaHang", "bnthongkesuachua"}
     Private Shared ReadOnly Last As String() = {"Backup", "Restore", "bntUprageDB", "btnSLDP", "btnPHDL", "btnLogin", "bntDongbo", "btnDongbo"}
 
     Public Sub New(ByVal fx As SqlServerFixture)
         MyBase.New(fx)
     End Sub
 
-    ' After login the main window opens the lists of its toolbar and explorer bar (customers, products, employees, orders).
+    ' After login the main window opens every screen of its toolbar and explorer bar.
     <Fact>
-    Public Sub MainWindow_AfterLoginOpensItsListScreens()
-        Dim keys = {"tool btnKH_NCC", "tool btnHH", "tool btnDSNV", "item Order", "item MoveStores"}
-        Dim results = OnUiThread(Function() OpenEveryScreen(keys))
-        Assert.Equal(keys.Length, results.Count)
-        Assert.True(results.All(Function(r) r.EndsWith(": ok")), String.Join(vbLf, results))
+    Public Sub MainWindow_AfterLoginOpensEveryScreen()
+        Dim results = OnUiThread(Function() OpenEveryScreen())
+        Assert.True(results.Count > 200, results.Count.ToString())
+        Assert.True(results.All(Function(r) r.EndsWith(": ok")), String.Join(vbLf, results.Where(Function(r) Not r.EndsWith(": ok"))))
     End Sub
 
     <Fact>
@@ -65,12 +64,14 @@ Public Class DesktopTests
                                  End Try
                              End Sub)
         th.SetApartmentState(ApartmentState.STA)
-        th.Start() : th.Join()
+        th.IsBackground = True
+        th.Start()
+        If Not th.Join(TimeSpan.FromMinutes(12)) Then Throw New TimeoutException("a screen stayed open modally")
         If ex IsNot Nothing Then Throw New Exception(ex.Message, ex)
         Return result
     End Function
 
-    ''' <summary>Logs admin in as the start does, then clicks each tool and explorer item of frmMain (or those named in only): "key: ok" or why not.</summary>
+    ''' <summary>Logs admin in as the start does, then clicks each tool and explorer item that frmMain shows (or those named in only): "key: ok" or why not.</summary>
     Public Function OpenEveryScreen(Optional ByVal only As String() = Nothing) As List(Of String)
         Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
         AddHandler Application.ThreadException, Sub(s, e) errors.Add(e.Exception.ToString())
@@ -98,7 +99,7 @@ Public Class DesktopTests
         ensureMain()
         ' Every tool but the menus, then every explorer item; those that log in again, back up, restore or sync come last.
         Dim clicks As New List(Of KeyValuePair(Of String, Func(Of Boolean)))
-        For Each t In DirectCast(Member(main, "tbManager"), UltraToolbarsManager).Tools.Where(Function(x) TypeOf x IsNot PopupMenuTool AndAlso Not NoScreen.Contains(x.Key))
+        For Each t In DirectCast(Member(main, "tbManager"), UltraToolbarsManager).Tools.Where(Function(x) TypeOf x IsNot PopupMenuTool AndAlso x.SharedProps.Visible AndAlso Not NoScreen.Contains(x.Key))
             Dim key = t.Key
             clicks.Add(New KeyValuePair(Of String, Func(Of Boolean))("tool " & key, Function()
                                                                                        Dim it = ShownItem(main, key)
@@ -106,7 +107,7 @@ Public Class DesktopTests
                                                                                        it.PerformClick() : Return True
                                                                                    End Function))
         Next
-        For Each item In bar().Groups.SelectMany(Function(g) g.Items).Where(Function(i) Not i.Key.Contains("Sep")) ' separators (headings) open nothing
+        For Each item In bar().Groups.SelectMany(Function(g) g.Items).Where(Function(i) i.Visible AndAlso Not i.Key.Contains("Sep") AndAlso Not NoScreen.Contains(i.Key)) ' separators (headings) open nothing
             Dim k = item.Key
             clicks.Add(New KeyValuePair(Of String, Func(Of Boolean))("item " & k, Function()
                                                                                      Dim it = bar().Groups.SelectMany(Function(g) g.Items).First(Function(i) i.Key = k)
@@ -117,9 +118,12 @@ Public Class DesktopTests
         Next
         For Each c In clicks.Where(Function(x) only Is Nothing OrElse only.Contains(x.Key)).OrderBy(Function(x) Array.IndexOf(Last, x.Key.Split(" "c)(1)))
             Console.WriteLine(c.Key)
-            results.Add(c.Key & ": " & Open(main, ensureMain, c.Value))
+            Dim r = Open(main, ensureMain, c.Value)
+            If main.IsDisposed AndAlso r.StartsWith("nothing opened") Then r = Open(main, ensureMain, c.Value) ' the licence timer closed the window meanwhile
+            results.Add(c.Key & ": " & r)
         Next
         main.Close() : Application.DoEvents()
+        Thread.Sleep(1500) ' the main window's one-second loops see it closed before the test domain unloads
         closer.Stop()
         Environment.CurrentDirectory = cwd
         Return results
@@ -128,6 +132,10 @@ Public Class DesktopTests
     ' One click: ok when a new MDI child or a dialog other than a message box appeared and nothing was raised.
     Private Function Open(ByRef main As frmMain, ByVal ensureMain As Action, ByVal click As Func(Of Boolean)) As String
         ensureMain()
+        For Each f In main.MdiChildren ' a screen already open (as the pending list after login) is only raised again
+            f.Close()
+        Next
+        Application.DoEvents()
         errors.Clear() : dialogs.Clear()
         Dim before = main.MdiChildren.ToList(), shown = Application.OpenForms.Cast(Of Form)().ToList()
         Try

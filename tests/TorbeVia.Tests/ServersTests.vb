@@ -141,4 +141,63 @@ Public Class ServersTests
         Assert.True(back.IsUpload)
         Assert.Matches("^\d{7}$", back.SoHD)
     End Sub
+
+    ''' <summary>A VAT invoice of series, one 10% line, saved as frmServicesPS saves it.</summary>
+    Private Function NewInvoice(ByVal series As String) As M_Hoadon
+        Dim iv As New M_Hoadon With {.s_ID = "", .SoHieuHD = series, .Object_Name = "Khách HĐ", .Company = "Công ty A", .MST = "", .Address = "", .Phone = "", .Email = "",
+            .PayMent = "Tiền mặt", .NgayHoadon = Now, .VAT = 10, .TotalNoneTax = 100000, .TotalTax = 110000, .m_VAT = 10000, .UserCreate = "admin",
+            .ArrDetail = New List(Of M_ChitietHoadon) From {New M_ChitietHoadon With {.Product_ID = "SP-HD", .Product_Name = "Hàng HĐ", .Unit = "Cái", .Qty = 2, .Price = 50000,
+                .Total = 100000, .f_VAT = 10, .m_VAT = 10000, .TotalTax = 110000, .STT = 1}}}
+        Assert.True(New B_VAT().UPDATEDB(iv), LastError())
+        Return iv
+    End Function
+
+    ''' <summary>Points ModMain's proxy field at the stand-in through its address setting, and makes it anew as ModMain does.</summary>
+    Private Sub EInvoiceProxy(ByVal field As String, ByVal setting As String, ByVal service As String)
+        DesktopSettings()(setting) = Srv.WebUrl & service
+        Dim fld = GetType(TorbeVia.Desktop.ModMain).GetField(field)
+        fld.SetValue(Nothing, Activator.CreateInstance(fld.FieldType))
+        Dim mbc = TorbeVia.Desktop.ModMain.mbc
+        mbc.Acc = "0101234567" : mbc.UID = "srv" : mbc.Pwd = "x"
+    End Sub
+
+    <Fact>
+    Public Sub EInvoice_DrameviaInvoicePublishedGetsItsNumber()
+        Dim iv = NewInvoice("C26MTT")
+        EInvoiceProxy("wwwDramevia", "TorbeVia_Desktop_wwwHDDTDramevia_Service1", "Service1.asmx")
+        ' As frmVATPrints.T_Upload with mbc.iOptVat = 2.
+        Assert.True(New TorbeVia.Desktop.HoaDonDramevia().PhatHanh(iv.s_ID), Srv.Log)
+        Dim back = New B_VAT().getInfo(iv.s_ID, False)
+        Assert.True(back.IsUpload)
+        Assert.Matches("^\d{7}$", back.SoHD)
+        Assert.NotEqual("", back.transactionID)
+    End Sub
+
+    <Fact>
+    Public Sub EInvoice_ViettelInvoicePublishedGetsItsNumber()
+        Dim iv = NewInvoice("K26TVT")
+        ' The series' template as frmConfigProgram stores it.
+        Dim bc As New B_ConfigProgram
+        Dim t = bc.getSoHieuVNPT()
+        t.Rows.Add(Nothing, "K26TVT", "1/001", "", "1")
+        bc.UpdateSoHieuVNPT(t)
+        EInvoiceProxy("wwwVT", "TorbeVia_Desktop_wwwHDDTViettel_WebServiceViettel", "WebServiceViettel.asmx")
+        ' As frmVATPrints.T_Upload with mbc.iOptVat = 1.
+        Assert.True(New TorbeVia.Desktop.HoadonVietTel().Phathanh(iv.s_ID), Srv.Log)
+        Dim back = New B_VAT().getInfo(iv.s_ID, False)
+        Assert.True(back.IsUpload)
+        Assert.Matches("^K26TVT\d{7}$", back.SoHD)
+    End Sub
+
+    <Fact>
+    Public Sub EInvoice_HiloInvoicePublishedGetsItsNumber()
+        Dim iv = NewInvoice("C26THL")
+        EInvoiceProxy("wwwVT", "TorbeVia_Desktop_wwwHDDTViettel_WebServiceViettel", "WebServiceViettel.asmx")
+        TorbeVia.Desktop.ModMain.mbc.s_iItem = "1"
+        ' As frmVATPrints.T_Upload with mbc.iOptVat = 3.
+        Assert.True(New TorbeVia.Desktop.HoaDonHilo().Upload(New B_VAT().getInfo(iv.s_ID, False)), Srv.Log)
+        Dim back = New B_VAT().getInfo(iv.s_ID, False)
+        Assert.True(back.IsUpload)
+        Assert.Matches("^\d{7}$", back.SoHD)
+    End Sub
 End Class
