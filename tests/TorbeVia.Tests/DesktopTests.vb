@@ -119,7 +119,7 @@ Public Class DesktopTests
         For Each c In clicks.Where(Function(x) only Is Nothing OrElse only.Contains(x.Key)).OrderBy(Function(x) Array.IndexOf(Last, x.Key.Split(" "c)(1)))
             Console.WriteLine(c.Key)
             Dim r = Open(main, ensureMain, c.Value)
-            If main.IsDisposed AndAlso r.StartsWith("nothing opened") Then r = Open(main, ensureMain, c.Value) ' the licence timer closed the window meanwhile
+            If main.IsDisposed Then r = Open(main, ensureMain, c.Value) ' the licence timer closed the window meanwhile (about 3 minutes after it opened)
             results.Add(c.Key & ": " & r)
         Next
         main.Close() : Application.DoEvents()
