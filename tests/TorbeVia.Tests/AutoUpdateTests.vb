@@ -17,7 +17,7 @@ Public Class AutoUpdateTests
     Private Shared Function NewProgramFolder() As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "au" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
-        Dim bin As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim bin As String = Path.GetDirectoryName(GetType(AutoUpdateTests).Assembly.Location)
         File.Copy(Path.Combine(bin, "AutoUpdate.exe"), Path.Combine(folder, "AutoUpdate.exe"))
         File.Copy(Path.Combine(bin, "C1.C1Zip.dll"), Path.Combine(folder, "C1.C1Zip.dll"))
         Return folder

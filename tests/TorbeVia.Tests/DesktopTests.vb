@@ -91,9 +91,10 @@ Public Class DesktopTests
         Dim results As New List(Of String)
         Dim main As frmMain = Nothing
         Dim bar = Function() DirectCast(Member(main, "uExplorerBar"), UltraExplorerBar)
+        Dim mains As New List(Of frmMain)
         Dim ensureMain = Sub()
                              If main IsNot Nothing AndAlso Not main.IsDisposed Then Return
-                             main = New frmMain : ModMain.fr_Main = main
+                             main = New frmMain : ModMain.fr_Main = main : mains.Add(main)
                              main.Show() : Application.DoEvents()
                          End Sub
         ensureMain()
@@ -123,7 +124,13 @@ Public Class DesktopTests
             results.Add(c.Key & ": " & r)
         Next
         main.Close() : Application.DoEvents()
-        Thread.Sleep(1500) ' the main window's one-second loops see it closed before the test domain unloads
+        ' The one-second loops of every main window the test opened (the licence timer closes one after about 3 minutes) end before the test domain unloads.
+        For Each m In mains
+            For Each flag In {"fRunPurchaseOrder", "fRunDownloadMCCQ"}
+                GetType(frmMain).GetField(flag, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(m, False)
+            Next
+        Next
+        Thread.Sleep(1500)
         closer.Stop()
         Environment.CurrentDirectory = cwd
         Return results

@@ -42,7 +42,7 @@ Public Class ServersFixture
 
     ''' <summary>Starts stubs/name and waits for its "listening" line; False when it stopped before that.</summary>
     Private Function Start(ByVal name As String, ByVal args As String) As Boolean
-        Dim root = AppDomain.CurrentDomain.BaseDirectory
+        Dim root = Path.GetDirectoryName(GetType(SqlServerFixture).Assembly.Location)
         While Not File.Exists(Path.Combine(root, "TorbeVia.sln"))
             root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
         End While

@@ -29,7 +29,7 @@ Public Class SqlServerFixture
     End Property
 
     Public Sub New()
-        Dim root = AppDomain.CurrentDomain.BaseDirectory
+        Dim root = Path.GetDirectoryName(GetType(SqlServerFixture).Assembly.Location)
         While Not File.Exists(Path.Combine(root, "TorbeVia.sln"))
             root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
             If root Is Nothing Then Throw New InvalidOperationException("TorbeVia.sln not found above the test folder.")
