@@ -383,11 +383,12 @@ Public Class BPublic
 
     ''' <summary>Documents not yet approved, one table per kind, with an IsSelect column for approving.</summary>
     Public Function Danhsachphieuchuaduyet() As DataSet
-        Dim kinds As String(,) = {{"phieunhap", "Ls_Imports"}, {"xuattra", "LS_OrderReturns"}, {"phieuxuat", "V_FullOrder"}, {"nhaptra", "Ls_ImportReturns"},
-                                  {"nhapkhac", "Ls_Import_Other"}, {"xuatkhac", "Ls_Order_Other"}, {"phieuthu", "Ls_Income"}, {"phieuchi", "Ls_Outcome"}}
+        ' Kind, table and its approval flag (orders keep theirs in b_Col1, as DALLS_Order.UpdateDuyet writes it).
+        Dim kinds As String(,) = {{"phieunhap", "Ls_Imports", "IsDuyet"}, {"xuattra", "LS_OrderReturns", "IsDuyet"}, {"phieuxuat", "V_FullOrder", "b_Col1"}, {"nhaptra", "Ls_ImportReturns", "IsDuyet"},
+                                  {"nhapkhac", "Ls_Import_Other", "IsDuyet"}, {"xuatkhac", "Ls_Order_Other", "IsDuyet"}, {"phieuthu", "Ls_Income", "IsDuyet"}, {"phieuchi", "Ls_Outcome", "IsDuyet"}}
         Dim ds As New DataSet
         For i As Integer = 0 To kinds.GetUpperBound(0)
-            Dim tb As DataTable = cls.getTableSQL("Select cast(0 as bit) as IsSelect,* from [" & kinds(i, 1) & "] where isnull(" & If(kinds(i, 1) = "V_FullOrder", "b_Col1", "IsDuyet") & ",0)=0")
+            Dim tb As DataTable = cls.getTableSQL("Select cast(0 as bit) as IsSelect,* from [" & kinds(i, 1) & "] where isnull(" & kinds(i, 2) & ",0)=0")
             If tb Is Nothing Then Return Nothing
             tb.TableName = kinds(i, 0)
             ds.Tables.Add(tb)

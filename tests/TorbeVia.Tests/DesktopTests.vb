@@ -71,8 +71,8 @@ Public Class DesktopTests
         Return result
     End Function
 
-    ''' <summary>Logs admin in as the start does, then clicks each tool and explorer item that frmMain shows (or those named in only): "key: ok" or why not.</summary>
-    Public Function OpenEveryScreen(Optional ByVal only As String() = Nothing) As List(Of String)
+    ''' <summary>Logs admin in as the start does, then clicks each tool and explorer item that frmMain shows: "key: ok" or why not.</summary>
+    Private Function OpenEveryScreen() As List(Of String)
         Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
         AddHandler Application.ThreadException, Sub(s, e) errors.Add(e.Exception.ToString())
         Dim closer As New Windows.Forms.Timer With {.Interval = 150}
@@ -91,10 +91,9 @@ Public Class DesktopTests
         Dim results As New List(Of String)
         Dim main As frmMain = Nothing
         Dim bar = Function() DirectCast(Member(main, "uExplorerBar"), UltraExplorerBar)
-        Dim mains As New List(Of frmMain)
         Dim ensureMain = Sub()
                              If main IsNot Nothing AndAlso Not main.IsDisposed Then Return
-                             main = New frmMain : ModMain.fr_Main = main : mains.Add(main)
+                             main = New frmMain : ModMain.fr_Main = main
                              main.Show() : Application.DoEvents()
                          End Sub
         ensureMain()
@@ -117,20 +116,13 @@ Public Class DesktopTests
                                                                                      Return True
                                                                                  End Function))
         Next
-        For Each c In clicks.Where(Function(x) only Is Nothing OrElse only.Contains(x.Key)).OrderBy(Function(x) Array.IndexOf(Last, x.Key.Split(" "c)(1)))
+        For Each c In clicks.OrderBy(Function(x) Array.IndexOf(Last, x.Key.Split(" "c)(1)))
             Console.WriteLine(c.Key)
             Dim r = Open(main, ensureMain, c.Value)
             If main.IsDisposed Then r = Open(main, ensureMain, c.Value) ' the licence timer closed the window meanwhile (about 3 minutes after it opened)
             results.Add(c.Key & ": " & r)
         Next
         main.Close() : Application.DoEvents()
-        ' The one-second loops of every main window the test opened (the licence timer closes one after about 3 minutes) end before the test domain unloads.
-        For Each m In mains
-            For Each flag In {"fRunPurchaseOrder", "fRunDownloadMCCQ"}
-                GetType(frmMain).GetField(flag, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(m, False)
-            Next
-        Next
-        Thread.Sleep(1500)
         closer.Stop()
         Environment.CurrentDirectory = cwd
         Return results
