@@ -1,8 +1,9 @@
 Imports TorbeVia.BLL
 Imports TorbeVia.Model
 ''' <summary>
-''' Adds or edits an employee (Ls_Employees): code, name, address, phone, e-mail, note; the other
-''' columns of an edited employee are kept as they are.
+''' Adds or edits an employee (Ls_Employees): code, name, address, phone, e-mail, note, base salary
+''' and working days (payroll pays a day's share when the days are set, else the whole salary); the
+''' other columns of an edited employee are kept as they are.
 ''' </summary>
 Public Class FrmNewEmployee
     Inherits FrmNewItemBase
@@ -20,6 +21,9 @@ Public Class FrmNewEmployee
         AddField("Điện thoại", "s_Phone1")
         AddField("Email", "s_Email")
         AddField("Ghi chú", "s_Note")
+        AddField("Lương cơ bản", "m_BasicSalary").Text = "0"
+        AddField("Số ngày công", "i_NofDay").Text = "0"
+        Me.ClientSize = New System.Drawing.Size(460, 320)
     End Sub
     Private Sub b__errorRaise(ByVal messege As String) Handles b._errorRaise
         ShowMsg(messege, m_MsgCaption)
@@ -36,6 +40,8 @@ Public Class FrmNewEmployee
         For Each k As String In New String() {"s_Employee_ID", "s_Name", "s_Address", "s_Phone1", "s_Email", "s_Note"}
             Fld(k) = CStr(GetType(MLS_Employees).GetProperty(k).GetValue(m, Nothing))
         Next
+        Fld("m_BasicSalary") = m.m_BasicSalary.ToString
+        Fld("i_NofDay") = m.i_NofDay.ToString
     End Sub
 
     Protected Overrides Function SaveItem() As String
@@ -45,9 +51,15 @@ Public Class FrmNewEmployee
             ShowMsg("Mã nhân viên đã tồn tại!", m_MsgCaption)
             Return ""
         End If
+        If Not IsNumeric(Fld("m_BasicSalary")) OrElse Not IsNumeric(Fld("i_NofDay")) Then
+            ShowMsg("Lương cơ bản hoặc số ngày công không hợp lệ!", m_MsgCaption)
+            Return ""
+        End If
         For Each k As String In New String() {"s_Employee_ID", "s_Name", "s_Address", "s_Phone1", "s_Email", "s_Note"}
             GetType(MLS_Employees).GetProperty(k).SetValue(m, Fld(k), Nothing)
         Next
+        m.m_BasicSalary = CDec(Fld("m_BasicSalary"))
+        m.i_NofDay = CInt(Fld("i_NofDay"))
         m.s_ID = sID
         If sID = "" Then
             m.b_IsActive = True

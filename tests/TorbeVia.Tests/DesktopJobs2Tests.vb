@@ -1,0 +1,99 @@
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+Imports TorbeVia.BLL
+Imports TorbeVia.Desktop
+Imports TorbeVia.Model
+
+' Everyday desktop jobs of issue 18 (points 5-8), each through its screen after admin's login.
+<Collection("SqlServer")>
+Public Class DesktopJobs2Tests
+    Inherits DbTestBase
+
+    ' Text of each message box and name of each other dialog the closer closed; the answer it gives prompts.
+    Private ReadOnly dialogs As New List(Of String)
+    Private answer As DialogResult = DialogResult.No
+
+    Public Sub New(ByVal fx As SqlServerFixture)
+        MyBase.New(fx)
+    End Sub
+
+    ' Point 5: the base salary and working days entered on the employee form are what payroll pays.
+    <Fact>
+    Public Sub Employee_SalaryEnteredOnTheFormComesOutOfPayroll()
+        OnUiThread(Function()
+                       Dim f As New FrmNewEmployee
+                       f.Show()
+                       Fill(f, "txts_Employee_ID", "D2-NV5") : Fill(f, "txts_Name", "Phan Lương")
+                       Fill(f, "txtm_BasicSalary", "2600000") : Fill(f, "txti_NofDay", "26")
+                       Click(f, "btnSave")
+                       Return f.IsDisposed
+                   End Function)
+        Dim emp = New BEmployees().getCode("D2-NV5")
+        Assert.True(emp <> "", String.Join(" | ", dialogs))
+        Dim month = #2036-06-10#
+        Assert.True(New TorbeVia.DAL.DAL_Shift().UPDATE(New MShift With {.s_ID = "", .s_Name = "Ca D2", .b_Valid = True}), LastError())
+        Dim s As New B_Salary
+        Assert.True(s.KhoiTao(month), LastError())
+        Dim w = s.getInfoWorkers(month)
+        w.Select("Employee_ID='D2-NV5'").First()("D1") = "C"
+        Assert.True(s.UPDATEWORKER(w), LastError())
+        Assert.True(s.UPDATESALARY(month), LastError())
+        Dim row = s.getInfoSalary(month).Select("s_Employee_ID='" & emp & "'").Single()
+        Assert.Equal({1.0, 100000.0}, {CDbl(row("n_Shift")), CDbl(row("m_Salary"))})
+    End Sub
+
+    Private Shared Sub Fill(ByVal f As Control, ByVal name As String, ByVal text As String)
+        f.Controls.Find(name, True)(0).Text = text
+    End Sub
+    Private Shared Sub Click(ByVal f As Control, ByVal name As String)
+        DirectCast(f.Controls.Find(name, True)(0), IButtonControl).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Runs f on an STA thread after admin's login, with the closer answering prompts (answer) and closing dialogs.</summary>
+    Private Function OnUiThread(Of T)(ByVal f As Func(Of T)) As T
+        Dim result As T, ex As Exception = Nothing
+        Dim th As New Thread(Sub()
+                                 Dim closer As New Windows.Forms.Timer With {.Interval = 150}
+                                 AddHandler closer.Tick, AddressOf CloseDialogs
+                                 closer.Start()
+                                 Dim cwd = Environment.CurrentDirectory
+                                 Try
+                                     Environment.CurrentDirectory = Fx.DataFolder
+                                     ModMain.LoadKeyInfo()
+                                     Assert.True(ModMain.LoadConnection())
+                                     Dim login As New FrmLogin
+                                     login.Show()
+                                     Click(login, "btnAccept")
+                                     Assert.True(ModMain.m_FLogin, "login: " & String.Join(" | ", dialogs))
+                                     result = f()
+                                 Catch e As Exception
+                                     ex = e
+                                 Finally
+                                     closer.Stop()
+                                     Environment.CurrentDirectory = cwd
+                                 End Try
+                             End Sub)
+        th.SetApartmentState(ApartmentState.STA)
+        th.IsBackground = True
+        th.Start()
+        If Not th.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("a screen stayed open modally: " & String.Join(" | ", dialogs))
+        If ex IsNot Nothing Then Throw New Exception(ex.Message & " | " & String.Join(" | ", dialogs), ex)
+        Return result
+    End Function
+
+    ' The closer: each modal form is noted and closed from the message loop; a message box gets the answer.
+    Private ReadOnly closing As New HashSet(Of Form)
+    Private Sub CloseDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+            If Not closing.Add(f) Then Continue For
+            Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            dialogs.Add(If(text IsNot Nothing, "message " & CStr(text.GetValue(f)), f.GetType().Name))
+            Dim form = f
+            f.BeginInvoke(Sub()
+                              If form.GetType().Name = "MessageBoxForm" Then form.DialogResult = answer Else form.Close()
+                          End Sub)
+        Next
+    End Sub
+End Class
