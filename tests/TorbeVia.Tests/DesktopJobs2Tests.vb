@@ -43,6 +43,30 @@ Public Class DesktopJobs2Tests
         Assert.Equal({1.0, 100000.0}, {CDbl(row("n_Shift")), CDbl(row("m_Salary"))})
     End Sub
 
+    ' Point 6: the backup to the proposed path (the program folder's Backup) writes its file; a refused
+    ' backup shows the server's reason.
+    <Fact>
+    Public Sub Backup_ToTheProposedPathWritesItsFile()
+        Dim folder = Path.Combine(Application.StartupPath, "Backup")
+        If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        Dim file = OnUiThread(Function()
+                                  Dim f As New frmBKData
+                                  f.Show()
+                                  Dim box = f.Controls.Find("txtFile", True)(0)
+                                  Dim proposed = box.Text
+                                  box.Text = Path.Combine(Fx.DataFolder, "none", "x.bak")
+                                  Click(f, "btnSave")
+                                  box.Text = proposed
+                                  Click(f, "btnSave")
+                                  Return proposed
+                              End Function)
+        Assert.StartsWith(folder, file)
+        Assert.True(IO.File.Exists(file), String.Join(" | ", dialogs))
+        Directory.Delete(folder, True) ' the test host's folder
+        Assert.Equal(3, dialogs.Count) ' the server's reason, the failure, then the success
+        Assert.DoesNotContain("Sao lưu", dialogs(0))
+    End Sub
+
     Private Shared Sub Fill(ByVal f As Control, ByVal name As String, ByVal text As String)
         f.Controls.Find(name, True)(0).Text = text
     End Sub
