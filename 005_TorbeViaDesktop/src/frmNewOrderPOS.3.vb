@@ -354,6 +354,8 @@ Partial Public Class frmNewOrderPOS
 		Dim NumberID() As String = clsp.getNumberID(BPublic.TypeNumber.BanLe, mTemp.dt_OrderDate)
 		m.s_Order_ID = NumberID(0) & "-" & NumberID(1)
 		If b.UpdateTmp(m) Then
+			' A held ticket reopened at the counter is replaced by the one just held, as SAVE does.
+			If mTemp.isTemp Then b.removeOrderTempById(idPhieuTam)
 			sttPhieuTam = m.i_IDSort + 1
 			strSelect = m.s_ID
 			Return True

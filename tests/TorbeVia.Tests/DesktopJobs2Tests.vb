@@ -13,6 +13,7 @@ Public Class DesktopJobs2Tests
     ' Text of each message box and name of each other dialog the closer closed; the answer it gives prompts.
     Private ReadOnly dialogs As New List(Of String)
     Private answer As DialogResult = DialogResult.No
+    Private pay As Boolean ' the payment dialog is paid in full rather than closed
 
     Public Sub New(ByVal fx As SqlServerFixture)
         MyBase.New(fx)
@@ -67,6 +68,28 @@ Public Class DesktopJobs2Tests
         Assert.DoesNotContain("Sao lưu", dialogs(0))
     End Sub
 
+    ' Point 8: a held ticket reopened at the counter (btnOrderTempList) and held again replaces the
+    ' held one instead of adding a second ticket of the same number.
+    <Fact>
+    Public Sub PosHeldTicket_ReopenedAndHeldAgainIsKeptOnce()
+        NewProduct("D2-SP8", "Cái")
+        Dim held = Function() Scalar("Select count(*) from Ls_Orders o where exists (select 1 from PR_OrderDetails d join LS_Products p on d.s_Product_ID=p.s_ID where d.s_OrderID=o.s_ID and p.s_Product_ID='D2-SP8')")
+        Dim n = OnUiThread(Function()
+                               Dim f As New frmNewOrderPOS
+                               f.Show()
+                               Dim bar = f.Controls.Find("txtBarcode", True)(0)
+                               bar.Text = "D2-SP8"
+                               GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, {New KeyEventArgs(Keys.Enter)})
+                               Click(f, "btnSaveTemp")
+                               ' btnOrderTempList loads the ticket chosen in frmOrderTmp (held tickets are the rows of Ls_Orders).
+                               f.loadEdit(CStr(Scalar("Select top 1 s_ID from Ls_Orders order by i_IDSort desc")), True)
+                               Click(f, "btnSaveTemp")
+                               f.Close()
+                               Return CInt(held())
+                           End Function)
+        Assert.Equal(1, n)
+    End Sub
+
     Private Shared Sub Fill(ByVal f As Control, ByVal name As String, ByVal text As String)
         f.Controls.Find(name, True)(0).Text = text
     End Sub
@@ -116,7 +139,13 @@ Public Class DesktopJobs2Tests
             dialogs.Add(If(text IsNot Nothing, "message " & CStr(text.GetValue(f)), f.GetType().Name))
             Dim form = f
             f.BeginInvoke(Sub()
-                              If form.GetType().Name = "MessageBoxForm" Then form.DialogResult = answer Else form.Close()
+                              If form.GetType().Name = "MessageBoxForm" Then
+                                  form.DialogResult = answer
+                              ElseIf pay AndAlso TypeOf form Is frmPayment Then
+                                  Click(form, "btnSave")
+                              Else
+                                  form.Close()
+                              End If
                           End Sub)
         Next
     End Sub
