@@ -211,3 +211,29 @@ BEGIN
   SELECT @n = COUNT(*) FROM V_DebtCommission
 END
 GO
+-- DALLS_HisOrders.vb (frmKetso, tool btnKetso): the period-end carry-forward that frmDebt ("Công nợ - hàng tồn
+-- sau kết sổ") shows. The last closing's copies give way to the orders and imports still owed (what receipts and
+-- payments left unpaid), the imports whose goods are still in stock and the stock per store, each copied with
+-- its lines into the His_ table of its shape.
+CREATE PROCEDURE sp_Ketso
+AS
+BEGIN
+  DELETE FROM His_OrderDetails
+  DELETE FROM His_Orders
+  DELETE FROM His_ImportDetail
+  DELETE FROM His_Imports
+  DELETE FROM His_InstockImportDetail
+  DELETE FROM His_InstockImports
+  DELETE FROM His_StoreProductInstock
+  INSERT INTO His_Orders ([i_IDSort], [s_ID], [b_Col1], [b_Delivery], [b_isCash], [b_isCashAll], [b_isCashPart], [b_isCashPrepay], [b_isDept], [b_isDiscount], [b_isDiscountProduct], [dt_Create], [dt_Edit], [dt_OrderDate], [f_Commission], [f_Discount], [f_Per], [f_VAT], [i_ItemID], [i_TermID], [m_Cash], [m_Commission], [m_Exchange], [m_MoneyBack], [m_Ordertotal], [m_OrderTotalDiscount], [m_Per], [m_ValueGift], [m_VAT], [s_Address], [s_Char], [s_Col1], [s_Col2], [s_Col3], [s_Col4], [s_Col5], [s_Company], [s_ContactID], [s_Creator], [s_DeliverableAddresss], [s_Editor], [s_EmployeeID], [s_FullOrderDate], [s_GroupProduct], [s_IDFromHQ], [s_Invoice], [s_Note], [s_NumberDownload], [s_ObjectID], [s_Order_ID], [s_PayabbleAddress], [s_Phone1], [s_PurchaseID], [s_Quote_ID], [s_SymbolInvoice], [s_Word], [Address], [b1], [b2], [b3], [Bank_ID], [CardNo], [CardNumber], [Cash], [Company], [Diem], [Machinhanh], [MaThe], [MST], [NationID], [ObjectName], [ObjIDVAT], [s1], [s2], [s3], [ScandCard], [Transfer], [v1], [v2], [v3], [v4], [v5])
+  SELECT [i_IDSort], [s_ID], [b_Col1], [b_Delivery], [b_isCash], [b_isCashAll], [b_isCashPart], [b_isCashPrepay], [b_isDept], [b_isDiscount], [b_isDiscountProduct], [dt_Create], [dt_Edit], [dt_OrderDate], [f_Commission], [f_Discount], [f_Per], [f_VAT], [i_ItemID], [i_TermID], [m_Cash], [m_Commission], [m_Exchange], [m_MoneyBack], [m_Ordertotal], [m_OrderTotalDiscount], [m_Per], [m_ValueGift], [m_VAT], [s_Address], [s_Char], [s_Col1], [s_Col2], [s_Col3], [s_Col4], [s_Col5], [s_Company], [s_ContactID], [s_Creator], [s_DeliverableAddresss], [s_Editor], [s_EmployeeID], [s_FullOrderDate], [s_GroupProduct], [s_IDFromHQ], [s_Invoice], [s_Note], [s_NumberDownload], [s_ObjectID], [s_Order_ID], [s_PayabbleAddress], [s_Phone1], [s_PurchaseID], [s_Quote_ID], [s_SymbolInvoice], [s_Word], [Address], [b1], [b2], [b3], [Bank_ID], [CardNo], [CardNumber], [Cash], [Company], [Diem], [Machinhanh], [MaThe], [MST], [NationID], [ObjectName], [ObjIDVAT], [s1], [s2], [s3], [ScandCard], [Transfer], [v1], [v2], [v3], [v4], [v5]
+  FROM V_FullOrder WHERE s_ID IN (SELECT NumberID FROM V_NumberIncomeNew WHERE TotalNew > 0)
+  INSERT INTO His_OrderDetails SELECT d.* FROM V_FullOrderDetails d WHERE d.s_OrderID IN (SELECT s_ID FROM His_Orders)
+  INSERT INTO His_Imports SELECT i.* FROM LS_Imports i WHERE i.s_ID IN (SELECT NumberID FROM V_NumberOutcomeNew WHERE TotalNew > 0)
+  INSERT INTO His_ImportDetail SELECT d.* FROM PR_ImportDetail d WHERE d.s_Import_ID IN (SELECT s_ID FROM His_Imports)
+  INSERT INTO His_InstockImports SELECT i.* FROM LS_Imports i WHERE EXISTS (SELECT 1 FROM PR_ImportDetail d
+    JOIN PR_Product_Store s ON s.s_Product_ID = d.s_Product_ID AND s.s_Store_ID = d.s_Store_ID WHERE d.s_Import_ID = i.s_ID AND s.f_CurInstock > 0)
+  INSERT INTO His_InstockImportDetail SELECT d.* FROM PR_ImportDetail d WHERE d.s_Import_ID IN (SELECT s_ID FROM His_InstockImports)
+  INSERT INTO His_StoreProductInstock SELECT s.* FROM PR_Product_Store s WHERE s.f_CurInstock <> 0
+END
+GO

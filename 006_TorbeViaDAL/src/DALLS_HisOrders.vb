@@ -26,6 +26,10 @@ Public Class DALLS_HisOrders
         ds.Tables(6).TableName = "His_StoreProductInstock"
         Return ds
     End Function
+    ''' <summary>Kết sổ: the His_ tables take the documents still owed or holding goods and the stock now (sp_Ketso).</summary>
+    Public Function Ketso() As Boolean
+        Return execSQL("Exec sp_Ketso")
+    End Function
     Public Function GetList(ByVal s_OrderID As String) As DataTable
         Dim SQL As String = "select * from His_OrderDetails where s_OrderID=@s_OrderID"
         ' A Nothing ID becomes an empty string, matching only rows with an empty s_OrderID.

@@ -10,4 +10,7 @@ Public Class B_HisOrder
     Public Function GetList() As DataSet
       Return cls.GetList()
     End Function
+    Public Function Ketso() As Boolean
+      Return cls.Ketso()
+    End Function
 End Class

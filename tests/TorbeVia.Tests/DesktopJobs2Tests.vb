@@ -68,6 +68,30 @@ Public Class DesktopJobs2Tests
         Assert.DoesNotContain("Sao lưu", dialogs(0))
     End Sub
 
+    ' Point 7: Kết sổ carries forward what the program made: the order and the import still owed, the
+    ' import whose goods are in stock, and the stock left.
+    <Fact>
+    Public Sub Ketso_CarriesForwardTheDebtsAndStockTheProgramMade()
+        Dim store = NewStore("D2-K7"), prod = NewProduct("D2-SP7", "Cái")
+        Dim imp As New MLs_Imports With {.s_Import_ID = "1-NKD27", .s_Object_ID = NewObject("D2-NCC7"), .m_ImportTotal = 50000D, .dt_ImportDate = Now}
+        imp.ArrProduct.Add(New MPR_ImportDetail With {.s_Product_ID = prod, .s_Store_ID = store, .f_Quantity = 5, .s_Unit = "Cái", .f_Convert = 1, .m_Price = 10000D})
+        Assert.True(New BImports().UPDATEDB(imp), LastError())
+        Dim o As New MLS_Order With {.TypeOrder = 4, .s_ObjectID = NewObject("D2-KH7"), .Store_ID = store, .m_Ordertotal = 24000D, .dt_OrderDate = Now}
+        o.arrDetail.Add(New MPR_OrderDetail With {.s_Product_ID = prod, .f_Quantity = 2, .m_Price = 12000D, .s_Store_ID = store, .s_Unit = "Cái", .f_Convert = 1})
+        Assert.True(New BOrder().UPDATEDB(o), LastError())
+        answer = DialogResult.Yes
+        Dim shown = OnUiThread(Function()
+                                   Dim f As New frmKetso
+                                   f.Show()
+                                   Dim rows = Function(grid As String, filter As String) DirectCast(DirectCast(f.Controls.Find(grid, True)(0), Infragistics.Win.UltraWinGrid.UltraGrid).DataSource, DataTable).Select(filter).Length
+                                   Dim r = {rows("GridOrders", "s_ID='" & o.s_ID & "'"), rows("GridImports", "s_ID='" & imp.s_ID & "'"),
+                                            rows("GridImportAlso", "s_ID='" & imp.s_ID & "'"), rows("Ton", "s_Product_ID='" & prod & "' and f_CurInstock=3")}
+                                   f.Close()
+                                   Return r
+                               End Function)
+        Assert.Equal({1, 1, 1, 1}, shown)
+    End Sub
+
     ' Point 8: a held ticket reopened at the counter (btnOrderTempList) and held again replaces the
     ' held one instead of adding a second ticket of the same number.
     <Fact>
