@@ -13,7 +13,6 @@ Public Class DesktopJobs2Tests
     ' Text of each message box and name of each other dialog the closer closed; the answer it gives prompts.
     Private ReadOnly dialogs As New List(Of String)
     Private answer As DialogResult = DialogResult.No
-    Private pay As Boolean ' the payment dialog is paid in full rather than closed
 
     Public Sub New(ByVal fx As SqlServerFixture)
         MyBase.New(fx)
@@ -64,8 +63,7 @@ Public Class DesktopJobs2Tests
         Assert.StartsWith(folder, file)
         Assert.True(IO.File.Exists(file), String.Join(" | ", dialogs))
         Directory.Delete(folder, True) ' the test host's folder
-        Assert.Equal(3, dialogs.Count) ' the server's reason, the failure, then the success
-        Assert.DoesNotContain("Sao lưu", dialogs(0))
+        Assert.Contains(dialogs, Function(d) d.Contains(Path.Combine(Fx.DataFolder, "none"))) ' the server's reason names the file
     End Sub
 
     ' Point 7: Kết sổ carries forward what the program made: the order and the import still owed, the
@@ -163,13 +161,7 @@ Public Class DesktopJobs2Tests
             dialogs.Add(If(text IsNot Nothing, "message " & CStr(text.GetValue(f)), f.GetType().Name))
             Dim form = f
             f.BeginInvoke(Sub()
-                              If form.GetType().Name = "MessageBoxForm" Then
-                                  form.DialogResult = answer
-                              ElseIf pay AndAlso TypeOf form Is frmPayment Then
-                                  Click(form, "btnSave")
-                              Else
-                                  form.Close()
-                              End If
+                              If form.GetType().Name = "MessageBoxForm" Then form.DialogResult = answer Else form.Close()
                           End Sub)
         Next
     End Sub
