@@ -4,7 +4,7 @@
 CREATE TABLE [LS_Banks] (
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
   [i_Currency] nvarchar(50),
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [m_Balance] money DEFAULT 0,
   [m_Begin] money DEFAULT 0,
   [s_Address] nvarchar(max),
@@ -15,9 +15,8 @@ CREATE TABLE [LS_Banks] (
 GO
 
 CREATE TABLE [LS_BranchProduct] (
-  [i_Identity] int IDENTITY(1,1) NOT NULL,
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_BranchProduct_ID] nvarchar(50),
   [s_Name] nvarchar(255),
   [s_Note] nvarchar(max)
@@ -47,7 +46,7 @@ CREATE TABLE [LS_Contacts] (
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
   [i_ContactType_ID] int DEFAULT 0,
   [i_Department_ID] int DEFAULT 0,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [i_Position_ID] int DEFAULT 0,
   [s_Address] nvarchar(max),
   [s_Contact_ID] nvarchar(50),
@@ -111,7 +110,7 @@ CREATE TABLE [LS_Discount] (
   [b_Valid] bit DEFAULT 0,
   [d_FromDate] datetime,
   [d_ToDate] datetime,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_Name] nvarchar(255),
   [s_Note] nvarchar(max)
 )
@@ -122,7 +121,7 @@ CREATE TABLE [LS_Discount_Product] (
   [b_Valid] bit DEFAULT 0,
   [d_FromDate] datetime,
   [d_ToDate] datetime,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_Name] nvarchar(255),
   [s_Note] nvarchar(max),
   [isSale] bit DEFAULT 0
@@ -134,7 +133,7 @@ CREATE TABLE [LS_Discount_ProductSub] (
   [b_Valid] bit DEFAULT 0,
   [d_FromDate] datetime,
   [d_ToDate] datetime,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_Name] nvarchar(255),
   [s_Note] nvarchar(max),
   [s_ObjectID] nvarchar(50)
@@ -146,7 +145,7 @@ CREATE TABLE [LS_DiscountSub] (
   [b_Valid] bit DEFAULT 0,
   [d_FromDate] datetime,
   [d_ToDate] datetime,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_Name] nvarchar(255),
   [s_Note] nvarchar(max),
   [s_ObjectID] nvarchar(50)
@@ -290,9 +289,8 @@ CREATE TABLE [LS_Nationalities] (
 GO
 
 CREATE TABLE [LS_ObjectGroups] (
-  [i_Identity] int IDENTITY(1,1) NOT NULL,
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_Name] nvarchar(255),
   [s_Note] nvarchar(max),
   [s_ObjectGroup_ID] nvarchar(50),
@@ -301,7 +299,6 @@ CREATE TABLE [LS_ObjectGroups] (
 GO
 
 CREATE TABLE [Ls_Objects] (
-  [i_Identity] int IDENTITY(1,1) NOT NULL,
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
   [b_Customer] bit DEFAULT 0,
   [b_isSend] bit DEFAULT 0,
@@ -312,7 +309,7 @@ CREATE TABLE [Ls_Objects] (
   [dt_LastUpdate] datetime,
   [f_Discount] float DEFAULT 0,
   [f_DiscountProduct] float DEFAULT 0,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [i_Payment] int DEFAULT 0,
   [m_CurIncome] money DEFAULT 0,
   [m_CurOutcome] money DEFAULT 0,
@@ -429,10 +426,9 @@ CREATE TABLE [Ls_PriceLevel] (
 GO
 
 CREATE TABLE [LS_ProductGroups] (
-  [i_Identity] int IDENTITY(1,1) NOT NULL,
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
   [i_FormatCur] int DEFAULT 0,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_BranchID] nvarchar(50),
   [s_Name] nvarchar(255),
   [s_Note] nvarchar(max),
@@ -442,7 +438,6 @@ CREATE TABLE [LS_ProductGroups] (
 GO
 
 CREATE TABLE [Ls_Products] (
-  [i_Identity] int IDENTITY(1,1) NOT NULL,
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
   [b_isEndProduct] bit DEFAULT 0,
   [b_IsMaterial] bit DEFAULT 0,
@@ -465,7 +460,7 @@ CREATE TABLE [Ls_Products] (
   [f_TemplNum] float DEFAULT 0,
   [f_UnitPrice] float DEFAULT 0,
   [i_nOrverDate] int DEFAULT 0,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [m_UnitPrice] money DEFAULT 0,
   [m_UnitPurchase] money DEFAULT 0,
   [s_Color] nvarchar(255),
@@ -507,7 +502,7 @@ GO
 
 CREATE TABLE [Ls_Quatang] (
   [ID] int DEFAULT 0,
-  [KH] bit DEFAULT 0,
+  [KH] float DEFAULT 0,
   [Name] nvarchar(255),
   [Note] nvarchar(max),
   [NV] bit DEFAULT 0
@@ -530,9 +525,8 @@ CREATE TABLE [Ls_Shift] (
 GO
 
 CREATE TABLE [Ls_Stores] (
-  [i_Identity] int IDENTITY(1,1) NOT NULL,
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_Address] nvarchar(max),
   [s_Name] nvarchar(255),
   [s_Note] nvarchar(max),
@@ -594,7 +588,7 @@ CREATE TABLE [PR_Discount_ProductDetail] (
   [b_Norms] bit DEFAULT 0,
   [f_PromotionalQuantity] float DEFAULT 0,
   [f_Quantity] float DEFAULT 0,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_Discount_ID] nvarchar(50),
   [s_Note] nvarchar(max),
   [s_Product_ID] nvarchar(50)
@@ -604,7 +598,7 @@ GO
 CREATE TABLE [PR_Discount_ProductDetail_Enclose] (
   [s_ID] nvarchar(50) NOT NULL DEFAULT NEWID() PRIMARY KEY,
   [f_EncloseQuantity] float DEFAULT 0,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_DiscountDetail_ID] nvarchar(50),
   [s_EncloseProduct_ID] nvarchar(50),
   [s_Note] nvarchar(max),
@@ -627,7 +621,7 @@ CREATE TABLE [PR_Discount_ProductDetail_Level] (
   [s_ID] nvarchar(50) NOT NULL DEFAULT NEWID() PRIMARY KEY,
   [f_Percentage] float DEFAULT 0,
   [f_PromotionalQuantity] float DEFAULT 0,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [m_Discount] money DEFAULT 0,
   [m_MinRevenue] money DEFAULT 0,
   [s_DiscountDetail_ID] nvarchar(50),
@@ -639,7 +633,7 @@ CREATE TABLE [PR_Discount_ProductDetail_LevelSub] (
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
   [f_Percentage] float DEFAULT 0,
   [f_PromotionalQuantity] float DEFAULT 0,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [m_Discount] money DEFAULT 0,
   [m_MinRevenue] money DEFAULT 0,
   [s_DiscountDetail_ID] nvarchar(50),
@@ -652,7 +646,7 @@ CREATE TABLE [PR_Discount_ProductDetailSub] (
   [b_Norms] bit DEFAULT 0,
   [f_PromotionalQuantity] float DEFAULT 0,
   [f_Quantity] float DEFAULT 0,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_Discount_ID] nvarchar(50),
   [s_Note] nvarchar(max),
   [s_Product_ID] nvarchar(50)
@@ -662,7 +656,7 @@ GO
 CREATE TABLE [PR_DiscountDetail] (
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
   [f_Percentage] float DEFAULT 0,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [m_Discount] money DEFAULT 0,
   [m_MinRevenue] money DEFAULT 0,
   [s_Discount_ID] nvarchar(50),
@@ -673,7 +667,7 @@ GO
 CREATE TABLE [PR_DiscountDetail_Enclose] (
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
   [f_Quantity] float DEFAULT 0,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [m_MinRevenue] money DEFAULT 0,
   [s_DiscountDetail_ID] nvarchar(50),
   [s_Note] nvarchar(max),
@@ -694,7 +688,7 @@ GO
 CREATE TABLE [PR_DiscountDetailSub] (
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
   [f_Percentage] float DEFAULT 0,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [m_Discount] money DEFAULT 0,
   [m_MinRevenue] money DEFAULT 0,
   [s_Discount_ID] nvarchar(50),
@@ -743,7 +737,7 @@ CREATE TABLE [PR_Employee_Discount] (
   [b_Valid] bit DEFAULT 0,
   [d_FromDate] datetime,
   [d_ToDate] datetime,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_Employee_ID] nvarchar(50),
   [s_Name] nvarchar(255),
   [s_Note] nvarchar(max)
@@ -754,7 +748,7 @@ CREATE TABLE [PR_Employee_DiscountDetail] (
   [s_ID] nvarchar(50) NOT NULL PRIMARY KEY,
   [f_Percentage] float DEFAULT 0,
   [f_Quantity] float DEFAULT 0,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_Discount_ID] nvarchar(50),
   [s_Note] nvarchar(max),
   [s_Product_ID] nvarchar(50)
@@ -815,7 +809,7 @@ GO
 
 CREATE TABLE [PR_Object_Contact] (
   [s_ID] nvarchar(50) NOT NULL DEFAULT NEWID() PRIMARY KEY,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_Contact_ID] nvarchar(50),
   [s_Note] nvarchar(max),
   [s_Object_ID] nvarchar(50)
@@ -827,7 +821,7 @@ CREATE TABLE [PR_Object_Discount] (
   [b_Valid] bit DEFAULT 0,
   [dt_FromDate] datetime,
   [dt_ToDate] datetime,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_Name] nvarchar(255),
   [s_Note] nvarchar(max),
   [s_Object_ID] nvarchar(50)
@@ -837,7 +831,7 @@ GO
 CREATE TABLE [PR_Object_DiscountDetail] (
   [s_ID] nvarchar(50) NOT NULL DEFAULT NEWID() PRIMARY KEY,
   [f_Percentage] float DEFAULT 0,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [m_MaxREvenue] money DEFAULT 0,
   [m_MinREvenue] money DEFAULT 0,
   [s_Discount_ID] nvarchar(50),
@@ -952,7 +946,7 @@ GO
 CREATE TABLE [PR_Product_UnitPrices] (
   [s_ID] nvarchar(50) NOT NULL DEFAULT NEWID() PRIMARY KEY,
   [f_PriceImport] float DEFAULT 0,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [m_Price] money DEFAULT 0,
   [s_Note] nvarchar(max),
   [s_Product_ID] nvarchar(50)
@@ -966,7 +960,7 @@ CREATE TABLE [PR_Product_Units] (
   [b_DefaultOrders] bit DEFAULT 0,
   [f_ConvertedQuantity] float DEFAULT 0,
   [f_ConvertedQuantity_] float DEFAULT 0,
-  [i_Ordinal] int DEFAULT 0,
+  [i_Ordinal] int IDENTITY(1,1) NOT NULL,
   [s_Note] nvarchar(max),
   [s_Product_ID] nvarchar(50),
   [s_Unit] nvarchar(255),

@@ -1,12 +1,12 @@
 -- First rows of a new installation: the admin user (UID admin, password 1 stored as ClsUti.Encrypt("1")),
 -- the version row and configuration row read at login, the system currency, the admin's rights,
--- document numbering and the order partition behind V_FullOrder. No licence rows, no keys.
+-- document numbering, the order partition behind V_FullOrder, the My Desk entries and the web layouts. No licence rows, no keys.
 
 INSERT INTO LS_User (s_UID, s_PWD, s_Name, b_isAdmin, b_Valid, dt_CreateDate, s_Note, i_IDSort, Machinhanh) VALUES (N'admin', N'06-D4-96-32-C9-DC-9B-CB-62-AE-AE-F9-96-12-BA-6B', N'Administrator', 1, 1, GETDATE(), N'', 1, 0)
 GO
 INSERT INTO tblVersion (i_Version, s_Version_Name) VALUES (1, N'')
 GO
-INSERT INTO tblConfig (i_ID, s_CompanyName, s_SysCur, i_FormatCur, i_FormatNum, i_Countprint, i_QtyPrint, ShowIncomeOnOrder, s_Version_Data) VALUES (1, N'', N'VND', 0, 2, 1, 1, 1, N'')
+INSERT INTO tblConfig (i_ID, s_CompanyName, s_SysCur, i_FormatCur, i_FormatNum, i_Countprint, i_QtyPrint, ShowIncomeOnOrder, s_Version_Data, i_NumColExchange) VALUES (1, N'', N'VND', 0, 2, 1, 1, 1, N'', 2)
 GO
 -- The books frmCloseBook locks, one per document type (BPublic.TypeNumber) the screens check.
 INSERT INTO LS_CloseBook (ID, Name, valid, toDate, Note) VALUES (N'0', N'Nhập hàng', 0, NULL, N'')
@@ -282,4 +282,44 @@ INSERT INTO tblFormatCurr (xtype, Note, Price, TotalRow, Total) VALUES (N'Sale',
 INSERT INTO tblFormatCurr (xtype, Note, Price, TotalRow, Total) VALUES (N'Buy', N'Mua hàng', 0, 0, 0)
 INSERT INTO tblFormatCurr (xtype, Note, Price, TotalRow, Total) VALUES (N'Income', N'Thu tiền', 0, 0, 0)
 INSERT INTO tblFormatCurr (xtype, Note, Price, TotalRow, Total) VALUES (N'Outcome', N'Chi tiền', 0, 0, 0)
+GO
+-- The My Desk entries (frmMyDeskConfig, frmMain.ShowMyDesk): three headings (Uplevel 0, separators) and under
+-- them the explorer items the main window opens by s_Key (1 new documents, 2 lists, 3 reports); s_ModuleID the
+-- start page that can list them.
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (1, N'SepMyDeskNew', N'Thêm mới', 0, 1, N'Home')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (2, N'SepMyDeskList', N'Danh sách', 0, 2, N'Home')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (3, N'SepMyDeskReport', N'Báo cáo', 0, 3, N'Home')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (4, N'NewObject', N'Khách hàng mới', 1, 1, N'DM')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (5, N'NewProduct', N'Hàng hóa mới', 1, 2, N'DM')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (6, N'NewImport', N'Phiếu nhập hàng', 1, 3, N'MH')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (7, N'NewQuote', N'Báo giá', 1, 4, N'BH')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (8, N'NewOrder', N'Phiếu bán hàng', 1, 5, N'BH')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (9, N'NewIncome', N'Phiếu thu', 1, 6, N'TT')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (10, N'NewOutcome', N'Phiếu chi', 1, 7, N'TT')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (11, N'Object', N'Khách hàng', 2, 1, N'DM')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (12, N'Product', N'Hàng hóa', 2, 2, N'DM')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (13, N'Import', N'Nhập hàng', 2, 3, N'MH')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (14, N'Order', N'Bán hàng', 2, 4, N'BH')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (15, N'ProductInStock', N'Tồn kho', 2, 5, N'KH')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (16, N'Employee', N'Nhân viên', 2, 6, N'NV')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (17, N'Income', N'Thu tiền', 2, 7, N'TT')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (18, N'User', N'Người dùng', 2, 8, N'HT')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (19, N'bntReportOfOrder', N'Báo cáo bán hàng', 3, 1, N'BC')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (20, N'bntReportOfImport', N'Báo cáo nhập hàng', 3, 2, N'BC')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (21, N'bntReportOfStore', N'Báo cáo kho', 3, 3, N'BC')
+INSERT INTO LS_ConfigMyDesk (s_ID, s_Key, s_Name, Uplevel, i_IDSort, s_ModuleID) VALUES (22, N'bntReportOfIncomeOutcome', N'Báo cáo thu chi', 3, 4, N'BC')
+GO
+-- The web layouts frmFormatwebdisplay edits: the grids of the mobile functions (DALSQL_MOBILE: clients, orders,
+-- items), one row a column of their models.
+INSERT INTO tbCfFormatGrid (s_ID, FunctionKey, GridKey, FieldName, Caption, Format, Position, Size, Visible, Ordinal) VALUES (N'1', N'Client', N'ListClient', N'ClientCode', N'Mã khách', N'String', 0, 80, 1, 1)
+INSERT INTO tbCfFormatGrid (s_ID, FunctionKey, GridKey, FieldName, Caption, Format, Position, Size, Visible, Ordinal) VALUES (N'2', N'Client', N'ListClient', N'FullName', N'Tên khách', N'String', 1, 160, 1, 2)
+INSERT INTO tbCfFormatGrid (s_ID, FunctionKey, GridKey, FieldName, Caption, Format, Position, Size, Visible, Ordinal) VALUES (N'3', N'Client', N'ListClient', N'Phone', N'Điện thoại', N'String', 2, 90, 1, 3)
+INSERT INTO tbCfFormatGrid (s_ID, FunctionKey, GridKey, FieldName, Caption, Format, Position, Size, Visible, Ordinal) VALUES (N'4', N'Client', N'ListClient', N'Address', N'Địa chỉ', N'String', 3, 200, 1, 4)
+INSERT INTO tbCfFormatGrid (s_ID, FunctionKey, GridKey, FieldName, Caption, Format, Position, Size, Visible, Ordinal) VALUES (N'5', N'Order', N'ListOrder', N'Code', N'Số phiếu', N'String', 0, 90, 1, 1)
+INSERT INTO tbCfFormatGrid (s_ID, FunctionKey, GridKey, FieldName, Caption, Format, Position, Size, Visible, Ordinal) VALUES (N'6', N'Order', N'ListOrder', N'CreateDate', N'Ngày', N'DateTime', 1, 90, 1, 2)
+INSERT INTO tbCfFormatGrid (s_ID, FunctionKey, GridKey, FieldName, Caption, Format, Position, Size, Visible, Ordinal) VALUES (N'7', N'Order', N'ListOrder', N'Total', N'Tổng tiền', N'Decimal', 2, 100, 1, 3)
+INSERT INTO tbCfFormatGrid (s_ID, FunctionKey, GridKey, FieldName, Caption, Format, Position, Size, Visible, Ordinal) VALUES (N'8', N'Item', N'ListItem', N'ItemCode', N'Mã hàng', N'String', 0, 80, 1, 1)
+INSERT INTO tbCfFormatGrid (s_ID, FunctionKey, GridKey, FieldName, Caption, Format, Position, Size, Visible, Ordinal) VALUES (N'9', N'Item', N'ListItem', N'ItemName', N'Tên hàng', N'String', 1, 160, 1, 2)
+INSERT INTO tbCfFormatGrid (s_ID, FunctionKey, GridKey, FieldName, Caption, Format, Position, Size, Visible, Ordinal) VALUES (N'10', N'Item', N'ListItem', N'ItemUnit', N'Đơn vị', N'String', 2, 60, 1, 3)
+INSERT INTO tbCfFormatGrid (s_ID, FunctionKey, GridKey, FieldName, Caption, Format, Position, Size, Visible, Ordinal) VALUES (N'11', N'Item', N'ListItem', N'ItemSale', N'Giá bán', N'Decimal', 3, 90, 1, 4)
 GO

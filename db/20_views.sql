@@ -681,8 +681,9 @@ FROM PR_IncomeTotalDetail d LEFT JOIN V_FullOrder o ON d.s_Order_ID = o.s_ID LEF
 GO
 -- V_ImportDetails: import lines with product and line total (DALLs_Imports.vb)
 CREATE VIEW V_ImportDetails AS
-SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, p.s_Specification, p.s_Quantification, p.s_Color, p.s_ProductGroupID AS GroupKey,
-  pa.i_Grossweight, pa.i_Netweight, ISNULL(u.s_Unit, d.s_Unit) AS UnitName, d.m_Price AS m_OriPrice, d.f_Quantity * (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) * (1 - ISNULL(d.f_Discount2, 0) / 100) AS m_Total, i.s_Object_ID AS Object_ID, i.dt_ImportDate, st.s_Name AS Store_Name
+SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, p.s_Specification, p.s_Quantification, p.s_Color, p.f_taxVAT, p.s_ProductGroupID AS GroupKey,
+  pa.i_Grossweight, pa.i_Netweight, ISNULL(u.s_Unit, d.s_Unit) AS UnitName, d.m_Price AS m_OriPrice, (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) * (1 - ISNULL(d.f_Discount2, 0) / 100) AS GiaSauCK,
+  d.f_Quantity * (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) * (1 - ISNULL(d.f_Discount2, 0) / 100) AS m_Total, i.s_Object_ID AS Object_ID, i.dt_ImportDate, st.s_Name AS Store_Name
 FROM PR_ImportDetail d JOIN LS_Imports i ON d.s_Import_ID = i.s_ID LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID
   LEFT JOIN PR_Package pa ON p.s_ID = pa.s_Product_ID LEFT JOIN PR_Product_Units u ON d.s_Unit = u.s_ID LEFT JOIN LS_Stores st ON d.s_Store_ID = st.s_ID
 GO
@@ -879,7 +880,8 @@ SELECT v.*, v.dt_CreateDate AS dt_OrderDate FROM V_Quote v
 GO
 -- V_QuoteDetail: quote lines (DALLS_Quote.vb)
 CREATE VIEW V_QuoteDetail AS
-SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, p.s_Product_ID AS ProductID, p.s_Name AS ProductName, p.s_Specification, p.s_Quantification, p.s_Color, pa.i_Grossweight, pa.i_Netweight,
+SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, p.s_Product_ID AS ProductID, p.s_Name AS ProductName, p.s_Specification, p.s_Quantification, p.s_Color, p.f_taxVAT, p.b_IsService, pa.i_Grossweight, pa.i_Netweight,
+  d.m_Price / NULLIF(d.f_Exchange, 0) AS OriginalPrice, (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) * (1 - ISNULL(d.f_Discount2, 0) / 100) AS GiasauCK,
   ISNULL(u.s_Unit, d.s_Unit) AS UnitName, d.f_Quantity * (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) * (1 - ISNULL(d.f_Discount2, 0) / 100) AS m_Total,
   d.f_Quantity * (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) * (1 - ISNULL(d.f_Discount2, 0) / 100) AS ProTotal
 FROM PR_Quote d LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID LEFT JOIN PR_Package pa ON p.s_ID = pa.s_Product_ID LEFT JOIN PR_Product_Units u ON d.s_Unit = u.s_ID

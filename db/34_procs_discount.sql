@@ -204,7 +204,7 @@ GO
 CREATE PROCEDURE sp_getInfoProduct_Discount_forProduct @ID nvarchar(50)
 AS
 BEGIN
-  SELECT d.*, p.s_Product_ID AS s_Product_IDchar, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, p.s_Unit
+  SELECT d.*, d.s_Product_ID AS Product_ID, p.s_Product_ID AS s_Product_IDchar, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, p.s_Unit
   FROM PR_Discount_ProductDetail d JOIN LS_Products p ON d.s_Product_ID = p.s_ID
   WHERE d.s_Discount_ID = @ID ORDER BY d.i_Ordinal
 END
@@ -282,7 +282,7 @@ GO
 CREATE PROCEDURE sp_getInfoProduct_Discount_forProductSub @ID nvarchar(50)
 AS
 BEGIN
-  SELECT d.*, p.s_Product_ID AS s_Product_IDchar, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, p.s_Unit
+  SELECT d.*, d.s_Product_ID AS Product_ID, p.s_Product_ID AS s_Product_IDchar, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, p.s_Unit
   FROM PR_Discount_ProductDetailSub d JOIN LS_Products p ON d.s_Product_ID = p.s_ID
   WHERE d.s_Discount_ID = @ID ORDER BY d.i_Ordinal
 END

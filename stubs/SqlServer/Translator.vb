@@ -499,7 +499,12 @@ Public Class Translator
                 t = "float" : r = "t" & name & "(" & Args(ps) & ")"
             Case "scope_identity", "ident_current"
                 t = "numeric(38,0)"
-                r = If(name = "scope_identity", V("@@identity"), "(SELECT max(rowid) FROM " & Q(CStr(DirectCast(ps(0), StringLiteral).Value)) & ")")
+                If name = "scope_identity" Then
+                    r = V("@@identity")
+                Else ' a table with an identity and no rows gives 0, as SQL Server does once the program's delete has reseeded it (DAL_Public.ResetIndentity); the seed itself would give the first two rows the same next number
+                    Dim tn = CStr(DirectCast(ps(0), StringLiteral).Value)
+                    r = "coalesce((SELECT max(rowid) FROM " & Q(tn) & "), " & If(If(S.Columns(tn), New List(Of ColDef)).Any(Function(c) c.Ident), "0", "NULL") & ")"
+                End If
             Case "object_id"
                 t = "int"
                 Dim n = DirectCast(ps(0), StringLiteral).Value

@@ -1,0 +1,279 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+Imports TorbeVia.BLL
+Imports TorbeVia.Desktop
+Imports TorbeVia.Model
+
+' Jobs that stopped on the database's columns, types, numbering and first rows (issue 16), through
+' the screens where the fault showed on a screen, else the BLL calls the screens make.
+<Collection("SqlServer")>
+Public Class DbJobsTests
+    Inherits DbTestBase
+
+    Public Sub New(ByVal fx As SqlServerFixture)
+        MyBase.New(fx)
+    End Sub
+
+    Private Function Col(ByVal sql As String, ByVal id As String) As Object
+        Return Scalar(sql, New SqlParameter("@id", id))
+    End Function
+
+    ' A purchase receipt of two products on its screen: lines added as the product picker adds them, saved;
+    ' stock and the supplier's debt rise.
+    <Fact>
+    Public Sub Import_TwoProductsAddedOnTheScreenSaveWithStockAndDebt()
+        Dim supplier As New MLS_Objects With {.s_ID = "", .s_Object_ID = "DJ-NCC", .s_Name = "Nhà cung cấp", .b_Supplier = True, .b_valid = True}
+        Assert.True(New BObject().UPDATEDB(supplier, False), LastError())
+        Dim sup = supplier.s_ID, store = NewStore("DJ-KNH"), term = NewTerm("DJ-KH15"), emp = NewEmployee("DJ-NVNH")
+        Dim p1 = Bought("DJ-SPN1", 1000D), p2 = Bought("DJ-SPN2", 2000D)
+        ' The store right the user-rights screen gives.
+        Scalar("Insert into PR_FunRight_EXT(UID,FuncID,R,U,A,D) values('admin',@id,1,1,1,1)", New SqlParameter("@id", store))
+        Dim saved = OnScreen(Function()
+                                 Dim f As New FrmNewImports
+                                 f.PageLoad() ' as the explorer opens it, before it is shown
+                                 Field(f, "cboObject").Value = sup
+                                 Field(f, "cboStore").Value = store
+                                 Field(f, "cboPaymentTerm").Value = term
+                                 Field(f, "cboEmployee").Value = emp
+                                 Field(f, "RDept").Checked = True ' on debt
+                                 ' The grid stand-in's add-row (a DataGridView's) would commit blank lines as the lines are totalled: off.
+                                 Field(f, "grid").DisplayLayout.Override.AllowAddNew = Infragistics.Win.UltraWinGrid.AllowAddNew.No
+                                 f.AddProduct(p1, 2, 1000, True, False)
+                                 f.AddProduct(p2, 3, 2000, True, False)
+                                 Dim ok = CBool(Invoke(f, "SAVE"))
+                                 f.Close()
+                                 Return ok
+                             End Function)
+        Assert.True(saved, LastError() & " | " & String.Join(" | ", messages.Where(Function(m) Not m.Contains("HETHONG"))))
+        Assert.Equal(2.0, CDbl(Col("Select f_CurInstock from PR_Product_Store where s_Product_ID=@id", p1)))
+        Assert.Equal(3.0, CDbl(Col("Select f_CurInstock from PR_Product_Store where s_Product_ID=@id", p2)))
+        Assert.Equal(8000.0, CDbl(Col("Select m_PrepaySup from LS_Objects where s_ID=@id", sup)))
+    End Sub
+
+    ' A quote of two products on its screen: lines added as the product picker adds them, saved.
+    <Fact>
+    Public Sub Quote_TwoProductsAddedOnTheScreenSave()
+        Dim cus = NewObject("DJ-KBG")
+        Dim emp = NewEmployee("DJ-NVBG")
+        Dim term = NewTerm("DJ-KH30")
+        Dim p1 = NewProduct("DJ-SPQ1", "Cái"), p2 = NewProduct("DJ-SPQ2", "Cái")
+        Dim id = OnScreen(Function()
+                              Dim f As New FrmNewQuote
+                              f.Show() : Application.DoEvents()
+                              Field(f, "cboObject").Value = cus
+                              Field(f, "cboEmployee").Value = emp
+                              Field(f, "cboPaymentTerm").Value = term
+                              Field(f, "grid").DisplayLayout.Override.AllowAddNew = Infragistics.Win.UltraWinGrid.AllowAddNew.No ' as for the receipt
+                              f.AddProduct(p1, 2, 1000, True, False)
+                              f.AddProduct(p2, 3, 2000, True, False)
+                              If Not CBool(Invoke(f, "SAVE")) Then Return ""
+                              Dim s = CStr(Field(f, "keySelect"))
+                              f.Close()
+                              Return s
+                          End Function)
+        Assert.True(id <> "", LastError() & " | " & String.Join(" | ", messages.Where(Function(m) Not m.Contains("HETHONG"))))
+        Assert.Equal(2, New BLS_Quote().getInfo(id).ArrPRQuote.Count)
+    End Sub
+
+    ' The product-discount lists reload with their lines, and each line's gifts and levels follow it.
+    <Fact>
+    Public Sub DiscountProduct_ListsReloadWithTheirLines()
+        Dim prod = NewProduct("DJ-SPKM", "Cái")
+        Dim m As New MLS_Discount_Product With {.s_ID = "", .s_Name = "KM hàng", .d_FromDate = Today, .d_ToDate = Today.AddDays(5), .b_Valid = True, .isSale = True,
+            .arrProduct = New List(Of MPR_Discount_ProductDetail) From {New MPR_Discount_ProductDetail With {.s_Product_ID = prod, .f_Quantity = 1}}}
+        Assert.True(New BDiscount_Product().UPDATEDB(m), LastError())
+        Dim s As New MLS_Discount_ProductSub With {.s_ID = "", .s_Name = "KM khách", .s_ObjectID = NewObject("DJ-KHKM"), .d_FromDate = Today, .d_ToDate = Today.AddDays(5), .b_Valid = True,
+            .arrProduct = New List(Of MPR_Discount_ProductDetail) From {New MPR_Discount_ProductDetail With {.s_Product_ID = prod, .f_Quantity = 1}}}
+        Assert.True(New BDiscount_ProductSub().UPDATEDB(s), LastError())
+        Dim lines = OnScreen(Function()
+                                 Dim r As New List(Of String)
+                                 For Each f As Form In {New FrmDiscount_Product, CType(New FrmDiscount_ProductSub, Form)}
+                                     f.Show() : Application.DoEvents()
+                                     Field(f, "cmbList").Value = If(TypeOf f Is FrmDiscount_Product, m.s_ID, s.s_ID)
+                                     Invoke(f, "Reload")
+                                     r.Add(CStr(Field(f, "Grid").Rows(0).Cells("Product_ID").Value))
+                                     f.Close()
+                                 Next
+                                 Return r
+                             End Function)
+        Assert.Equal({prod, prod}, lines)
+    End Sub
+
+    ' A gift of 50 points is kept at 50 points, the points the exchange (frmDoidiem) takes for it.
+    <Fact>
+    Public Sub Gift_KeepsThePointsItCosts()
+        Dim b As New B_Thethanhvien
+        Dim tb = b.DanhSachQuatang()
+        Dim r = tb.NewRow()
+        r("IsChange") = True : r("ID") = 0 : r("Name") = "DJ quà 50" : r("KH") = 50 : r("NV") = False
+        tb.Rows.Add(r)
+        Assert.True(b.UpdateQuatang(tb), LastError())
+        Dim back = b.DanhSachQuatang().Select("Name='DJ quà 50'").Single()
+        Assert.Equal(50.0, CDbl(back("KH")))
+    End Sub
+
+    ' A bank account and a product group opened for editing and saved keep their row, line and currency.
+    <Fact>
+    Public Sub BankAndProductGroup_EditedAndSavedKeepIdentityLineAndCurrency()
+        Dim cur = "16"
+        Scalar("Insert into LS_Currency(i_ID,IDKH_s,s_Name,m_Exchange,OrderNo_i,b_IsSys) values(@id,N'USD',N'Đô la',24000,2,0)", New SqlParameter("@id", cur))
+        Dim bank As New MBank With {.s_ID = "", .s_Bank_ID = "DJ-TK", .s_Name = "TK đô", .i_Currency = cur}
+        Assert.True(New BBank().UPDATEDB(bank), LastError())
+        Dim bb As New BBranchProduct
+        Dim br1 As New MBranchProduct With {.s_ID = "", .s_BranchProduct_ID = "DJ-N1", .s_Name = "Ngành 1"}, br2 As New MBranchProduct With {.s_ID = "", .s_BranchProduct_ID = "DJ-N2", .s_Name = "Ngành 2"}
+        Assert.True(bb.UPDATEDB(br1) AndAlso bb.UPDATEDB(br2), LastError())
+        Dim grp As New MLS_ProductGroups With {.s_ID = "", .s_ProductGroup_ID = "DJ-NH", .s_Name = "Nhóm", .s_BranchID = br2.s_ID}
+        Assert.True(New BProductGroup().UPDATEDB(grp, False), LastError())
+        Dim banks = CInt(Scalar("Select count(*) from LS_Banks")), groups = CInt(Scalar("Select count(*) from LS_ProductGroups"))
+
+        Dim saved = OnScreen(Function()
+                                 Dim fb As New FrmNewBank
+                                 fb.LoadInfo(bank.s_ID)
+                                 fb.Show() : Application.DoEvents()
+                                 Dim okBank = fb.Save()
+                                 fb.Close()
+                                 Dim fg As New FrmNewProductGroup
+                                 fg.LoadInfo(grp.s_ID)
+                                 fg.Show() : Application.DoEvents()
+                                 Dim okGroup = CBool(Invoke(fg, "SAVE"))
+                                 fg.Close()
+                                 Return okBank AndAlso okGroup
+                             End Function)
+        Assert.True(saved, LastError())
+        Assert.Equal({banks, groups}, {CInt(Scalar("Select count(*) from LS_Banks")), CInt(Scalar("Select count(*) from LS_ProductGroups"))})
+        Assert.Equal(cur, New BBank().getInfo(bank.s_ID).i_Currency)
+        Assert.Equal(br2.s_ID, New BProductGroup().getInfo(grp.s_ID).s_BranchID)
+    End Sub
+
+    ' On a new database the first customer saved gets a numbered id, and so does the next.
+    <Fact>
+    Public Sub Object_FirstCustomerOnANewDatabaseGetsANumberedId()
+        Dim cs = New SqlConnectionStringBuilder(Fx.AddDatabase("DbJobsFirst"))
+        Dim d As New DAL.DALSQL With {.Server = cs.DataSource, .Database = cs.InitialCatalog, .UserName = cs.UserID, .Password = cs.Password}
+        d.SaveConfig()
+        Try
+            Dim first As New MLS_Objects With {.s_ID = "", .s_Object_ID = "KH1", .s_Name = "Khách đầu"}
+            Assert.True(New BObject().UPDATEDB(first, False))
+            Dim second As New MLS_Objects With {.s_ID = "", .s_Object_ID = "KH2", .s_Name = "Khách sau"}
+            Assert.True(New BObject().UPDATEDB(second, False))
+            Assert.Matches("^Obj_\d+$", first.s_ID)
+            Assert.NotEqual(first.s_ID, second.s_ID)
+        Finally
+            d.Database = New SqlConnectionStringBuilder(Fx.ConnectionString).InitialCatalog
+            d.SaveConfig()
+        End Try
+    End Sub
+
+    ' The program's config saves on a new database once the conversion formula its screen asks is filled.
+    <Fact>
+    Public Sub Config_SavesAfterFillingWhatTheScreenAsks()
+        Dim r = OnScreen(Function()
+                             Dim f As New frmConfigProgram
+                             f.Show() : Application.DoEvents()
+                             Field(f, "txtCongthuc").Text = "*"
+                             Dim ok = CBool(Invoke(f, "Save"))
+                             f.Close()
+                             Return ok
+                         End Function)
+        Assert.True(r, String.Join(" | ", messages.Where(Function(m) Not m.Contains("HETHONG"))))
+    End Sub
+
+    ' The my-desk config screen and the web layout screen offer their entries.
+    <Fact>
+    Public Sub MyDeskAndWebLayout_ScreensOfferTheirEntries()
+        Dim counts = OnScreen(Function()
+                                  Dim f As New frmMyDeskConfig
+                                  f.Show() : Application.DoEvents()
+                                  Dim n = {Field(f, "Grid1").Rows.Count, Field(f, "cboList").Rows.Count, Field(f, "cboBHList").Rows.Count}
+                                  f.Close()
+                                  Dim w As New frmFormatwebdisplay
+                                  w.Show() : Application.DoEvents()
+                                  Dim n2 = Field(w, "cboGroup").Rows.Count
+                                  w.Close()
+                                  Return n.Concat({n2}).ToArray()
+                              End Function)
+        Assert.True(counts.All(Function(c) c > 0), String.Join(",", counts))
+    End Sub
+
+    ''' <summary>A payment term saved as FrmNewPaymentTerm saves it (a new database has none, and the vouchers ask for one).</summary>
+    Private Function NewTerm(ByVal code As String) As String
+        Dim t As New MLS_PaymentTerm With {.s_ID = "", .IDKH_s = code, .s_Name = "Kỳ hạn " & code, .i_DayNum = 30}
+        Assert.True(New BPaymentTerm().UPDATEDB(t, False), LastError())
+        Return t.s_ID
+    End Function
+
+    ''' <summary>A product with its purchase price, the price a receipt line starts from.</summary>
+    Private Function Bought(ByVal code As String, ByVal price As Decimal) As String
+        Dim p As New MProduct With {.s_ID = "", .s_Product_ID = code, .s_Name = "Hàng " & code, .s_Unit = "Cái", .m_UnitPurchase = price, .m_UnitPrice = price}
+        Assert.True(New DAL.DALLS_Products().UPDATEDB(p, False), LastError())
+        Return p.s_ID
+    End Function
+
+    Private Function NewEmployee(ByVal code As String) As String
+        Dim e As New MLS_Employees With {.s_ID = "", .s_Employee_ID = code, .s_Name = "NV " & code, .b_IsActive = True}
+        Assert.True(New BEmployees().UPDATEDB(e), LastError())
+        Return e.s_ID
+    End Function
+
+    ' ---- screens on an STA thread, with every message box noted and closed ----
+    Private ReadOnly messages As New List(Of String)
+
+    Private Function OnScreen(Of T)(ByVal f As Func(Of T)) As T
+        Dim result As T, ex As Exception = Nothing
+        Dim th As New Thread(Sub()
+                                 Dim closer As New Windows.Forms.Timer With {.Interval = 150}
+                                 AddHandler closer.Tick, AddressOf CloseDialogs
+                                 closer.Start()
+                                 Try
+                                     result = f()
+                                 Catch e As Exception
+                                     ex = e
+                                 Finally
+                                     closer.Stop()
+                                 End Try
+                             End Sub)
+        th.SetApartmentState(ApartmentState.STA)
+        th.IsBackground = True
+        th.Start()
+        If Not th.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("a screen stayed open modally")
+        If ex IsNot Nothing Then Throw New Exception(If(ex.InnerException, ex).ToString() & vbLf & String.Join(" | ", messages.Where(Function(m) Not m.Contains("HETHONG"))), ex)
+        Return result
+    End Function
+
+    Private Sub CloseDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+            Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            messages.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.GetType().Name))
+            Dim form = f
+            f.BeginInvoke(Sub()
+                              If form.GetType().Name = "MessageBoxForm" Then form.DialogResult = DialogResult.Yes Else form.Close()
+                          End Sub)
+        Next
+    End Sub
+
+    Private Shared Function Field(ByVal o As Object, ByVal name As String) As Object
+        Const flags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim t = o.GetType()
+        While t IsNot Nothing
+            Dim p = t.GetProperty(name, flags Or BindingFlags.DeclaredOnly)
+            If p IsNot Nothing Then Return p.GetValue(o)
+            Dim fl = t.GetField(name, flags Or BindingFlags.DeclaredOnly)
+            If fl IsNot Nothing Then Return fl.GetValue(o)
+            t = t.BaseType
+        End While
+        Throw New MissingMemberException(o.GetType().Name, name)
+    End Function
+
+    Private Shared Function Invoke(ByVal o As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Dim m = o.GetType().GetMethods(BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance).First(Function(x) String.Equals(x.Name, name, StringComparison.OrdinalIgnoreCase) AndAlso x.GetParameters().Length >= args.Length AndAlso x.GetParameters().Skip(args.Length).All(Function(p) p.IsOptional))
+        Dim all = args.Concat(m.GetParameters().Skip(args.Length).Select(Function(p) p.DefaultValue)).ToArray()
+        Try
+            Return m.Invoke(o, all)
+        Catch ex As TargetInvocationException
+            Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+            Return Nothing
+        End Try
+    End Function
+End Class
