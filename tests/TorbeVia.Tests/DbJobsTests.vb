@@ -77,7 +77,7 @@ Public Class DbJobsTests
         Assert.Equal(2, New BLS_Quote().getInfo(id).ArrPRQuote.Count)
     End Sub
 
-    ' The product-discount lists reload with their lines, and each line's gifts and levels follow it.
+    ' The product-discount lists (programme and per-customer) reload with their lines.
     <Fact>
     Public Sub DiscountProduct_ListsReloadWithTheirLines()
         Dim prod = NewProduct("DJ-SPKM", "Cái")
@@ -117,8 +117,10 @@ Public Class DbJobsTests
     ' A bank account and a product group opened for editing and saved keep their row, line and currency.
     <Fact>
     Public Sub BankAndProductGroup_EditedAndSavedKeepIdentityLineAndCurrency()
-        Dim cur = "16"
-        Scalar("Insert into LS_Currency(i_ID,IDKH_s,s_Name,m_Exchange,OrderNo_i,b_IsSys) values(@id,N'USD',N'Đô la',24000,2,0)", New SqlParameter("@id", cur))
+        Dim bc As New BCurrency
+        Dim usd As New MOtherItem With {.s_ID = "", .s_IDKH = "DJ-USD", .s_Name = "Đô la DJ", .m_Exchange = 24000, .OrderNo_i = bc.GetMaxOrderNo()}
+        Assert.True(bc.UPDATEDB(usd), LastError())
+        Dim cur = usd.s_ID
         Dim bank As New MBank With {.s_ID = "", .s_Bank_ID = "DJ-TK", .s_Name = "TK đô", .i_Currency = cur}
         Assert.True(New BBank().UPDATEDB(bank), LastError())
         Dim bb As New BBranchProduct
