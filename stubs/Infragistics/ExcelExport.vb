@@ -14,7 +14,8 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
             container?.Add(Me)
         End Sub
         Public Property FileLimitBehaviour As FileLimitBehaviour
-        ' Writes the first band's visible columns (in their shown order, headed by their captions) and every row.
+        ' Writes the first band's visible columns (in their shown order, headed by their captions) and every row, as
+        ' .xlsx whatever the file's name.
         Public Function Export(grid As UltraGrid, fileName As String) As Object
             Using wb As New ClosedXML.Excel.XLWorkbook()
                 Dim ws = wb.Worksheets.Add("Sheet1")
@@ -42,7 +43,9 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
                     Next
                     i += 1
                 Next
-                wb.SaveAs(fileName)
+                Using f = IO.File.Create(fileName) ' under the name given, .xls as well
+                    wb.SaveAs(f)
+                End Using
             End Using
             Return Nothing
         End Function

@@ -370,7 +370,11 @@ Namespace Infragistics.Win.UltraWinGrid
             End If
         End Sub
 
+        ' A value goes in as the column's type; the value the cell already holds raises no update.
         Friend Sub SetCellValue(c As UltraGridCell, v As Object, fire As Boolean)
+            v = c.ToColumnType(v)
+            Dim cur = c.Value
+            If Object.Equals(If(IsDBNull(cur), Nothing, cur), If(IsDBNull(v), Nothing, v)) Then Return
             If fire Then
                 Dim a As New BeforeCellUpdateEventArgs(c, v)
                 RaiseEvent BeforeCellUpdate(Me, a)
@@ -596,17 +600,21 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Function GetRowAtVisibleIndex(i As Integer) As UltraGridRow
             Return Item(i)
         End Function
-        ' ReloadData rereads the data source; FireInitializeRow raises InitializeRow again for every row.
+        ' ReloadData rereads the data source, as does any action once a list without change events has
+        ' other rows than the grid shows; FireInitializeRow raises InitializeRow again for every row.
         Public Sub Refresh(action As RefreshRow)
             Refresh(action, False)
         End Sub
         Public Sub Refresh(action As RefreshRow, recurse As Boolean)
             If grid Is Nothing Then Return
+            Dim cm As CurrencyManager = Nothing
+            If grid.View.DataSource IsNot Nothing Then
+                Try : cm = TryCast(grid.View.BindingContext(grid.View.DataSource, grid.View.DataMember), CurrencyManager) : Catch ex As ArgumentException : End Try
+            End If
+            If cm IsNot Nothing AndAlso action <> RefreshRow.ReloadData AndAlso grid.BoundView Is Nothing AndAlso cm.Count <> Count Then cm.Refresh()
             Select Case action
                 Case RefreshRow.ReloadData
-                    If grid.View.DataSource IsNot Nothing Then
-                        Try : TryCast(grid.View.BindingContext(grid.View.DataSource, grid.View.DataMember), CurrencyManager)?.Refresh() : Catch ex As ArgumentException : End Try
-                    End If
+                    cm?.Refresh()
                     grid.View.Refresh()
                 Case RefreshRow.FireInitializeRow
                     grid.FireInitializeRows(True)
@@ -926,6 +934,23 @@ Namespace Infragistics.Win.UltraWinGrid
                 Row.Grid.SetCellValue(Me, v, True)
             End Set
         End Property
+        ' A value of another type is converted to the type of the column's data, where it converts.
+        Friend Function ToColumnType(v As Object) As Object
+            Dim k = DataColumnName(), t As Type = Nothing
+            If k IsNot Nothing Then
+                t = DirectCast(Row.ListObject, DataRowView).Row.Table.Columns(k).DataType
+            ElseIf Row.ListObject IsNot Nothing Then
+                t = TypeDescriptor.GetProperties(Row.ListObject).Find(Column.Key, True)?.PropertyType
+            End If
+            If t Is Nothing AndAlso VCell IsNot Nothing Then t = VCell.ValueType
+            If t IsNot Nothing Then t = If(Nullable.GetUnderlyingType(t), t)
+            If v Is Nothing OrElse IsDBNull(v) OrElse t Is Nothing OrElse t Is GetType(Object) OrElse t.IsInstanceOfType(v) OrElse Not TypeOf v Is IConvertible Then Return v
+            Try
+                Return Convert.ChangeType(v, t)
+            Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+                Return v
+            End Try
+        End Function
         Friend Sub Store(v As Object)
             Dim k = DataColumnName()
             If k IsNot Nothing Then

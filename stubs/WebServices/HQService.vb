@@ -135,6 +135,15 @@ Public Class HQService
                 Next
             End If
             t.AcceptChanges()
+            ' A column sent with another type than an earlier upload's is kept in the stored type.
+            For Each c In rows.Columns.Cast(Of DataColumn)().Where(Function(x) t.Columns.Contains(x.ColumnName) AndAlso t.Columns(x.ColumnName).DataType IsNot x.DataType).ToList()
+                Dim typed = rows.Columns.Add(c.ColumnName & "~", t.Columns(c.ColumnName).DataType)
+                For Each r As DataRow In rows.Rows
+                    If Not IsDBNull(r(c)) Then r(typed) = Convert.ChangeType(r(c), typed.DataType, Globalization.CultureInfo.InvariantCulture)
+                Next
+                Dim at = c.Ordinal
+                rows.Columns.Remove(c) : typed.ColumnName = c.ColumnName : typed.SetOrdinal(at)
+            Next
             t.Merge(rows, False, MissingSchemaAction.Add)
         End If
         Data.AcceptChanges()

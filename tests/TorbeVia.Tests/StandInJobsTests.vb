@@ -1,0 +1,141 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinGrid
+Imports TorbeVia.Desktop
+
+' Everyday jobs that stopped in the grid, combo and Excel stand-ins (issue 15), each through its screen after login.
+<Collection("SqlServer")>
+Public Class StandInJobsTests
+    Inherits DbTestBase
+
+    ' The messages the screen showed (closed by the closer) and what it raised in the message loop.
+    Private ReadOnly shown As New List(Of String), closing As New HashSet(Of Form)
+    Private Shared loggedIn As Boolean
+
+    Public Sub New(ByVal fx As SqlServerFixture)
+        MyBase.New(fx)
+    End Sub
+
+    ' Job: a delivery of two products lowers their stock and raises the customer's debt.
+    <Fact>
+    Public Sub NewOrder_DeliveryOfTwoProductsLowersStockAndRaisesDebt()
+        Dim store = OwnStore("SI-KXH"), cus = NewObject("SI-KHXH"), emp = NewEmployee("SI-NVXH")
+        NewProduct("SI-SPX1", "Cái") : NewProduct("SI-SPX2", "Cái")
+        Scalar("Insert into LS_PaymentTerm(s_ID,s_Name,i_DayNum) values('SI-KH30',N'30 ngày',30)")
+        OnScreen(Of FrmNewOrder)(Sub(f)
+                                     Field(Of UltraCombo)(f, "cboObject").Value = cus
+                                     Field(Of UltraCombo)(f, "cboStore").Value = store
+                                     Field(Of UltraCombo)(f, "cboEmployee").Value = emp
+                                     Field(Of UltraCombo)(f, "cboPaymentTerm").Value = "SI-KH30"
+                                     For Each code In {"SI-SPX1", "SI-SPX2"}
+                                         Field(Of Control)(f, "txtBarcode").Text = code
+                                         Key(Field(Of Control)(f, "txtBarcode"), Keys.Enter)
+                                     Next
+                                     Assert.Equal(2, Field(Of UltraGrid)(f, "grid").Rows.Count)
+                                     Tool(f, "btnSave")
+                                 End Sub)
+        Assert.True(Instock("SI-SPX1") = -1 AndAlso Instock("SI-SPX2") = -1, String.Join(" | ", shown))
+        Assert.True(CDbl(Scalar("Select m_PrepayCus from LS_Objects where s_ID=@id", New SqlParameter("@id", cus))) > 0, String.Join(" | ", shown))
+    End Sub
+
+    ' A store the admin may work in, as the user rights screen grants it.
+    Private Function OwnStore(ByVal code As String) As String
+        Dim id = NewStore(code)
+        Scalar("Insert into PR_FunRight_EXT(UID,FuncID,R,U,A,D) values('admin',@id,1,1,1,1)", New SqlParameter("@id", id))
+        Return id
+    End Function
+
+    Private Function NewEmployee(ByVal code As String) As String
+        Dim e As New TorbeVia.Model.MLS_Employees With {.s_ID = "", .s_Employee_ID = code, .s_Name = "NV " & code, .b_IsActive = True}
+        Assert.True(New TorbeVia.BLL.BEmployees().UPDATEDB(e), LastError())
+        Return e.s_ID
+    End Function
+
+    ' A product's stock over all stores, by its code.
+    Private Function Instock(ByVal code As String) As Double
+        Return CDbl(Scalar("Select isnull(sum(f_CurInstock),0) from PR_Product_Store s join LS_Products p on p.s_ID=s.s_Product_ID where p.s_Product_ID=@c", New SqlParameter("@c", code)))
+    End Function
+
+    ''' <summary>Logs admin in as the start does (once), then opens a new form of type T and runs the job on it, on a UI thread with a closer of dialogs.</summary>
+    Private Sub OnScreen(Of T As {Form, New})(ByVal job As Action(Of T))
+        Dim ex As Exception = Nothing
+        Dim th As New Thread(Sub()
+                                 Dim closer As New Windows.Forms.Timer With {.Interval = 100}
+                                 AddHandler closer.Tick, AddressOf CloseDialogs
+                                 closer.Start()
+                                 Try
+                                     Login()
+                                     Using f As New T
+                                         f.Show() : Application.DoEvents()
+                                         job(f)
+                                         Application.DoEvents()
+                                     End Using
+                                 Catch e As Exception
+                                     ex = e
+                                 End Try
+                                 closer.Stop()
+                             End Sub)
+        th.SetApartmentState(ApartmentState.STA)
+        th.IsBackground = True
+        th.Start()
+        If Not th.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("the screen hung: " & String.Join(" | ", shown))
+        If ex IsNot Nothing Then Throw New Exception(ex.ToString() & vbLf & String.Join(" | ", shown), ex)
+    End Sub
+
+    Private Sub Login()
+        If loggedIn Then Return
+        Environment.CurrentDirectory = Fx.DataFolder
+        ModMain.LoadKeyInfo()
+        Assert.True(ModMain.LoadConnection())
+        Dim login As New FrmLogin
+        login.Show()
+        DirectCast(login.Controls.Find("btnAccept", True)(0), IButtonControl).PerformClick()
+        Assert.True(ModMain.m_FLogin, "login: " & String.Join(" | ", shown))
+        loggedIn = True
+    End Sub
+
+    ' Every modal form (message boxes, dialogs) is noted and closed; a prompt answers Yes.
+    Private Sub CloseDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+            If Not closing.Add(f) Then Continue For
+            Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            If text Is Nothing OrElse Not CStr(text.GetValue(f)).Contains("HETHONG.mdb") Then shown.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.GetType().Name))
+            Dim form = f
+            f.BeginInvoke(Sub()
+                              If form.GetType().Name = "MessageBoxForm" Then form.DialogResult = DialogResult.Yes Else form.Close()
+                          End Sub)
+        Next
+    End Sub
+
+    Private Shared Function Field(Of T)(ByVal o As Object, ByVal name As String) As T
+        Const flags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim ty = o.GetType()
+        While ty IsNot Nothing
+            Dim fi = ty.GetField("_" & name, flags), p = ty.GetProperty(name, flags)
+            If p IsNot Nothing Then Return CType(p.GetValue(o), T)
+            If fi IsNot Nothing Then Return CType(fi.GetValue(o), T)
+            fi = ty.GetField(name, flags)
+            If fi IsNot Nothing Then Return CType(fi.GetValue(o), T)
+            ty = ty.BaseType
+        End While
+        Throw New MissingMemberException(o.GetType().Name, name)
+    End Function
+
+    ' A click on a tool of the form's toolbars manager.
+    Private Shared Sub Tool(ByVal f As Form, ByVal key As String, Optional ByVal manager As String = "tbManager")
+        Dim m = Field(Of Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)(f, manager)
+        m.GetType().GetMethod("RaiseToolClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(m, {m.Tools(key)})
+        Application.DoEvents()
+    End Sub
+
+    ' A key pressed in a control: its KeyDown then KeyUp handlers.
+    Private Shared Sub Key(ByVal c As Control, ByVal k As Keys)
+        Dim e As New KeyEventArgs(k)
+        For Each m In {"OnKeyDown", "OnKeyUp"}
+            c.GetType().GetMethod(m, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(KeyEventArgs)}, Nothing).Invoke(c, {e})
+        Next
+        Application.DoEvents()
+    End Sub
+End Class
