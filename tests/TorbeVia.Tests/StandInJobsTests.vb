@@ -40,6 +40,77 @@ Public Class StandInJobsTests
         Assert.True(CDbl(Scalar("Select m_PrepayCus from LS_Objects where s_ID=@id", New SqlParameter("@id", cus))) > 0, String.Join(" | ", shown))
     End Sub
 
+    ' Job: a customer return of a product raises its stock.
+    <Fact>
+    Public Sub NewImportReturns_CustomerReturnRaisesStock()
+        Dim store = OwnStore("SI-KTL"), cus = NewObject("SI-KHTL"), emp = NewEmployee("SI-NVTL")
+        NewProduct("SI-SPTL", "Cái")
+        OnScreen(Of frmNewImportReturns)(Sub(f)
+                                             Field(Of UltraCombo)(f, "cboObject").Value = cus
+                                             Field(Of UltraCombo)(f, "cboStore").Value = store
+                                             Field(Of UltraCombo)(f, "cboEmployee").Value = emp
+                                             Scan(f, "SI-SPTL")
+                                             Tool(f, "btnSave")
+                                         End Sub)
+        Assert.True(Instock("SI-SPTL") = 1, String.Join(" | ", shown))
+    End Sub
+
+    ' Jobs: a warranty receipt from a customer and a repair dispatch to a supplier keep their two lines.
+    <Fact>
+    Public Sub Maintenance_ReceiptAndRepairDispatchKeepTheirTwoLines()
+        Dim cus = NewObject("SI-KHBH")
+        NewProduct("SI-SPB1", "Cái") : NewProduct("SI-SPB2", "Cái")
+        OnScreen(Of frmNewInMaintenance)(Sub(f)
+                                             Field(Of UltraCombo)(f, "cboObject").Value = cus
+                                             Scan(f, "SI-SPB1") : Scan(f, "SI-SPB2")
+                                             Tool(f, "btnSave")
+                                         End Sub)
+        Assert.True(2 = CInt(Scalar("Select count(*) from Pr_InMaintenance_Detail")), String.Join(" | ", shown))
+        OnScreen(Of frmNewInMaintenance_Supplier)(Sub(f)
+                                                      Field(Of UltraCombo)(f, "cboObject").Value = cus
+                                                      Scan(f, "SI-SPB1") : Scan(f, "SI-SPB2")
+                                                      Tool(f, "btnSave")
+                                                  End Sub)
+        Assert.True(2 = CInt(Scalar("Select count(*) from Pr_InMaintenance_Supplier_Detail")), String.Join(" | ", shown))
+    End Sub
+
+    ' Jobs: opening stock and opening debts save the values typed into their grids (each typed cell marks its row).
+    <Fact>
+    Public Sub BeginProductAndDebt_SaveTypedValues()
+        Dim store = OwnStore("SI-KDK"), cus = NewObject("SI-KHDK")
+        NewProduct("SI-SPDK", "Cái")
+        OnScreen(Of FrmBeginProduct)(Sub(f)
+                                         Field(Of UltraCombo)(f, "cmbStore").Value = store
+                                         Field(Of UltraCombo)(f, "cboGroup").Value = "0"
+                                         Dim grid = Field(Of UltraGrid)(f, "Grid")
+                                         TypeCell(grid, grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CStr(r.Cells("proID").Value) = "SI-SPDK"), "f_QuantityBegin", "7")
+                                         Field(Of IButtonControl)(f, "btnSave").PerformClick()
+                                     End Sub)
+        Assert.True(Instock("SI-SPDK") = 7, String.Join(" | ", shown))
+        OnScreen(Of FrmBeginDebt)(Sub(f)
+                                      Dim grid = Field(Of UltraGrid)(f, "Grid")
+                                      TypeCell(grid, grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CStr(r.Cells("s_ID").Value) = cus), "m_FirstIncome", "150000")
+                                      Field(Of IButtonControl)(f, "btnSave").PerformClick()
+                                  End Sub)
+        Assert.True(150000 = CDbl(Scalar("Select m_FirstIncome from LS_Objects where s_ID=@id", New SqlParameter("@id", cus))), String.Join(" | ", shown))
+    End Sub
+
+    ' Text typed into a grid cell as the user does: the cell made active, edited, and left.
+    Private Shared Sub TypeCell(ByVal grid As UltraGrid, ByVal row As UltraGridRow, ByVal key As String, ByVal text As String)
+        grid.ActiveCell = row.Cells(key)
+        grid.PerformAction(UltraGridAction.EnterEditMode)
+        Field(Of DataGridView)(grid, "View").EditingControl.Text = text
+        grid.PerformAction(UltraGridAction.ExitEditMode)
+        Application.DoEvents()
+    End Sub
+
+    ' A product code typed into the screen's barcode box, then Enter.
+    Private Shared Sub Scan(ByVal f As Form, ByVal code As String)
+        Dim box = Field(Of Control)(f, "txtBarcode")
+        box.Text = code
+        Key(box, Keys.Enter)
+    End Sub
+
     ' A store the admin may work in, as the user rights screen grants it.
     Private Function OwnStore(ByVal code As String) As String
         Dim id = NewStore(code)
