@@ -95,6 +95,47 @@ Public Class StandInJobsTests
         Assert.True(150000 = CDbl(Scalar("Select m_FirstIncome from LS_Objects where s_ID=@id", New SqlParameter("@id", cus))), String.Join(" | ", shown))
     End Sub
 
+    ' Job: product discount lines (for customers, and a supplier's) keep the quantities typed; each edit formats the lines again.
+    <Fact>
+    Public Sub DiscountProduct_LinesKeepTypedQuantities()
+        NewProduct("SI-SPK1", "Cái") : NewProduct("SI-SPK2", "Cái")
+        Dim sup As New TorbeVia.Model.MLS_Objects With {.s_ID = "", .s_Object_ID = "SI-NCCK", .s_Name = "NCC SI-NCCK", .b_Supplier = True, .b_Customer = False}
+        Assert.True(New TorbeVia.DAL.DALLS_Objects().UPDATEDB(sup, False), LastError())
+        Dim fill = Sub(f As Form, name As String)
+                       Field(Of Control)(f, "txtName").Text = name
+                       Dim products = Field(Of UltraGrid)(f, "GridProduct")
+                       For Each r In products.Rows.Cast(Of UltraGridRow).Where(Function(x) CStr(x.Cells("s_Product_ID").Value).StartsWith("SI-SPK"))
+                           r.Selected = True
+                       Next
+                       Field(Of IButtonControl)(f, "btnSelect").PerformClick()
+                       Dim grid = Field(Of UltraGrid)(f, "Grid")
+                       Assert.Equal(2, grid.Rows.Count)
+                       ' The grid opens its cells for typing by the saved layout (HETHONG.mdb), which isn't here: the typed
+                       ' quantities go in as the grid commits an edit.
+                       grid.Rows(0).Cells("f_Quantity").Value = 3
+                       grid.Rows(1).Cells("f_Quantity").Value = 5
+                       Tool(f, "btnsave")
+                   End Sub
+        OnScreen(Of FrmNewDiscount_Product)(Sub(f) fill(f, "KM SI"))
+        Assert.True({3.0, 5.0}.SequenceEqual(Quantities("PR_Discount_ProductDetail")), String.Join(" | ", shown))
+        OnScreen(Of FrmNewDiscount_ProductSub)(Sub(f)
+                                                   Field(Of UltraCombo)(f, "cboObject").Value = sup.s_ID
+                                                   fill(f, "KM NCC SI")
+                                               End Sub)
+        Assert.True({3.0, 5.0}.SequenceEqual(Quantities("PR_Discount_ProductDetailSub")), String.Join(" | ", shown))
+    End Sub
+
+    Private Function Quantities(ByVal table As String) As Double()
+        Using cn As New SqlConnection(Fx.ConnectionString)
+            cn.Open()
+            Using rd = New SqlCommand("Select f_Quantity from " & table & " order by f_Quantity", cn).ExecuteReader()
+                Dim l As New List(Of Double)
+                While rd.Read() : l.Add(rd.GetDouble(0)) : End While
+                Return l.ToArray()
+            End Using
+        End Using
+    End Function
+
     ' Text typed into a grid cell as the user does: the cell made active, edited, and left.
     Private Shared Sub TypeCell(ByVal grid As UltraGrid, ByVal row As UltraGridRow, ByVal key As String, ByVal text As String)
         grid.ActiveCell = row.Cells(key)
