@@ -7,7 +7,7 @@ Imports Infragistics.Win
 Namespace Infragistics.Win.UltraWinGrid
     Public Class UltraDropDownBase
         Inherits UltraGridBase
-        Private _sel As UltraGridRow
+        Private _sel As UltraGridRow, chosen As Object
         Friend ReadOnly Users As New List(Of UltraGridColumn)
         Public Property ValueMember As String = ""
         Public Property DisplayMember As String = ""
@@ -23,6 +23,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property BorderStyle2 As UIElementBorderStyle
         Public Property SelectedRow As UltraGridRow
             Get
+                KeepChosen()
                 Return _sel
             End Get
             Set(r As UltraGridRow)
@@ -31,6 +32,7 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
         Public Overrides Property ActiveRow As UltraGridRow
             Get
+                KeepChosen()
                 Return _sel
             End Get
             Set(r As UltraGridRow)
@@ -58,7 +60,7 @@ Namespace Infragistics.Win.UltraWinGrid
         ' Makes a row the chosen one: its row in the list becomes current and RowSelected follows.
         Friend Overridable Sub SelectRow(r As UltraGridRow)
             If r Is _sel Then Return
-            _sel = r
+            _sel = r : chosen = CellValue(r, ValueMember)
             If r IsNot Nothing AndAlso r.VRow IsNot Nothing AndAlso r.VRow.Index >= 0 Then
                 Dim c = r.VRow.Cells.Cast(Of DataGridViewCell)().FirstOrDefault(Function(x) x.Visible)
                 If c IsNot Nothing Then
@@ -66,6 +68,15 @@ Namespace Infragistics.Win.UltraWinGrid
                 End If
             End If
             RaiseRowSelected(r)
+        End Sub
+        ' A filter or reset of the list makes its rows anew: the chosen row is found again by its value.
+        Private Sub KeepChosen()
+            If _sel Is Nothing OrElse (_sel.VRow IsNot Nothing AndAlso _sel.VRow.Index >= 0 AndAlso _sel.VRow.DataGridView Is View) Then Return
+            _sel = FindRow(ValueMember, chosen, False)
+            If _sel Is Nothing Then ChosenOut(chosen)
+        End Sub
+        ' The chosen row's value when no row of the list shows it any more.
+        Friend Overridable Sub ChosenOut(v As Object)
         End Sub
         Protected Overrides Sub OnBound()
             _sel = Nothing
@@ -198,6 +209,9 @@ Namespace Infragistics.Win.UltraWinGrid
                 If Not Object.Equals(old, Value) Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
             End Set
         End Property
+        Friend Overrides Sub ChosenOut(v As Object)
+            _value = v
+        End Sub
         Private Function DisplayOf(r As UltraGridRow) As String
             Dim v = CellValue(r, If(DisplayMember <> "", DisplayMember, ValueMember))
             Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString())

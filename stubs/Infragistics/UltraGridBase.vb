@@ -16,7 +16,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend BoundView As DataView
         Friend BoundList As Object
         Private _ds As Object, _dm As String = "", binding As Boolean, suppress As Integer
-        Private lastRow As DataGridViewRow, editCtl As Control, checkedEdit As Boolean
+        Private lastRow As DataGridViewRow, editCtl As Control, checkedEdit As Boolean, keepSelected As List(Of DataGridViewRow), watched As New HashSet(Of DataView)
 
         Public Event InitializeLayout As InitializeLayoutEventHandler
         Public Event InitializeRow As InitializeRowEventHandler
@@ -59,6 +59,7 @@ Namespace Infragistics.Win.UltraWinGrid
             AddHandler View.CurrentCellChanged, AddressOf OnCurrentCell
             AddHandler View.CellEnter, Sub(s, e) If Not binding Then RaiseEvent BeforeCellActivate(Me, New CancelableCellEventArgs(CellAt(e.RowIndex, e.ColumnIndex)))
             AddHandler View.SelectionChanged, Sub(s, e) If Not binding Then RaiseEvent AfterSelectChange(Me, New AfterSelectChangeEventArgs(GetType(UltraGridRow)))
+            AddHandler View.RowsRemoved, AddressOf OnRowsRemoved
             AddHandler View.CellDoubleClick, AddressOf OnCellDoubleClick
             AddHandler View.RowHeaderMouseDoubleClick, Sub(s, e) If e.RowIndex >= 0 Then RaiseEvent DoubleClickRow(Me, New DoubleClickRowEventArgs(RowOf(View.Rows(e.RowIndex))))
             AddHandler View.CellContentClick, AddressOf OnCellContentClick
@@ -138,6 +139,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 BoundList = If(BoundView, src)
                 View.DataSource = Nothing
                 View.Columns.Clear()
+                If BoundView IsNot Nothing AndAlso watched.Add(BoundView) Then AddHandler BoundView.ListChanged, AddressOf OnListChanging ' before the view's own handler
                 If TypeOf src Is DataTable OrElse TypeOf src Is DataView OrElse Not TypeOf _ds Is DataSet Then View.DataMember = If(TypeOf _ds Is DataSet OrElse TypeOf _ds Is DataTable, "", _dm)
                 View.DataSource = BoundList
                 Dim b0 = DisplayLayout.Bands(0)
@@ -222,6 +224,21 @@ Namespace Infragistics.Win.UltraWinGrid
             For Each r In Rows.AllRows()
                 RaiseEvent InitializeRow(Me, New InitializeRowEventArgs(r, re))
             Next
+        End Sub
+        ' DataGridView selects only the row that becomes current when a row is removed; the grid keeps the other
+        ' selected rows selected.
+        Private Sub OnListChanging(s As Object, e As ListChangedEventArgs)
+            If e.ListChangedType = ListChangedType.ItemDeleted AndAlso s Is BoundView Then KeepSelectedBut(e.NewIndex)
+        End Sub
+        Friend Sub KeepSelectedBut(index As Integer)
+            keepSelected = View.SelectedRows.Cast(Of DataGridViewRow)().Where(Function(r) r.Index <> index).ToList()
+        End Sub
+        Private Sub OnRowsRemoved(s As Object, e As DataGridViewRowsRemovedEventArgs)
+            Dim keep = keepSelected
+            keepSelected = Nothing
+            If keep Is Nothing Then Return
+            For Each r In View.SelectedRows.Cast(Of DataGridViewRow)().Where(Function(x) Not keep.Contains(x)).ToList() : r.Selected = False : Next
+            For Each r In keep.Where(Function(x) x.DataGridView Is View AndAlso Not x.Selected) : r.Selected = True : Next
         End Sub
         Private Sub OnRowsAdded(s As Object, e As DataGridViewRowsAddedEventArgs)
             If binding Then Return
@@ -863,6 +880,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If drv IsNot Nothing Then
                 drv.Delete()
             ElseIf VRow IsNot Nothing AndAlso VRow.Index >= 0 AndAlso Not VRow.IsNewRow Then
+                Grid.KeepSelectedBut(VRow.Index)
                 Grid.View.Rows.Remove(VRow)
             End If
         End Sub

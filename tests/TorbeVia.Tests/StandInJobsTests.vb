@@ -104,9 +104,10 @@ Public Class StandInJobsTests
         Dim fill = Sub(f As Form, name As String)
                        Field(Of Control)(f, "txtName").Text = name
                        Dim products = Field(Of UltraGrid)(f, "GridProduct")
-                       For Each r In products.Rows.Cast(Of UltraGridRow).Where(Function(x) CStr(x.Cells("s_Product_ID").Value).StartsWith("SI-SPK"))
-                           r.Selected = True
-                       Next
+                       Dim mine = products.Rows.Cast(Of UltraGridRow).Where(Function(x) CStr(x.Cells("s_Product_ID").Value).StartsWith("SI-SPK")).ToList()
+                       products.ActiveRow = mine(0)
+                       products.Selected.Rows.Clear()
+                       products.Selected.Rows.AddRange(mine.ToArray())
                        Field(Of IButtonControl)(f, "btnSelect").PerformClick()
                        Dim grid = Field(Of UltraGrid)(f, "Grid")
                        Assert.Equal(2, grid.Rows.Count)
@@ -123,6 +124,24 @@ Public Class StandInJobsTests
                                                    fill(f, "KM NCC SI")
                                                End Sub)
         Assert.True({3.0, 5.0}.SequenceEqual(Quantities("PR_Discount_ProductDetailSub")), String.Join(" | ", shown))
+    End Sub
+
+    ' Job: a product saves with the group picked from the list (typing filters the list, the arrow picks a row).
+    <Fact>
+    Public Sub NewProduct_SavesWithTheGroupPickedFromTheList()
+        Scalar("Insert into LS_ProductGroups(s_ID,s_ProductGroup_ID,s_Name) values('SI-NH','SI-NH',N'Nhóm bia SI')")
+        OnScreen(Of FrmNewProduct)(Sub(f)
+                                       Field(Of Control)(f, "txtProduct_ID").Text = "SI-SPM"
+                                       Field(Of Control)(f, "txtName").Text = "Bia SI"
+                                       Field(Of Control)(f, "cboUnit").Text = "Lon"
+                                       Dim group = Field(Of UltraCombo)(f, "cboGroup")
+                                       group.Textbox.Clear()
+                                       group.Textbox.AppendText("bia SI")
+                                       Key(group.Textbox, Keys.I)
+                                       Key(group.Textbox, Keys.Down)
+                                       Tool(f, "btnSave")
+                                   End Sub)
+        Assert.True("SI-NH" = CStr(Scalar("Select s_ProductGroupID from LS_Products where s_Product_ID='SI-SPM'")), String.Join(" | ", shown))
     End Sub
 
     Private Function Quantities(ByVal table As String) As Double()
