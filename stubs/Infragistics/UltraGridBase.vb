@@ -12,7 +12,7 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
-        Friend ReadOnly View As New DataGridView
+        Friend ReadOnly View As New GridView
         Friend BoundView As DataView
         Friend BoundList As Object
         Private _ds As Object, _dm As String = "", binding As Boolean, suppress As Integer
@@ -550,6 +550,25 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property UseAppStyling As Boolean
         Public Property UseOsThemes As DefaultableBoolean
         Public Property SupportThemes As Boolean
+    End Class
+
+    ' The grid's DataGridView. Its add row is taken only by the user's keys and clicks: moving the current cell there from
+    ' code, or from a change of the list's position, adds no blank row to the data, as the grid's add row doesn't.
+    Friend Class GridView
+        Inherits DataGridView
+        Private byUser As Integer
+        Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
+            If byUser = 0 AndAlso Not throughMouseClick AndAlso AllowUserToAddRows AndAlso DataSource IsNot Nothing AndAlso rowIndex >= 0 AndAlso rowIndex = NewRowIndex Then Return False
+            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+        End Function
+        Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            byUser += 1
+            Try : Return MyBase.ProcessDataGridViewKey(e) : Finally : byUser -= 1 : End Try
+        End Function
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            byUser += 1
+            Try : MyBase.OnMouseDown(e) : Finally : byUser -= 1 : End Try
+        End Sub
     End Class
 
     ' ---------------------------------------------------------------- rows and cells

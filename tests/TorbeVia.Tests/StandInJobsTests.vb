@@ -21,14 +21,13 @@ Public Class StandInJobsTests
     ' Job: a delivery of two products lowers their stock and raises the customer's debt.
     <Fact>
     Public Sub NewOrder_DeliveryOfTwoProductsLowersStockAndRaisesDebt()
-        Dim store = OwnStore("SI-KXH"), cus = NewObject("SI-KHXH"), emp = NewEmployee("SI-NVXH")
+        Dim store = OwnStore("SI-KXH"), cus = NewObject("SI-KHXH"), emp = NewEmployee("SI-NVXH"), term = NewTerm("SI-KHXH")
         NewProduct("SI-SPX1", "Cái") : NewProduct("SI-SPX2", "Cái")
-        Scalar("Insert into LS_PaymentTerm(s_ID,s_Name,i_DayNum) values('SI-KH30',N'30 ngày',30)")
         OnScreen(Of FrmNewOrder)(Sub(f)
                                      Field(Of UltraCombo)(f, "cboObject").Value = cus
                                      Field(Of UltraCombo)(f, "cboStore").Value = store
                                      Field(Of UltraCombo)(f, "cboEmployee").Value = emp
-                                     Field(Of UltraCombo)(f, "cboPaymentTerm").Value = "SI-KH30"
+                                     Field(Of UltraCombo)(f, "cboPaymentTerm").Value = term
                                      For Each code In {"SI-SPX1", "SI-SPX2"}
                                          Field(Of Control)(f, "txtBarcode").Text = code
                                          Key(Field(Of Control)(f, "txtBarcode"), Keys.Enter)
@@ -99,8 +98,7 @@ Public Class StandInJobsTests
     <Fact>
     Public Sub DiscountProduct_LinesKeepTypedQuantities()
         NewProduct("SI-SPK1", "Cái") : NewProduct("SI-SPK2", "Cái")
-        Dim sup As New TorbeVia.Model.MLS_Objects With {.s_ID = "", .s_Object_ID = "SI-NCCK", .s_Name = "NCC SI-NCCK", .b_Supplier = True, .b_Customer = False}
-        Assert.True(New TorbeVia.DAL.DALLS_Objects().UPDATEDB(sup, False), LastError())
+        Dim sup = NewSupplier("SI-NCCK")
         Dim fill = Sub(f As Form, name As String)
                        Field(Of Control)(f, "txtName").Text = name
                        Dim products = Field(Of UltraGrid)(f, "GridProduct")
@@ -120,7 +118,7 @@ Public Class StandInJobsTests
         OnScreen(Of FrmNewDiscount_Product)(Sub(f) fill(f, "KM SI"))
         Assert.True({3.0, 5.0}.SequenceEqual(Quantities("PR_Discount_ProductDetail")), String.Join(" | ", shown))
         OnScreen(Of FrmNewDiscount_ProductSub)(Sub(f)
-                                                   Field(Of UltraCombo)(f, "cboObject").Value = sup.s_ID
+                                                   Field(Of UltraCombo)(f, "cboObject").Value = sup
                                                    fill(f, "KM NCC SI")
                                                End Sub)
         Assert.True({3.0, 5.0}.SequenceEqual(Quantities("PR_Discount_ProductDetailSub")), String.Join(" | ", shown))
@@ -143,6 +141,34 @@ Public Class StandInJobsTests
                                    End Sub)
         Assert.True("SI-NH" = CStr(Scalar("Select s_ProductGroupID from LS_Products where s_Product_ID='SI-SPM'")), String.Join(" | ", shown))
     End Sub
+
+    ' Jobs: a purchase order saves the two lines added with Enter and the quantities typed into them.
+    <Fact>
+    Public Sub NewPurchaseImport_OrderSavesTwoTypedLines()
+        Dim sup = NewSupplier("SI-NCCMH"), emp = NewEmployee("SI-NVMH"), term = NewTerm("SI-KHMH")
+        NewProduct("SI-SPM1", "Cái") : NewProduct("SI-SPM2", "Cái")
+        OnScreen(Of FrmNewPurchaseImport)(Sub(f)
+                                              Field(Of UltraCombo)(f, "cboObject").Value = sup
+                                              Field(Of UltraCombo)(f, "cboEmployee").Value = emp
+                                              Field(Of UltraCombo)(f, "cboPaymentTerm").Value = term
+                                              Dim grid = Field(Of UltraGrid)(f, "grid")
+                                              Scan(f, "SI-SPM1") : TypeCell(grid, grid.Rows(0), "f_Quantity", "4")
+                                              Scan(f, "SI-SPM2") : TypeCell(grid, grid.Rows(1), "f_Quantity", "6")
+                                              Tool(f, "btnSave")
+                                          End Sub)
+        Assert.True({4.0, 6.0}.SequenceEqual(Quantities("PR_PurchaseImportDetails")), String.Join(" | ", shown))
+    End Sub
+
+    Private Function NewTerm(ByVal code As String) As String
+        Scalar("Insert into LS_PaymentTerm(s_ID,s_Name,i_DayNum) values(@id,@id,30)", New SqlParameter("@id", code))
+        Return code
+    End Function
+
+    Private Function NewSupplier(ByVal code As String) As String
+        Dim sup As New TorbeVia.Model.MLS_Objects With {.s_ID = "", .s_Object_ID = code, .s_Name = "NCC " & code, .b_Supplier = True, .b_Customer = False}
+        Assert.True(New TorbeVia.DAL.DALLS_Objects().UPDATEDB(sup, False), LastError())
+        Return sup.s_ID
+    End Function
 
     Private Function Quantities(ByVal table As String) As Double()
         Using cn As New SqlConnection(Fx.ConnectionString)
