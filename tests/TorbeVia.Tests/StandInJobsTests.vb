@@ -159,6 +159,29 @@ Public Class StandInJobsTests
         Assert.True({4.0, 6.0}.SequenceEqual(Quantities("PR_PurchaseImportDetails")), String.Join(" | ", shown))
     End Sub
 
+    ' Job: a VAT invoice saves the two lines added and the quantities typed into them.
+    <Fact>
+    Public Sub ServicesPS_VatInvoiceSavesTwoTypedLines()
+        Scalar("Insert into tblSoHieuVNPT(Kyhieu,Mauso,IsMST) values('SI/26E','01GTKT0/001',0)")
+        NewProduct("SI-SPV1", "Cái") : NewProduct("SI-SPV2", "Cái")
+        Scalar("Insert into LS_ProductGroups(s_ID,s_ProductGroup_ID,s_Name) values('SI-NHV','SI-NHV',N'Dịch vụ SI')")
+        Scalar("Update LS_Products set s_ProductGroupID='SI-NHV' where s_Product_ID like 'SI-SPV%'")
+        OnScreen(Of frmServicesPS)(Sub(f)
+                                       Field(Of CheckBox)(f, "ChObj").Checked = False ' a guest, no customer of the list
+                                       Field(Of Control)(f, "txtGuest").Text = "Khách SI"
+                                       Field(Of UltraCombo)(f, "cboGroup").Value = "SI-NHV"
+                                       Dim products = Field(Of UltraGrid)(f, "GridProduct"), grid = Field(Of UltraGrid)(f, "grid")
+                                       For Each code In {"SI-SPV1", "SI-SPV2"}
+                                           products.ActiveRow = products.Rows.Cast(Of UltraGridRow).Single(Function(r) CStr(r.Cells("s_Product_ID").Value) = code)
+                                           Field(Of IButtonControl)(f, "btnAdd").PerformClick()
+                                       Next
+                                       TypeCell(grid, grid.Rows(0), "Qty", "2")
+                                       TypeCell(grid, grid.Rows(1), "Qty", "3")
+                                       Tool(f, "btnSave", "tbmanager")
+                                   End Sub)
+        Assert.True({2.0, 3.0}.SequenceEqual(Quantities("PR_ChitietHoadon", "Qty")), String.Join(" | ", shown))
+    End Sub
+
     Private Function NewTerm(ByVal code As String) As String
         Scalar("Insert into LS_PaymentTerm(s_ID,s_Name,i_DayNum) values(@id,@id,30)", New SqlParameter("@id", code))
         Return code
@@ -170,10 +193,10 @@ Public Class StandInJobsTests
         Return sup.s_ID
     End Function
 
-    Private Function Quantities(ByVal table As String) As Double()
+    Private Function Quantities(ByVal table As String, Optional ByVal column As String = "f_Quantity") As Double()
         Using cn As New SqlConnection(Fx.ConnectionString)
             cn.Open()
-            Using rd = New SqlCommand("Select f_Quantity from " & table & " order by f_Quantity", cn).ExecuteReader()
+            Using rd = New SqlCommand("Select " & column & " from " & table & " order by " & column, cn).ExecuteReader()
                 Dim l As New List(Of Double)
                 While rd.Read() : l.Add(rd.GetDouble(0)) : End While
                 Return l.ToArray()
