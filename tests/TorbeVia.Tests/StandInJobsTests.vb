@@ -9,13 +9,19 @@ Imports TorbeVia.Desktop
 <Collection("SqlServer")>
 Public Class StandInJobsTests
     Inherits DbTestBase
+    Implements IClassFixture(Of ServersFixture)
 
     ' The messages the screen showed (closed by the closer) and what it raised in the message loop.
     Private ReadOnly shown As New List(Of String), closing As New HashSet(Of Form)
     Private Shared loggedIn As Boolean
+    ' The file name a save dialog is given (else it is closed).
+    Private saveAs As String
 
-    Public Sub New(ByVal fx As SqlServerFixture)
+    Private ReadOnly Srv As ServersFixture
+
+    Public Sub New(ByVal fx As SqlServerFixture, ByVal srv As ServersFixture)
         MyBase.New(fx)
+        Me.Srv = srv
     End Sub
 
     ' Job: a delivery of two products lowers their stock and raises the customer's debt.
@@ -182,6 +188,37 @@ Public Class StandInJobsTests
         Assert.True({2.0, 3.0}.SequenceEqual(Quantities("PR_ChitietHoadon", "Qty")), String.Join(" | ", shown))
     End Sub
 
+    ' Job: the export of a list writes the file the user named .xls in the save dialog.
+    <Fact>
+    Public Sub ExportExcel_WritesTheFileNamedXls()
+        NewObject("SI-KHXL")
+        saveAs = Path.Combine(Fx.DataFolder, "congno.xls")
+        OnScreen(Of FrmBeginDebt)(Sub(f) Field(Of ToolStripMenuItem)(f, "T_Export").PerformClick())
+        Assert.True(File.Exists(saveAs), String.Join(" | ", shown))
+        Using wb As New ClosedXML.Excel.XLWorkbook(File.OpenRead(saveAs))
+            Assert.Contains("SI-KHXL", wb.Worksheet(1).RangeUsed().Cells().Select(Function(c) c.GetString()))
+        End Using
+    End Sub
+
+    ' Job: the head-office sync uploads the products again after an earlier upload without the failure message.
+    <Fact>
+    Public Sub HeadOffice_ProductUploadedAgainEndsWithoutFailure()
+        Dim b As New SqlConnectionStringBuilder(Fx.ConnectionString)
+        Dim bc As New TorbeVia.BLL.B_ConfigProgram
+        Dim cfg = bc.getInfo()
+        cfg.URLHQ = Srv.WebUrl & "Service.asmx" : cfg.StoreID = "CH1"
+        Assert.True(bc.UPDATEDB(cfg))
+        NewProduct("SI-SPHQ", "Cái")
+        Dim ok As New List(Of Boolean)
+        OnUi(Sub()
+                 ' As frmTransHQ: the upload of the products, the first time and again (nothing new: the list with its own types).
+                 Dim up As New TorbeVia.TransHQ.ClsUpload(b.DataSource, b.UserID, b.Password, b.InitialCatalog)
+                 ok.Add(up.UploadProduct(TorbeVia.TransHQ.ClsUpload.CaseSend.NoneSend, ""))
+                 ok.Add(up.UploadProduct(TorbeVia.TransHQ.ClsUpload.CaseSend.NoneSend, ""))
+             End Sub)
+        Assert.True(ok.SequenceEqual({True, True}) AndAlso shown.Count = 0, String.Join(" | ", shown) & vbLf & Srv.Log)
+    End Sub
+
     Private Function NewTerm(ByVal code As String) As String
         Scalar("Insert into LS_PaymentTerm(s_ID,s_Name,i_DayNum) values(@id,@id,30)", New SqlParameter("@id", code))
         Return code
@@ -238,20 +275,27 @@ Public Class StandInJobsTests
         Return CDbl(Scalar("Select isnull(sum(f_CurInstock),0) from PR_Product_Store s join LS_Products p on p.s_ID=s.s_Product_ID where p.s_Product_ID=@c", New SqlParameter("@c", code)))
     End Function
 
-    ''' <summary>Logs admin in as the start does (once), then opens a new form of type T and runs the job on it, on a UI thread with a closer of dialogs.</summary>
+    ''' <summary>Logs admin in as the start does (once), then opens a new form of type T and runs the job on it.</summary>
     Private Sub OnScreen(Of T As {Form, New})(ByVal job As Action(Of T))
+        OnUi(Sub()
+                 Login()
+                 Using f As New T
+                     f.Show() : Application.DoEvents()
+                     job(f)
+                     Application.DoEvents()
+                 End Using
+             End Sub)
+    End Sub
+
+    ''' <summary>Runs the job on a UI thread with a closer of dialogs.</summary>
+    Private Sub OnUi(ByVal job As Action)
         Dim ex As Exception = Nothing
         Dim th As New Thread(Sub()
                                  Dim closer As New Windows.Forms.Timer With {.Interval = 100}
                                  AddHandler closer.Tick, AddressOf CloseDialogs
                                  closer.Start()
                                  Try
-                                     Login()
-                                     Using f As New T
-                                         f.Show() : Application.DoEvents()
-                                         job(f)
-                                         Application.DoEvents()
-                                     End Using
+                                     job()
                                  Catch e As Exception
                                      ex = e
                                  End Try
@@ -280,6 +324,12 @@ Public Class StandInJobsTests
     Private Sub CloseDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToList()
             If Not closing.Add(f) Then Continue For
+            Dim name = AllControls(f).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+            If saveAs IsNot Nothing AndAlso name IsNot Nothing Then ' the save dialog: the name typed, then Save
+                name.Text = saveAs
+                AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                Continue For
+            End If
             Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             If text Is Nothing OrElse Not CStr(text.GetValue(f)).Contains("HETHONG.mdb") Then shown.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.GetType().Name))
             Dim form = f
@@ -301,6 +351,10 @@ Public Class StandInJobsTests
             ty = ty.BaseType
         End While
         Throw New MissingMemberException(o.GetType().Name, name)
+    End Function
+
+    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
     End Function
 
     ' A click on a tool of the form's toolbars manager.
