@@ -453,7 +453,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If wrap AndAlso i < 0 Then i = cols.Count - 1 : r -= 1
             i = Math.Max(0, Math.Min(cols.Count - 1, i))
             If r < 0 OrElse r >= View.Rows.Count Then Return False
-            View.CurrentCell = View.Rows(r).Cells(cols(i).Index) : Return True
+            View.MoveTo(View.Rows(r).Cells(cols(i).Index)) : Return True
         End Function
         Private Function MoveRow(delta As Integer) As Boolean
             Dim cur = View.CurrentCell
@@ -463,7 +463,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If col Is Nothing Then Return False
             Dim r = Math.Max(0, Math.Min(View.Rows.Count - 1, If(cur Is Nothing, 0, cur.RowIndex) + delta))
             If cur IsNot Nothing AndAlso r = cur.RowIndex Then Return False
-            View.CurrentCell = View.Rows(r).Cells(col.Value) : Return True
+            View.MoveTo(View.Rows(r).Cells(col.Value)) : Return True
         End Function
 
         ' Commits the cell being edited and the row to the data source.
@@ -565,6 +565,15 @@ Namespace Infragistics.Win.UltraWinGrid
             byUser += 1
             Try : Return MyBase.ProcessDataGridViewKey(e) : Finally : byUser -= 1 : End Try
         End Function
+        Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
+            byUser += 1
+            Try : Return MyBase.ProcessDialogKey(keyData) : Finally : byUser -= 1 : End Try
+        End Function
+        ' A move of PerformAction (the next cell, the row below) goes where the user's key would.
+        Friend Sub MoveTo(c As DataGridViewCell)
+            byUser += 1
+            Try : CurrentCell = c : Finally : byUser -= 1 : End Try
+        End Sub
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
             byUser += 1
             Try : MyBase.OnMouseDown(e) : Finally : byUser -= 1 : End Try

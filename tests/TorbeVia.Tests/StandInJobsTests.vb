@@ -42,7 +42,7 @@ Public Class StandInJobsTests
                                      Tool(f, "btnSave")
                                  End Sub)
         Assert.True(Instock("SI-SPX1") = -1 AndAlso Instock("SI-SPX2") = -1, String.Join(" | ", shown))
-        Assert.True(CDbl(Scalar("Select m_PrepayCus from LS_Objects where s_ID=@id", New SqlParameter("@id", cus))) > 0, String.Join(" | ", shown))
+        Assert.True(CDbl(Scalar("Select m_PrepayCus from LS_Objects where s_ID=@id", New SqlParameter("@id", cus))) = 20000, String.Join(" | ", shown))
     End Sub
 
     ' Job: a customer return of a product raises its stock.
@@ -63,20 +63,22 @@ Public Class StandInJobsTests
     ' Jobs: a warranty receipt from a customer and a repair dispatch to a supplier keep their two lines.
     <Fact>
     Public Sub Maintenance_ReceiptAndRepairDispatchKeepTheirTwoLines()
-        Dim cus = NewObject("SI-KHBH")
+        Dim cus = NewObject("SI-KHBH"), emp = NewEmployee("SI-NVBH")
         NewProduct("SI-SPB1", "Cái") : NewProduct("SI-SPB2", "Cái")
         OnScreen(Of frmNewInMaintenance)(Sub(f)
                                              Field(Of UltraCombo)(f, "cboObject").Value = cus
+                                             Field(Of UltraCombo)(f, "cboEmpReceice").Value = emp
                                              Scan(f, "SI-SPB1") : Scan(f, "SI-SPB2")
                                              Tool(f, "btnSave")
                                          End Sub)
-        Assert.True(2 = CInt(Scalar("Select count(*) from Pr_InMaintenance_Detail")), String.Join(" | ", shown))
+        Assert.True(2 = Quantities("Pr_InMaintenance_Detail", "SI-SPB", "Qty", "ProductId").Length, String.Join(" | ", shown))
         OnScreen(Of frmNewInMaintenance_Supplier)(Sub(f)
                                                       Field(Of UltraCombo)(f, "cboObject").Value = cus
+                                                      Field(Of UltraCombo)(f, "cboEmpReceice").Value = emp
                                                       Scan(f, "SI-SPB1") : Scan(f, "SI-SPB2")
                                                       Tool(f, "btnSave")
                                                   End Sub)
-        Assert.True(2 = CInt(Scalar("Select count(*) from Pr_InMaintenance_Supplier_Detail")), String.Join(" | ", shown))
+        Assert.True(2 = Quantities("Pr_InMaintenance_Supplier_Detail", "SI-SPB", "Qty", "ProductId").Length, String.Join(" | ", shown))
     End Sub
 
     ' Jobs: opening stock and opening debts save the values typed into their grids (each typed cell marks its row).
@@ -122,12 +124,12 @@ Public Class StandInJobsTests
                        Tool(f, "btnsave")
                    End Sub
         OnScreen(Of FrmNewDiscount_Product)(Sub(f) fill(f, "KM SI"))
-        Assert.True({3.0, 5.0}.SequenceEqual(Quantities("PR_Discount_ProductDetail")), String.Join(" | ", shown))
+        Assert.True({3.0, 5.0}.SequenceEqual(Quantities("PR_Discount_ProductDetail", "SI-SPK")), String.Join(" | ", shown))
         OnScreen(Of FrmNewDiscount_ProductSub)(Sub(f)
                                                    Field(Of UltraCombo)(f, "cboObject").Value = sup
                                                    fill(f, "KM NCC SI")
                                                End Sub)
-        Assert.True({3.0, 5.0}.SequenceEqual(Quantities("PR_Discount_ProductDetailSub")), String.Join(" | ", shown))
+        Assert.True({3.0, 5.0}.SequenceEqual(Quantities("PR_Discount_ProductDetailSub", "SI-SPK")), String.Join(" | ", shown))
     End Sub
 
     ' Job: a product saves with the group picked from the list (typing filters the list, the arrow picks a row).
@@ -135,7 +137,7 @@ Public Class StandInJobsTests
     Public Sub NewProduct_SavesWithTheGroupPickedFromTheList()
         Scalar("Insert into LS_ProductGroups(s_ID,s_ProductGroup_ID,s_Name) values('SI-NH','SI-NH',N'Nhóm bia SI')")
         OnScreen(Of FrmNewProduct)(Sub(f)
-                                       Field(Of Control)(f, "txtProduct_ID").Text = "SI-SPM"
+                                       Field(Of Control)(f, "txtProduct_ID").Text = "SI-SPNH"
                                        Field(Of Control)(f, "txtName").Text = "Bia SI"
                                        Field(Of Control)(f, "cboUnit").Text = "Lon"
                                        Dim group = Field(Of UltraCombo)(f, "cboGroup")
@@ -145,7 +147,7 @@ Public Class StandInJobsTests
                                        Key(group.Textbox, Keys.Down)
                                        Tool(f, "btnSave")
                                    End Sub)
-        Assert.True("SI-NH" = CStr(Scalar("Select s_ProductGroupID from LS_Products where s_Product_ID='SI-SPM'")), String.Join(" | ", shown))
+        Assert.True("SI-NH" = CStr(Scalar("Select s_ProductGroupID from LS_Products where s_Product_ID='SI-SPNH'")), String.Join(" | ", shown))
     End Sub
 
     ' Jobs: a purchase order saves the two lines added with Enter and the quantities typed into them.
@@ -162,7 +164,7 @@ Public Class StandInJobsTests
                                               Scan(f, "SI-SPM2") : TypeCell(grid, grid.Rows(1), "f_Quantity", "6")
                                               Tool(f, "btnSave")
                                           End Sub)
-        Assert.True({4.0, 6.0}.SequenceEqual(Quantities("PR_PurchaseImportDetails")), String.Join(" | ", shown))
+        Assert.True({4.0, 6.0}.SequenceEqual(Quantities("PR_PurchaseImportDetails", "SI-SPM")), String.Join(" | ", shown))
     End Sub
 
     ' Job: a VAT invoice saves the two lines added and the quantities typed into them.
@@ -185,7 +187,7 @@ Public Class StandInJobsTests
                                        TypeCell(grid, grid.Rows(1), "Qty", "3")
                                        Tool(f, "btnSave", "tbmanager")
                                    End Sub)
-        Assert.True({2.0, 3.0}.SequenceEqual(Quantities("PR_ChitietHoadon", "Qty")), String.Join(" | ", shown))
+        Assert.True({2.0, 3.0}.SequenceEqual(Quantities("PR_ChitietHoadon", "SI-SPV", "Qty", "Product_ID")), String.Join(" | ", shown))
     End Sub
 
     ' Job: the export of a list writes the file the user named .xls in the save dialog.
@@ -230,13 +232,18 @@ Public Class StandInJobsTests
         Return sup.s_ID
     End Function
 
-    Private Function Quantities(ByVal table As String, Optional ByVal column As String = "f_Quantity") As Double()
+    ' The quantities of a table's lines whose product (by id or code) has a code starting with prefix.
+    Private Function Quantities(ByVal table As String, ByVal prefix As String, Optional ByVal qty As String = "f_Quantity", Optional ByVal product As String = "s_Product_ID") As Double()
         Using cn As New SqlConnection(Fx.ConnectionString)
             cn.Open()
-            Using rd = New SqlCommand("Select " & column & " from " & table & " order by " & column, cn).ExecuteReader()
-                Dim l As New List(Of Double)
-                While rd.Read() : l.Add(rd.GetDouble(0)) : End While
-                Return l.ToArray()
+            Dim sql = "Select " & qty & " from " & table & " where " & product & " in (Select s_ID from LS_Products where s_Product_ID like @p) or " & product & " like @p order by " & qty
+            Using com As New SqlCommand(sql, cn)
+                com.Parameters.AddWithValue("@p", prefix & "%")
+                Using rd = com.ExecuteReader()
+                    Dim l As New List(Of Double)
+                    While rd.Read() : l.Add(rd.GetDouble(0)) : End While
+                    Return l.ToArray()
+                End Using
             End Using
         End Using
     End Function
