@@ -5,13 +5,13 @@ Imports System.Windows.Forms
 Imports Infragistics.Win.UltraWinGrid
 Imports TorbeVia.Desktop
 
-' Everyday jobs that stopped in the grid, combo and Excel stand-ins (issue 15), each through its screen after login.
+' Everyday jobs that stopped in the grid, combo, Excel and head-office stand-ins (issue 15), each through its screen after login.
 <Collection("SqlServer")>
 Public Class StandInJobsTests
     Inherits DbTestBase
     Implements IClassFixture(Of ServersFixture)
 
-    ' The messages the screen showed (closed by the closer) and what it raised in the message loop.
+    ' The messages and dialogs the screen showed (closed by the closer).
     Private ReadOnly shown As New List(Of String), closing As New HashSet(Of Form)
     Private Shared loggedIn As Boolean
     ' The file name a save dialog is given (else it is closed).
@@ -34,10 +34,7 @@ Public Class StandInJobsTests
                                      Field(Of UltraCombo)(f, "cboStore").Value = store
                                      Field(Of UltraCombo)(f, "cboEmployee").Value = emp
                                      Field(Of UltraCombo)(f, "cboPaymentTerm").Value = term
-                                     For Each code In {"SI-SPX1", "SI-SPX2"}
-                                         Field(Of Control)(f, "txtBarcode").Text = code
-                                         Key(Field(Of Control)(f, "txtBarcode"), Keys.Enter)
-                                     Next
+                                     Scan(f, "SI-SPX1") : Scan(f, "SI-SPX2")
                                      Assert.Equal(2, Field(Of UltraGrid)(f, "grid").Rows.Count)
                                      Tool(f, "btnSave")
                                  End Sub)
@@ -71,14 +68,14 @@ Public Class StandInJobsTests
                                              Scan(f, "SI-SPB1") : Scan(f, "SI-SPB2")
                                              Tool(f, "btnSave")
                                          End Sub)
-        Assert.True(2 = Quantities("Pr_InMaintenance_Detail", "SI-SPB", "Qty", "ProductId").Length, String.Join(" | ", shown))
+        Assert.True(2 = CInt(Scalar("Select count(distinct d.ProductId) from Pr_InMaintenance_Detail d join LS_Products p on p.s_ID=d.ProductId where p.s_Product_ID like 'SI-SPB%'")), String.Join(" | ", shown))
         OnScreen(Of frmNewInMaintenance_Supplier)(Sub(f)
                                                       Field(Of UltraCombo)(f, "cboObject").Value = cus
                                                       Field(Of UltraCombo)(f, "cboEmpReceice").Value = emp
                                                       Scan(f, "SI-SPB1") : Scan(f, "SI-SPB2")
                                                       Tool(f, "btnSave")
                                                   End Sub)
-        Assert.True(2 = Quantities("Pr_InMaintenance_Supplier_Detail", "SI-SPB", "Qty", "ProductId").Length, String.Join(" | ", shown))
+        Assert.True(2 = CInt(Scalar("Select count(distinct d.ProductId) from Pr_InMaintenance_Supplier_Detail d join LS_Products p on p.s_ID=d.ProductId where p.s_Product_ID like 'SI-SPB%'")), String.Join(" | ", shown))
     End Sub
 
     ' Jobs: opening stock and opening debts save the values typed into their grids (each typed cell marks its row).
@@ -257,10 +254,11 @@ Public Class StandInJobsTests
         Application.DoEvents()
     End Sub
 
-    ' A product code typed into the screen's barcode box, then Enter.
+    ' A product code typed into the screen's barcode box (its last key filters the product list), then Enter.
     Private Shared Sub Scan(ByVal f As Form, ByVal code As String)
         Dim box = Field(Of Control)(f, "txtBarcode")
         box.Text = code
+        Key(box, CType(AscW(code(code.Length - 1)), Keys))
         Key(box, Keys.Enter)
     End Sub
 
@@ -282,16 +280,22 @@ Public Class StandInJobsTests
         Return CDbl(Scalar("Select isnull(sum(f_CurInstock),0) from PR_Product_Store s join LS_Products p on p.s_ID=s.s_Product_ID where p.s_Product_ID=@c", New SqlParameter("@c", code)))
     End Function
 
-    ''' <summary>Logs admin in as the start does (once), then opens a new form of type T and runs the job on it.</summary>
+    ''' <summary>Logs admin in as the start does (once), then opens a new form of type T in the program's folder and runs the job on it.</summary>
     Private Sub OnScreen(Of T As {Form, New})(ByVal job As Action(Of T))
-        OnUi(Sub()
-                 Login()
-                 Using f As New T
-                     f.Show() : Application.DoEvents()
-                     job(f)
-                     Application.DoEvents()
-                 End Using
-             End Sub)
+        Dim cwd = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Fx.DataFolder
+        Try
+            OnUi(Sub()
+                     Login()
+                     Using f As New T
+                         f.Show() : Application.DoEvents()
+                         job(f)
+                         Application.DoEvents()
+                     End Using
+                 End Sub)
+        Finally
+            Environment.CurrentDirectory = cwd
+        End Try
     End Sub
 
     ''' <summary>Runs the job on a UI thread with a closer of dialogs.</summary>
@@ -317,7 +321,6 @@ Public Class StandInJobsTests
 
     Private Sub Login()
         If loggedIn Then Return
-        Environment.CurrentDirectory = Fx.DataFolder
         ModMain.LoadKeyInfo()
         Assert.True(ModMain.LoadConnection())
         Dim login As New FrmLogin
@@ -346,14 +349,13 @@ Public Class StandInJobsTests
         Next
     End Sub
 
+    ' A control or member of a form (WithEvents controls are properties).
     Private Shared Function Field(Of T)(ByVal o As Object, ByVal name As String) As T
         Const flags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
         Dim ty = o.GetType()
         While ty IsNot Nothing
-            Dim fi = ty.GetField("_" & name, flags), p = ty.GetProperty(name, flags)
+            Dim p = ty.GetProperty(name, flags), fi = ty.GetField(name, flags)
             If p IsNot Nothing Then Return CType(p.GetValue(o), T)
-            If fi IsNot Nothing Then Return CType(fi.GetValue(o), T)
-            fi = ty.GetField(name, flags)
             If fi IsNot Nothing Then Return CType(fi.GetValue(o), T)
             ty = ty.BaseType
         End While
