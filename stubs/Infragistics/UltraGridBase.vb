@@ -12,11 +12,11 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
-        Friend ReadOnly View As New DataGridView
+        Friend ReadOnly View As New GridView
         Friend BoundView As DataView
         Friend BoundList As Object
         Private _ds As Object, _dm As String = "", binding As Boolean, suppress As Integer
-        Private lastRow As DataGridViewRow, editCtl As Control, checkedEdit As Boolean
+        Private lastRow As DataGridViewRow, editCtl As Control, checkedEdit As Boolean, keepSelected As List(Of DataGridViewRow), watched As New HashSet(Of DataView)
 
         Public Event InitializeLayout As InitializeLayoutEventHandler
         Public Event InitializeRow As InitializeRowEventHandler
@@ -59,6 +59,7 @@ Namespace Infragistics.Win.UltraWinGrid
             AddHandler View.CurrentCellChanged, AddressOf OnCurrentCell
             AddHandler View.CellEnter, Sub(s, e) If Not binding Then RaiseEvent BeforeCellActivate(Me, New CancelableCellEventArgs(CellAt(e.RowIndex, e.ColumnIndex)))
             AddHandler View.SelectionChanged, Sub(s, e) If Not binding Then RaiseEvent AfterSelectChange(Me, New AfterSelectChangeEventArgs(GetType(UltraGridRow)))
+            AddHandler View.RowsRemoved, AddressOf OnRowsRemoved
             AddHandler View.CellDoubleClick, AddressOf OnCellDoubleClick
             AddHandler View.RowHeaderMouseDoubleClick, Sub(s, e) If e.RowIndex >= 0 Then RaiseEvent DoubleClickRow(Me, New DoubleClickRowEventArgs(RowOf(View.Rows(e.RowIndex))))
             AddHandler View.CellContentClick, AddressOf OnCellContentClick
@@ -138,6 +139,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 BoundList = If(BoundView, src)
                 View.DataSource = Nothing
                 View.Columns.Clear()
+                If BoundView IsNot Nothing AndAlso watched.Add(BoundView) Then AddHandler BoundView.ListChanged, AddressOf OnListChanging ' before the view's own handler
                 If TypeOf src Is DataTable OrElse TypeOf src Is DataView OrElse Not TypeOf _ds Is DataSet Then View.DataMember = If(TypeOf _ds Is DataSet OrElse TypeOf _ds Is DataTable, "", _dm)
                 View.DataSource = BoundList
                 Dim b0 = DisplayLayout.Bands(0)
@@ -222,6 +224,21 @@ Namespace Infragistics.Win.UltraWinGrid
             For Each r In Rows.AllRows()
                 RaiseEvent InitializeRow(Me, New InitializeRowEventArgs(r, re))
             Next
+        End Sub
+        ' DataGridView selects only the row that becomes current when a row is removed; the grid keeps the other
+        ' selected rows selected.
+        Private Sub OnListChanging(s As Object, e As ListChangedEventArgs)
+            If e.ListChangedType = ListChangedType.ItemDeleted AndAlso s Is BoundView Then KeepSelectedBut(e.NewIndex)
+        End Sub
+        Friend Sub KeepSelectedBut(index As Integer)
+            keepSelected = View.SelectedRows.Cast(Of DataGridViewRow)().Where(Function(r) r.Index <> index).ToList()
+        End Sub
+        Private Sub OnRowsRemoved(s As Object, e As DataGridViewRowsRemovedEventArgs)
+            Dim keep = keepSelected
+            keepSelected = Nothing
+            If keep Is Nothing Then Return
+            For Each r In View.SelectedRows.Cast(Of DataGridViewRow)().Where(Function(x) Not keep.Contains(x)).ToList() : r.Selected = False : Next
+            For Each r In keep.Where(Function(x) x.DataGridView Is View AndAlso Not x.Selected) : r.Selected = True : Next
         End Sub
         Private Sub OnRowsAdded(s As Object, e As DataGridViewRowsAddedEventArgs)
             If binding Then Return
@@ -370,7 +387,11 @@ Namespace Infragistics.Win.UltraWinGrid
             End If
         End Sub
 
+        ' A value goes in as the column's type; the value the cell already holds raises no update.
         Friend Sub SetCellValue(c As UltraGridCell, v As Object, fire As Boolean)
+            v = c.ToColumnType(v)
+            Dim cur = c.Value
+            If Object.Equals(If(IsDBNull(cur), Nothing, cur), If(IsDBNull(v), Nothing, v)) Then Return
             If fire Then
                 Dim a As New BeforeCellUpdateEventArgs(c, v)
                 RaiseEvent BeforeCellUpdate(Me, a)
@@ -432,7 +453,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If wrap AndAlso i < 0 Then i = cols.Count - 1 : r -= 1
             i = Math.Max(0, Math.Min(cols.Count - 1, i))
             If r < 0 OrElse r >= View.Rows.Count Then Return False
-            View.CurrentCell = View.Rows(r).Cells(cols(i).Index) : Return True
+            View.MoveTo(View.Rows(r).Cells(cols(i).Index)) : Return True
         End Function
         Private Function MoveRow(delta As Integer) As Boolean
             Dim cur = View.CurrentCell
@@ -442,7 +463,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If col Is Nothing Then Return False
             Dim r = Math.Max(0, Math.Min(View.Rows.Count - 1, If(cur Is Nothing, 0, cur.RowIndex) + delta))
             If cur IsNot Nothing AndAlso r = cur.RowIndex Then Return False
-            View.CurrentCell = View.Rows(r).Cells(col.Value) : Return True
+            View.MoveTo(View.Rows(r).Cells(col.Value)) : Return True
         End Function
 
         ' Commits the cell being edited and the row to the data source.
@@ -531,6 +552,34 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property SupportThemes As Boolean
     End Class
 
+    ' The grid's DataGridView. Its add row is taken only by the user's keys and clicks: moving the current cell there from
+    ' code, or from a change of the list's position, adds no blank row to the data, as the grid's add row doesn't.
+    Friend Class GridView
+        Inherits DataGridView
+        Private byUser As Integer
+        Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
+            If byUser = 0 AndAlso Not throughMouseClick AndAlso AllowUserToAddRows AndAlso DataSource IsNot Nothing AndAlso rowIndex >= 0 AndAlso rowIndex = NewRowIndex Then Return False
+            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+        End Function
+        Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            byUser += 1
+            Try : Return MyBase.ProcessDataGridViewKey(e) : Finally : byUser -= 1 : End Try
+        End Function
+        Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
+            byUser += 1
+            Try : Return MyBase.ProcessDialogKey(keyData) : Finally : byUser -= 1 : End Try
+        End Function
+        ' A move of PerformAction (the next cell, the row below) goes where the user's key would.
+        Friend Sub MoveTo(c As DataGridViewCell)
+            byUser += 1
+            Try : CurrentCell = c : Finally : byUser -= 1 : End Try
+        End Sub
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            byUser += 1
+            Try : MyBase.OnMouseDown(e) : Finally : byUser -= 1 : End Try
+        End Sub
+    End Class
+
     ' ---------------------------------------------------------------- rows and cells
     Public Class RowEnumerator
         Inherits RowEnumeratorBase(Of UltraGridRow)
@@ -596,17 +645,21 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Function GetRowAtVisibleIndex(i As Integer) As UltraGridRow
             Return Item(i)
         End Function
-        ' ReloadData rereads the data source; FireInitializeRow raises InitializeRow again for every row.
+        ' ReloadData rereads the data source, as does any action once a list without change events has
+        ' other rows than the grid shows; FireInitializeRow raises InitializeRow again for every row.
         Public Sub Refresh(action As RefreshRow)
             Refresh(action, False)
         End Sub
         Public Sub Refresh(action As RefreshRow, recurse As Boolean)
             If grid Is Nothing Then Return
+            Dim cm As CurrencyManager = Nothing
+            If grid.View.DataSource IsNot Nothing Then
+                Try : cm = TryCast(grid.View.BindingContext(grid.View.DataSource, grid.View.DataMember), CurrencyManager) : Catch ex As ArgumentException : End Try
+            End If
+            If cm IsNot Nothing AndAlso action <> RefreshRow.ReloadData AndAlso grid.BoundView Is Nothing AndAlso cm.Count <> Count Then cm.Refresh()
             Select Case action
                 Case RefreshRow.ReloadData
-                    If grid.View.DataSource IsNot Nothing Then
-                        Try : TryCast(grid.View.BindingContext(grid.View.DataSource, grid.View.DataMember), CurrencyManager)?.Refresh() : Catch ex As ArgumentException : End Try
-                    End If
+                    cm?.Refresh()
                     grid.View.Refresh()
                 Case RefreshRow.FireInitializeRow
                     grid.FireInitializeRows(True)
@@ -855,6 +908,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If drv IsNot Nothing Then
                 drv.Delete()
             ElseIf VRow IsNot Nothing AndAlso VRow.Index >= 0 AndAlso Not VRow.IsNewRow Then
+                Grid.KeepSelectedBut(VRow.Index)
                 Grid.View.Rows.Remove(VRow)
             End If
         End Sub
@@ -926,6 +980,23 @@ Namespace Infragistics.Win.UltraWinGrid
                 Row.Grid.SetCellValue(Me, v, True)
             End Set
         End Property
+        ' A value of another type is converted to the type of the column's data, where it converts.
+        Friend Function ToColumnType(v As Object) As Object
+            Dim k = DataColumnName(), t As Type = Nothing
+            If k IsNot Nothing Then
+                t = DirectCast(Row.ListObject, DataRowView).Row.Table.Columns(k).DataType
+            ElseIf Row.ListObject IsNot Nothing Then
+                t = TypeDescriptor.GetProperties(Row.ListObject).Find(Column.Key, True)?.PropertyType
+            End If
+            If t Is Nothing AndAlso VCell IsNot Nothing Then t = VCell.ValueType
+            If t IsNot Nothing Then t = If(Nullable.GetUnderlyingType(t), t)
+            If v Is Nothing OrElse IsDBNull(v) OrElse t Is Nothing OrElse t Is GetType(Object) OrElse t.IsInstanceOfType(v) OrElse Not TypeOf v Is IConvertible Then Return v
+            Try
+                Return Convert.ChangeType(v, t)
+            Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+                Return v
+            End Try
+        End Function
         Friend Sub Store(v As Object)
             Dim k = DataColumnName()
             If k IsNot Nothing Then

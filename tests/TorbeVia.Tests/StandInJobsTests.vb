@@ -1,0 +1,384 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinGrid
+Imports TorbeVia.Desktop
+
+' Everyday jobs that stopped in the grid, combo, Excel and head-office stand-ins (issue 15), each through its screen after login.
+<Collection("SqlServer")>
+Public Class StandInJobsTests
+    Inherits DbTestBase
+    Implements IClassFixture(Of ServersFixture)
+
+    ' The messages and dialogs the screen showed (closed by the closer).
+    Private ReadOnly shown As New List(Of String), closing As New HashSet(Of Form)
+    Private Shared loggedIn As Boolean
+    ' The file name a save dialog is given (else it is closed).
+    Private saveAs As String
+
+    Private ReadOnly Srv As ServersFixture
+
+    Public Sub New(ByVal fx As SqlServerFixture, ByVal srv As ServersFixture)
+        MyBase.New(fx)
+        Me.Srv = srv
+    End Sub
+
+    ' Job: a delivery of two products lowers their stock and raises the customer's debt.
+    <Fact>
+    Public Sub NewOrder_DeliveryOfTwoProductsLowersStockAndRaisesDebt()
+        Dim store = OwnStore("SI-KXH"), cus = NewObject("SI-KHXH"), emp = NewEmployee("SI-NVXH"), term = NewTerm("SI-KHXH")
+        NewProduct("SI-SPX1", "Cái") : NewProduct("SI-SPX2", "Cái")
+        OnScreen(Of FrmNewOrder)(Sub(f)
+                                     Field(Of UltraCombo)(f, "cboObject").Value = cus
+                                     Field(Of UltraCombo)(f, "cboStore").Value = store
+                                     Field(Of UltraCombo)(f, "cboEmployee").Value = emp
+                                     Field(Of UltraCombo)(f, "cboPaymentTerm").Value = term
+                                     Scan(f, "SI-SPX1") : Scan(f, "SI-SPX2")
+                                     Assert.Equal(2, Field(Of UltraGrid)(f, "grid").Rows.Count)
+                                     Tool(f, "btnSave")
+                                 End Sub)
+        Assert.True(Instock("SI-SPX1") = -1 AndAlso Instock("SI-SPX2") = -1, String.Join(" | ", shown))
+        Assert.True(CDbl(Scalar("Select m_PrepayCus from LS_Objects where s_ID=@id", New SqlParameter("@id", cus))) = 20000, String.Join(" | ", shown))
+    End Sub
+
+    ' Job: a customer return of a product raises its stock.
+    <Fact>
+    Public Sub NewImportReturns_CustomerReturnRaisesStock()
+        Dim store = OwnStore("SI-KTL"), cus = NewObject("SI-KHTL"), emp = NewEmployee("SI-NVTL")
+        NewProduct("SI-SPTL", "Cái")
+        OnScreen(Of frmNewImportReturns)(Sub(f)
+                                             Field(Of UltraCombo)(f, "cboObject").Value = cus
+                                             Field(Of UltraCombo)(f, "cboStore").Value = store
+                                             Field(Of UltraCombo)(f, "cboEmployee").Value = emp
+                                             Scan(f, "SI-SPTL")
+                                             Tool(f, "btnSave")
+                                         End Sub)
+        Assert.True(Instock("SI-SPTL") = 1, String.Join(" | ", shown))
+    End Sub
+
+    ' Jobs: a warranty receipt from a customer and a repair dispatch to a supplier keep their two lines.
+    <Fact>
+    Public Sub Maintenance_ReceiptAndRepairDispatchKeepTheirTwoLines()
+        Dim cus = NewObject("SI-KHBH"), emp = NewEmployee("SI-NVBH")
+        NewProduct("SI-SPB1", "Cái") : NewProduct("SI-SPB2", "Cái")
+        OnScreen(Of frmNewInMaintenance)(Sub(f)
+                                             Field(Of UltraCombo)(f, "cboObject").Value = cus
+                                             Field(Of UltraCombo)(f, "cboEmpReceice").Value = emp
+                                             Scan(f, "SI-SPB1") : Scan(f, "SI-SPB2")
+                                             Tool(f, "btnSave")
+                                         End Sub)
+        Assert.True(2 = CInt(Scalar("Select count(distinct d.ProductId) from Pr_InMaintenance_Detail d join LS_Products p on p.s_ID=d.ProductId where p.s_Product_ID like 'SI-SPB%'")), String.Join(" | ", shown))
+        OnScreen(Of frmNewInMaintenance_Supplier)(Sub(f)
+                                                      Field(Of UltraCombo)(f, "cboObject").Value = cus
+                                                      Field(Of UltraCombo)(f, "cboEmpReceice").Value = emp
+                                                      Scan(f, "SI-SPB1") : Scan(f, "SI-SPB2")
+                                                      Tool(f, "btnSave")
+                                                  End Sub)
+        Assert.True(2 = CInt(Scalar("Select count(distinct d.ProductId) from Pr_InMaintenance_Supplier_Detail d join LS_Products p on p.s_ID=d.ProductId where p.s_Product_ID like 'SI-SPB%'")), String.Join(" | ", shown))
+    End Sub
+
+    ' Jobs: opening stock and opening debts save the values typed into their grids (each typed cell marks its row).
+    <Fact>
+    Public Sub BeginProductAndDebt_SaveTypedValues()
+        Dim store = OwnStore("SI-KDK"), cus = NewObject("SI-KHDK")
+        NewProduct("SI-SPDK", "Cái")
+        OnScreen(Of FrmBeginProduct)(Sub(f)
+                                         Field(Of UltraCombo)(f, "cmbStore").Value = store
+                                         Field(Of UltraCombo)(f, "cboGroup").Value = "0"
+                                         Dim grid = Field(Of UltraGrid)(f, "Grid")
+                                         TypeCell(grid, grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CStr(r.Cells("proID").Value) = "SI-SPDK"), "f_QuantityBegin", "7")
+                                         Field(Of IButtonControl)(f, "btnSave").PerformClick()
+                                     End Sub)
+        Assert.True(Instock("SI-SPDK") = 7, String.Join(" | ", shown))
+        OnScreen(Of FrmBeginDebt)(Sub(f)
+                                      Dim grid = Field(Of UltraGrid)(f, "Grid")
+                                      TypeCell(grid, grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CStr(r.Cells("s_ID").Value) = cus), "m_FirstIncome", "150000")
+                                      Field(Of IButtonControl)(f, "btnSave").PerformClick()
+                                  End Sub)
+        Assert.True(150000 = CDbl(Scalar("Select m_FirstIncome from LS_Objects where s_ID=@id", New SqlParameter("@id", cus))), String.Join(" | ", shown))
+    End Sub
+
+    ' Job: product discount lines (for customers, and a supplier's) keep the quantities typed; each edit formats the lines again.
+    <Fact>
+    Public Sub DiscountProduct_LinesKeepTypedQuantities()
+        NewProduct("SI-SPK1", "Cái") : NewProduct("SI-SPK2", "Cái")
+        Dim sup = NewSupplier("SI-NCCK")
+        Dim fill = Sub(f As Form, name As String)
+                       Field(Of Control)(f, "txtName").Text = name
+                       Dim products = Field(Of UltraGrid)(f, "GridProduct")
+                       Dim mine = products.Rows.Cast(Of UltraGridRow).Where(Function(x) CStr(x.Cells("s_Product_ID").Value).StartsWith("SI-SPK")).ToList()
+                       products.ActiveRow = mine(0)
+                       products.Selected.Rows.Clear()
+                       products.Selected.Rows.AddRange(mine.ToArray())
+                       Field(Of IButtonControl)(f, "btnSelect").PerformClick()
+                       Dim grid = Field(Of UltraGrid)(f, "Grid")
+                       Assert.Equal(2, grid.Rows.Count)
+                       ' The grid opens its cells for typing by the saved layout (HETHONG.mdb), which isn't here: the typed
+                       ' quantities go in as the grid commits an edit.
+                       grid.Rows(0).Cells("f_Quantity").Value = 3
+                       grid.Rows(1).Cells("f_Quantity").Value = 5
+                       Tool(f, "btnsave")
+                   End Sub
+        OnScreen(Of FrmNewDiscount_Product)(Sub(f) fill(f, "KM SI"))
+        Assert.True({3.0, 5.0}.SequenceEqual(Quantities("PR_Discount_ProductDetail", "SI-SPK")), String.Join(" | ", shown))
+        OnScreen(Of FrmNewDiscount_ProductSub)(Sub(f)
+                                                   Field(Of UltraCombo)(f, "cboObject").Value = sup
+                                                   fill(f, "KM NCC SI")
+                                               End Sub)
+        Assert.True({3.0, 5.0}.SequenceEqual(Quantities("PR_Discount_ProductDetailSub", "SI-SPK")), String.Join(" | ", shown))
+    End Sub
+
+    ' Job: a product saves with the group picked from the list (typing filters the list, the arrow picks a row).
+    <Fact>
+    Public Sub NewProduct_SavesWithTheGroupPickedFromTheList()
+        Scalar("Insert into LS_ProductGroups(s_ID,s_ProductGroup_ID,s_Name) values('SI-NH','SI-NH',N'Nhóm bia SI')")
+        OnScreen(Of FrmNewProduct)(Sub(f)
+                                       Field(Of Control)(f, "txtProduct_ID").Text = "SI-SPNH"
+                                       Field(Of Control)(f, "txtName").Text = "Bia SI"
+                                       Field(Of Control)(f, "cboUnit").Text = "Lon"
+                                       Dim group = Field(Of UltraCombo)(f, "cboGroup")
+                                       group.Textbox.Clear()
+                                       group.Textbox.AppendText("bia SI")
+                                       Key(group.Textbox, Keys.I)
+                                       Key(group.Textbox, Keys.Down)
+                                       Tool(f, "btnSave")
+                                   End Sub)
+        Assert.True("SI-NH" = CStr(Scalar("Select s_ProductGroupID from LS_Products where s_Product_ID='SI-SPNH'")), String.Join(" | ", shown))
+    End Sub
+
+    ' Jobs: a purchase order saves the two lines added with Enter and the quantities typed into them.
+    <Fact>
+    Public Sub NewPurchaseImport_OrderSavesTwoTypedLines()
+        Dim sup = NewSupplier("SI-NCCMH"), emp = NewEmployee("SI-NVMH"), term = NewTerm("SI-KHMH")
+        NewProduct("SI-SPM1", "Cái") : NewProduct("SI-SPM2", "Cái")
+        OnScreen(Of FrmNewPurchaseImport)(Sub(f)
+                                              Field(Of UltraCombo)(f, "cboObject").Value = sup
+                                              Field(Of UltraCombo)(f, "cboEmployee").Value = emp
+                                              Field(Of UltraCombo)(f, "cboPaymentTerm").Value = term
+                                              Dim grid = Field(Of UltraGrid)(f, "grid")
+                                              Scan(f, "SI-SPM1") : TypeCell(grid, grid.Rows(0), "f_Quantity", "4")
+                                              Scan(f, "SI-SPM2") : TypeCell(grid, grid.Rows(1), "f_Quantity", "6")
+                                              Tool(f, "btnSave")
+                                          End Sub)
+        Assert.True({4.0, 6.0}.SequenceEqual(Quantities("PR_PurchaseImportDetails", "SI-SPM")), String.Join(" | ", shown))
+    End Sub
+
+    ' Job: a VAT invoice saves the two lines added and the quantities typed into them.
+    <Fact>
+    Public Sub ServicesPS_VatInvoiceSavesTwoTypedLines()
+        Scalar("Insert into tblSoHieuVNPT(Kyhieu,Mauso,IsMST) values('SI/26E','01GTKT0/001',0)")
+        NewProduct("SI-SPV1", "Cái") : NewProduct("SI-SPV2", "Cái")
+        Scalar("Insert into LS_ProductGroups(s_ID,s_ProductGroup_ID,s_Name) values('SI-NHV','SI-NHV',N'Dịch vụ SI')")
+        Scalar("Update LS_Products set s_ProductGroupID='SI-NHV' where s_Product_ID like 'SI-SPV%'")
+        OnScreen(Of frmServicesPS)(Sub(f)
+                                       Field(Of CheckBox)(f, "ChObj").Checked = False ' a guest, no customer of the list
+                                       Field(Of Control)(f, "txtGuest").Text = "Khách SI"
+                                       Field(Of UltraCombo)(f, "cboGroup").Value = "SI-NHV"
+                                       Dim products = Field(Of UltraGrid)(f, "GridProduct"), grid = Field(Of UltraGrid)(f, "grid")
+                                       For Each code In {"SI-SPV1", "SI-SPV2"}
+                                           products.ActiveRow = products.Rows.Cast(Of UltraGridRow).Single(Function(r) CStr(r.Cells("s_Product_ID").Value) = code)
+                                           Field(Of IButtonControl)(f, "btnAdd").PerformClick()
+                                       Next
+                                       TypeCell(grid, grid.Rows(0), "Qty", "2")
+                                       TypeCell(grid, grid.Rows(1), "Qty", "3")
+                                       Tool(f, "btnSave", "tbmanager")
+                                   End Sub)
+        Assert.True({2.0, 3.0}.SequenceEqual(Quantities("PR_ChitietHoadon", "SI-SPV", "Qty", "Product_ID")), String.Join(" | ", shown))
+    End Sub
+
+    ' Job: the export of a list writes the file the user named .xls in the save dialog.
+    <Fact>
+    Public Sub ExportExcel_WritesTheFileNamedXls()
+        NewObject("SI-KHXL")
+        saveAs = Path.Combine(Fx.DataFolder, "congno.xls")
+        OnScreen(Of FrmBeginDebt)(Sub(f) Field(Of ToolStripMenuItem)(f, "T_Export").PerformClick())
+        Assert.True(File.Exists(saveAs), String.Join(" | ", shown))
+        Using wb As New ClosedXML.Excel.XLWorkbook(File.OpenRead(saveAs))
+            Assert.Contains("SI-KHXL", wb.Worksheet(1).RangeUsed().Cells().Select(Function(c) c.GetString()))
+        End Using
+    End Sub
+
+    ' Job: the head-office sync uploads the products again after an earlier upload without the failure message.
+    <Fact>
+    Public Sub HeadOffice_ProductUploadedAgainEndsWithoutFailure()
+        Dim b As New SqlConnectionStringBuilder(Fx.ConnectionString)
+        Dim bc As New TorbeVia.BLL.B_ConfigProgram
+        Dim cfg = bc.getInfo()
+        cfg.URLHQ = Srv.WebUrl & "Service.asmx" : cfg.StoreID = "CH1"
+        Assert.True(bc.UPDATEDB(cfg))
+        NewProduct("SI-SPHQ", "Cái")
+        Dim ok As New List(Of Boolean)
+        OnUi(Sub()
+                 ' As frmTransHQ: the upload of the products, the first time and again (nothing new: the list with its own types).
+                 Dim up As New TorbeVia.TransHQ.ClsUpload(b.DataSource, b.UserID, b.Password, b.InitialCatalog)
+                 ok.Add(up.UploadProduct(TorbeVia.TransHQ.ClsUpload.CaseSend.NoneSend, ""))
+                 ok.Add(up.UploadProduct(TorbeVia.TransHQ.ClsUpload.CaseSend.NoneSend, ""))
+             End Sub)
+        Assert.True(ok.SequenceEqual({True, True}) AndAlso shown.Count = 0, String.Join(" | ", shown) & vbLf & Srv.Log)
+    End Sub
+
+    Private Function NewTerm(ByVal code As String) As String
+        Scalar("Insert into LS_PaymentTerm(s_ID,s_Name,i_DayNum) values(@id,@id,30)", New SqlParameter("@id", code))
+        Return code
+    End Function
+
+    Private Function NewSupplier(ByVal code As String) As String
+        Dim sup As New TorbeVia.Model.MLS_Objects With {.s_ID = "", .s_Object_ID = code, .s_Name = "NCC " & code, .b_Supplier = True, .b_Customer = False}
+        Assert.True(New TorbeVia.DAL.DALLS_Objects().UPDATEDB(sup, False), LastError())
+        Return sup.s_ID
+    End Function
+
+    ' The quantities of a table's lines whose product (by id or code) has a code starting with prefix.
+    Private Function Quantities(ByVal table As String, ByVal prefix As String, Optional ByVal qty As String = "f_Quantity", Optional ByVal product As String = "s_Product_ID") As Double()
+        Using cn As New SqlConnection(Fx.ConnectionString)
+            cn.Open()
+            Dim sql = "Select " & qty & " from " & table & " where " & product & " in (Select s_ID from LS_Products where s_Product_ID like @p) or " & product & " like @p order by " & qty
+            Using com As New SqlCommand(sql, cn)
+                com.Parameters.AddWithValue("@p", prefix & "%")
+                Using rd = com.ExecuteReader()
+                    Dim l As New List(Of Double)
+                    While rd.Read() : l.Add(rd.GetDouble(0)) : End While
+                    Return l.ToArray()
+                End Using
+            End Using
+        End Using
+    End Function
+
+    ' Text typed into a grid cell as the user does: the cell made active, edited, and left.
+    Private Shared Sub TypeCell(ByVal grid As UltraGrid, ByVal row As UltraGridRow, ByVal key As String, ByVal text As String)
+        grid.ActiveCell = row.Cells(key)
+        grid.PerformAction(UltraGridAction.EnterEditMode)
+        Field(Of DataGridView)(grid, "View").EditingControl.Text = text
+        grid.PerformAction(UltraGridAction.ExitEditMode)
+        Application.DoEvents()
+    End Sub
+
+    ' A product code typed into the screen's barcode box (its last key filters the product list), then Enter.
+    Private Shared Sub Scan(ByVal f As Form, ByVal code As String)
+        Dim box = Field(Of Control)(f, "txtBarcode")
+        box.Text = code
+        Key(box, CType(AscW(code(code.Length - 1)), Keys))
+        Key(box, Keys.Enter)
+    End Sub
+
+    ' A store the admin may work in, as the user rights screen grants it.
+    Private Function OwnStore(ByVal code As String) As String
+        Dim id = NewStore(code)
+        Scalar("Insert into PR_FunRight_EXT(UID,FuncID,R,U,A,D) values('admin',@id,1,1,1,1)", New SqlParameter("@id", id))
+        Return id
+    End Function
+
+    Private Function NewEmployee(ByVal code As String) As String
+        Dim e As New TorbeVia.Model.MLS_Employees With {.s_ID = "", .s_Employee_ID = code, .s_Name = "NV " & code, .b_IsActive = True}
+        Assert.True(New TorbeVia.BLL.BEmployees().UPDATEDB(e), LastError())
+        Return e.s_ID
+    End Function
+
+    ' A product's stock over all stores, by its code.
+    Private Function Instock(ByVal code As String) As Double
+        Return CDbl(Scalar("Select isnull(sum(f_CurInstock),0) from PR_Product_Store s join LS_Products p on p.s_ID=s.s_Product_ID where p.s_Product_ID=@c", New SqlParameter("@c", code)))
+    End Function
+
+    ''' <summary>Logs admin in as the start does (once), then opens a new form of type T in the program's folder and runs the job on it.</summary>
+    Private Sub OnScreen(Of T As {Form, New})(ByVal job As Action(Of T))
+        Dim cwd = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Fx.DataFolder
+        Try
+            OnUi(Sub()
+                     Login()
+                     Using f As New T
+                         f.Show() : Application.DoEvents()
+                         job(f)
+                         Application.DoEvents()
+                     End Using
+                 End Sub)
+        Finally
+            Environment.CurrentDirectory = cwd
+        End Try
+    End Sub
+
+    ''' <summary>Runs the job on a UI thread with a closer of dialogs.</summary>
+    Private Sub OnUi(ByVal job As Action)
+        Dim ex As Exception = Nothing
+        Dim th As New Thread(Sub()
+                                 Dim closer As New Windows.Forms.Timer With {.Interval = 100}
+                                 AddHandler closer.Tick, AddressOf CloseDialogs
+                                 closer.Start()
+                                 Try
+                                     job()
+                                 Catch e As Exception
+                                     ex = e
+                                 End Try
+                                 closer.Stop()
+                             End Sub)
+        th.SetApartmentState(ApartmentState.STA)
+        th.IsBackground = True
+        th.Start()
+        If Not th.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("the screen hung: " & String.Join(" | ", shown))
+        If ex IsNot Nothing Then Throw New Exception(ex.ToString() & vbLf & String.Join(" | ", shown), ex)
+    End Sub
+
+    Private Sub Login()
+        If loggedIn Then Return
+        ModMain.LoadKeyInfo()
+        Assert.True(ModMain.LoadConnection())
+        Dim login As New FrmLogin
+        login.Show()
+        DirectCast(login.Controls.Find("btnAccept", True)(0), IButtonControl).PerformClick()
+        Assert.True(ModMain.m_FLogin, "login: " & String.Join(" | ", shown))
+        loggedIn = True
+    End Sub
+
+    ' Every modal form (message boxes, dialogs) is noted and closed; a prompt answers Yes.
+    Private Sub CloseDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+            If Not closing.Add(f) Then Continue For
+            Dim name = AllControls(f).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+            If saveAs IsNot Nothing AndAlso name IsNot Nothing Then ' the save dialog: the name typed, then Save
+                name.Text = saveAs
+                AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                Continue For
+            End If
+            Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            If text Is Nothing OrElse Not CStr(text.GetValue(f)).Contains("HETHONG.mdb") Then shown.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.GetType().Name))
+            Dim form = f
+            f.BeginInvoke(Sub()
+                              If form.GetType().Name = "MessageBoxForm" Then form.DialogResult = DialogResult.Yes Else form.Close()
+                          End Sub)
+        Next
+    End Sub
+
+    ' A control or member of a form (WithEvents controls are properties).
+    Private Shared Function Field(Of T)(ByVal o As Object, ByVal name As String) As T
+        Const flags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim ty = o.GetType()
+        While ty IsNot Nothing
+            Dim p = ty.GetProperty(name, flags), fi = ty.GetField(name, flags)
+            If p IsNot Nothing Then Return CType(p.GetValue(o), T)
+            If fi IsNot Nothing Then Return CType(fi.GetValue(o), T)
+            ty = ty.BaseType
+        End While
+        Throw New MissingMemberException(o.GetType().Name, name)
+    End Function
+
+    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
+    ' A click on a tool of the form's toolbars manager.
+    Private Shared Sub Tool(ByVal f As Form, ByVal key As String, Optional ByVal manager As String = "tbManager")
+        Dim m = Field(Of Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)(f, manager)
+        m.GetType().GetMethod("RaiseToolClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(m, {m.Tools(key)})
+        Application.DoEvents()
+    End Sub
+
+    ' A key pressed in a control: its KeyDown then KeyUp handlers.
+    Private Shared Sub Key(ByVal c As Control, ByVal k As Keys)
+        Dim e As New KeyEventArgs(k)
+        For Each m In {"OnKeyDown", "OnKeyUp"}
+            c.GetType().GetMethod(m, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(KeyEventArgs)}, Nothing).Invoke(c, {e})
+        Next
+        Application.DoEvents()
+    End Sub
+End Class
