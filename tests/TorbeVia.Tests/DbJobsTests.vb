@@ -38,8 +38,6 @@ Public Class DbJobsTests
                                  Field(f, "cboPaymentTerm").Value = term
                                  Field(f, "cboEmployee").Value = emp
                                  Field(f, "RDept").Checked = True ' on debt
-                                 ' The grid stand-in's add-row (a DataGridView's) would commit blank lines as the lines are totalled: off.
-                                 Field(f, "grid").DisplayLayout.Override.AllowAddNew = Infragistics.Win.UltraWinGrid.AllowAddNew.No
                                  f.AddProduct(p1, 2, 1000, True, False)
                                  f.AddProduct(p2, 3, 2000, True, False)
                                  Dim ok = CBool(Invoke(f, "SAVE"))
@@ -65,7 +63,6 @@ Public Class DbJobsTests
                               Field(f, "cboObject").Value = cus
                               Field(f, "cboEmployee").Value = emp
                               Field(f, "cboPaymentTerm").Value = term
-                              Field(f, "grid").DisplayLayout.Override.AllowAddNew = Infragistics.Win.UltraWinGrid.AllowAddNew.No ' as for the receipt
                               f.AddProduct(p1, 2, 1000, True, False)
                               f.AddProduct(p2, 3, 2000, True, False)
                               If Not CBool(Invoke(f, "SAVE")) Then Return ""
