@@ -174,7 +174,7 @@ GO
 
 CREATE TABLE [Ls_DVSC] (
   [ChiphiNV] float DEFAULT 0,
-  [ID] nvarchar(50),
+  [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
   [Name] nvarchar(255),
   [Price] money DEFAULT 0
 )

@@ -29,7 +29,7 @@ Public Class FrmNewPaymentOrder
 
     Protected Overrides Function SaveItem() As String
         If Not Required("s_IDKH", "mã") OrElse Not Required("s_Name", "tên") Then Return ""
-        m.i_ID = sID
+        m.s_ID = sID
         m.s_IDKH = Fld("s_IDKH")
         m.s_Name = Fld("s_Name")
         m.s_Note = Fld("s_Note")
@@ -38,6 +38,6 @@ Public Class FrmNewPaymentOrder
             ShowMsg("Mã đã tồn tại hoặc không lưu được!", m_MsgCaption)
             Return ""
         End If
-        Return m.i_ID
+        Return m.s_ID
     End Function
 End Class

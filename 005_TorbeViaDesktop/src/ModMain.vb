@@ -591,7 +591,9 @@ Public Module ModMain
         m_s_PayOrder = IsNull(mbc.s_MethodOrder, "").ToString
         m_isSendHQ = CBool(IsNull(mbc.isSendHQ, False))
         m_isAllowOrderOver = mbc.IsXuatvuot
-        m_MultiBranch = New TorbeVia.DAL.DALSQL().IsMultichinhanh
+        ' Several branches in Ls_Chinhanh: the user picks one (with one, FrmLogin takes it).
+        Dim dtCN As DataTable = New TorbeVia.BLL.B_Chinhanh().getList()
+        m_MultiBranch = dtCN IsNot Nothing AndAlso dtCN.Rows.Count > 1
         TorbeVia.DAL.ModFunction.m_Multichinhanh = m_MultiBranch
         m_bIsBarcode = My.Settings.useBarcode
         i_keyEnter = My.Settings.KeyEnter
@@ -1133,7 +1135,7 @@ Public Module ModMain
     ''' <summary>The delivery routes (Ls_Router).</summary>
     Public ReadOnly Property getListRouter() As DataTable
         Get
-            Return New TorbeVia.DAL.DALSQL_MOBILE().getListRouter()
+            Return New TorbeVia.BLL.BObject().getListRouter()
         End Get
     End Property
     ''' <summary>Prints a sales slip through the print screen.</summary>

@@ -43,7 +43,7 @@ Partial Public Class frmMain
             Case "PriceLevel"
                 OpenItem(68, False, Function() New frmPricelevel)
             Case "PrintBarcode"
-                OpenItem(71, False, Function() New frmScanBarcode)
+                If CheckSecurity(71, Add) Then PrintBarcode() Else ShowMsg(m_MsgNotPermitUseThisFun, m_MsgCaption)
             Case "Employee"
                 OpenItem(27, False, Function() New FrmEmployee)
             Case "Store"
@@ -299,7 +299,7 @@ Partial Public Class frmMain
             Case "SearchPro"
                 OpenItem(74, False, Function() New frmSearchPro)
             Case "sqlText"
-                OpenItem(75, False, Function() New frmDataView)
+                OpenItem(75, False, Function() New frmSearchOption)
             Case "bntNewTiepnhan"
                 OpenItem(161, True, Function() New frmNewInMaintenance)
             Case "bntListtiepnhan"
@@ -315,7 +315,7 @@ Partial Public Class frmMain
             Case "bntNewnhanlaibaohanh"
                 OpenItem(164, True, Function() New frmNewOutMaintenance_Supplier)
             Case "bntlistdvsc"
-                OpenItem(165, False, Function() New frmServicesPS)
+                OpenItem(165, False, Function() New frmListDVSC)
             Case "bntLoaithe"
                 OpenItem(126, True, Function() New frmNewLoaithe)
             Case "bntThe"
@@ -345,7 +345,7 @@ Partial Public Class frmMain
             Case "Restore"
                 OpenItem(46, True, Function() New frmRestoreDB)
             Case "ImportExcel"
-                OpenItem(84, True, Function() New FrmImportData)
+                OpenItem(84, True, Function() New FrmImportData("Product"))
             Case "Importmdb"
                 OpenItem(85, True, Function() New frmImportFromBMS)
             Case "UpdateInstore"
@@ -381,6 +381,32 @@ Partial Public Class frmMain
         Else
             ShowForm(frm)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Labels for the products chosen in frmOptionSelectProduct, built as the product list's
+    ''' btnPrintBarcode builds them: one label each, the three lines from the configured columns.
+    ''' </summary>
+    Private Sub PrintBarcode()
+        If Not New frmOptionSelectProduct().ShowForm() Then Exit Sub
+        Dim dtPro As DataTable = New TorbeVia.BLL.B_OptionSelectProduct().getListProduct(m_CPUID)
+        If dtPro Is Nothing Then Exit Sub
+        Dim c() As String = {"", "", ""}
+        ColPrintBar(c(0), c(1), c(2))
+        Dim dt As DataTable = createTableBarcode()
+        For Each r As DataRow In dtPro.Select("IsSelect=True")
+            Dim v() As String = {"", "", ""}
+            For k As Integer = 0 To 2
+                If c(k) <> "" AndAlso dtPro.Columns.Contains(c(k)) Then v(k) = r(c(k)).ToString
+            Next
+            FillStrucBarcode(dt, r("s_ID").ToString, 1, v(0), v(1), v(2))
+        Next
+        If dt.Rows.Count = 0 Then
+            ShowMsgMultiLang("Chưa chọn mặt hàng in mã vạch !", 989)
+            Exit Sub
+        End If
+        Dim obj As New TorbeVia.Barcode.Form1
+        obj.ShowForm(dt, dtPro, String.Join(",", c))
     End Sub
 #End Region
 
