@@ -1,0 +1,248 @@
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinExplorerBar
+Imports Infragistics.Win.UltraWinGrid
+Imports Infragistics.Win.UltraWinToolbars
+Imports TorbeVia.BLL
+Imports TorbeVia.Desktop
+Imports TorbeVia.Model
+
+' Everyday jobs of issue 18 (points 1-4) run from the main window after login, against the SQL stand-in.
+<Collection("SqlServer")>
+Public Class DesktopJobsTests
+    Inherits DbTestBase
+
+    ' The modal windows that appeared (message boxes by their text), and what the message loop caught.
+    Private ReadOnly dialogs As New List(Of String)
+    Private ReadOnly errors As New List(Of String)
+
+    Public Sub New(ByVal fx As SqlServerFixture)
+        MyBase.New(fx)
+    End Sub
+
+    ' Point 1: with several branches in Ls_Chinhanh the main window offers the branch choice.
+    <Fact>
+    Public Sub MultiBranch_BranchChoiceShownWithSeveralBranches()
+        Dim b As New B_Chinhanh
+        Dim ids As New List(Of Integer)
+        For Each code In {"DJ-CN1", "DJ-CN2"}
+            Dim m As New M_Chinhanh With {.Code = code, .Name = "Chi nhánh " & code}
+            Assert.True(b.UpdateDB(m), LastError())
+            ids.Add(m.ID)
+        Next
+        Try
+            Assert.True(InMain(Nothing, Function(main) Item(main, "bntChinhanh").Visible), String.Join(" | ", dialogs.Concat(errors)))
+        Finally
+            For Each id In ids
+                b.DeleteDB(id)
+            Next
+            ModMain.LoadVariablesGlobally()
+        End Try
+    End Sub
+
+    ' Point 2: a payment-order kind saved from its list (tool btnPTXK) closes its form and shows in the reloaded list.
+    <Fact>
+    Public Sub PaymentOrderKind_SavedAndListReloaded()
+        Dim rows = InMain(Sub(f)
+                              If f.GetType().Name <> "FrmNewPaymentOrder" Then Return
+                              f.Controls.Find("txts_IDKH", True)(0).Text = "DJ-PTX"
+                              f.Controls.Find("txts_Name", True)(0).Text = "Chuyển khoản DJ"
+                              DirectCast(Member(f, "btnSave"), Button).PerformClick()
+                          End Sub,
+                          Function(main)
+                              ShownItem(main, "btnPTXK").PerformClick() : Application.DoEvents()
+                              Dim list = main.MdiChildren.First(Function(x) x.GetType().Name = "FrmPaymentOrder")
+                              DirectCast(Member(list, "btnAdd"), ToolStripButton).PerformClick()
+                              Return DirectCast(DirectCast(Member(list, "Grid"), UltraGrid).DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("s_Name"))).ToList()
+                          End Function)
+        Assert.Contains("Chuyển khoản DJ", rows)
+    End Sub
+
+    ' Point 3: from the customer list (menu Định tuyến) two customers are assigned to an employee's route.
+    <Fact>
+    Public Sub RouteAssignment_TwoCustomersAssigned()
+        Dim bo As New BObject
+        Dim tb = bo.getListRouter()
+        Dim nr = tb.NewRow() : nr("ID") = 0 : nr("Name") = "DJ-Tuyến" : nr("IsChange") = True : tb.Rows.Add(nr)
+        Assert.True(bo.UpdateRouter(tb), LastError())
+        Dim route = CInt(bo.getListRouter().Select("Name='DJ-Tuyến'").Single()("ID"))
+        Dim emp As New MLS_Employees With {.s_ID = "", .s_Employee_ID = "DJ-NV", .s_Name = "NV DJ", .b_IsActive = True}
+        Assert.True(New BEmployees().UPDATEDB(emp), LastError())
+        Dim cus = {NewObject("DJ-KHA"), NewObject("DJ-KHB")}
+        InMain(Sub(f)
+                   If f.GetType().Name <> "frmSet_Object_Employee_Router" Then Return
+                   DirectCast(Member(f, "cboEmp"), ComboBox).SelectedValue = emp.s_ID
+                   DirectCast(Member(f, "cboRouter"), ComboBox).SelectedValue = route
+                   For Each r In DirectCast(Member(f, "gridObject"), UltraGrid).Rows.Cast(Of UltraGridRow)().Where(Function(x) cus.Contains(CStr(x.Cells("s_ID").Value)))
+                       r.Selected = True
+                   Next
+                   DirectCast(Member(f, "btnAdd"), Button).PerformClick()
+                   DirectCast(Member(f, "btnSave"), Button).PerformClick()
+               End Sub,
+               Function(main)
+                   Click(main, "Object")
+                   DirectCast(Member(main.MdiChildren.First(Function(x) x.GetType().Name = "FrmObject"), "T_Dinhtuyen"), ToolStripMenuItem).PerformClick()
+                   Return True
+               End Function)
+        Assert.True(2 = bo.getListByEmpId_RouterId(emp.s_ID, route).Rows.Count, String.Join(" | ", dialogs.Concat(errors)))
+    End Sub
+
+    ' Point 4: Nhập dữ liệu từ Excel imports products, In mã vạch prints labels of the chosen ones,
+    ' Truy vấn dữ liệu opens the search by condition and Dịch vụ sửa chữa the repair-service list.
+    <Fact>
+    Public Sub ExplorerItems_OpenTheirScreens()
+        Dim g As New MLS_ProductGroups With {.s_ID = "", .s_ProductGroup_ID = "DJ-NH", .s_Name = "Nhóm DJ"}
+        Assert.True(New BProductGroup().UPDATEDB(g, False), LastError())
+        Dim labels As New List(Of String)
+        Dim services As DataTable = Nothing
+        Dim opened = InMain(Sub(f)
+                                Select Case f.GetType().Name
+                                    Case "FrmImportData"
+                                        Dim dt As New DataTable
+                                        For i = 0 To 6 : dt.Columns.Add("c" & i) : Next
+                                        dt.Rows.Add("DJ-SP1", "Hàng DJ", "DJ", "Cái", "1000", "2000", "DJ-NH")
+                                        DirectCast(Member(f, "Grid"), UltraGrid).DataSource = dt
+                                        DirectCast(Member(f, "btnSave"), Button).PerformClick()
+                                    Case "frmOptionSelectProduct"
+                                        DirectCast(Member(f, "ChSelectGroup"), CheckBox).Checked = True
+                                        DirectCast(Member(f, "chSelectObj"), CheckBox).Checked = True
+                                        DirectCast(Member(f, "bntOK"), Button).PerformClick()
+                                    Case "Form1"
+                                        labels.AddRange(DirectCast(Member(f, "tLabel"), DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Barcode"))))
+                                    Case "FrmNewDVSC"
+                                        f.Controls.Find("txtName", True)(0).Text = "Thay màn hình DJ"
+                                        f.Controls.Find("txtPrice", True)(0).Text = "150000"
+                                        DirectCast(Member(f, "btnSave"), Button).PerformClick()
+                                End Select
+                            End Sub,
+                            Function(main)
+                                Dim names As New List(Of String)
+                                For Each key In {"ImportExcel", "PrintBarcode", "sqlText", "bntlistdvsc"}
+                                    Dim before = main.MdiChildren.ToList()
+                                    Click(main, key)
+                                    names.AddRange(main.MdiChildren.Except(before).Select(Function(x) x.GetType().Name))
+                                Next
+                                Dim list = main.MdiChildren.FirstOrDefault(Function(x) x.GetType().Name = "frmListDVSC")
+                                If list IsNot Nothing Then
+                                    DirectCast(Member(list, "btnAdd"), ToolStripButton).PerformClick()
+                                    services = DirectCast(DirectCast(Member(list, "Grid"), UltraGrid).DataSource, DataTable)
+                                End If
+                                Return names
+                            End Function)
+        Assert.Equal({"frmSearchOption", "frmListDVSC"}, opened)
+        Assert.Equal({"DJ-SP1"}, labels)
+        Assert.Equal("Thay màn hình DJ", CStr(services.Rows.Cast(Of DataRow)().Single(Function(r) Not IsDBNull(r("ID")))("Name")))
+    End Sub
+
+    ''' <summary>
+    ''' Logs admin in as the start does, opens the main window, runs body on it and closes it. Each
+    ''' modal window is handed to onDialog from the message loop, then closed if it is still open
+    ''' (a message box answers No).
+    ''' </summary>
+    Private Function InMain(Of T)(ByVal onDialog As Action(Of Form), ByVal body As Func(Of frmMain, T)) As T
+        Return OnUiThread(Function()
+                              Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
+                              Dim onError As ThreadExceptionEventHandler = Sub(s, e) errors.Add(e.Exception.ToString())
+                              AddHandler Application.ThreadException, onError
+                              Dim seen As New HashSet(Of Form)
+                              Dim closer As New Windows.Forms.Timer With {.Interval = 150}
+                              AddHandler closer.Tick, Sub()
+                                                          Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+                                                          ' A window still loading shows its messages from its Load; it is handed over once they are closed.
+                                                          Dim boxOpen = open.Any(Function(x) x.GetType().Name = "MessageBoxForm")
+                                                          For Each f In open.Where(Function(x) Not seen.Contains(x) AndAlso (x.GetType().Name = "MessageBoxForm" OrElse Not boxOpen))
+                                                              seen.Add(f)
+                                                              Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                              dialogs.Add(If(text IsNot Nothing, "message " & CStr(text.GetValue(f)), f.GetType().Name))
+                                                              Dim form = f
+                                                              f.BeginInvoke(Sub()
+                                                                                Try
+                                                                                    If text Is Nothing AndAlso onDialog IsNot Nothing Then onDialog(form)
+                                                                                Catch ex As Exception
+                                                                                    errors.Add(ex.ToString())
+                                                                                End Try
+                                                                                If form.IsDisposed OrElse Not form.Visible Then Return
+                                                                                If text IsNot Nothing Then form.DialogResult = DialogResult.No Else form.Close()
+                                                                            End Sub)
+                                                          Next
+                                                      End Sub
+                              closer.Start()
+                              Dim cwd = Environment.CurrentDirectory
+                              Environment.CurrentDirectory = Fx.DataFolder
+                              Try
+                                  ModMain.LoadKeyInfo()
+                                  Assert.True(ModMain.LoadConnection())
+                                  Dim login As New FrmLogin
+                                  login.Show()
+                                  DirectCast(login.Controls.Find("btnAccept", True)(0), IButtonControl).PerformClick()
+                                  Assert.True(ModMain.m_FLogin, "login: " & String.Join(" | ", dialogs.Concat(errors)))
+                                  Dim main As New frmMain : ModMain.fr_Main = main
+                                  main.Show() : Application.DoEvents()
+                                  Dim r = body(main)
+                                  main.Close() : Application.DoEvents()
+                                  Return r
+                              Finally
+                                  closer.Stop()
+                                  RemoveHandler Application.ThreadException, onError
+                                  Environment.CurrentDirectory = cwd
+                              End Try
+                          End Function)
+    End Function
+
+    Private Shared Function OnUiThread(Of T)(ByVal f As Func(Of T)) As T
+        Dim result As T, ex As Exception = Nothing
+        Dim th As New Thread(Sub()
+                                 Try
+                                     result = f()
+                                 Catch e As Exception
+                                     ex = e
+                                 End Try
+                             End Sub)
+        th.SetApartmentState(ApartmentState.STA)
+        th.IsBackground = True
+        th.Start()
+        If Not th.Join(TimeSpan.FromMinutes(5)) Then Throw New TimeoutException("a screen stayed open modally")
+        If ex IsNot Nothing Then Throw New Exception(ex.Message, ex)
+        Return result
+    End Function
+
+    Private Shared Function Item(ByVal main As frmMain, ByVal key As String) As UltraExplorerBarItem
+        Return DirectCast(Member(main, "uExplorerBar"), UltraExplorerBar).Groups.SelectMany(Function(g) g.Items).First(Function(i) i.Key = key)
+    End Function
+
+    ' A click on an explorer item, as its link raises it.
+    Private Shared Sub Click(ByVal main As frmMain, ByVal key As String)
+        Dim link = DirectCast(Member(Item(main, key), "Link"), LinkLabel)
+        link.GetType().GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(Nothing)})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Member(ByVal o As Object, ByVal name As String) As Object
+        Const flags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim t = o.GetType()
+        While t IsNot Nothing
+            Dim p = t.GetProperty(name, flags Or BindingFlags.DeclaredOnly)
+            If p IsNot Nothing Then Return p.GetValue(o)
+            Dim fi = t.GetField(name, flags Or BindingFlags.DeclaredOnly)
+            If fi IsNot Nothing Then Return fi.GetValue(o)
+            t = t.BaseType
+        End While
+        Throw New MissingMemberException(o.GetType().Name, name)
+    End Function
+
+    ' The menu or toolbar item the toolbars manager shows for a tool key.
+    Private Shared Function ShownItem(ByVal c As Control, ByVal key As String) As ToolStripItem
+        For Each ts In AllControls(c).OfType(Of ToolStrip)()
+            Dim it = AllItems(ts.Items).FirstOrDefault(Function(i) TypeOf i.Tag Is ToolBase AndAlso DirectCast(i.Tag, ToolBase).Key = key)
+            If it IsNot Nothing Then Return it
+        Next
+        Return Nothing
+    End Function
+    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+    Private Shared Function AllItems(ByVal items As ToolStripItemCollection) As IEnumerable(Of ToolStripItem)
+        Return items.Cast(Of ToolStripItem)().SelectMany(Function(i) {i}.Concat(If(TypeOf i Is ToolStripDropDownItem, AllItems(DirectCast(i, ToolStripDropDownItem).DropDownItems), Enumerable.Empty(Of ToolStripItem)())))
+    End Function
+End Class
