@@ -181,6 +181,8 @@ Public Class DesktopJobsTests
                                   main.Show() : Application.DoEvents()
                                   Dim r = body(main)
                                   main.Close() : Application.DoEvents()
+                                  ' The program ends with its main window; this process goes on to open others, which show the chat again.
+                                  If ModMain.frm_Chat.IsDisposed Then ModMain.frm_Chat = New frmChat
                                   Return r
                               Finally
                                   closer.Stop()
