@@ -494,39 +494,41 @@ SELECT o.s_EmployeeID, g.s_DisGroupID, o.dt_OrderDate, d.f_Quantity * (d.m_Price
 FROM V_FullOrderDetails d JOIN V_FullOrder o ON d.s_OrderID = o.s_ID JOIN LS_Products p ON d.s_Product_ID = p.s_ID
   JOIN PR_EDiscountGroup_Detail g ON g.s_ProGroupID = p.s_ProductGroupID
 GO
--- V_DebtSale: customer ledger: [331] what the customer owes, [Pay331] what he paid or returned (DALLS_Income.vb)
+-- V_DebtSale: customer ledger: [331] what the customer owes, [Pay331] what he paid or returned (DALLS_Income.vb);
+-- TypeDebt as the reports read it: 0 opening, 1 sale, 2 receipt, 3 goods returned by the customer
 CREATE VIEW V_DebtSale AS
 SELECT o.s_ID AS ID, o.s_ID, o.s_ObjectID AS Object_ID, o.s_ObjectID, o.s_ID AS OrderID, o.dt_OrderDate AS DayMonth, 1 AS Ordinal, o.s_Order_ID AS Number_ID,
-  N'Xuất hàng' AS Description, o.s_Note AS Ghichu, N'XH' AS TypeDebt, CAST(0 AS float) AS [131], CAST(0 AS float) AS [Pay131], o.m_Ordertotal AS [331], CAST(0 AS float) AS [Pay331], o.Machinhanh AS MaChiNhanh
+  N'Xuất hàng' AS Description, o.s_Note AS Ghichu, 1 AS TypeDebt, CAST(0 AS float) AS [131], CAST(0 AS float) AS [Pay131], o.m_Ordertotal AS [331], CAST(0 AS float) AS [Pay331], o.Machinhanh AS MaChiNhanh
 FROM V_FullOrder o WHERE ISNULL(o.s_ObjectID, '') <> ''
 UNION ALL
-SELECT r.s_ID, r.s_ID, r.s_Object_ID, r.s_Object_ID, r.OrderID, r.dt_ImportDate, 2, r.s_Import_ID, N'Nhập hàng trả', r.s_Note, N'NHT', 0, 0, 0, r.m_ImportTotal, r.MaChiNhanh
+SELECT r.s_ID, r.s_ID, r.s_Object_ID, r.s_Object_ID, r.OrderID, r.dt_ImportDate, 2, r.s_Import_ID, N'Nhập hàng trả', r.s_Note, 3, 0, 0, 0, r.m_ImportTotal, r.MaChiNhanh
 FROM LS_ImportReturns r WHERE ISNULL(r.b_IsDebt, 0) = 0
 UNION ALL
-SELECT i.s_ID, i.s_ID, i.s_Object_ID, i.s_Object_ID, i.s_Order_ID, i.dt_DayMonth, 3, i.s_NumberID, N'Thu tiền', i.s_Note, N'TT', 0, 0, 0, i.m_Total + ISNULL(i.m_Discount, 0), i.Machinhanh
+SELECT i.s_ID, i.s_ID, i.s_Object_ID, i.s_Object_ID, i.s_Order_ID, i.dt_DayMonth, 3, i.s_NumberID, N'Thu tiền', i.s_Note, 2, 0, 0, 0, i.m_Total + ISNULL(i.m_Discount, 0), i.Machinhanh
 FROM LS_Income i WHERE ISNULL(i.s_Object_ID, '') <> '' AND ISNULL(i.i_PaymentReason, 0) = 0 AND ISNULL(i.i_PaymentDebt, 0) IN (0, 1)
 UNION ALL
-SELECT ob.s_ID, ob.s_ID, ob.s_ID, ob.s_ID, N'', CAST('1900-01-01' AS datetime), 0, N'', N'Đầu kỳ', N'', N'DK', 0, 0, ISNULL(ob.m_FirstIncome, 0), 0, 0
+SELECT ob.s_ID, ob.s_ID, ob.s_ID, ob.s_ID, N'', CAST('1900-01-01' AS datetime), 0, N'', N'Đầu kỳ', N'', 0, 0, 0, ISNULL(ob.m_FirstIncome, 0), 0, 0
 FROM LS_Objects ob WHERE ISNULL(ob.m_FirstIncome, 0) <> 0
 GO
 -- V_DebtSale2: customer ledger (same rows as V_DebtSale) (DALLS_Order.7.vb)
 CREATE VIEW V_DebtSale2 AS
 SELECT v.* FROM V_DebtSale v
 GO
--- V_DebtBuy: supplier ledger: [131] what we owe, [Pay131] what we paid or returned (DAL_ReportOfImport.vb)
+-- V_DebtBuy: supplier ledger: [131] what we owe, [Pay131] what we paid or returned (DAL_ReportOfImport.vb);
+-- TypeDebt: 0 opening, 4 purchase, 5 payment, 6 goods returned to the supplier
 CREATE VIEW V_DebtBuy AS
 SELECT i.s_ID AS ID, i.s_ID, i.s_Object_ID AS Object_ID, i.s_Object_ID, i.dt_ImportDate AS DayMonth, 1 AS Ordinal, i.s_Import_ID AS Number_ID,
-  N'Nhập hàng' AS Description, i.s_Note AS Ghichu, N'NH' AS TypeDebt, i.m_ImportTotal AS [131], CAST(0 AS float) AS [Pay131], CAST(0 AS float) AS [331], CAST(0 AS float) AS [Pay331],
+  N'Nhập hàng' AS Description, i.s_Note AS Ghichu, 4 AS TypeDebt, i.m_ImportTotal AS [131], CAST(0 AS float) AS [Pay131], CAST(0 AS float) AS [331], CAST(0 AS float) AS [Pay331],
   CAST(0 AS int) AS i_PaymentDebt, CAST(1 AS float) AS m_Exchange, CAST(NULL AS nvarchar(50)) AS s_Bank_ID, i.MaChiNhanh
 FROM LS_Imports i WHERE ISNULL(i.s_Object_ID, '') <> ''
 UNION ALL
-SELECT r.s_ID, r.s_ID, r.s_Object_ID, r.s_Object_ID, r.dt_OrderDate, 2, r.s_Order_ID, N'Xuất trả hàng', r.s_Note, N'XHT', 0, r.m_Ordertotal, 0, 0, 0, 1, NULL, r.Machinhanh
+SELECT r.s_ID, r.s_ID, r.s_Object_ID, r.s_Object_ID, r.dt_OrderDate, 2, r.s_Order_ID, N'Xuất trả hàng', r.s_Note, 6, 0, r.m_Ordertotal, 0, 0, 0, 1, NULL, r.Machinhanh
 FROM LS_OrderReturns r WHERE ISNULL(r.b_IsDebt, 0) = 0
 UNION ALL
-SELECT o.s_ID, o.s_ID, o.s_Object_ID, o.s_Object_ID, o.dt_DayMonth, 3, o.s_NumberID, N'Chi tiền', o.s_Note, N'CT', 0, o.m_Total + ISNULL(o.m_Discount, 0), 0, 0, o.i_PaymentDebt, 1, o.s_Bank_ID, o.MaChiNhanh
+SELECT o.s_ID, o.s_ID, o.s_Object_ID, o.s_Object_ID, o.dt_DayMonth, 3, o.s_NumberID, N'Chi tiền', o.s_Note, 5, 0, o.m_Total + ISNULL(o.m_Discount, 0), 0, 0, o.i_PaymentDebt, 1, o.s_Bank_ID, o.MaChiNhanh
 FROM LS_Outcome o WHERE ISNULL(o.s_Object_ID, '') <> '' AND ISNULL(o.i_PaymentReason, 0) = 0 AND ISNULL(o.i_PaymentDebt, 0) IN (0, 1)
 UNION ALL
-SELECT ob.s_ID, ob.s_ID, ob.s_ID, ob.s_ID, CAST('1900-01-01' AS datetime), 0, N'', N'Đầu kỳ', N'', N'DK', ISNULL(ob.m_FirstOutcome, 0), 0, 0, 0, 0, 1, NULL, 0
+SELECT ob.s_ID, ob.s_ID, ob.s_ID, ob.s_ID, CAST('1900-01-01' AS datetime), 0, N'', N'Đầu kỳ', N'', 0, ISNULL(ob.m_FirstOutcome, 0), 0, 0, 0, 0, 1, NULL, 0
 FROM LS_Objects ob WHERE ISNULL(ob.m_FirstOutcome, 0) <> 0
 GO
 -- V_DebtBuy2: supplier ledger (same rows as V_DebtBuy) (DAL_ReportOfImport.vb)
@@ -535,18 +537,19 @@ SELECT v.* FROM V_DebtBuy v
 GO
 -- V_Debt: both ledgers together (DAL_ReportOfOrder.4.vb)
 CREATE VIEW V_Debt AS
-SELECT s.ID, s.Object_ID, ob.s_ObjectGroup_ID AS ObjectGroup_ID, s.DayMonth, s.Ordinal, s.Number_ID, s.Description, s.[131], s.[Pay131], s.[331], s.[Pay331]
+SELECT s.ID, s.Object_ID, ob.s_ObjectGroup_ID AS ObjectGroup_ID, s.DayMonth, s.Ordinal, s.Number_ID, s.Description, ISNULL(s.Ghichu, N'') AS Ghichu, s.TypeDebt, s.[131], s.[Pay131], s.[331], s.[Pay331]
 FROM V_DebtSale s LEFT JOIN LS_Objects ob ON s.Object_ID = ob.s_ID
 UNION ALL
-SELECT b.ID, b.Object_ID, ob.s_ObjectGroup_ID, b.DayMonth, b.Ordinal, b.Number_ID, b.Description, b.[131], b.[Pay131], b.[331], b.[Pay331]
+SELECT b.ID, b.Object_ID, ob.s_ObjectGroup_ID, b.DayMonth, b.Ordinal, b.Number_ID, b.Description, ISNULL(b.Ghichu, N''), b.TypeDebt, b.[131], b.[Pay131], b.[331], b.[Pay331]
 FROM V_DebtBuy b LEFT JOIN LS_Objects ob ON b.Object_ID = ob.s_ID
 GO
--- V_DebtCommission: commissions owed on orders and paid by payments (DAL_ReportOfOrder.10.vb)
+-- V_DebtCommission: commissions owed on orders (Debt) and paid by payments (Pay) (DAL_ReportOfOrder.10.vb)
 CREATE VIEW V_DebtCommission AS
-SELECT o.s_ID AS ID, o.s_ObjectID AS Object_ID, o.dt_OrderDate AS DayMonth, o.s_Order_ID AS Number_ID, o.m_Commission AS [331], CAST(0 AS float) AS [Pay331]
+SELECT o.s_ID AS ID, o.s_ObjectID AS Object_ID, o.dt_OrderDate AS DayMonth, o.s_Order_ID AS Number_ID, o.m_Commission AS [331], CAST(0 AS float) AS [Pay331],
+  o.m_Commission AS Debt, CAST(0 AS float) AS Pay
 FROM V_FullOrder o WHERE ISNULL(o.m_Commission, 0) <> 0
 UNION ALL
-SELECT n.s_ID, x.s_Object_ID, x.dt_DayMonth, x.s_NumberID, 0, n.m_Commission FROM PR_NumberOutcome_Commission n JOIN LS_Outcome x ON n.s_OutcomeID = x.s_ID
+SELECT n.s_ID, x.s_Object_ID, x.dt_DayMonth, x.s_NumberID, 0, n.m_Commission, 0, n.m_Commission FROM PR_NumberOutcome_Commission n JOIN LS_Outcome x ON n.s_OutcomeID = x.s_ID
 GO
 -- V_FullObjects: customers/suppliers with group and current receivable (InDebt) and payable (OutDebt) (DALLS_Objects.vb)
 CREATE VIEW V_FullObjects AS
@@ -1089,22 +1092,29 @@ CREATE VIEW V_rptDetailProductOrder AS
 SELECT r.[dt_OrderDate], r.[f_Discount], r.[f_Discount2], r.[f_Per], r.[f_VAT], r.[i_IDSort], r.[m_Balance], r.[m_Discount], r.[m_Return], r.[s_EmployeeID], r.[s_ID], r.[s_ItemID], r.[s_ItemName], r.[s_Note], r.[s_Note2], r.[s_ObjectID], r.[s_Order_ID], r.[s_Store_ID], r.[Child], r.[Exchange], r.[Group_ID], r.[ID], r.[IDDetail], r.[IsTotal], r.[KeyNumber], r.[Manghiepvu], r.[Object_ID], r.[Parent], r.[Price], r.[Product_ID], r.[Product_Name], r.[ProductKey], r.[ProName], r.[Qty], r.[QtyReturn], r.[Ref], r.[Store_Des], r.[Store_Name], r.[Total], r.[TotalImport], r.[TotalOrder], r.[Unit], ob.s_Name AS s_Name, ob.s_Object_ID AS ObjectKey
 FROM rptProductOrder r LEFT JOIN LS_Objects ob ON r.Object_ID = ob.s_ID
 GO
--- V_rptPurImport: supplier order lines for reports (DAL_ReportOfImport.vb)
+-- V_rptPurImport: supplier order lines for reports, with the quantity received (QtySend) and still to come (QtyInStock);
+-- Total before discounts, Total2 after, Total3 the value received (DAL_ReportOfImport.vb)
 CREATE VIEW V_rptPurImport AS
 SELECT pi.s_ID, pi.s_Order_ID, pi.dt_OrderDate, pi.s_Object_ID, ob.s_Name AS ObjectName, ob.s_ObjectGroup_ID, og.s_Name AS s_ObjectGroup_Name,
   d.s_Product_ID, p.s_Product_ID AS ProKey, p.s_Name AS ProName, p.s_ProductGroupID AS s_ProductGroup_ID, pg.s_Name AS s_ProductGroup_Name, ISNULL(u.s_Unit, d.s_Unit) AS s_Unit,
-  d.f_Quantity AS Qty, d.f_Convert, d.m_Price, d.f_Discount, d.m_Discount, d.s_Note AS s_note, pi.b_isFinish, pi.s_StateID, pi.s_EmployeeID
+  d.f_Quantity AS Qty, d.f_Convert, d.m_Price, d.f_Discount, d.m_Discount, d.s_Note AS s_note, pi.b_isFinish, pi.s_StateID, pi.s_EmployeeID,
+  ISNULL(d.f_QuantityReceive, 0) AS QtySend, d.f_Quantity - ISNULL(d.f_QuantityReceive, 0) AS QtyInStock, d.f_Quantity * d.m_Price AS Total,
+  d.f_Quantity * (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) AS Total2,
+  ISNULL(d.f_QuantityReceive, 0) * (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) AS Total3
 FROM LS_PurchaseImports pi JOIN PR_PurchaseImportDetails d ON d.s_OrderID = pi.s_ID LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID
   LEFT JOIN LS_ProductGroups pg ON p.s_ProductGroupID = pg.s_ID LEFT JOIN LS_Objects ob ON pi.s_Object_ID = ob.s_ID
   LEFT JOIN LS_ObjectGroups og ON ob.s_ObjectGroup_ID = og.s_ID LEFT JOIN PR_Product_Units u ON d.s_Unit = u.s_ID
 GO
--- V_rptPurOrder: customer purchase order lines for reports (DAL_ReportOfOrder.3.vb)
+-- V_rptPurOrder: customer purchase order lines for reports, with the quantity sent (QtySend) and still to send
+-- (QtyInStock) and the employee's name (DAL_ReportOfOrder.3.vb)
 CREATE VIEW V_rptPurOrder AS
 SELECT po.s_ID, po.s_Order_ID, po.dt_OrderDate, po.s_Object_ID, ob.s_Name AS ObjectName, ob.s_ObjectGroup_ID, og.s_Name AS s_ObjectGroup_Name,
   d.s_Product_ID, p.s_Product_ID AS ProKey, p.s_Name AS ProName, p.s_ProductGroupID AS s_ProductGroup_ID, pg.s_Name AS s_ProductGroup_Name, ISNULL(u.s_Unit, d.s_Unit) AS s_Unit,
   d.f_Quantity AS Qty, d.f_Convert, d.m_Price, d.f_Discount, d.m_Discount, d.s_Note AS s_note, po.b_IsFinish AS b_isFinish, po.s_StateID, po.s_EmployeeID,
-  po.s_EmployeeID AS s_Employee_ID, po.b_isTrackOrder
+  po.s_EmployeeID AS s_Employee_ID, po.b_isTrackOrder, e.s_Name,
+  ISNULL(d.f_QuantitySend, 0) AS QtySend, d.f_Quantity - ISNULL(d.f_QuantitySend, 0) AS QtyInStock
 FROM LS_PurchaseOrders po JOIN PR_PurchaseOrderDetails d ON d.s_OrderID = po.s_ID LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID
+  LEFT JOIN LS_Employees e ON po.s_EmployeeID = e.s_ID
   LEFT JOIN LS_ProductGroups pg ON p.s_ProductGroupID = pg.s_ID LEFT JOIN LS_Objects ob ON po.s_Object_ID = ob.s_ID
   LEFT JOIN LS_ObjectGroups og ON ob.s_ObjectGroup_ID = og.s_ID LEFT JOIN PR_Product_Units u ON d.s_Unit = u.s_ID
 GO
