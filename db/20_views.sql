@@ -488,9 +488,9 @@ FROM V_FullOrderDetails d JOIN V_FullOrder o ON d.s_OrderID = o.s_ID
 UNION ALL
 SELECT c.Counter_ID, c.dt_OrderDate, cd.s_Product_ID, CAST(0 AS float), cd.f_Quantity FROM LS_CheckOrders c JOIN PR_CheckOrderDetails cd ON cd.s_OrderID = c.s_ID
 GO
--- V_Order_Dis_Group: sales per employee and discount group (DAL_ReportOfEmployeeSale.vb)
+-- V_Order_Dis_Group: sales per employee and discount group, promotion lines marked (DAL_ReportOfEmployeeSale.vb)
 CREATE VIEW V_Order_Dis_Group AS
-SELECT o.s_EmployeeID, g.s_DisGroupID, o.dt_OrderDate, d.f_Quantity * (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) * (1 - ISNULL(d.f_Discount2, 0) / 100) AS m_total
+SELECT o.s_EmployeeID, g.s_DisGroupID, o.dt_OrderDate, d.b_isPromotion, d.f_Quantity * (d.m_Price - ISNULL(d.m_Discount, 0)) * (1 - ISNULL(d.f_Discount, 0) / 100) * (1 - ISNULL(d.f_Discount2, 0) / 100) AS m_total
 FROM V_FullOrderDetails d JOIN V_FullOrder o ON d.s_OrderID = o.s_ID JOIN LS_Products p ON d.s_Product_ID = p.s_ID
   JOIN PR_EDiscountGroup_Detail g ON g.s_ProGroupID = p.s_ProductGroupID
 GO
@@ -1044,34 +1044,37 @@ CREATE VIEW V_rptListOutcome AS
 SELECT o.s_ID, o.dt_DayMonth AS dtDate, o.s_NumberID AS NumberID, ob.s_Name AS ObjectName, o.m_Total AS Total, o.s_Note AS Note, o.s_Bank_ID, CAST(0 AS int) AS STT
 FROM LS_Outcome o LEFT JOIN LS_Objects ob ON o.s_Object_ID = ob.s_ID
 GO
--- V_Fund: cash and bank ledger: [331] money in, [131] money out; cash rows have no BankID_Key; TC is the payment reason (1 other income/outcome) (DAL_ReportofFund.vb)
+-- V_Fund: cash and bank ledger: [331] money in, [131] money out; cash rows have no BankID_Key; TC is the payment reason (1 other income/outcome);
+-- i_Currency the currency's i_ID, s_currency_ID its code; EmpName, PayerName, Note and Lydo make the cash book's line text (DAL_ReportofFund.vb)
 CREATE VIEW V_Fund AS
 SELECT i.s_ID AS ID, i.s_ID, i.dt_DayMonth AS DayMonth, i.s_NumberID AS NumberID, ISNULL(i.s_Note, N'') AS Description02, ob.s_Name AS ObjectName,
   ISNULL(i.s_Object_ID, i.s_EmployeeID) AS s_Object_Key, i.m_Total AS [331], CAST(0 AS float) AS [131], i.i_PaymentReason AS TC,
   CAST(i.i_Item_ID AS nvarchar(50)) AS Method, oi.s_name AS MethodName, oi.s_Uplevel AS MethodGroup, og.s_name AS MethodGroupName,
   NULLIF(i.s_Bank_ID, '') AS s_Bank_ID, NULLIF(i.s_Bank_ID, '') AS BankID_Key, i.i_PaymentDebt, CAST(1 AS float) AS m_Exchange,
-  (SELECT TOP 1 s_SysCur FROM tblconfig) AS s_currency_ID, (SELECT TOP 1 s_SysCur FROM tblconfig) AS i_Currency, i.Machinhanh AS MaChiNhanh, 1 AS i_Ordinal, i.i_IDSort, i.s_Payer
-FROM LS_Income i LEFT JOIN LS_Objects ob ON i.s_Object_ID = ob.s_ID LEFT JOIN LS_OtherIncome oi ON CAST(i.i_Item_ID AS nvarchar(50)) = oi.i_ID LEFT JOIN LS_OtherIncome og ON oi.s_Uplevel = og.i_ID
+  (SELECT TOP 1 s_SysCur FROM tblconfig) AS s_currency_ID, (SELECT TOP 1 i_ID FROM LS_Currency WHERE b_IsSys = 1) AS i_Currency, i.Machinhanh AS MaChiNhanh, 1 AS i_Ordinal, i.i_IDSort, i.s_Payer,
+  e.s_Name AS EmpName, i.s_Payer AS PayerName, i.s_Note AS Note, i.s_PaymentReason AS Lydo
+FROM LS_Income i LEFT JOIN LS_Objects ob ON i.s_Object_ID = ob.s_ID LEFT JOIN LS_Employees e ON i.s_EmployeeID = e.s_ID LEFT JOIN LS_OtherIncome oi ON CAST(i.i_Item_ID AS nvarchar(50)) = oi.i_ID LEFT JOIN LS_OtherIncome og ON oi.s_Uplevel = og.i_ID
 UNION ALL
 SELECT o.s_ID, o.s_ID, o.dt_DayMonth, o.s_NumberID, ISNULL(o.s_Note, N''), ob.s_Name, ISNULL(o.s_Object_ID, o.s_EmployeeID), 0, o.m_Total, o.i_PaymentReason,
   CAST(o.i_Item_ID AS nvarchar(50)), oo.s_Name, oo.s_Uplevel, og.s_Name, NULLIF(o.s_Bank_ID, ''), NULLIF(o.s_Bank_ID, ''), o.i_PaymentDebt, 1,
-  (SELECT TOP 1 s_SysCur FROM tblconfig), (SELECT TOP 1 s_SysCur FROM tblconfig), o.MaChiNhanh, 2, o.i_IDSort, o.s_Payer
-FROM LS_Outcome o LEFT JOIN LS_Objects ob ON o.s_Object_ID = ob.s_ID LEFT JOIN LS_OtherOutcome oo ON CAST(o.i_Item_ID AS nvarchar(50)) = oo.s_ID LEFT JOIN LS_OtherOutcome og ON oo.s_Uplevel = og.s_ID
+  (SELECT TOP 1 s_SysCur FROM tblconfig), (SELECT TOP 1 i_ID FROM LS_Currency WHERE b_IsSys = 1), o.MaChiNhanh, 2, o.i_IDSort, o.s_Payer,
+  e.s_Name, o.s_Payer, o.s_Note, o.s_PaymentReason
+FROM LS_Outcome o LEFT JOIN LS_Objects ob ON o.s_Object_ID = ob.s_ID LEFT JOIN LS_Employees e ON o.s_EmployeeID = e.s_ID LEFT JOIN LS_OtherOutcome oo ON CAST(o.i_Item_ID AS nvarchar(50)) = oo.s_ID LEFT JOIN LS_OtherOutcome og ON oo.s_Uplevel = og.s_ID
 UNION ALL
 SELECT t.s_ID, t.s_ID, t.dt_DayMonth, t.s_NumberID, ISNULL(t.s_Note, N''), NULL, t.s_EmpSource, 0, t.m_Total, 2, NULL, NULL, NULL, NULL,
-  NULLIF(t.s_BankSource, ''), NULLIF(t.s_BankSource, ''), 0, 1, (SELECT TOP 1 s_SysCur FROM tblconfig), (SELECT TOP 1 s_SysCur FROM tblconfig), t.Machinhanh, 3, 0, NULL
+  NULLIF(t.s_BankSource, ''), NULLIF(t.s_BankSource, ''), 0, 1, (SELECT TOP 1 s_SysCur FROM tblconfig), (SELECT TOP 1 i_ID FROM LS_Currency WHERE b_IsSys = 1), t.Machinhanh, 3, 0, NULL, NULL, NULL, t.s_Note, NULL
 FROM LS_TransCurr t
 UNION ALL
 SELECT t.s_ID, t.s_ID, t.dt_DayMonth, t.s_NumberID, ISNULL(t.s_Note, N''), NULL, t.s_EmpDes, t.m_Total * ISNULL(t.f_Exchange, 1), 0, 2, NULL, NULL, NULL, NULL,
-  NULLIF(t.s_BankDes, ''), NULLIF(t.s_BankDes, ''), 0, 1, (SELECT TOP 1 s_SysCur FROM tblconfig), (SELECT TOP 1 s_SysCur FROM tblconfig), t.Machinhanh, 4, 0, NULL
+  NULLIF(t.s_BankDes, ''), NULLIF(t.s_BankDes, ''), 0, 1, (SELECT TOP 1 s_SysCur FROM tblconfig), (SELECT TOP 1 i_ID FROM LS_Currency WHERE b_IsSys = 1), t.Machinhanh, 4, 0, NULL, NULL, NULL, t.s_Note, NULL
 FROM LS_TransCurr t
 UNION ALL
 SELECT b.s_ID, b.s_ID, CAST('1900-01-01' AS datetime), N'', N'Đầu kỳ', NULL, NULL, ISNULL(b.m_Begin, 0), 0, 2, NULL, NULL, NULL, NULL, b.s_ID, b.s_ID, 0, 1,
-  CAST(b.i_Currency AS nvarchar(50)), CAST(b.i_Currency AS nvarchar(50)), 0, 0, 0, NULL
+  CAST(b.i_Currency AS nvarchar(50)), CAST(b.i_Currency AS nvarchar(50)), 0, 0, 0, NULL, NULL, NULL, N'', NULL
 FROM LS_Banks b WHERE ISNULL(b.m_Begin, 0) <> 0
 UNION ALL
 SELECT c.i_ID, c.i_ID, CAST('1900-01-01' AS datetime), N'', N'Đầu kỳ', NULL, NULL, ISNULL(c.m_Begin, 0), 0, 2, NULL, NULL, NULL, NULL, NULL, NULL, 0, ISNULL(c.m_Exchange, 1),
-  c.i_ID, c.i_ID, 0, 0, 0, NULL
+  c.IDKH_s, c.i_ID, 0, 0, 0, NULL, NULL, NULL, N'', NULL
 FROM LS_Currency c WHERE ISNULL(c.m_Begin, 0) <> 0
 GO
 -- V_FundNew: cash ledger by currency (DAL_ReportofFund.vb)
