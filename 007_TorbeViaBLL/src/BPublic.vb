@@ -398,16 +398,16 @@ Public Class BPublic
 
     ''' <summary>
     ''' Business summary for the month of dDate: the topN best-selling products, the topN largest
-    ''' sales, the topN products with most stock and the topN with least.
+    ''' sales, the topN products with most stock and the topN with least, each row keyed by s_ID.
     ''' </summary>
     Public Function TongHopKinhDoanh(ByVal dDate As Date, ByVal topN As Integer) As DataSet
         Dim p() As SqlParameter = {New SqlParameter("@from", New Date(dDate.Year, dDate.Month, 1)), New SqlParameter("@to", New Date(dDate.Year, dDate.Month, 1).AddMonths(1))}
         Dim top As String = "Select top " & Math.Max(topN, 1).ToString & " "
-        Dim stock As String = "ls.s_Product_ID,ls.s_Name,sum(v.Exchange*(v.QImport-v.QOrder)) as Qty from V_Thekho v JOIN Ls_Products ls ON ls.s_ID=v.Product_ID Group by ls.s_Product_ID,ls.s_Name"
+        Dim stock As String = "ls.s_ID,ls.s_Product_ID,ls.s_Name,sum(v.Exchange*(v.QImport-v.QOrder)) as Qty from V_Thekho v JOIN Ls_Products ls ON ls.s_ID=v.Product_ID Group by ls.s_ID,ls.s_Product_ID,ls.s_Name"
         Dim sqls() As String = {
-            top & "ls.s_Product_ID,ls.s_Name,sum(dt.f_Quantity*dt.f_Convert) as Qty from v_fullorderDetails dt JOIN v_fullorder o ON dt.s_OrderID=o.s_ID" &
-                " JOIN Ls_Products ls ON ls.s_ID=dt.s_Product_ID where o.dt_OrderDate>=@from AND o.dt_OrderDate<@to Group by ls.s_Product_ID,ls.s_Name Order by Qty desc",
-            top & "o.s_Order_ID,o.dt_OrderDate,ob.s_Name,o.m_OrderTotal from v_fullorder o LEFT JOIN Ls_Objects ob ON ob.s_ID=o.s_ObjectID" &
+            top & "ls.s_ID,ls.s_Product_ID,ls.s_Name,sum(dt.f_Quantity*dt.f_Convert) as Qty from v_fullorderDetails dt JOIN v_fullorder o ON dt.s_OrderID=o.s_ID" &
+                " JOIN Ls_Products ls ON ls.s_ID=dt.s_Product_ID where o.dt_OrderDate>=@from AND o.dt_OrderDate<@to Group by ls.s_ID,ls.s_Product_ID,ls.s_Name Order by Qty desc",
+            top & "o.s_ID,o.s_Order_ID,o.dt_OrderDate,ob.s_Name,o.m_OrderTotal from v_fullorder o LEFT JOIN Ls_Objects ob ON ob.s_ID=o.s_ObjectID" &
                 " where o.dt_OrderDate>=@from AND o.dt_OrderDate<@to Order by o.m_OrderTotal desc",
             top & stock & " Order by Qty desc",
             top & stock & " Order by Qty asc"}
