@@ -327,7 +327,7 @@ Public Class ReportJobsTests
         th.SetApartmentState(ApartmentState.STA)
         th.IsBackground = True
         th.Start()
-        If Not th.Join(TimeSpan.FromMinutes(10)) Then Throw New TimeoutException("a screen stayed open modally")
+        If Not th.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("a screen stayed open modally")
         If ex IsNot Nothing Then Throw New Exception(ex.Message, ex)
         Return result
     End Function
