@@ -74,6 +74,7 @@ Public Class DesktopJobsTests
                    If f.GetType().Name <> "frmSet_Object_Employee_Router" Then Return
                    DirectCast(Member(f, "cboEmp"), ComboBox).SelectedValue = emp.s_ID
                    DirectCast(Member(f, "cboRouter"), ComboBox).SelectedValue = route
+                   DirectCast(Member(f, "gridObject"), UltraGrid).Selected.Rows.Clear() ' as a user's click, which selects only the rows clicked
                    For Each r In DirectCast(Member(f, "gridObject"), UltraGrid).Rows.Cast(Of UltraGridRow)().Where(Function(x) cus.Contains(CStr(x.Cells("s_ID").Value)))
                        r.Selected = True
                    Next

@@ -144,7 +144,8 @@ Public Class StandInJobsTests
                                        Key(group.Textbox, Keys.Down)
                                        Tool(f, "btnSave")
                                    End Sub)
-        Assert.True("SI-NH" = CStr(Scalar("Select s_ProductGroupID from LS_Products where s_Product_ID='SI-SPNH'")), String.Join(" | ", shown))
+        ' Read by name: once the program's config is saved, the group's choice suggests the product's code.
+        Assert.True("SI-NH" = CStr(Scalar("Select s_ProductGroupID from LS_Products where s_Name=N'Bia SI'")), String.Join(" | ", shown))
     End Sub
 
     ' Jobs: a purchase order saves the two lines added with Enter and the quantities typed into them.
