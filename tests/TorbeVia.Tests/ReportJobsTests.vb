@@ -267,6 +267,9 @@ Public Class ReportJobsTests
                 Try
                     lst.SelectedValue = id
                     Application.DoEvents()
+                    For Each g In f.Controls.Find("cboObjectGroup", True) ' every customer group (the screen starts on the first group there is)
+                        g.GetType().GetProperty("Value").SetValue(g, "")
+                    Next
                     For Each c In {"cmbStore=store", "CmbObject=cus", "cboKhachHang=cus", "CmbEmployee=emp", "cmbEmployee=emp", "cboBank=bank", "CboObject=cus"}
                         Dim found = f.Controls.Find(c.Split("="c)(0), True)
                         If found.Length = 0 OrElse Not found(0).Enabled Then Continue For
