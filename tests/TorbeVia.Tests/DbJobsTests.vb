@@ -33,11 +33,11 @@ Public Class DbJobsTests
         Dim saved = OnScreen(Function()
                                  Dim f As New FrmNewImports
                                  f.PageLoad() ' as the explorer opens it, before it is shown
-                                 Field(f, "cboObject").Value = sup
-                                 Field(f, "cboStore").Value = store
-                                 Field(f, "cboPaymentTerm").Value = term
-                                 Field(f, "cboEmployee").Value = emp
-                                 Field(f, "RDept").Checked = True ' on debt
+                                 Member(f, "cboObject").Value = sup
+                                 Member(f, "cboStore").Value = store
+                                 Member(f, "cboPaymentTerm").Value = term
+                                 Member(f, "cboEmployee").Value = emp
+                                 Member(f, "RDept").Checked = True ' on debt
                                  f.AddProduct(p1, 2, 1000, True, False)
                                  f.AddProduct(p2, 3, 2000, True, False)
                                  Dim ok = CBool(Invoke(f, "SAVE"))
@@ -60,13 +60,13 @@ Public Class DbJobsTests
         Dim id = OnScreen(Function()
                               Dim f As New FrmNewQuote
                               f.Show() : Application.DoEvents()
-                              Field(f, "cboObject").Value = cus
-                              Field(f, "cboEmployee").Value = emp
-                              Field(f, "cboPaymentTerm").Value = term
+                              Member(f, "cboObject").Value = cus
+                              Member(f, "cboEmployee").Value = emp
+                              Member(f, "cboPaymentTerm").Value = term
                               f.AddProduct(p1, 2, 1000, True, False)
                               f.AddProduct(p2, 3, 2000, True, False)
                               If Not CBool(Invoke(f, "SAVE")) Then Return ""
-                              Dim s = CStr(Field(f, "keySelect"))
+                              Dim s = CStr(Member(f, "keySelect"))
                               f.Close()
                               Return s
                           End Function)
@@ -88,9 +88,9 @@ Public Class DbJobsTests
                                  Dim r As New List(Of String)
                                  For Each f As Form In {New FrmDiscount_Product, CType(New FrmDiscount_ProductSub, Form)}
                                      f.Show() : Application.DoEvents()
-                                     Field(f, "cmbList").Value = If(TypeOf f Is FrmDiscount_Product, m.s_ID, s.s_ID)
+                                     Member(f, "cmbList").Value = If(TypeOf f Is FrmDiscount_Product, m.s_ID, s.s_ID)
                                      Invoke(f, "Reload")
-                                     r.Add(CStr(Field(f, "Grid").Rows(0).Cells("Product_ID").Value))
+                                     r.Add(CStr(Member(f, "Grid").Rows(0).Cells("Product_ID").Value))
                                      f.Close()
                                  Next
                                  Return r
@@ -171,7 +171,7 @@ Public Class DbJobsTests
         Dim r = OnScreen(Function()
                              Dim f As New frmConfigProgram
                              f.Show() : Application.DoEvents()
-                             Field(f, "txtCongthuc").Text = "*"
+                             Member(f, "txtCongthuc").Text = "*"
                              Dim ok = CBool(Invoke(f, "Save"))
                              f.Close()
                              Return ok
@@ -185,11 +185,11 @@ Public Class DbJobsTests
         Dim counts = OnScreen(Function()
                                   Dim f As New frmMyDeskConfig
                                   f.Show() : Application.DoEvents()
-                                  Dim n = {Field(f, "Grid1").Rows.Count, Field(f, "cboList").Rows.Count, Field(f, "cboBHList").Rows.Count}
+                                  Dim n = {Member(f, "Grid1").Rows.Count, Member(f, "cboList").Rows.Count, Member(f, "cboBHList").Rows.Count}
                                   f.Close()
                                   Dim w As New frmFormatwebdisplay
                                   w.Show() : Application.DoEvents()
-                                  Dim n2 = Field(w, "cboGroup").Rows.Count
+                                  Dim n2 = Member(w, "cboGroup").Rows.Count
                                   w.Close()
                                   Return n.Concat({n2}).ToArray()
                               End Function)
@@ -251,19 +251,6 @@ Public Class DbJobsTests
                           End Sub)
         Next
     End Sub
-
-    Private Shared Function Field(ByVal o As Object, ByVal name As String) As Object
-        Const flags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
-        Dim t = o.GetType()
-        While t IsNot Nothing
-            Dim p = t.GetProperty(name, flags Or BindingFlags.DeclaredOnly)
-            If p IsNot Nothing Then Return p.GetValue(o)
-            Dim fl = t.GetField(name, flags Or BindingFlags.DeclaredOnly)
-            If fl IsNot Nothing Then Return fl.GetValue(o)
-            t = t.BaseType
-        End While
-        Throw New MissingMemberException(o.GetType().Name, name)
-    End Function
 
     Private Shared Function Invoke(ByVal o As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
         Dim m = o.GetType().GetMethods(BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance).First(Function(x) String.Equals(x.Name, name, StringComparison.OrdinalIgnoreCase) AndAlso x.GetParameters().Length >= args.Length AndAlso x.GetParameters().Skip(args.Length).All(Function(p) p.IsOptional))

@@ -25,7 +25,7 @@ Public Class DesktopTests
     ' After login the main window opens every screen of its toolbar and explorer bar.
     <Fact>
     Public Sub MainWindow_AfterLoginOpensEveryScreen()
-        Dim results = OnUiThread(Function() OpenEveryScreen())
+        Dim results = OnUiThread(Function() OpenEveryScreen(), 12)
         Assert.True(results.Count > 200, results.Count.ToString())
         Assert.True(results.All(Function(r) r.EndsWith(": ok")), String.Join(vbLf, results.Where(Function(r) Not r.EndsWith(": ok"))))
     End Sub
@@ -50,26 +50,9 @@ Public Class DesktopTests
                                   Dim n = grid.Rows.Count
                                   f.Close() : host.Close()
                                   Return n
-                              End Function)
+                              End Function, 12)
         Assert.Equal(2, rows)
     End Sub
-
-    Private Shared Function OnUiThread(Of T)(ByVal f As Func(Of T)) As T
-        Dim result As T, ex As Exception = Nothing
-        Dim th As New Thread(Sub()
-                                 Try
-                                     result = f()
-                                 Catch e As Exception
-                                     ex = e
-                                 End Try
-                             End Sub)
-        th.SetApartmentState(ApartmentState.STA)
-        th.IsBackground = True
-        th.Start()
-        If Not th.Join(TimeSpan.FromMinutes(12)) Then Throw New TimeoutException("a screen stayed open modally")
-        If ex IsNot Nothing Then Throw New Exception(ex.Message, ex)
-        Return result
-    End Function
 
     ''' <summary>Logs admin in as the start does, then clicks each tool and explorer item that frmMain shows: "key: ok" or why not.</summary>
     Private Function OpenEveryScreen() As List(Of String)
@@ -169,26 +152,4 @@ Public Class DesktopTests
                           End Sub)
         Next
     End Sub
-
-    Private Shared Function Member(ByVal o As Object, ByVal name As String) As Object
-        Const flags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
-        Dim p = o.GetType().GetProperty(name, flags)
-        If p IsNot Nothing Then Return p.GetValue(o)
-        Return o.GetType().GetField(name, flags).GetValue(o)
-    End Function
-
-    ' The menu or toolbar item the toolbars manager shows for a tool key.
-    Private Shared Function ShownItem(ByVal c As Control, ByVal key As String) As ToolStripItem
-        For Each ts In AllControls(c).OfType(Of ToolStrip)()
-            Dim it = AllItems(ts.Items).FirstOrDefault(Function(i) TypeOf i.Tag Is ToolBase AndAlso DirectCast(i.Tag, ToolBase).Key = key)
-            If it IsNot Nothing Then Return it
-        Next
-        Return Nothing
-    End Function
-    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
-    End Function
-    Private Shared Function AllItems(ByVal items As ToolStripItemCollection) As IEnumerable(Of ToolStripItem)
-        Return items.Cast(Of ToolStripItem)().SelectMany(Function(i) {i}.Concat(If(TypeOf i Is ToolStripDropDownItem, AllItems(DirectCast(i, ToolStripDropDownItem).DropDownItems), Enumerable.Empty(Of ToolStripItem)())))
-    End Function
 End Class

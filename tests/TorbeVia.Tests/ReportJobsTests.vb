@@ -318,23 +318,6 @@ Public Class ReportJobsTests
         dialogs.Clear() : errors.Clear()
     End Sub
 
-    Private Shared Function OnUiThread(Of T)(ByVal f As Func(Of T)) As T
-        Dim result As T, ex As Exception = Nothing
-        Dim th As New Thread(Sub()
-                                 Try
-                                     result = f()
-                                 Catch e As Exception
-                                     ex = e
-                                 End Try
-                             End Sub)
-        th.SetApartmentState(ApartmentState.STA)
-        th.IsBackground = True
-        th.Start()
-        If Not th.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("a screen stayed open modally")
-        If ex IsNot Nothing Then Throw New Exception(ex.Message, ex)
-        Return result
-    End Function
-
     ' The closer: every modal form but the print screen (message boxes, dialogs) is noted and closed.
     Private Sub CloseDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible AndAlso TypeOf x IsNot frmPrint_New).ToList()

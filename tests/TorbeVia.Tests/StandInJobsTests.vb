@@ -350,23 +350,6 @@ Public Class StandInJobsTests
         Next
     End Sub
 
-    ' A control or member of a form (WithEvents controls are properties).
-    Private Shared Function Field(Of T)(ByVal o As Object, ByVal name As String) As T
-        Const flags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
-        Dim ty = o.GetType()
-        While ty IsNot Nothing
-            Dim p = ty.GetProperty(name, flags), fi = ty.GetField(name, flags)
-            If p IsNot Nothing Then Return CType(p.GetValue(o), T)
-            If fi IsNot Nothing Then Return CType(fi.GetValue(o), T)
-            ty = ty.BaseType
-        End While
-        Throw New MissingMemberException(o.GetType().Name, name)
-    End Function
-
-    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
-    End Function
-
     ' A click on a tool of the form's toolbars manager.
     Private Shared Sub Tool(ByVal f As Form, ByVal key As String, Optional ByVal manager As String = "tbManager")
         Dim m = Field(Of Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)(f, manager)
