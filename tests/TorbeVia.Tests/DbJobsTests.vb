@@ -16,10 +16,6 @@ Public Class DbJobsTests
         MyBase.New(fx)
     End Sub
 
-    Private Function Col(ByVal sql As String, ByVal id As String) As Object
-        Return Scalar(sql, New SqlParameter("@id", id))
-    End Function
-
     ' A purchase receipt of two products on its screen: lines added as the product picker adds them, saved;
     ' stock and the supplier's debt rise.
     <Fact>
@@ -196,24 +192,11 @@ Public Class DbJobsTests
         Assert.True(counts.All(Function(c) c > 0), String.Join(",", counts))
     End Sub
 
-    ''' <summary>A payment term saved as FrmNewPaymentTerm saves it (a new database has none, and the vouchers ask for one).</summary>
-    Private Function NewTerm(ByVal code As String) As String
-        Dim t As New MLS_PaymentTerm With {.s_ID = "", .IDKH_s = code, .s_Name = "Kỳ hạn " & code, .i_DayNum = 30}
-        Assert.True(New BPaymentTerm().UPDATEDB(t, False), LastError())
-        Return t.s_ID
-    End Function
-
     ''' <summary>A product with its purchase price, the price a receipt line starts from.</summary>
     Private Function Bought(ByVal code As String, ByVal price As Decimal) As String
         Dim p As New MProduct With {.s_ID = "", .s_Product_ID = code, .s_Name = "Hàng " & code, .s_Unit = "Cái", .m_UnitPurchase = price, .m_UnitPrice = price}
         Assert.True(New DAL.DALLS_Products().UPDATEDB(p, False), LastError())
         Return p.s_ID
-    End Function
-
-    Private Function NewEmployee(ByVal code As String) As String
-        Dim e As New MLS_Employees With {.s_ID = "", .s_Employee_ID = code, .s_Name = "NV " & code, .b_IsActive = True}
-        Assert.True(New BEmployees().UPDATEDB(e), LastError())
-        Return e.s_ID
     End Function
 
     ' ---- screens on an STA thread, with every message box noted and closed ----

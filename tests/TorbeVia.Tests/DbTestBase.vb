@@ -59,6 +59,25 @@ Public MustInherit Class DbTestBase
         Return o.s_ID
     End Function
 
+    ''' <summary>One value of the row whose @id is given.</summary>
+    Protected Function Col(ByVal sql As String, ByVal id As String) As Object
+        Return Scalar(sql, New SqlParameter("@id", id))
+    End Function
+
+    ''' <summary>An active employee saved through BEmployees.</summary>
+    Protected Function NewEmployee(ByVal code As String) As String
+        Dim e As New MLS_Employees With {.s_ID = "", .s_Employee_ID = code, .s_Name = "NV " & code, .b_IsActive = True}
+        Assert.True(New TorbeVia.BLL.BEmployees().UPDATEDB(e), LastError())
+        Return e.s_ID
+    End Function
+
+    ''' <summary>A 30-day payment term saved as FrmNewPaymentTerm saves it (a new database has none, and the vouchers ask for one).</summary>
+    Protected Function NewTerm(ByVal code As String) As String
+        Dim t As New MLS_PaymentTerm With {.s_ID = "", .IDKH_s = code, .s_Name = "Kỳ hạn " & code, .i_DayNum = 30}
+        Assert.True(New TorbeVia.BLL.BPaymentTerm().UPDATEDB(t, False), LastError())
+        Return t.s_ID
+    End Function
+
     ''' <summary>The newest error the DAL wrote to PR_Events (DALSQL.WriteLog), for failure messages.</summary>
     Protected Function LastError() As String
         Return Convert.ToString(Scalar("Select top 1 s_Desc from PR_Events where i_TypeID=1 order by dt_DayMonth desc"))

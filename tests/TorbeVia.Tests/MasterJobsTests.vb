@@ -11,10 +11,6 @@ Public Class MasterJobsTests
         MyBase.New(fx)
     End Sub
 
-    Private Function Col(ByVal sql As String, ByVal id As String) As Object
-        Return Scalar(sql, New SqlParameter("@id", id))
-    End Function
-
     ''' <summary>A purchase receipt (FrmNewImports) of qty x price from a supplier, saved through BImports.</summary>
     Private Function Import(ByVal sup As String, ByVal store As String, ByVal prod As String, ByVal qty As Double, ByVal price As Decimal) As MLs_Imports
         Dim m As New MLs_Imports With {.s_Import_ID = Guid.NewGuid.ToString("N").Substring(0, 6) & "-NK", .s_Object_ID = sup, .m_ImportTotal = CDec(qty) * price, .dt_ImportDate = Now}

@@ -33,12 +33,6 @@ Public Class SalesJobsTests
         Return CDbl(Scalar("Select f_CurInstock from PR_Product_Store where s_Product_ID=@p and s_Store_ID=@s", New SqlParameter("@p", prod), New SqlParameter("@s", store)))
     End Function
 
-    Private Function NewEmployee(ByVal code As String) As String
-        Dim e As New MLS_Employees With {.s_ID = "", .s_Employee_ID = code, .s_Name = "NV " & code, .b_IsActive = True}
-        Assert.True(New BEmployees().UPDATEDB(e), LastError())
-        Return e.s_ID
-    End Function
-
     ' Job 37: a quote is numbered, saved with its lines, refused under a taken number, and deleted.
     <Fact>
     Public Sub Quote_NumberedSavedWithLinesAndDeleted()

@@ -219,11 +219,6 @@ Public Class StandInJobsTests
         Assert.True(ok.SequenceEqual({True, True}) AndAlso shown.Count = 0, String.Join(" | ", shown) & vbLf & Srv.Log)
     End Sub
 
-    Private Function NewTerm(ByVal code As String) As String
-        Scalar("Insert into LS_PaymentTerm(s_ID,s_Name,i_DayNum) values(@id,@id,30)", New SqlParameter("@id", code))
-        Return code
-    End Function
-
     Private Function NewSupplier(ByVal code As String) As String
         Dim sup As New TorbeVia.Model.MLS_Objects With {.s_ID = "", .s_Object_ID = code, .s_Name = "NCC " & code, .b_Supplier = True, .b_Customer = False}
         Assert.True(New TorbeVia.DAL.DALLS_Objects().UPDATEDB(sup, False), LastError())
@@ -268,12 +263,6 @@ Public Class StandInJobsTests
         Dim id = NewStore(code)
         Scalar("Insert into PR_FunRight_EXT(UID,FuncID,R,U,A,D) values('admin',@id,1,1,1,1)", New SqlParameter("@id", id))
         Return id
-    End Function
-
-    Private Function NewEmployee(ByVal code As String) As String
-        Dim e As New TorbeVia.Model.MLS_Employees With {.s_ID = "", .s_Employee_ID = code, .s_Name = "NV " & code, .b_IsActive = True}
-        Assert.True(New TorbeVia.BLL.BEmployees().UPDATEDB(e), LastError())
-        Return e.s_ID
     End Function
 
     ' A product's stock over all stores, by its code.
