@@ -568,7 +568,8 @@ Public Module ModMain
         m_strFormatCur = FormatString(mbc.i_FormatCur)
         m_strFormatNum = FormatString(mbc.i_FormatNum)
         m_SysCur = IsNull(mbc.s_SysCur, "").ToString
-        m_KeySysCur = m_SysCur
+        Dim dtCur As DataTable = New TorbeVia.DAL.DALSQL().getTableSQL("Select c.i_ID from tblconfig t,ls_currency c where t.s_SysCur=c.IDKH_s")
+        m_KeySysCur = If(dtCur IsNot Nothing AndAlso dtCur.Rows.Count > 0, dtCur.Rows(0)("i_ID").ToString, "")
         m_SysCurChar = If(m_SysCur.ToUpper = "VND" OrElse m_SysCur = "", "đồng", m_SysCur)
         m_CompanyName = IsNull(mbc.s_CompanyName, "").ToString
         m_CompanyAddress = IsNull(mbc.s_Address, "").ToString
@@ -1179,16 +1180,16 @@ Public Module ModMain
 #End Region
 
 #Region "Currency"
-    ''' <summary>Exchange rate of a currency (LS_Currency by its code); 1 when it has none.</summary>
+    ''' <summary>Exchange rate of a currency (LS_Currency by its key, i_ID); 1 when it has none.</summary>
     Public Function getExchangeCurr(Optional ByVal CurrID As String = "") As Double
         If CurrID = "" Then CurrID = m_KeySysCur
-        Dim dt As DataTable = New TorbeVia.DAL.DALSQL().getTableSQL("Select TOP 1 m_Exchange from LS_Currency where IDKH_s=@ID", New SqlParameter("@ID", CurrID))
+        Dim dt As DataTable = New TorbeVia.DAL.DALSQL().getTableSQL("Select TOP 1 m_Exchange from LS_Currency where i_ID=@ID", New SqlParameter("@ID", CurrID))
         If dt Is Nothing OrElse dt.Rows.Count = 0 Then Return 1
         Return CDbl(IsNull(dt.Rows(0)(0), 1))
     End Function
     Public Sub UpdateExchangeCurr(ByVal CurrID As String, ByVal Exchange As Double)
         Dim d As New TorbeVia.DAL.DALSQL
-        d.execSQL("Update LS_Currency set m_Exchange=@r where IDKH_s=@ID", New SqlParameter("@r", Exchange), New SqlParameter("@ID", CurrID))
+        d.execSQL("Update LS_Currency set m_Exchange=@r where i_ID=@ID", New SqlParameter("@r", Exchange), New SqlParameter("@ID", CurrID))
     End Sub
 #End Region
 
