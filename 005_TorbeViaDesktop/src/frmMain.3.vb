@@ -278,6 +278,8 @@ Partial Public Class frmMain
                 OpenItem(170, False, Function() New frmBaocaochitietNgay)
             Case "bnthangkhonggiaodich"
                 OpenItem(171, False, Function() New frmThongkehangkhongban)
+            Case "bntTKKhachKoMuaHang"
+                OpenItem(134, False, Function() New FrmReportOfTKKhachKoMuaHang)
             Case "bntTKKhachMuaNhieuNhat"
                 OpenItem(135, False, Function() New frmReportKhachmuanhieu)
             Case "bntTKHangBanChay"
@@ -316,6 +318,8 @@ Partial Public Class frmMain
                 OpenItem(164, True, Function() New frmNewOutMaintenance_Supplier)
             Case "bntlistdvsc"
                 OpenItem(165, False, Function() New frmListDVSC)
+            Case "bnthongkesuachua"
+                OpenItem(166, False, Function() New frmThongkesuachua)
             Case "bntLoaithe"
                 OpenItem(126, True, Function() New frmNewLoaithe)
             Case "bntThe"
