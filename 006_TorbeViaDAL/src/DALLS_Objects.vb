@@ -115,7 +115,7 @@ Public Class DALLS_Objects
     Function getListByEmpId_RouterId(ByVal empId As string, ByVal routerId as Integer) As DataTable
         dim ssql as string="select s_ID,s_Object_ID,s_Name,s_Address,s_Phone1,pr.RouterId from Ls_Objects o"
         ssql+=" inner join Pr_Object_Router pr on o.s_ID=ObjectId and pr.EmpId=@empId"
-        if routerId<>8 then ssql+="  and pr.RouterId=@routerId"
+        if routerId<>0 then ssql+="  and pr.RouterId=@routerId"
         ssql+=" Order by s_Name asc"
         Dim Tb = getTableSQL(ssql, _
                              New SqlParameter() {New SqlParameter("@empId", empId), _
