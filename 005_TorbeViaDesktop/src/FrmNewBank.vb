@@ -178,9 +178,9 @@ Public Class FrmNewBank
         Me.m_oldCurrency = i.i_Currency
         Me.txtNote.Text = i.s_Note
         Me.btnSaveClose.Visible = False
-        ' checkDelete returning True is treated as the account already having transactions
-        ' (message 160), so its currency is locked.
-        If b.checkDelete(i.s_ID) = True Then
+        ' checkDelete is False once the account has receipts or payments (message 160), so its
+        ' currency is locked.
+        If b.checkDelete(i.s_ID) = False Then
             Me.cboCurrency.Enabled = False
             Me.LinkCurrency.Enabled = False
         End If
@@ -272,7 +272,7 @@ Public Class FrmNewBank
 
         If Me.txtIDSort.Text <> "0" Then
             If Me.cboCurrency.Value <> Me.m_oldCurrency Then
-                If b.checkDelete(Me.txtSID.Text) = True Then
+                If b.checkDelete(Me.txtSID.Text) = False Then
                     ShowMsgMultiLang("Tài khoản đã phát sinh nghiệp vụ thu/chi !", 160)
                     ' The old currency is restored so the locked value cannot stay changed on
                     ' screen.
