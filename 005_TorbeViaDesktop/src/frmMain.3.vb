@@ -238,6 +238,8 @@ Partial Public Class frmMain
                 OpenItem(54, False, Function() New frmReportOfStore)
             Case "frmNewTransCurr"
                 OpenItem(80, True, Function() New frmNewTransCurr)
+            Case "frmTransCurr"
+                OpenItem(80, False, Function() New frmTransCurr)
             Case "bntIncomeTotal"
                 OpenItem(137, False, Function() New frmIncomeTotal)
             Case "bntHoachtoantamung"
@@ -314,6 +316,8 @@ Partial Public Class frmMain
                 OpenItem(163, False, Function() New frmOutMaintenance)
             Case "bntNewnhanlaibaohanh"
                 OpenItem(164, True, Function() New frmNewOutMaintenance_Supplier)
+            Case "bntListnhanlaibaohanh"
+                OpenItem(164, False, Function() New frmOutMaintenance_Supplier)
             Case "bntlistdvsc"
                 OpenItem(165, False, Function() New frmListDVSC)
             Case "bntLoaithe"

@@ -15,7 +15,7 @@ Public Class DesktopTests
     Private ReadOnly dialogs As New List(Of String)
     Private ReadOnly closing As New HashSet(Of Form)
     ' Tools that open no screen: a setting switch, a reset, the exit; items whose screen the program doesn't hold (only shown or hidden by right).
-    Private Shared ReadOnly NoScreen As String() = {"bntScanBarcode", "bntResetAllIdentiy", "btnExit", "frmTransCurr", "bntListnhanlaibaohanh", "bntTKKhachKoMuaHang", "bnthongkesuachua"}
+    Private Shared ReadOnly NoScreen As String() = {"bntScanBarcode", "bntResetAllIdentiy", "btnExit", "bntTKKhachKoMuaHang", "bnthongkesuachua"}
     Private Shared ReadOnly Last As String() = {"Backup", "Restore", "bntUprageDB", "btnSLDP", "btnPHDL", "btnLogin", "bntDongbo", "btnDongbo"}
 
     Public Sub New(ByVal fx As SqlServerFixture)
