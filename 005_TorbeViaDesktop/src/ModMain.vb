@@ -595,6 +595,9 @@ Public Module ModMain
         Dim dtCN As DataTable = New TorbeVia.BLL.B_Chinhanh().getList()
         m_MultiBranch = dtCN IsNot Nothing AndAlso dtCN.Rows.Count > 1
         TorbeVia.DAL.ModFunction.m_Multichinhanh = m_MultiBranch
+        ' A sales database (ipsrvkb...: the receipt list's Download) is offered when the server holds another user database beside this one.
+        Dim dtDB As DataTable = New TorbeVia.DAL.DALSQL().getTableSQL("Select name from sysdatabases where name not in('master','tempdb','model','msdb')")
+        bConnectDBSale = dtDB IsNot Nothing AndAlso dtDB.Rows.Count > 1
         m_bIsBarcode = My.Settings.useBarcode
         i_keyEnter = My.Settings.KeyEnter
         b_IsMemberGroup = My.Settings.IsMemberGroup

@@ -104,13 +104,11 @@ Public Class TdsConnection
             w.Done(&HFD, 2, 0, 0) : Send(w) : Return False
         End If
         sess = New Session(path)
-        If master Then ' the list of databases is the list of files in the data folder
-            sess.Exec1("CREATE TABLE IF NOT EXISTS sysdatabases(name TEXT COLLATE NOCASE, dbid INTEGER)")
-            sess.Exec1("DELETE FROM sysdatabases")
-            For Each f In Directory.GetFiles(dataDir, "*.db")
-                sess.Exec1("INSERT INTO sysdatabases VALUES(@v0, (SELECT count(*) + 1 FROM sysdatabases))", IO.Path.GetFileNameWithoutExtension(f))
-            Next
-        End If
+        ' the list of databases is the list of files in the data folder, seen from every database as SQL Server's sysdatabases is
+        sess.Exec1("CREATE TEMP TABLE IF NOT EXISTS sysdatabases(name TEXT COLLATE NOCASE, dbid INTEGER)")
+        For Each f In Directory.GetFiles(dataDir, "*.db")
+            sess.Exec1("INSERT INTO temp.sysdatabases VALUES(@v0, (SELECT count(*) + 1 FROM temp.sysdatabases))", IO.Path.GetFileNameWithoutExtension(f))
+        Next
         w.Env(1, Encoding.Unicode.GetBytes(dbName), Encoding.Unicode.GetBytes("master"), True)
         w.Env(7, TokenWriter.Collation, {}, False)
         Dim ack As New TokenWriter
