@@ -715,13 +715,19 @@ GO
 CREATE VIEW V_SearchImport AS
 SELECT i.s_ID, i.s_Import_ID, i.s_Import_ID AS s_NumberID, i.s_Import_ID AS s_Order_ID, i.dt_ImportDate, i.s_Object_ID, i.m_ImportTotal, i.s_Note FROM LS_Imports i
 GO
--- V_ImportDownload: imports received from head office (clsSyncData.vb)
+-- V_ImportDownload: the imports of this (sales) database not yet downloaded by another, which then stores its copy's ID in s_IDFromHQ
+-- (clsSyncData.vb, frmDownloadImport.vb): store, payment-term, currency and supplier codes, and Kyhan for the screen to fill
 CREATE VIEW V_ImportDownload AS
-SELECT i.* FROM LS_Imports i WHERE ISNULL(i.s_IDFromHQ, '') <> ''
+SELECT i.*, st.s_Store_ID AS Makho, pt.IDKH_s AS MaKyhan, CAST(N'' AS nvarchar(50)) AS Kyhan,
+  (SELECT TOP 1 c.IDKH_s FROM LS_Currency c WHERE c.b_IsSys = 1) AS Curr_ID, ob.s_Object_ID AS MaNCC
+FROM LS_Imports i LEFT JOIN LS_Stores st ON i.s_Store_ID = st.s_ID LEFT JOIN LS_PaymentTerm pt ON i.PaymentTermID_s = pt.s_ID
+  LEFT JOIN LS_Objects ob ON i.s_Object_ID = ob.s_ID
+WHERE ISNULL(i.s_IDFromHQ, '') = ''
 GO
--- V_ImportDetailDownload: their lines (clsSyncData.vb)
+-- V_ImportDetailDownload: their lines with the product code, the line's cost price and its unit (clsSyncData.vb)
 CREATE VIEW V_ImportDetailDownload AS
-SELECT d.* FROM PR_ImportDetail d JOIN LS_Imports i ON d.s_Import_ID = i.s_ID WHERE ISNULL(i.s_IDFromHQ, '') <> ''
+SELECT d.*, p.s_Product_ID AS Product_IDchar, d.m_Price AS GiavonVND, d.s_Unit AS UnitID
+FROM PR_ImportDetail d JOIN LS_Imports i ON d.s_Import_ID = i.s_ID LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID WHERE ISNULL(i.s_IDFromHQ, '') = ''
 GO
 -- V_SerialNO: serial-number movements: ID the document, Manghiepvu NH import (QImport) or XH sale (QOrder, the serial in the order line's s_Col2); a serial is in stock when its QImport - QOrder is 1 (DALLS_Order.6.vb, DALLs_Imports.vb)
 CREATE VIEW V_SerialNO AS

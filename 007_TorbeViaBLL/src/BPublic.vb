@@ -22,13 +22,13 @@ Public Class BPublic
     ''' of document.
     ''' </summary>
     Public Enum TypeNumber
-        Import = 0 : [Imports] = 0 : HoaDonNhap = 0 : Purchase = 0
+        Import = 0 : [Imports] = 0 : HoaDonNhap = 0 : Purchase = 0 : NRT = 0
         PurchaseImport = 1 : Receive = 1 : SoLieuNhap = 1
         frmOrderReturn = 2 : NewOrderReturns = 2 : InvoiceOrderReturns = 2 : PhieuXuat = 2
         Outcome = 3 : PhieuChi = 3 : TypeChi = 3 : populate_version = 3 : PaymentReason = 3
         Order = 4 : BanLe = 4 : SO_Pre = 4 : Out_Product_Order = 4 : ht_Order = 4 : SaleSlip = 4
         PurchaseOrder = 5 : DonDatHang = 5 : PurchaseOrder_Bill = 5
-        NhapTraHang = 6 : nhaphangtra = 6 : PhieuNhapTraNoiBo = 6 : NRT = 6
+        NhapTraHang = 6 : nhaphangtra = 6 : PhieuNhapTraNoiBo = 6
         Income = 7 : Incomes = 7 : PhieuThu = 7 : IncomeDelivery = 7 : MonyInOutCome = 7 : DebtIncome = 7 : GroupIncome = 7
         Quote = 8 : ImportProducts = 8
         Pn_ChuyenKho = 9 : CK = 9 : BoTrungTam = 9
