@@ -81,6 +81,7 @@ Partial Public Class frmMain
         ' The alert is flagged before the record opens, however the dialog ends.
         Dim success As Boolean = bPL.UpdateIsAlertDOB(mbc.AlertDOB, s_object_id, True)
         Dim frm As FrmNewObject = New FrmNewObject
+        frm.LoadInfo(s_object_id)
         ' These tool keys must exist in FrmNewObject's toolbar.
         frm.tbManager.Tools("btnSaveClose").SharedProps.Visible = False
         frm.tbManager.Tools("btnSave").SharedProps.Enabled = False

@@ -184,7 +184,7 @@ Namespace Infragistics.Win.Misc
         Public Property CaptionAppearance As New Appearance
         Public Property PinButtonVisible As DefaultableBoolean
         Public Function Show(info As UltraDesktopAlertShowWindowInfo) As Object
-            Dim f As New Form With {.FormBorderStyle = FormBorderStyle.FixedToolWindow, .ShowInTaskbar = False, .TopMost = True, .Text = info.Caption, .Size = New Size(300, 120), .StartPosition = FormStartPosition.Manual}
+            Dim f As New Form With {.FormBorderStyle = FormBorderStyle.FixedToolWindow, .ShowInTaskbar = False, .TopMost = True, .Text = info.Caption, .Size = New Size(300, 120), .StartPosition = FormStartPosition.Manual, .Tag = info.Key}
             Dim lnk As New LinkLabel With {.Text = info.Text, .Dock = DockStyle.Fill}
             AddHandler lnk.LinkClicked, Sub(s, e) RaiseEvent DesktopAlertLinkClicked(Me, New DesktopAlertLinkClickedEventArgs With {.WindowInfo = info})
             f.Controls.Add(lnk)
@@ -205,7 +205,7 @@ Namespace Infragistics.Win.Misc
             Return Show(New UltraDesktopAlertShowWindowInfo(caption, text))
         End Function
         Public Function IsOpen(key As String) As Boolean
-            Return open.Count > 0
+            Return open.Any(Function(f) Equals(f.Tag, key))
         End Function
         Public Function IsOpen() As Boolean
             Return open.Count > 0
