@@ -1,0 +1,207 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinExplorerBar
+Imports Infragistics.Win.UltraWinGrid
+Imports TorbeVia.BLL
+Imports TorbeVia.DAL
+Imports TorbeVia.Desktop
+Imports TorbeVia.Model
+
+' Issue 24: the receipt list's Download from the sales database, and the birthday alert's greeting, from the main window.
+<Collection("SqlServer")>
+Public Class SalesDatabaseDownloadTests
+    Inherits DbTestBase
+    Implements IClassFixture(Of ServersFixture)
+
+    Private ReadOnly Srv As ServersFixture
+    ' The modal windows that appeared (message boxes by their text), and what the message loop caught.
+    Private ReadOnly dialogs As New List(Of String)
+    Private ReadOnly errors As New List(Of String)
+
+    Public Sub New(ByVal fx As SqlServerFixture, ByVal srv As ServersFixture)
+        MyBase.New(fx)
+        Me.Srv = srv
+    End Sub
+
+    ''' <summary>Points the program's DAL at database db, as DbTestBase does for the test database.</summary>
+    Private Sub UseDatabase(ByVal db As String)
+        Dim b As New SqlConnectionStringBuilder(Fx.ConnectionString)
+        Dim d As New DALSQL With {.Server = b.DataSource, .Database = db, .UserName = b.UserID, .Password = b.Password}
+        d.SaveConfig()
+    End Sub
+
+    <Fact>
+    Public Sub Download_ListsTheSalesDatabasesReceiptsAndCopiesThemOnce()
+        Dim day = #2036-04-10#
+        Dim salesCs = Fx.AddDatabase("SalesDL")
+        ' Two receipts entered through the program on the sales database.
+        Dim ids As New List(Of String)
+        UseDatabase("SalesDL")
+        Try
+            Dim store = NewStore("DL-KB"), sup = NewObject("DL-NCC"), prod = NewProduct("DL-SP", "Cái"), term = NewTerm("DL-KB")
+            For Each q In {3, 4}
+                Dim imp As New MLs_Imports With {.s_Import_ID = "DL-" & q, .s_Object_ID = sup, .s_Store_ID = store, .PaymentTermID_s = term, .m_ImportTotal = q * 20000D, .dt_ImportDate = day}
+                imp.ArrProduct.Add(New MPR_ImportDetail With {.s_Product_ID = prod, .s_Store_ID = store, .f_Quantity = q, .s_Unit = "Cái", .f_Convert = 1, .m_Price = 20000D})
+                Assert.True(New BImports().UPDATEDB(imp), LastError())
+                ids.Add(imp.s_ID)
+            Next
+        Finally
+            UseDatabase(New SqlConnectionStringBuilder(Fx.ConnectionString).InitialCatalog)
+        End Try
+        Dim localStore = NewStore("DL-KA"), localTerm = NewTerm("DL-KA"), localProd = NewProduct("DL-SP", "Cái")
+        ' The sales database as frmConfigProgram sets it.
+        Dim bc As New B_ConfigProgram
+        Dim cfg = bc.getInfo()
+        Dim sb As New SqlConnectionStringBuilder(salesCs)
+        cfg.ipsrvkb = sb.DataSource : cfg.dbloginbk = sb.InitialCatalog : cfg.uloginbk = sb.UserID : cfg.ploginbk = sb.Password
+        Assert.True(bc.UPDATEDB(cfg), LastError())
+
+        Dim listed As New List(Of String), left As Integer = -1
+        Dim shown = InMain(Sub(f)
+                               If TypeOf f IsNot frmDownloadImport Then Return
+                               Field(Of DateTimePicker)(f, "dtFrom").Value = day
+                               Field(Of DateTimePicker)(f, "dtTo").Value = day
+                               Field(Of IButtonControl)(f, "bntRefresh").PerformClick()
+                               Dim grid = Field(Of UltraGrid)(f, "Grid")
+                               listed.AddRange(DirectCast(grid.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("s_ID"))))
+                               Field(Of IButtonControl)(f, "btnSave").PerformClick() ' nothing ticked
+                               For Each r As UltraGridRow In grid.Rows
+                                   r.Cells("IsSelect").Value = True
+                                   r.Cells("s_Store_ID").Value = localStore
+                                   r.Cells("Kyhan").Value = localTerm
+                               Next
+                               Field(Of IButtonControl)(f, "btnSave").PerformClick()
+                               left = DirectCast(grid.DataSource, DataTable).Rows.Count
+                           End Sub,
+                           Function(main)
+                               Click(main, "Import")
+                               Dim list = main.MdiChildren.First(Function(x) TypeOf x Is FrmImports)
+                               Dim item = Field(Of ToolStripMenuItem)(list, "DownloadToolStripMenuItem")
+                               If item.Available Then item.PerformClick()
+                               Return item.Available
+                           End Function)
+        Dim said = String.Join(" | ", dialogs.Concat(errors))
+        Assert.True(shown, "Download not offered: " & said)
+        Assert.Equal(ids.OrderBy(Function(x) x), listed.OrderBy(Function(x) x))
+        Assert.Contains("message Chưa có phiếu nào được chọn", dialogs)
+        Assert.True(left = 0, left & " left: " & said)
+        ' Two local receipts of the chosen store and term with their lines, the stock raised, the supplier created.
+        Dim local = Function(sql As String) CInt(Scalar(sql & " where i.s_IDFromHQ in (@a,@b) and i.s_Store_ID=@s and i.PaymentTermID_s=@t",
+                                                       New SqlParameter("@a", ids(0)), New SqlParameter("@b", ids(1)), New SqlParameter("@s", localStore), New SqlParameter("@t", localTerm)))
+        Assert.Equal(2, local("Select count(*) from Ls_Imports i"))
+        Assert.Equal(2, local("Select count(*) from PR_ImportDetail d join Ls_Imports i on d.s_Import_ID=i.s_ID"))
+        Assert.Equal(7.0, CDbl(Scalar("Select f_CurInstock from PR_Product_Store where s_Product_ID=@p and s_Store_ID=@s", New SqlParameter("@p", localProd), New SqlParameter("@s", localStore))))
+        Assert.Equal(1, CInt(Scalar("Select count(*) from Ls_Objects where s_Object_ID='DL-NCC'")))
+        Using cn As New SqlConnection(salesCs)
+            cn.Open()
+            Assert.Equal(2, CInt(New SqlCommand("Select count(*) from Ls_Imports where isnull(s_IDFromHQ,'')<>''", cn).ExecuteScalar()))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BirthdayAlert_LinkOpensTheCustomerWhoseGreetingReachesTheSmsService()
+        ' Two customers whose birthday is today: each gets an alert.
+        Assert.True(New BObject().UPDATEDB(New MLS_Objects With {.s_ID = "", .s_Object_ID = "DL-SN0", .s_Name = "Khách DL-SN0", .b_Customer = True, .DOB = Today.AddYears(-30)}, False), LastError())
+        Dim o As New MLS_Objects With {.s_ID = "", .s_Object_ID = "DL-SN", .s_Name = "Khách DL-SN", .b_Customer = True, .DOB = Today.AddYears(-40), .s_Phone1 = "0987654321"}
+        Assert.True(New BObject().UPDATEDB(o, False), LastError())
+        Dim bc As New B_ConfigProgram
+        Dim cfg = bc.getInfo()
+        cfg.AlertDOB = 3
+        Assert.True(bc.UPDATEDB(cfg), LastError())
+        Assert.True(New B_SMS().UpdateConfig(New MConfigSMS With {.addressHost = Srv.WebUrl & "ServiceTransSMS.asmx", .UID = ServersFixture.SmsId, .PIN = ServersFixture.SmsPin, .TypeCode = 1}))
+
+        Dim opened As String = Nothing
+        Dim alerted = InMain(Sub(f)
+                                 If f.GetType().Name = "FrmNewObject" Then
+                                     opened = Field(Of Control)(f, "txtObjectID").Text
+                                     ShownItem(f, "nhantinchucmung").PerformClick()
+                                 ElseIf f.GetType().Name = "FrmNewSMS" Then
+                                     Field(Of Control)(f, "txtContent").Text = "Chúc mừng sinh nhật"
+                                     Field(Of IButtonControl)(f, "bntSend").PerformClick()
+                                 End If
+                             End Sub,
+                             Function(main)
+                                 ' Timer1 shows the alerts once IntervalAlertDOB minutes have gone by.
+                                 GetType(frmMain).GetField("nAlertDOB", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(main, 100000)
+                                 Dim link As LinkLabel = Nothing
+                                 Dim deadline = Now.AddSeconds(10)
+                                 While link Is Nothing AndAlso Now < deadline
+                                     Application.DoEvents() : Thread.Sleep(50)
+                                     link = Application.OpenForms.Cast(Of Form)().SelectMany(Function(x) x.Controls.OfType(Of LinkLabel)()).FirstOrDefault(Function(x) x.Text.Contains(o.s_Name & " ["))
+                                 End While
+                                 If link Is Nothing Then Return False
+                                 link.GetType().GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(Nothing)})
+                                 Return True
+                             End Function)
+        Dim said = String.Join(" | ", dialogs.Concat(errors))
+        Assert.True(alerted, "no alert: " & said)
+        Assert.True(opened = "DL-SN", "opened " & opened & ": " & said)
+        Assert.Contains(New B_SMS().getListSMSSend(True, Today, Today).Rows.Cast(Of DataRow), Function(r) r("Phone").ToString() = "0987654321")
+    End Sub
+
+    ''' <summary>
+    ''' Logs admin in as the start does, opens the main window, runs body on it and closes it. Each
+    ''' modal window is handed to onDialog from the message loop, then closed if it is still open
+    ''' (a message box answers No).
+    ''' </summary>
+    Private Function InMain(Of T)(ByVal onDialog As Action(Of Form), ByVal body As Func(Of frmMain, T)) As T
+        Return OnUiThread(Function()
+                              Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
+                              Dim onError As ThreadExceptionEventHandler = Sub(s, e) errors.Add(e.Exception.ToString())
+                              AddHandler Application.ThreadException, onError
+                              Dim seen As New HashSet(Of Form)
+                              Dim closer As New Windows.Forms.Timer With {.Interval = 150}
+                              AddHandler closer.Tick, Sub()
+                                                          Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+                                                          Dim boxOpen = open.Any(Function(x) x.GetType().Name = "MessageBoxForm")
+                                                          For Each f In open.Where(Function(x) Not seen.Contains(x) AndAlso (x.GetType().Name = "MessageBoxForm" OrElse Not boxOpen))
+                                                              seen.Add(f)
+                                                              Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                              dialogs.Add(If(text IsNot Nothing, "message " & CStr(text.GetValue(f)), f.GetType().Name))
+                                                              Dim form = f
+                                                              f.BeginInvoke(Sub()
+                                                                                Try
+                                                                                    If text Is Nothing Then onDialog(form)
+                                                                                Catch ex As Exception
+                                                                                    errors.Add(ex.ToString())
+                                                                                End Try
+                                                                                If form.IsDisposed OrElse Not form.Visible Then Return
+                                                                                If text IsNot Nothing Then form.DialogResult = DialogResult.No Else form.Close()
+                                                                            End Sub)
+                                                          Next
+                                                      End Sub
+                              closer.Start()
+                              Dim cwd = Environment.CurrentDirectory
+                              Environment.CurrentDirectory = Fx.DataFolder
+                              Try
+                                  ModMain.LoadKeyInfo()
+                                  Assert.True(ModMain.LoadConnection())
+                                  Dim login As New FrmLogin
+                                  login.Show()
+                                  DirectCast(login.Controls.Find("btnAccept", True)(0), IButtonControl).PerformClick()
+                                  Assert.True(ModMain.m_FLogin, "login: " & String.Join(" | ", dialogs.Concat(errors)))
+                                  Dim main As New frmMain : ModMain.fr_Main = main
+                                  main.Show() : Application.DoEvents()
+                                  Dim r = body(main)
+                                  main.Close() : Application.DoEvents()
+                                  ' The program ends with its main window; this process goes on to open others, which show the chat again.
+                                  If ModMain.frm_Chat.IsDisposed Then ModMain.frm_Chat = New frmChat
+                                  Return r
+                              Finally
+                                  closer.Stop()
+                                  RemoveHandler Application.ThreadException, onError
+                                  Environment.CurrentDirectory = cwd
+                              End Try
+                          End Function, 5)
+    End Function
+
+    ' A click on an explorer item, as its link raises it.
+    Private Shared Sub Click(ByVal main As frmMain, ByVal key As String)
+        Dim item = DirectCast(Member(main, "uExplorerBar"), UltraExplorerBar).Groups.SelectMany(Function(g) g.Items).First(Function(i) i.Key = key)
+        Dim link = DirectCast(Member(item, "Link"), LinkLabel)
+        link.GetType().GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(Nothing)})
+        Application.DoEvents()
+    End Sub
+End Class
