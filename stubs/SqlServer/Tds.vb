@@ -104,11 +104,6 @@ Public Class TdsConnection
             w.Done(&HFD, 2, 0, 0) : Send(w) : Return False
         End If
         sess = New Session(path)
-        ' the list of databases is the list of files in the data folder, seen from every database as SQL Server's sysdatabases is
-        sess.Exec1("CREATE TEMP TABLE IF NOT EXISTS sysdatabases(name TEXT COLLATE NOCASE, dbid INTEGER)")
-        For Each f In Directory.GetFiles(dataDir, "*.db")
-            sess.Exec1("INSERT INTO temp.sysdatabases VALUES(@v0, (SELECT count(*) + 1 FROM temp.sysdatabases))", IO.Path.GetFileNameWithoutExtension(f))
-        Next
         w.Env(1, Encoding.Unicode.GetBytes(dbName), Encoding.Unicode.GetBytes("master"), True)
         w.Env(7, TokenWriter.Collation, {}, False)
         Dim ack As New TokenWriter
@@ -124,11 +119,22 @@ Public Class TdsConnection
         Return CInt(BitConverter.ToUInt32(m, 0))
     End Function
 
+    ''' <summary>sysdatabases, seen from every database as on SQL Server: the files in the data folder, listed for each batch that reads it.</summary>
+    Private Sub ListDatabases(sql As String)
+        If sql.IndexOf("sysdatabases", StringComparison.OrdinalIgnoreCase) < 0 Then Return
+        sess.Exec1("CREATE TEMP TABLE IF NOT EXISTS sysdatabases(name TEXT COLLATE NOCASE, dbid INTEGER)")
+        sess.Exec1("DELETE FROM temp.sysdatabases")
+        For Each f In Directory.GetFiles(dataDir, "*.db")
+            sess.Exec1("INSERT INTO temp.sysdatabases VALUES(@v0, (SELECT count(*) + 1 FROM temp.sysdatabases))", IO.Path.GetFileNameWithoutExtension(f))
+        Next
+    End Sub
+
     Private Sub Batch(m As Byte())
         Dim p = SkipHeaders(m)
         Dim sql = Encoding.Unicode.GetString(m, p, m.Length - p)
         Dim w As New TokenWriter
         Try
+            ListDatabases(sql)
             sess.RunBatch(sql, Nothing)
             WriteOut(w, False)
             w.Done(&HFD, 0, 0, 0)
@@ -218,6 +224,7 @@ Public Class TdsConnection
 
     Private Sub RunText(sql As String, decl As String, ps As List(Of RpcParam), start As Integer, outs As List(Of RpcParam))
         Dim d = Args(ps, start, decl)
+        ListDatabases(sql)
         sess.RunBatch(sql, d)
         For k = start To ps.Count - 1
             If ps(k).Output AndAlso d.ContainsKey(ps(k).Name) Then
