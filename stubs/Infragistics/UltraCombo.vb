@@ -194,7 +194,8 @@ Namespace Infragistics.Win.UltraWinGrid
             Textbox.Select(start, length)
         End Sub
 
-        ' The value is the ValueMember of the chosen row; a value no row holds is kept as given and shown as text (an empty one is no value).
+        ' The value is the ValueMember of the chosen row; once there is a list, a value no row holds leaves no value and
+        ' no text. Before that a value is kept as given and shown as text (an empty one is no value).
         Public Property Value As Object
             Get
                 If SelectedRow IsNot Nothing Then Return CellValue(SelectedRow, ValueMember)
@@ -203,6 +204,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Set(v As Object)
                 Dim r = FindRow(ValueMember, v, False)
                 Dim old = Value
+                If r Is Nothing AndAlso DataSource IsNot Nothing Then v = Nothing
                 _value = If(r Is Nothing AndAlso Not "".Equals(v), v, Nothing)
                 MyBase.SelectRow(r)
                 ShowText(If(r IsNot Nothing, DisplayOf(r), If(v Is Nothing OrElse IsDBNull(v), "", v.ToString())))

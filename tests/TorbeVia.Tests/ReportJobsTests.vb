@@ -114,19 +114,20 @@ Public Class ReportJobsTests
         AssertRan(res, "3001,3002,3003,3004,3005,3006")
     End Sub
 
-    ' The sale printed from its print screen through its template: the stand-in's export names the
-    ' template's file and the document.
+    ' The sale printed from its print screen, on a new install and with no template chosen, through the first
+    ' template of its kind: the stand-in's export names the template's file and the document.
     <Fact>
     Public Sub PrintNew_ASalesDocumentPrintsThroughItsTemplate()
         Dim export = OnUiThread(Function()
                                     Login()
+                                    ' A new install remembers no template (0).
+                                    Dim settings = GetType(frmPrint_New).Assembly.GetType("TorbeVia.Desktop.My.MySettings").GetProperty("Default").GetValue(Nothing)
+                                    settings.GetType().GetProperty("ReportPrint").SetValue(settings, 0)
                                     Dim f As New frmPrint_New(D("orderNo"), D("order"))
                                     Dim shown As FrmReport = Nothing
                                     Dim once As New Windows.Forms.Timer With {.Interval = 300}
                                     AddHandler once.Tick, Sub()
                                                       once.Stop()
-                                                      Dim combo = f.Controls.Find("cboName", True)(0)
-                                                      combo.GetType().GetProperty("Value").SetValue(combo, "1167")
                                                       DirectCast(f.Controls.Find("chkViewBefore", True)(0), CheckBox).Checked = True
                                                       DirectCast(f.Controls.Find("btnPrint", True)(0), IButtonControl).PerformClick()
                                                       shown = Application.OpenForms.OfType(Of FrmReport)().FirstOrDefault()

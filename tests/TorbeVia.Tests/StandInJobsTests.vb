@@ -60,7 +60,7 @@ Public Class StandInJobsTests
     ' Jobs: a warranty receipt from a customer and a repair dispatch to a supplier keep their two lines.
     <Fact>
     Public Sub Maintenance_ReceiptAndRepairDispatchKeepTheirTwoLines()
-        Dim cus = NewObject("SI-KHBH"), emp = NewEmployee("SI-NVBH")
+        Dim cus = NewObject("SI-KHBH"), sup = NewSupplier("SI-NCCBH"), emp = NewEmployee("SI-NVBH")
         NewProduct("SI-SPB1", "Cái") : NewProduct("SI-SPB2", "Cái")
         OnScreen(Of frmNewInMaintenance)(Sub(f)
                                              Field(Of UltraCombo)(f, "cboObject").Value = cus
@@ -70,7 +70,7 @@ Public Class StandInJobsTests
                                          End Sub)
         Assert.True(2 = CInt(Scalar("Select count(distinct d.ProductId) from Pr_InMaintenance_Detail d join LS_Products p on p.s_ID=d.ProductId where p.s_Product_ID like 'SI-SPB%'")), String.Join(" | ", shown))
         OnScreen(Of frmNewInMaintenance_Supplier)(Sub(f)
-                                                      Field(Of UltraCombo)(f, "cboObject").Value = cus
+                                                      Field(Of UltraCombo)(f, "cboObject").Value = sup
                                                       Field(Of UltraCombo)(f, "cboEmpReceice").Value = emp
                                                       Scan(f, "SI-SPB1") : Scan(f, "SI-SPB2")
                                                       Tool(f, "btnSave")
