@@ -183,7 +183,7 @@ Partial Public Class frmMain
             Case "NewIncome"
                 OpenItem(32, True, Function() New FrmNewIncome)
             Case "MakeProduct_1"
-                OpenItem(43, False, Function() New FrmMakeProduct)
+                OpenItem(43, False, Function() New FrmEndProduct)
             Case "OrdersReport"
                 OpenItem(55, False, Function() New frmReportOfOrder)
             Case "ProductInStock"
@@ -231,7 +231,7 @@ Partial Public Class frmMain
             Case "ChangePrice"
                 OpenItem(42, False, Function() New frmUpdatePrice)
             Case "MakeProduct"
-                OpenItem(43, False, Function() New FrmMakeProduct)
+                OpenItem(43, False, Function() New FrmEndProduct)
             Case "ProductInstock_1"
                 OpenItem(124, False, Function() New FrmProductInstock)
             Case "StoreReport"

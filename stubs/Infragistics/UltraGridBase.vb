@@ -860,12 +860,14 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
         Public Property RowSelectorAppearance As New Appearance
         Public Property Description As String = ""
+        ' A row of a band without child bands has none (Nothing).
         Public ReadOnly Property ChildBands As ChildBandsCollection
             Get
-                Dim cbs As New ChildBandsCollection
                 Dim drv = TryCast(ListObject, DataRowView)
-                If drv Is Nothing Then Return cbs
-                For Each b In Grid.DisplayLayout.Bands.Where(Function(x) x.Relation IsNot Nothing AndAlso x.Relation.ParentTable Is drv.Row.Table)
+                Dim bands = Grid.DisplayLayout.Bands.Where(Function(x) drv IsNot Nothing AndAlso x.Relation IsNot Nothing AndAlso x.Relation.ParentTable Is drv.Row.Table).ToList()
+                If bands.Count = 0 Then Return Nothing
+                Dim cbs As New ChildBandsCollection
+                For Each b In bands
                     Dim kids As New List(Of UltraGridRow)
                     Dim cb As New UltraGridChildBand With {.Band = b, .ParentRow = Me}
                     For Each k As DataRowView In drv.CreateChildView(b.Relation) : kids.Add(New UltraGridRow(Grid, Nothing, k, b, Me)) : Next
