@@ -87,10 +87,10 @@ Public Class DalAreaTests
 
     <Fact>
     Public Sub Login_AdminPassesWithPasswordOneOnly()
-        ' FrmLogin.btnAccept_Click: the database version must not be above the program's (1), then
+        ' FrmLogin.btnAccept_Click: the database version must not be above the program's (a login raises it to the program's), then
         ' the user's s_PWD is compared with ClsUti.Encrypt of the typed password.
         Dim l As New TorbeVia.BLL.BLogin
-        Assert.InRange(l.getInfoVersion, 0, 1)
+        Assert.InRange(l.getInfoVersion, 0, TorbeVia.Desktop.ModMain.m_iVersion)
         Dim u = l.getUser("admin")
         Dim enc As New TorbeVia.Ulti.ClsUti
         Assert.Equal(enc.Encrypt("1"), CStr(u.Rows(0)("s_PWD")))

@@ -168,6 +168,9 @@ Public Class DbJobsTests
                              Dim f As New frmConfigProgram
                              f.Show() : Application.DoEvents()
                              Member(f, "txtCongthuc").Text = "*"
+                             ' After a login with right 101 (VAT invoices) the screen also asks for the invoice symbol and width.
+                             If Member(f, "txtSymbol").Text = "" Then Member(f, "txtSymbol").Text = "AA/26E"
+                             If Not IsNumeric(Member(f, "txtnChar").Text) Then Member(f, "txtnChar").Text = "5"
                              Dim ok = CBool(Invoke(f, "Save"))
                              f.Close()
                              Return ok
