@@ -1,8 +1,6 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
-Imports System.Threading
 Imports System.Windows.Forms
-Imports Infragistics.Win.UltraWinExplorerBar
 Imports Infragistics.Win.UltraWinGrid
 Imports TorbeVia.BLL
 Imports TorbeVia.Desktop
@@ -12,13 +10,11 @@ Imports TorbeVia.Model
 ' each opened from the main window's explorer bar after admin's login.
 <Collection("SqlServer")>
 Public Class TransferAndWarrantyListTests
-    Inherits DbTestBase
-
-    ' Text of each message box and name of each other dialog the closer closed (a prompt answers Yes).
-    Private ReadOnly dialogs As New List(Of String), closing As New HashSet(Of Form)
+    Inherits MainWindowTestBase
 
     Public Sub New(ByVal fx As SqlServerFixture)
         MyBase.New(fx)
+        answer = DialogResult.Yes ' the delete's prompt
     End Sub
 
     ' Job: two transfers saved through frmNewTransCurr are listed by the explorer item frmTransCurr, which deletes one.
@@ -27,7 +23,7 @@ Public Class TransferAndWarrantyListTests
         Dim bank As New MBank With {.s_ID = "", .s_Bank_ID = "TW-NH", .s_Name = "TW-NH", .i_Currency = "0", .s_Note = ""}
         Assert.True(New BBank().UPDATEDB(bank), LastError())
         Dim emp = NewEmployee("TW-NV")
-        Dim counts = OnMain(Function(main)
+        Dim counts = InMain(Nothing, Function(main)
                                 ' The payment and receipt items the configuration names for transfers (FrmConfigProgram).
                                 ModMain.m_s_TransCurrOut = "TW-CHI" : ModMain.m_s_TransCurrInc = "TW-THU"
                                 For Each total In {"150000", "250000"}
@@ -64,7 +60,7 @@ Public Class TransferAndWarrantyListTests
         Dim sent As New M_InMaintenance_Supplier With {.s_ID = "", .NumberId = "TW-XBH", .DayMonth = Today, .DatePay = Today, .ObjectId = sup, .Note = "", .UCreate = "admin", .UEdit = "admin",
             .arrDetail = New List(Of MPr_InMaintenance_Supplier_Detail) From {New MPr_InMaintenance_Supplier_Detail With {.ProductId = prod, .Qty = 2, .Exchange = 1, .Unit = "Cái", .Note = ""}}}
         Assert.True(New B_InMaintenance_Supplier().UPDATEDB(sent), LastError())
-        Dim rows = OnMain(Function(main)
+        Dim rows = InMain(Nothing, Function(main)
                               ' As the intake list's T_TraHang opens it: the supplier and the intake slip chosen.
                               Dim f As New frmNewOutMaintenance_Supplier
                               f.LoadFromInMaintenance_Supplier(sup, sent.s_ID)
@@ -81,62 +77,10 @@ Public Class TransferAndWarrantyListTests
     ''' <summary>Clicks the explorer item of the main window; the screen it opened.</summary>
     Private Shared Function OpenItem(ByVal main As frmMain, ByVal key As String) As Form
         Dim before = main.MdiChildren.ToList()
-        Dim item = DirectCast(Member(main, "uExplorerBar"), UltraExplorerBar).Groups.SelectMany(Function(g) g.Items).First(Function(i) i.Key = key)
-        Assert.True(item.Visible, key)
-        Dim link = DirectCast(Member(item, "Link"), LinkLabel)
-        link.GetType().GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(Nothing)})
-        Application.DoEvents()
+        Assert.True(Item(main, key).Visible, key)
+        Click(main, key)
         Dim opened = main.MdiChildren.Except(before).FirstOrDefault()
         Assert.True(opened IsNot Nothing, key & " opened nothing")
         Return opened
     End Function
-
-    ''' <summary>Runs f on an STA thread in the program's folder after admin's login, with the main window open and the closer running.</summary>
-    Private Function OnMain(Of T)(ByVal f As Func(Of frmMain, T)) As T
-        Dim result As T, ex As Exception = Nothing
-        Dim th As New Thread(Sub()
-                                 Dim closer As New Windows.Forms.Timer With {.Interval = 150}
-                                 AddHandler closer.Tick, AddressOf CloseDialogs
-                                 closer.Start()
-                                 Dim cwd = Environment.CurrentDirectory
-                                 Try
-                                     Environment.CurrentDirectory = Fx.DataFolder
-                                     ModMain.LoadKeyInfo()
-                                     Assert.True(ModMain.LoadConnection())
-                                     Dim login As New FrmLogin
-                                     login.Show()
-                                     DirectCast(login.Controls.Find("btnAccept", True)(0), IButtonControl).PerformClick()
-                                     Assert.True(ModMain.m_FLogin, "login: " & String.Join(" | ", dialogs))
-                                     Dim main As New frmMain
-                                     ModMain.fr_Main = main
-                                     main.Show() : Application.DoEvents()
-                                     result = f(main)
-                                     main.Close() : Application.DoEvents()
-                                 Catch e As Exception
-                                     ex = e
-                                 Finally
-                                     closer.Stop()
-                                     Environment.CurrentDirectory = cwd
-                                 End Try
-                             End Sub)
-        th.SetApartmentState(ApartmentState.STA)
-        th.IsBackground = True
-        th.Start()
-        If Not th.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("a screen stayed open modally: " & String.Join(" | ", dialogs))
-        If ex IsNot Nothing Then Throw New Exception(ex.Message & " | " & String.Join(" | ", dialogs), ex)
-        Return result
-    End Function
-
-    ' The closer: each modal form is noted and closed from the message loop; a message box answers Yes.
-    Private Sub CloseDialogs(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToList()
-            If Not closing.Add(f) Then Continue For
-            Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            dialogs.Add(If(text IsNot Nothing, "message " & CStr(text.GetValue(f)), f.GetType().Name))
-            Dim form = f
-            f.BeginInvoke(Sub()
-                              If form.GetType().Name = "MessageBoxForm" Then form.DialogResult = DialogResult.Yes Else form.Close()
-                          End Sub)
-        Next
-    End Sub
 End Class
