@@ -18,6 +18,8 @@ Module ScreenHelpers
         th.IsBackground = True
         th.Start()
         If Not th.Join(TimeSpan.FromMinutes(minutes)) Then Throw New TimeoutException("a screen stayed open modally")
+        ' The ended thread's screens are finalized now, not while the next test's thread draws (libgdiplus is not thread-safe).
+        GC.Collect() : GC.WaitForPendingFinalizers()
         If ex IsNot Nothing Then Throw New Exception(ex.Message, ex)
         Return result
     End Function
