@@ -5,9 +5,6 @@
 Public Class FrmEvent
     Inherits FrmListBase
     Private WithEvents cls As New TorbeVia.DAL.DALSQL
-    Private dtFrom As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Value = Today.AddDays(-7)}
-    Private dtTo As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Value = Today}
-    Private WithEvents btnView As New Button With {.Text = "Xem"}
 
     Public Sub New()
         MyBase.New()
@@ -18,12 +15,7 @@ Public Class FrmEvent
         btnEdit.Visible = False
         T_Add.Visible = False
         T_Edit.Visible = False
-        Dim pnl As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 32}
-        pnl.Controls.AddRange(New Control() {New Label With {.Text = "Từ ngày", .AutoSize = True, .Margin = New Padding(3, 8, 3, 3)}, dtFrom, _
-                                             New Label With {.Text = "Đến ngày", .AutoSize = True, .Margin = New Padding(3, 8, 3, 3)}, dtTo, btnView})
-        Me.Controls.Add(pnl)
-        pnl.BringToFront()
-        Grid.BringToFront()
+        AddPeriod()
     End Sub
     Private Sub cls__error(ByVal messege As String) Handles cls._error
         ShowMsg(messege, m_MsgCaption)
@@ -37,8 +29,4 @@ Public Class FrmEvent
         Return cls.execSQL("Update PR_Events set b_isDelete=1,dtDel=GETDATE(),UDel=@UID where s_ID=@ID", _
                            New SqlClient.SqlParameter("@UID", m_UIDLogin), New SqlClient.SqlParameter("@ID", ID))
     End Function
-
-    Private Sub btnView_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnView.Click
-        LoadList()
-    End Sub
 End Class

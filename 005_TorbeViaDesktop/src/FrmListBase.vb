@@ -14,6 +14,9 @@ Public Class FrmListBase
     Private f_SecE As Boolean = False
     Private f_SecD As Boolean = False
     Private fGrid As Boolean = False
+    ' The period of a dated list, shown above the grid by AddPeriod.
+    Protected dtFrom As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Value = Today.AddDays(-7)}
+    Protected dtTo As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Value = Today}
 
     ''' <summary>The rows of the list.</summary>
     Protected Overridable Function GetList() As DataTable
@@ -68,6 +71,19 @@ Public Class FrmListBase
         T_Add.Enabled = f_SecA
         T_Edit.Enabled = f_SecE
         T_DEL.Enabled = f_SecD
+    End Sub
+
+    ''' <summary>Shows the controls given, the period and a Xem button that reloads the list above the grid.</summary>
+    Protected Sub AddPeriod(ByVal ParamArray before() As Control)
+        Dim btnView As New Button With {.Text = "Xem"}
+        AddHandler btnView.Click, Sub() LoadList()
+        Dim pnl As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 32}
+        pnl.Controls.AddRange(before)
+        pnl.Controls.AddRange(New Control() {New Label With {.Text = "Từ ngày", .AutoSize = True, .Margin = New Padding(3, 8, 3, 3)}, dtFrom, _
+                                             New Label With {.Text = "Đến ngày", .AutoSize = True, .Margin = New Padding(3, 8, 3, 3)}, dtTo, btnView})
+        Me.Controls.Add(pnl)
+        pnl.BringToFront()
+        Grid.BringToFront()
     End Sub
 
     ''' <summary>Reloads the rows and activates again the row that was active.</summary>

@@ -6,7 +6,6 @@ Imports TorbeVia.BLL
 Public Class FrmReportOfTKKhachKoMuaHang
     Inherits FrmListBase
     Private WithEvents cls As New B_ReportOfOrder
-    Private dtTo As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Width = 100, .Value = Today}
     Private txtNum As New ToolStripTextBox With {.Text = "30"}
     Private WithEvents bntExport As New ToolStripButton("Xuất Excel") With {.Visible = QuyenExportExcel}
 
@@ -17,6 +16,7 @@ Public Class FrmReportOfTKKhachKoMuaHang
         KeyColumn = "s_Object_ID"
         btnAdd.Visible = False : btnEdit.Visible = False : btnDel.Visible = False
         T_Add.Visible = False : T_Edit.Visible = False : T_DEL.Visible = False
+        dtTo.Width = 100
         tbManager.Items.AddRange(New ToolStripItem() {New ToolStripLabel("Đến ngày"), New ToolStripControlHost(dtTo), New ToolStripLabel("Số ngày"), txtNum, bntExport})
     End Sub
     Private Sub cls__errorRaise(ByVal messege As String) Handles cls._errorRaise

@@ -568,8 +568,7 @@ Public Module ModMain
         m_strFormatCur = FormatString(mbc.i_FormatCur)
         m_strFormatNum = FormatString(mbc.i_FormatNum)
         m_SysCur = IsNull(mbc.s_SysCur, "").ToString
-        Dim dtCur As DataTable = New TorbeVia.DAL.DALSQL().getTableSQL("Select c.i_ID from tblconfig t,ls_currency c where t.s_SysCur=c.IDKH_s")
-        m_KeySysCur = If(dtCur IsNot Nothing AndAlso dtCur.Rows.Count > 0, dtCur.Rows(0)("i_ID").ToString, "")
+        m_KeySysCur = New TorbeVia.DAL.DALLS_Income().getCurSys()
         m_SysCurChar = If(m_SysCur.ToUpper = "VND" OrElse m_SysCur = "", "đồng", m_SysCur)
         m_CompanyName = IsNull(mbc.s_CompanyName, "").ToString
         m_CompanyAddress = IsNull(mbc.s_Address, "").ToString

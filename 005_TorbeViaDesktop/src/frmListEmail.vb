@@ -6,9 +6,6 @@ Public Class frmListEmail
     Inherits FrmListBase
     Private WithEvents b As New B_Email
     Private chAll As New CheckBox With {.Text = "Tất cả", .AutoSize = True}
-    Private dtFrom As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Value = Today.AddDays(-30)}
-    Private dtTo As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Value = Today}
-    Private WithEvents btnView As New Button With {.Text = "Xem"}
 
     Public Sub New()
         MyBase.New()
@@ -17,12 +14,8 @@ Public Class frmListEmail
         FuncID = 111
         btnEdit.Visible = False
         T_Edit.Visible = False
-        Dim pnl As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 32}
-        pnl.Controls.AddRange(New Control() {chAll, New Label With {.Text = "Từ ngày", .AutoSize = True, .Margin = New Padding(3, 8, 3, 3)}, dtFrom, _
-                                             New Label With {.Text = "Đến ngày", .AutoSize = True, .Margin = New Padding(3, 8, 3, 3)}, dtTo, btnView})
-        Me.Controls.Add(pnl)
-        pnl.BringToFront()
-        Grid.BringToFront()
+        dtFrom.Value = Today.AddDays(-30)
+        AddPeriod(chAll)
     End Sub
     Private Sub b__errorRaise(ByVal messege As String) Handles b._errorRaise
         ShowMsg(messege, m_MsgCaption)
@@ -39,8 +32,4 @@ Public Class frmListEmail
     Protected Overrides Function DeleteItem(ByVal ID As String) As Boolean
         Return b.DeleteDB(ID)
     End Function
-
-    Private Sub btnView_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnView.Click
-        LoadList()
-    End Sub
 End Class

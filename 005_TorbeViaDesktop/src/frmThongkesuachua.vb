@@ -6,8 +6,6 @@ Imports TorbeVia.BLL
 Public Class frmThongkesuachua
     Inherits FrmListBase
     Private WithEvents b As New B_OutMaintenance
-    Private dtFrom As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Width = 100, .Value = Today.AddDays(1 - Today.Day)}
-    Private dtTo As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Width = 100, .Value = Today}
     Private cboEmp As New ToolStripComboBox
     Private WithEvents bntExport As New ToolStripButton("Xuất Excel") With {.Visible = QuyenExportExcel}
 
@@ -18,6 +16,7 @@ Public Class frmThongkesuachua
         KeyColumn = "NumberId"
         btnAdd.Visible = False : btnEdit.Visible = False : btnDel.Visible = False
         T_Add.Visible = False : T_Edit.Visible = False : T_DEL.Visible = False
+        dtFrom.Value = Today.AddDays(1 - Today.Day) : dtFrom.Width = 100 : dtTo.Width = 100
         ' No technician chosen lists every technician's lines.
         cboEmp.Items.AddRange(New BEmployees().getList(False).Rows.Cast(Of DataRow).Select(Function(r) r("s_Name")).ToArray())
         tbManager.Items.AddRange(New ToolStripItem() {New ToolStripLabel("Từ ngày"), New ToolStripControlHost(dtFrom), New ToolStripLabel("Đến ngày"), New ToolStripControlHost(dtTo), _

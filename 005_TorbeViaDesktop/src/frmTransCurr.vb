@@ -6,21 +6,13 @@ Imports TorbeVia.BLL
 Public Class frmTransCurr
     Inherits FrmListBase
     Private WithEvents b As New B_TransCurr
-    Private dtFrom As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Value = Today.AddDays(-7)}
-    Private dtTo As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Value = Today}
-    Private WithEvents btnView As New Button With {.Text = "Xem"}
 
     Public Sub New()
         MyBase.New()
         Me.Name = "frmTransCurr"
         Me.Text = "DANH SÁCH PHIẾU LUÂN CHUYỂN TIỀN"
         FuncID = 80
-        Dim pnl As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 32}
-        pnl.Controls.AddRange(New Control() {New Label With {.Text = "Từ ngày", .AutoSize = True, .Margin = New Padding(3, 8, 3, 3)}, dtFrom, _
-                                             New Label With {.Text = "Đến ngày", .AutoSize = True, .Margin = New Padding(3, 8, 3, 3)}, dtTo, btnView})
-        Me.Controls.Add(pnl)
-        pnl.BringToFront()
-        Grid.BringToFront()
+        AddPeriod()
     End Sub
     Private Sub b__errorRaise(ByVal messege As String) Handles b._errorRaise
         ShowMsg(messege, m_MsgCaption)
@@ -42,8 +34,4 @@ Public Class frmTransCurr
     Protected Overrides Function DeleteItem(ByVal ID As String) As Boolean
         Return b.DeleteDB(ID)
     End Function
-
-    Private Sub btnView_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnView.Click
-        LoadList()
-    End Sub
 End Class

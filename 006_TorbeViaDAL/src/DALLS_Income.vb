@@ -673,7 +673,7 @@ Public Class DALLS_Income
 
         Return result
     End Function
-    Private Function getCurSys() As String
+    Public Function getCurSys() As String
         Dim tbl As DataTable = getTableSQL("Select c.i_ID from tblconfig t,ls_currency c where t.s_SysCur=c.IDKH_s")
         If Not tbl Is Nothing Then
             If tbl.Rows.Count > 0 Then

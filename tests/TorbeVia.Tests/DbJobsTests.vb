@@ -145,9 +145,8 @@ Public Class DbJobsTests
     ' On a new database the first customer saved gets a numbered id, and so does the next.
     <Fact>
     Public Sub Object_FirstCustomerOnANewDatabaseGetsANumberedId()
-        Dim cs = New SqlConnectionStringBuilder(Fx.AddDatabase("DbJobsFirst"))
-        Dim d As New DAL.DALSQL With {.Server = cs.DataSource, .Database = cs.InitialCatalog, .UserName = cs.UserID, .Password = cs.Password}
-        d.SaveConfig()
+        Fx.AddDatabase("DbJobsFirst")
+        UseDatabase("DbJobsFirst")
         Try
             Dim first As New MLS_Objects With {.s_ID = "", .s_Object_ID = "KH1", .s_Name = "Khách đầu"}
             Assert.True(New BObject().UPDATEDB(first, False))
@@ -156,8 +155,7 @@ Public Class DbJobsTests
             Assert.Matches("^Obj_\d+$", first.s_ID)
             Assert.NotEqual(first.s_ID, second.s_ID)
         Finally
-            d.Database = New SqlConnectionStringBuilder(Fx.ConnectionString).InitialCatalog
-            d.SaveConfig()
+            UseDatabase(TestDatabase)
         End Try
     End Sub
 

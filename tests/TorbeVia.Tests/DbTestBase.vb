@@ -17,16 +17,28 @@ Public MustInherit Class DbTestBase
         SyncLock GetType(DbTestBase)
             If configured Is fx Then Return
             ModFunction.sPathFileConfig = Path.Combine(fx.DataFolder, "Config.dat")
-            Dim b As New SqlConnectionStringBuilder(fx.ConnectionString)
-            Dim d As New DALSQL With {.Server = b.DataSource, .Database = b.InitialCatalog, .UserName = b.UserID, .Password = b.Password}
-            d.SaveConfig()
-            TorbeVia.Ulti.ModMain.m_DB = b.InitialCatalog
+            UseDatabase(TestDatabase)
+            TorbeVia.Ulti.ModMain.m_DB = TestDatabase
             ModFunction.m_UIDLogin = "admin"
             configured = fx
         End SyncLock
     End Sub
 
     ''' <summary>One value read straight from the test database, to see what the program wrote.</summary>
+    ''' <summary>The test database's name.</summary>
+    Protected ReadOnly Property TestDatabase As String
+        Get
+            Return New SqlConnectionStringBuilder(Fx.ConnectionString).InitialCatalog
+        End Get
+    End Property
+
+    ''' <summary>Points the program's DAL (the Config.dat every DAL object reads) at database db of the test server.</summary>
+    Protected Sub UseDatabase(ByVal db As String)
+        Dim b As New SqlConnectionStringBuilder(Fx.ConnectionString)
+        Dim d As New DALSQL With {.Server = b.DataSource, .Database = db, .UserName = b.UserID, .Password = b.Password}
+        d.SaveConfig()
+    End Sub
+
     Protected Function Scalar(ByVal sql As String, ByVal ParamArray pars() As SqlParameter) As Object
         Using cn As New SqlConnection(Fx.ConnectionString)
             cn.Open()

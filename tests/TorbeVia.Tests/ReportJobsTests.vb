@@ -145,6 +145,39 @@ Public Class ReportJobsTests
         Assert.Contains("4 = " & D("order"), export)
     End Sub
 
+    ' Issue 23: a cash receipt of 50,000 and a cash payment of 100,000 saved as FrmNewIncome and FrmNewOutcome
+    ' save them in the system currency: the fund total (1081) shows them in and out, the cash book (1080) as two lines.
+    <Fact>
+    Public Sub ReportOfIncomeOutcome_CashInAndOutShowInTheSystemCurrency()
+        Dim day = #2043-11-12#
+        Dim shown = OnUiThread(Function()
+                                   Login()
+                                   Dim inc As New MLS_Income With {.s_NumberID = "CR23-PT", .dt_DayMonth = day, .b_isCash = True, .m_Total = 50000}
+                                   inc.arrIncomePaymentType.Add(New MPR_IncomePaymentType With {.m_Total = 50000, .i_Currency = ModMain.m_KeySysCur, .m_Exchange = ModMain.getExchangeCurr()})
+                                   Assert.True(New BIncome().UPDATEDB(inc), LastError())
+                                   Dim pay As New MLS_Outcome With {.s_NumberID = "CR23-PC", .dt_DayMonth = day, .b_isCash = True, .m_Total = 100000,
+                                       .arrOutcomePaymentType = New List(Of MPR_OutcomePaymentType) From {New MPR_OutcomePaymentType With {.m_Total = 100000, .i_Currency = ModMain.m_KeySysCur, .m_Exchange = ModMain.getExchangeCurr()}}}
+                                   Assert.True(New BOutcome().UPDATEDB(pay), LastError())
+                                   Dim f As New frmReportOfIncomeOutcome
+                                   f.Show() : Application.DoEvents()
+                                   Dim out As New List(Of DataRow)
+                                   For Each id In {"1081", "1080"}
+                                       DirectCast(f.Controls.Find("lstFunc", True)(0), ListBox).SelectedValue = id
+                                       DirectCast(f.Controls.Find("dtFrom", True)(0), DateTimePicker).Value = #2043-11-01#
+                                       DirectCast(f.Controls.Find("dtTo", True)(0), DateTimePicker).Value = #2043-11-30#
+                                       DirectCast(f.Controls.Find("bntRefresh", True)(0), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                       Application.DoEvents()
+                                       Dim view = Application.OpenForms.OfType(Of frmDataView)().SingleOrDefault()
+                                       Assert.True(view IsNot Nothing, id & ": " & String.Join(" | ", dialogs))
+                                       out.AddRange(DirectCast(Field(Of Infragistics.Win.UltraWinGrid.UltraGrid)(view, "Grid").DataSource, DataTable).Select("NumberID like 'CR23-%'", "NumberID"))
+                                       view.Close()
+                                   Next
+                                   f.Close()
+                                   Return out.Select(Function(r) CStr(r("NumberID")) & " " & CDbl(r("Income")) & " " & CDbl(r("Outcome"))).ToList()
+                               End Function)
+        Assert.Equal({"CR23-PC 0 100000", "CR23-PT 50000 0", "CR23-PC 0 100000", "CR23-PT 50000 0"}, shown)
+    End Sub
+
     ' The dashboard loads a second after it opens and fills its four lists; this month's sale is among the best
     ' sellers, and a double-click on one opens the product.
     <Fact>

@@ -21,13 +21,6 @@ Public Class SalesDatabaseDownloadTests
         Me.Srv = srv
     End Sub
 
-    ''' <summary>Points the program's DAL at database db, as DbTestBase does for the test database.</summary>
-    Private Sub UseDatabase(ByVal db As String)
-        Dim b As New SqlConnectionStringBuilder(Fx.ConnectionString)
-        Dim d As New DALSQL With {.Server = b.DataSource, .Database = db, .UserName = b.UserID, .Password = b.Password}
-        d.SaveConfig()
-    End Sub
-
     <Fact>
     Public Sub Download_ListsTheSalesDatabasesReceiptsAndCopiesThemOnce()
         Dim day = #2036-04-10#
@@ -44,7 +37,7 @@ Public Class SalesDatabaseDownloadTests
                 ids.Add(imp.s_ID)
             Next
         Finally
-            UseDatabase(New SqlConnectionStringBuilder(Fx.ConnectionString).InitialCatalog)
+            UseDatabase(TestDatabase)
         End Try
         Dim localStore = NewStore("DL-KA"), localTerm = NewTerm("DL-KA"), localProd = NewProduct("DL-SP", "Cái")
         ' The sales database as frmConfigProgram sets it.

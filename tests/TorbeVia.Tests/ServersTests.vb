@@ -27,14 +27,13 @@ Public Class ServersTests
     ''' <summary>Points the DAL at database db (the Config.dat every DAL object reads), stores the head-office address and
     ''' store code in its tblConfig row as frmConfigProgram does, and starts the sync as the program does.</summary>
     Private Function Branch(ByVal db As String, ByVal store As String) As ClsUpload
-        Dim b As New SqlConnectionStringBuilder(Fx.ConnectionString)
-        Dim d As New DALSQL With {.Server = b.DataSource, .Database = db, .UserName = b.UserID, .Password = b.Password}
-        d.SaveConfig()
+        UseDatabase(db)
         Dim bc As New B_ConfigProgram
         Dim cfg = bc.getInfo()
         cfg.URLHQ = Srv.WebUrl & "Service.asmx"
         cfg.StoreID = store
         Assert.True(bc.UPDATEDB(cfg))
+        Dim b As New SqlConnectionStringBuilder(Fx.ConnectionString)
         Return New ClsUpload(b.DataSource, b.UserID, b.Password, db)
     End Function
 
