@@ -87,6 +87,7 @@ Public Class Session
         ' text columns compare as SQL Server's default collation does: case-insensitive (all letters), trailing spaces ignored
         Cn.CreateCollation("NOCASE", Function(x, y) String.Compare(x.TrimEnd(" "c), y.TrimEnd(" "c), StringComparison.OrdinalIgnoreCase))
         Exec1("PRAGMA busy_timeout=10000")
+        Exec1("PRAGMA foreign_keys=ON")
         SyncLock Db
             If Db.Cols Is Nothing Then
                 Exec1("PRAGMA journal_mode=WAL")
@@ -202,6 +203,8 @@ Public Class Session
                 n = 207 : m = "Invalid column name '" & Text.RegularExpressions.Regex.Match(m, "no such column: ([^'\s]+)").Groups(1).Value.Replace("""", "") & "'."
             ElseIf m.Contains("UNIQUE constraint") Then
                 n = 2627 : m = "Violation of PRIMARY KEY or UNIQUE KEY constraint. Cannot insert duplicate key. (" & m & ")"
+            ElseIf m.Contains("FOREIGN KEY constraint") Then
+                n = 547 : m = "The statement conflicted with a FOREIGN KEY constraint. (" & m & ")"
             ElseIf m.Contains("NOT NULL constraint") Then
                 n = 515 : m = "Cannot insert the value NULL into column. (" & m & ")"
             End If

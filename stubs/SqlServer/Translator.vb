@@ -740,6 +740,8 @@ Public Class Translator
         For Each k In cd.Constraints
             If TypeOf k Is NullableConstraintDefinition AndAlso Not DirectCast(k, NullableConstraintDefinition).Nullable AndAlso Not col.Ident Then s &= " NOT NULL"
             If TypeOf k Is UniqueConstraintDefinition Then s &= If(DirectCast(k, UniqueConstraintDefinition).IsPrimaryKey, " PRIMARY KEY", " UNIQUE")
+            Dim fk = TryCast(k, ForeignKeyConstraintDefinition)
+            If fk IsNot Nothing Then s &= " REFERENCES " & Q(TableName(fk.ReferenceTableName)) & "(" & String.Join(",", fk.ReferencedTableColumns.Select(Function(c) Q(c.Value))) & ")" & If(fk.DeleteAction = DeleteUpdateAction.Cascade, " ON DELETE CASCADE", "")
         Next
         If cd.DefaultConstraint IsNot Nothing Then s &= " DEFAULT " & DefaultSql(cd.DefaultConstraint.Expression)
         Return s

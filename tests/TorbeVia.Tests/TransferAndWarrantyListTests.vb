@@ -51,27 +51,37 @@ Public Class TransferAndWarrantyListTests
         Assert.Equal(1, CInt(Scalar("Select count(*) from Ls_TransCurr where s_Note='TW-LCT'")))
     End Sub
 
-    ' Job: a voucher saved through frmNewOutMaintenance_Supplier is listed by the explorer item bntListnhanlaibaohanh.
+    ' Job: a voucher saved through frmNewOutMaintenance_Supplier is listed by the explorer item bntListnhanlaibaohanh;
+    ' deleted there, its lines go with it (db/: ON DELETE CASCADE), so the goods sent are offered again.
     <Fact>
-    Public Sub OutMaintenanceSupplier_ListShowsTheSavedVoucher()
+    Public Sub OutMaintenanceSupplier_ListShowsTheSavedVoucherAndItsDeleteOffersTheGoodsAgain()
         Dim prod = NewProduct("TW-SPBH", "Cái"), sup = NewObject("TW-NCCBH")
         NewEmployee("TW-NVBH")
         ' The goods sent to the supplier (frmNewInMaintenance_Supplier).
         Dim sent As New M_InMaintenance_Supplier With {.s_ID = "", .NumberId = "TW-XBH", .DayMonth = Today, .DatePay = Today, .ObjectId = sup, .Note = "", .UCreate = "admin", .UEdit = "admin",
             .arrDetail = New List(Of MPr_InMaintenance_Supplier_Detail) From {New MPr_InMaintenance_Supplier_Detail With {.ProductId = prod, .Qty = 2, .Exchange = 1, .Unit = "Cái", .Note = ""}}}
         Assert.True(New B_InMaintenance_Supplier().UPDATEDB(sent), LastError())
-        Dim rows = InMain(Nothing, Function(main)
-                              ' As the intake list's T_TraHang opens it: the supplier and the intake slip chosen.
-                              Dim f As New frmNewOutMaintenance_Supplier
-                              f.LoadFromInMaintenance_Supplier(sup, sent.s_ID)
-                              f.Show() : Application.DoEvents()
-                              Dim m = Field(Of Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)(f, "tbManager")
-                              m.GetType().GetMethod("RaiseToolClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(m, {m.Tools("btnSaveClose")})
-                              Application.DoEvents()
-                              Dim grid = Field(Of UltraGrid)(OpenItem(main, "bntListnhanlaibaohanh"), "Grid")
-                              Return grid.Rows.Cast(Of UltraGridRow).Count(Function(r) CStr(r.Cells("InMaintenance_SupplierId").Value) = sent.s_ID)
-                          End Function)
-        Assert.True(rows = 1, rows & " | " & String.Join(" | ", dialogs))
+        Dim found = InMain(Nothing, Function(main)
+                               ' As the intake list's T_TraHang opens it: the supplier and the intake slip chosen.
+                               Dim receive = Function()
+                                                 Dim f As New frmNewOutMaintenance_Supplier
+                                                 f.LoadFromInMaintenance_Supplier(sup, sent.s_ID)
+                                                 f.Show() : Application.DoEvents()
+                                                 Return f
+                                             End Function
+                               Dim m = Field(Of Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)(receive(), "tbManager")
+                               m.GetType().GetMethod("RaiseToolClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(m, {m.Tools("btnSaveClose")})
+                               Application.DoEvents()
+                               Dim list = OpenItem(main, "bntListnhanlaibaohanh")
+                               Dim mine = Field(Of UltraGrid)(list, "Grid").Rows.Cast(Of UltraGridRow).Where(Function(r) CStr(r.Cells("InMaintenance_SupplierId").Value) = sent.s_ID).ToList()
+                               If mine.Count <> 1 Then Return "listed " & mine.Count
+                               mine(0).Activate()
+                               Field(Of ToolStripItem)(list, "btnDel").PerformClick()
+                               Application.DoEvents()
+                               Return "offered " & CStr(Field(Of UltraCombo)(receive(), "cboChungTu").Value)
+                           End Function)
+        Assert.True(found = "offered " & sent.s_ID, found & " | " & String.Join(" | ", dialogs))
+        Assert.Equal(0, CInt(Scalar("Select count(*) from Pr_OutMaintenance_Supplier_Detail where InMaintenance_SupplierId in (select s_ID from Pr_InMaintenance_Supplier_Detail where InMaintenance_SupplierId='" & sent.s_ID & "')")))
     End Sub
 
     ''' <summary>Clicks the explorer item of the main window; the screen it opened.</summary>
