@@ -614,7 +614,8 @@ Namespace Infragistics.Win.UltraWinToolbars
             Next
         End Sub
         Private Sub Place(ts As ToolStrip, pos As DockedPosition)
-            Dim area = _container.Controls.OfType(Of UltraToolbarsDockArea)().FirstOrDefault(Function(a) a.ToolbarsManager Is Me AndAlso a.DockedPosition = pos)
+            ' The designer puts the dock areas in the container, or beside it in its parent.
+            Dim area = {_container, _container.Parent}.Where(Function(c) c IsNot Nothing).SelectMany(Function(c) c.Controls.OfType(Of UltraToolbarsDockArea)()).FirstOrDefault(Function(a) a.ToolbarsManager Is Me AndAlso a.DockedPosition = pos)
             If area Is Nothing Then
                 _container.Controls.Add(ts) : ts.BringToFront()
             Else
