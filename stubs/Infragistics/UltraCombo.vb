@@ -113,7 +113,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Size = New Size(120, 22)
             Textbox.Dock = DockStyle.Fill
             Controls.Add(Textbox) : Controls.Add(btn)
-            popup.Items.Add(New ToolStripControlHost(View) With {.AutoSize = False, .Margin = Padding.Empty, .Padding = Padding.Empty})
+            popup.Items.Add(New ToolStripControlHost(View) With {.AutoSize = False, .Margin = Padding.Empty, .Padding = Padding.Empty, .ControlAlign = ContentAlignment.TopLeft}) ' at the corner: Mono centres a host by its former size
             AddHandler btn.Click, Sub(s, e) ToggleDropdown()
             AddHandler Textbox.TextChanged, AddressOf OnTextTyped
             AddHandler Textbox.KeyDown, AddressOf OnBoxKeyDown

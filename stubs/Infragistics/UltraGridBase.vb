@@ -144,11 +144,15 @@ Namespace Infragistics.Win.UltraWinGrid
                 View.DataSource = BoundList
                 Dim b0 = DisplayLayout.Bands(0)
                 b0.Table = tbl : b0.Relation = Nothing : b0.Key = If(tbl?.TableName, If(_dm, ""))
-                b0.Columns.List.Clear()
-                For Each dc As DataGridViewColumn In View.Columns
-                    b0.Columns.List.Add(New UltraGridColumn(b0, If(String.IsNullOrEmpty(dc.DataPropertyName), dc.Name, dc.DataPropertyName), dc))
-                    If DisplayLayout.Override.HeaderClickAction = HeaderClickAction.Select Then dc.SortMode = DataGridViewColumnSortMode.NotSortable
-                Next
+                ' A table of the same columns keeps the band's columns with their settings (Relink joins them to the new ones).
+                Dim keys = View.Columns.Cast(Of DataGridViewColumn)().Select(Function(dc) If(String.IsNullOrEmpty(dc.DataPropertyName), dc.Name, dc.DataPropertyName)).ToList()
+                If Not b0.Columns.List.Select(Function(c) c.Key).SequenceEqual(keys, StringComparer.OrdinalIgnoreCase) Then
+                    b0.Columns.List.Clear()
+                    For Each dc As DataGridViewColumn In View.Columns
+                        b0.Columns.List.Add(New UltraGridColumn(b0, If(String.IsNullOrEmpty(dc.DataPropertyName), dc.Name, dc.DataPropertyName), dc))
+                        If DisplayLayout.Override.HeaderClickAction = HeaderClickAction.Select Then dc.SortMode = DataGridViewColumnSortMode.NotSortable
+                    Next
+                End If
                 View.ColumnHeadersVisible = b0.ColHeadersVisible
                 DisplayLayout.Override.ApplyClickAction()
                 If b0.Override.Grid Is Me Then b0.Override.ApplyClickAction()
@@ -157,6 +161,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Finally
                 binding = False
             End Try
+            Relink()
             If _ds IsNot Nothing Then RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(DisplayLayout)) ' no source, no band to lay out
             FireInitializeRows()
             OnBound()
