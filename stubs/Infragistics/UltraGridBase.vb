@@ -145,11 +145,11 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim b0 = DisplayLayout.Bands(0)
                 b0.Table = tbl : b0.Relation = Nothing : b0.Key = If(tbl?.TableName, If(_dm, ""))
                 ' A table of the same columns keeps the band's columns with their settings (Relink joins them to the new ones).
-                Dim keys = View.Columns.Cast(Of DataGridViewColumn)().Select(Function(dc) If(String.IsNullOrEmpty(dc.DataPropertyName), dc.Name, dc.DataPropertyName)).ToList()
+                Dim keys = View.Columns.Cast(Of DataGridViewColumn)().Select(AddressOf KeyOf).ToList()
                 If Not b0.Columns.List.Select(Function(c) c.Key).SequenceEqual(keys, StringComparer.OrdinalIgnoreCase) Then
                     b0.Columns.List.Clear()
                     For Each dc As DataGridViewColumn In View.Columns
-                        b0.Columns.List.Add(New UltraGridColumn(b0, If(String.IsNullOrEmpty(dc.DataPropertyName), dc.Name, dc.DataPropertyName), dc))
+                        b0.Columns.List.Add(New UltraGridColumn(b0, KeyOf(dc), dc))
                         If DisplayLayout.Override.HeaderClickAction = HeaderClickAction.Select Then dc.SortMode = DataGridViewColumnSortMode.NotSortable
                     Next
                 End If
@@ -168,12 +168,14 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
         ' A sort or filter of the bound view makes the grid columns anew: the band's columns are joined to the
         ' new ones and their settings given again.
+        Private Shared Function KeyOf(x As DataGridViewColumn) As String
+            Return If(String.IsNullOrEmpty(x.DataPropertyName), x.Name, x.DataPropertyName)
+        End Function
         Private Sub Relink()
             If binding OrElse View.DataSource Is Nothing Then Return
-            Dim keyOf = Function(x As DataGridViewColumn) If(String.IsNullOrEmpty(x.DataPropertyName), x.Name, x.DataPropertyName)
             Dim moved As New List(Of UltraGridColumn)
             For Each c In DisplayLayout.Bands(0).Columns.List
-                Dim same = View.Columns.Cast(Of DataGridViewColumn)().Where(Function(x) String.Equals(keyOf(x), c.Key, StringComparison.OrdinalIgnoreCase)).ToList()
+                Dim same = View.Columns.Cast(Of DataGridViewColumn)().Where(Function(x) String.Equals(KeyOf(x), c.Key, StringComparison.OrdinalIgnoreCase)).ToList()
                 If c.Col IsNot Nothing AndAlso View.Columns.Contains(c.Col) Then
                     For Each x In same.Where(Function(y) y IsNot c.Col) : View.Columns.Remove(x) : Next
                     Continue For

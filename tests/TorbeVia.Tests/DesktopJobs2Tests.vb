@@ -130,12 +130,7 @@ Public Class DesktopJobs2Tests
                                  Dim cwd = Environment.CurrentDirectory
                                  Try
                                      Environment.CurrentDirectory = Fx.DataFolder
-                                     ModMain.LoadKeyInfo()
-                                     Assert.True(ModMain.LoadConnection())
-                                     Dim login As New FrmLogin
-                                     login.Show()
-                                     Click(login, "btnAccept")
-                                     Assert.True(ModMain.m_FLogin, "login: " & String.Join(" | ", dialogs))
+                                     LoginAsAdmin(dialogs)
                                      result = f()
                                  Catch e As Exception
                                      ex = e

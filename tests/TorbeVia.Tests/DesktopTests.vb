@@ -64,12 +64,7 @@ Public Class DesktopTests
         ' The program runs in its folder, where Ulti's licence code reads the same Config.dat as the DAL.
         Dim cwd = Environment.CurrentDirectory
         Environment.CurrentDirectory = Fx.DataFolder
-        ModMain.LoadKeyInfo()
-        Assert.True(ModMain.LoadConnection())
-        Dim login As New FrmLogin
-        login.Show()
-        DirectCast(login.Controls.Find("btnAccept", True)(0), IButtonControl).PerformClick()
-        Assert.True(ModMain.m_FLogin, "login: " & String.Join(" | ", dialogs.Concat(errors)))
+        LoginAsAdmin(dialogs.Concat(errors))
 
         Dim results As New List(Of String)
         Dim main As frmMain = Nothing

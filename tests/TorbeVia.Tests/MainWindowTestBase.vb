@@ -54,12 +54,7 @@ Public MustInherit Class MainWindowTestBase
                               Dim cwd = Environment.CurrentDirectory
                               Environment.CurrentDirectory = Fx.DataFolder
                               Try
-                                  ModMain.LoadKeyInfo()
-                                  Assert.True(ModMain.LoadConnection())
-                                  Dim login As New FrmLogin
-                                  login.Show()
-                                  DirectCast(login.Controls.Find("btnAccept", True)(0), IButtonControl).PerformClick()
-                                  Assert.True(ModMain.m_FLogin, "login: " & String.Join(" | ", dialogs.Concat(errors)))
+                                  LoginAsAdmin(dialogs.Concat(errors))
                                   Dim main As New frmMain : ModMain.fr_Main = main
                                   main.Show() : Application.DoEvents()
                                   Dim r = body(main)

@@ -343,12 +343,7 @@ Public Class ReportJobsTests
         AddHandler closer.Tick, AddressOf CloseDialogs
         closer.Start()
         Environment.CurrentDirectory = Fx.DataFolder
-        ModMain.LoadKeyInfo()
-        Assert.True(ModMain.LoadConnection())
-        Dim login As New FrmLogin
-        login.Show()
-        DirectCast(login.Controls.Find("btnAccept", True)(0), IButtonControl).PerformClick()
-        Assert.True(ModMain.m_FLogin, "login: " & String.Join(" | ", dialogs.Concat(errors)))
+        LoginAsAdmin(dialogs.Concat(errors))
         dialogs.Clear() : errors.Clear()
     End Sub
 

@@ -2,9 +2,19 @@ Imports System.Reflection
 Imports System.Threading
 Imports System.Windows.Forms
 Imports Infragistics.Win.UltraWinToolbars
+Imports TorbeVia.Desktop
 
 ''' <summary>Helpers the screen tests share: an STA thread for screens, and reflection into forms.</summary>
 Module ScreenHelpers
+    ''' <summary>Logs admin in through FrmLogin as the start does (Config.dat of the current folder); what was seen explains a refusal.</summary>
+    Sub LoginAsAdmin(ByVal seen As IEnumerable(Of String))
+        ModMain.LoadKeyInfo()
+        Assert.True(ModMain.LoadConnection())
+        Dim login As New FrmLogin
+        login.Show()
+        DirectCast(login.Controls.Find("btnAccept", True)(0), IButtonControl).PerformClick()
+        Assert.True(ModMain.m_FLogin, "login: " & String.Join(" | ", seen))
+    End Sub
     Function OnUiThread(Of T)(ByVal f As Func(Of T), Optional ByVal minutes As Integer = 3) As T
         Dim result As T, ex As Exception = Nothing
         Dim th As New Thread(Sub()

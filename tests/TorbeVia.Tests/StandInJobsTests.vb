@@ -311,12 +311,7 @@ Public Class StandInJobsTests
 
     Private Sub Login()
         If loggedIn Then Return
-        ModMain.LoadKeyInfo()
-        Assert.True(ModMain.LoadConnection())
-        Dim login As New FrmLogin
-        login.Show()
-        DirectCast(login.Controls.Find("btnAccept", True)(0), IButtonControl).PerformClick()
-        Assert.True(ModMain.m_FLogin, "login: " & String.Join(" | ", shown))
+        LoginAsAdmin(shown)
         loggedIn = True
     End Sub
 
