@@ -44,8 +44,11 @@ Public Class Form1
                             Throw New InvalidDataException("Invalid entry path in update archive: " & entry.FileName)
                         End If
                     Next
-                    zFile.Entries.ExtractFolder(Application.StartupPath)
-                    zFile.Close()
+                    Try
+                        zFile.Entries.ExtractFolder(Application.StartupPath)
+                    Finally
+                        zFile.Close()
+                    End Try
                     File.WriteAllLines("ServerVersion.txt", dFile)
                 End If
             End If
