@@ -572,8 +572,8 @@ Public Class ClsUpload
                     objPR.b_isSend = True
                     Dim objdr As DataRow()
                     ' The colour ID is checked against the s_ID of this page's
-                    ' PR_Product_Color rows and cleared when none matches.
-                    objdr = tableColer.Select("s_ID='" & objPR.s_Color_ID.Replace("'", "''") & "'")
+                    ' LS_Color rows and cleared when none matches.
+                    objdr = tablecolor.Select("s_ID='" & objPR.s_Color_ID.Replace("'", "''") & "'")
                     If objdr.Length = 0 Then objPR.s_Color_ID = ""
                     ' The level ID is cleared when this page's LS_LevelProduct has no row with
                     ' that s_ID.
@@ -656,7 +656,7 @@ Public Class ClsUpload
                 Dim objPR As MProduct = bp.SetInfo(dr)
                 objPR.b_isSend = True
                 Dim objdr As DataRow()
-                objdr = tableColer.Select("s_ID='" & objPR.s_Color_ID.Replace("'", "''") & "'")
+                objdr = tablecolor.Select("s_ID='" & objPR.s_Color_ID.Replace("'", "''") & "'")
                 If objdr.Length = 0 Then objPR.s_Color_ID = ""
                 objdr = tableLevelProduct.Select("s_ID='" & objPR.s_Level_ID.Replace("'", "''") & "'")
                 If objdr.Length = 0 Then objPR.s_Level_ID = ""
