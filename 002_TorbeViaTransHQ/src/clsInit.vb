@@ -23,7 +23,7 @@ Public Class clsInit
     End Sub
 
     Sub InitURL()
-        ' Errors are swallowed. If getStoreID fails, the URL and timeout are already applied but
+        ' Errors are shown, as ClsUpload shows its own. If getStoreID fails, the URL and timeout are already applied but
         ' m_StoreID keeps its previous value.
         Try
             Dim dalLogin As New DALLogin
@@ -38,6 +38,7 @@ Public Class clsInit
 
             ModMain.m_StoreID = dalLogin.getStoreID()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
