@@ -483,6 +483,8 @@ Public Class DAL_ReportOfEmployeeSale
                   Pvalue += ((rowDis("f_MaxDis") - rowDis("f_MinDis") + 1) * rowDis("f_PerDis") / 100)
                ElseIf row("Qty") > rowDis("f_MaxDis") And row("Qty") > rowDis("f_MinDis") And rowDis("f_MaxDis") = 0 Then
                   Pvalue += ((row("Qty") - rowDis("f_MinDis") + 1) * rowDis("f_PerDis") / 100)
+               ElseIf row("Qty") >= rowDis("f_MinDis") And row("Qty") <= rowDis("f_MaxDis") And rowDis("f_MaxDis") > rowDis("f_MinDis") Then
+                  Pvalue += ((row("Qty") - rowDis("f_MinDis") + 1) * rowDis("f_PerDis") / 100)
                End If
             End If
          Next
@@ -681,9 +683,9 @@ Public Class DAL_ReportOfEmployeeSale
       If Object_ID <> "" Then sSQL &= " and ls.s_Object_ID=@Object_ID"
       If Group_ID <> "" Then sSQL &= " and pr.GroupKey=@Group_ID"
       If s_EmployeeID <> "" AndAlso s_EmployeeID <> "-1" Then sSQL &= " and ls.s_EmployeeID=@s_EmployeeID"
-      ' The NOT IN test is by product key alone. A return is not inserted when its product
-      ' already has a row under this ID for any employee.
-      sSQL &= " and pr.s_Product_ID not in (select Productkey from rptProductOrder where ID=@ID)"
+      ' The NOT EXISTS test is by employee and product key. A return is not inserted when that
+      ' employee already has a row for its product under this ID.
+      sSQL &= " and not exists (select 1 from rptProductOrder r2 where r2.ID=@ID and r2.Productkey=pr.s_Product_ID and r2.s_EmployeeID=ls.s_EmployeeID)"
       sSQL &= " group by pr.s_Product_ID,pr.GroupKey,pr.Product_IDchar,pr.s_Name,ls.s_EmployeeID"
       Return execSQL(sSQL, thamSo)
    End Function
