@@ -199,12 +199,12 @@ Public Class DAL_ReportOfImport
             ' The balance is updated before @Instock is built, so each row stores the balance
             ' after its own movement. Example: opening 1000, a row with 131 = 500 and Pay131 = 0
             ' stores 1500; a next row with Pay131 = 300 stores 1200.
-            BeginQ += (rOutGoing("131") - rOutGoing("Pay131"))
+            BeginQ += (IsNull(rOutGoing("131"), 0) - IsNull(rOutGoing("Pay131"), 0))
             Dim myparam2(9) As SqlParameter
             ' The description is passed through ModLang.getMsgRpt. Ghichu is appended after " -- "
             ' only when it is not empty.
             Dim strGhichu As String = ModLang.getMsgRpt(rOutGoing("Description"))
-            If rOutGoing("Ghichu") <> "" Then
+            If rOutGoing("Ghichu").ToString() <> "" Then
                 strGhichu += " -- " & rOutGoing("Ghichu").ToString()
 
             End If
@@ -398,8 +398,8 @@ Public Class DAL_ReportOfImport
         ' TradeMonth counts imports in the same calendar month as @d. TradeAll sums every import
         ' of the supplier with no date limit.
         sql += " ,TradeMonth=SUM(Case when Datediff(M, dt_ImportDate,@d)=0 then m_ImportTotal else 0 END)"
-        sql += " ,TradeYear=SUM(Case when Datediff(Y, dt_ImportDate,@d)=0 then m_ImportTotal else 0 END)"
-        sql += " ,TradeLastYear=SUM(Case when Datediff(Y, dt_ImportDate,@d)=1 then m_ImportTotal else 0 END)"
+        sql += " ,TradeYear=SUM(Case when Datediff(YY, dt_ImportDate,@d)=0 then m_ImportTotal else 0 END)"
+        sql += " ,TradeLastYear=SUM(Case when Datediff(YY, dt_ImportDate,@d)=1 then m_ImportTotal else 0 END)"
         sql += " from Ls_Imports"
         sql += " Group by s_Object_ID"
         sql += " ) as s On ls.s_ID=s.Object_ID"
@@ -513,7 +513,7 @@ Public Class DAL_ReportOfImport
             End If
         Next
 
-        sql = " Delete from rptDebtOver where Over1_30=0 and Over31_60=0 and Over61_90=0 and Over90=0"
+        sql = " Delete from rptDebtOver where Over1_30=0 and Over31_60=0 and Over61_90=0 and Over90=0 and [ID]=@ID"
         sql += " Select ls.s_Object_ID,ls.s_Name,r.* from rptDebtOver r, ls_Objects ls where r.[Object_ID]=ls.s_ID and r.[ID]=@ID Order by ls.s_Name asc"
         myparam(0) = New SqlParameter("@Object_ID", Object_ID)
         myparam(1) = New SqlParameter("@ID", CPUID)
@@ -900,11 +900,17 @@ Public Class DAL_ReportOfImport
         ElseIf IsMultichinhanh Then
             sql &= PhanQuyenChinhanh("", "v")
         End If
-        If Object_ID <> "" Then
-            sql += " and v.s_Object_ID=@Object_ID"
-        End If
-        If ObjectGroup_ID <> "" Then
-            sql += " and obj.s_ObjectGroup_ID=@ObjectGroup_ID"
+        If Not IsObjSelectOption Then
+            If Object_ID <> "" Then
+                sql += " and v.s_Object_ID=@Object_ID"
+            End If
+            If ObjectGroup_ID <> "" Then
+                sql += " and obj.s_ObjectGroup_ID=@ObjectGroup_ID"
+            ElseIf uid.ToLower() <> "admin" Then
+                sql += " and obj.s_ObjectGroup_ID in " & Me.DanhsachPhanquyenNhomKH(uid)
+            End If
+        Else
+            sql += " AND v.s_Object_ID in (Select Object_ID from tmpObjSupSelected where [ID]=@ID)"
         End If
         ' Details whose import got no row in rptNumber are removed so that every child row has a
         ' parent. The relation added below would otherwise fail.
@@ -1588,9 +1594,9 @@ Public Class DAL_ReportOfImport
         sql += " AND " & Me.getQueryDate(fromDate, toDate, "DayMonth")
         sql += " Order by DayMonth asc,Ordinal asc"
         Dim tbl As DataTable = Me.getTableSQL(sql, New SqlParameter() {New SqlParameter("@Object_ID", Object_ID)})
-        ' A supplier with no movements in the period makes this return False, and
+        ' A failed query makes this return False, and
         ' rptDoiChieuCongNoNCC_Multi then returns Nothing for the whole report.
-        If tbl Is Nothing OrElse tbl.Rows.Count = 0 Then
+        If tbl Is Nothing Then
             Return False
         End If
 
