@@ -115,6 +115,15 @@ Partial Public Class DAL_ReportOfOrder
         arr(6) = New SqlParameter("@uid", uid)
         arr(7) = New SqlParameter("@Emp_ID", Emp_ID)
 
+        Dim chiNhanhFilter As String = ""
+        If maChiNhanh.ToString() <> "0" Then
+            chiNhanhFilter = " AND v.MaChiNhanh=@MaChiNhanh"
+        Else
+            If IsMultichinhanh Then
+                chiNhanhFilter = PhanQuyenChinhanh("", "v")
+            End If
+        End If
+
         sql = "Delete from rptNumber where [ID]=@ID"
         sql &= vbCrLf
         sql &= " Insert into rptNumber([ID],InstockBegin,[Object_ID],s_EmployeeID"
@@ -139,8 +148,8 @@ Partial Public Class DAL_ReportOfOrder
         sql &= " where isnull(daymonth,'1900-1-1')<'" & Format(fromDate, "yyyy-MM-dd") & "'"
         sql &= " Group by Object_ID) as dk On ls.s_ID=dk.Object_ID"
         sql &= " Left JOIN "
-        sql &= "(Select s_ObjectID,Debt=SUM(m_OrderTotal),m_Commission=SUM(m_Commission) from V_FullOrder"
-        sql &= " Where " & getQueryDate(fromDate, toDate, "dt_OrderDate")
+        sql &= "(Select s_ObjectID,Debt=SUM(m_OrderTotal),m_Commission=SUM(m_Commission) from V_FullOrder v"
+        sql &= " Where " & getQueryDate(fromDate, toDate, "dt_OrderDate") & chiNhanhFilter
         sql &= " group by s_ObjectID) as ps ON ps.s_ObjectID=ls.s_ID"
 
         sql &= " left join "
@@ -153,7 +162,7 @@ Partial Public Class DAL_ReportOfOrder
         sql &= "(Select v.s_ObjectID,TotalPay=sum(pr.m_Total)"
         sql &= " from PR_NumberIncome pr"
         sql &= " JOIN V_FullOrder v ON pr.s_NumberID=v.s_ID"
-        sql &= " Where " & getQueryDate(fromDate, toDate, "v.dt_OrderDate")
+        sql &= " Where " & getQueryDate(fromDate, toDate, "v.dt_OrderDate") & chiNhanhFilter
         sql &= " Group by v.s_ObjectID) as t1 On ls.s_ID=t1.s_ObjectID"
 
 
@@ -179,13 +188,6 @@ Partial Public Class DAL_ReportOfOrder
             End If
         End If
 
-        If maChiNhanh.ToString() <> "0" Then
-            sql &= " AND v.MaChiNhanh=@MaChiNhanh"
-        Else
-            If IsMultichinhanh Then
-                sql &= PhanQuyenChinhanh("", "v")
-            End If
-        End If
         If Not Me.IsObjSelectOption Then
             Dim objFilter As Integer
             If Object_ID = "" OrElse Object_ID = "0" OrElse Object_ID = "-1" Then
