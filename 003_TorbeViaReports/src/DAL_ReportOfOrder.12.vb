@@ -301,21 +301,21 @@ Partial Public Class DAL_ReportOfOrder
         sSql &= vbCrLf
         sSql &= " insert into rptFund(ID,STT,NumberID,Note,Income) values (@ID,2,N'" & s_OrderID.Replace("'", "''") & "',N'Số phiếu cuối',0)"
         sSql &= vbCrLf
-        sSql &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@ID,3,'',N'Tổng tiền bán hàng'," & m_Amount.ToString & ",@Cur)"
+        sSql &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@ID,3,'',N'Tổng tiền bán hàng'," & m_Amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",@Cur)"
         sSql &= vbCrLf
-        sSql &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@ID,4,'',N'Tổng giảm giá'," & m_Dis.ToString & ",@Cur)"
+        sSql &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@ID,4,'',N'Tổng giảm giá'," & m_Dis.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",@Cur)"
         sSql &= vbCrLf
-        sSql &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@ID,5,'',N'Tổng tiền trả hàng'," & m_ReturnAmt.ToString & ",@Cur)"
+        sSql &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@ID,5,'',N'Tổng tiền trả hàng'," & m_ReturnAmt.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",@Cur)"
         sSql &= vbCrLf
-        sSql &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@ID,6,'',N'Tổng phải thu'," & m_Balance.ToString & ",@Cur)"
+        sSql &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@ID,6,'',N'Tổng phải thu'," & m_Balance.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",@Cur)"
         sSql &= vbCrLf
-        sSql &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@ID,7,'',N'     Tiền mặt'," & m_Cash.ToString & ",@Cur)"
+        sSql &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@ID,7,'',N'     Tiền mặt'," & m_Cash.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",@Cur)"
         Dim paramCur(1) As SqlParameter
         paramCur(0) = New SqlParameter("@Cur", m_SysCur)
         paramCur(1) = New SqlParameter("@ID", CPUID)
         If execSQL(sSql, paramCur) = False Then Return Nothing
         '**************************************CHI TIẾT CHUYỂN KHOẢN
-        Dim i_STT As Integer = 7
+        Dim i_STT As Integer = 8
         Dim tblBank As DataTable = dts.Tables(4)
         Dim m_TotalBank As Double = 0
         If Not tblBank Is Nothing AndAlso tblBank.Rows.Count > 0 Then
@@ -337,7 +337,7 @@ Partial Public Class DAL_ReportOfOrder
         ' minus 300 bank gives 100.
         Dim m_New As Double = m_Balance - m_Cash - m_TotalBank
         If m_New > 0 Then
-            sSql = " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@ID," & (i_STT + 1).ToString & ",'',N'Tiền nợ lại'," & m_New.ToString & ",@Cur)"
+            sSql = " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@ID," & i_STT.ToString & ",'',N'Tiền nợ lại'," & m_New.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",@Cur)"
             paramCur(0) = New SqlParameter("@Cur", m_SysCur)
             paramCur(1) = New SqlParameter("@ID", CPUID)
             If execSQL(sSql, paramCur) = False Then Return Nothing
