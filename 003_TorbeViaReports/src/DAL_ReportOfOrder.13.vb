@@ -315,13 +315,13 @@ Partial Public Class DAL_ReportOfOrder
                 m_TotalCK = IsNull(ds.Tables(7).Rows(0).Item("ChuyenKhoan"), 0)
             End If
             SQLQuery = "insert into rptFund(ID,STT,NumberID,Note,Income) values (@CPUID,1,'',N'Tổng số phiếu xuất'," & numOrder.ToString & ")"
-            SQLQuery &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@CPUID,2,'',N'Tổng doanh thu bán hàng'," & TotalIncome.ToString & ",@Cur)"
-            SQLQuery &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@CPUID,3,'',N'Tổng tiền trả hàng'," & TotalImport.ToString & ",@Cur)"
-            SQLQuery &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@CPUID,4,'',N'Tổng tiền công nợ còn lại'," & TotalDebt.ToString & ",@Cur)"
-            SQLQuery &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@CPUID,5,'',N'Tổng tiền thu'," & TotalIn.ToString & ",@Cur)"
-            SQLQuery &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@CPUID,6,'',N'Tiền mặt'," & TotalCash.ToString & ",@Cur)"
-            SQLQuery &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@CPUID,7,'',N'Chuyển khoản'," & m_TotalCK.ToString & ",@Cur)"
-            SQLQuery &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@CPUID,8,'',N'Cà thẻ'," & m_TotalThe.ToString & ",@Cur)"
+            SQLQuery &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@CPUID,2,'',N'Tổng doanh thu bán hàng'," & TotalIncome.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",@Cur)"
+            SQLQuery &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@CPUID,3,'',N'Tổng tiền trả hàng'," & TotalImport.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",@Cur)"
+            SQLQuery &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@CPUID,4,'',N'Tổng tiền công nợ còn lại'," & TotalDebt.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",@Cur)"
+            SQLQuery &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@CPUID,5,'',N'Tổng tiền thu'," & TotalIn.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",@Cur)"
+            SQLQuery &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@CPUID,6,'',N'Tiền mặt'," & TotalCash.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",@Cur)"
+            SQLQuery &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@CPUID,7,'',N'Chuyển khoản'," & m_TotalCK.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",@Cur)"
+            SQLQuery &= " insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@CPUID,8,'',N'Cà thẻ'," & m_TotalThe.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",@Cur)"
             ' Detail rows and the cash total are written only after the eight summary rows succeed
             ' as one batch.
             If execSQL(SQLQuery, New SqlClient.SqlParameter() {New SqlClient.SqlParameter("@CPUID", CPUID), New SqlClient.SqlParameter("@Cur", If(m_SysCur, ""))}) Then
@@ -380,7 +380,7 @@ Partial Public Class DAL_ReportOfOrder
                         IndexRow += 1
                     Next
                 End If
-                SQLQuery = "insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@CPUID,10,'',N'Tổng tiền mặt phải nộp'," & total.ToString & ",@Cur)"
+                SQLQuery = "insert into rptFund(ID,STT,NumberID,Note,Income,s_Currency) values (@CPUID,10,'',N'Tổng tiền mặt phải nộp'," & total.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",@Cur)"
                 If Not execSQL(SQLQuery, New SqlClient.SqlParameter() {New SqlClient.SqlParameter("@CPUID", CPUID), New SqlClient.SqlParameter("@Cur", If(m_SysCur, ""))}) Then
                     Return Nothing
                 End If
