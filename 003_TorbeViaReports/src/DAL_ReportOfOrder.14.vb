@@ -213,6 +213,7 @@ Partial Public Class DAL_ReportOfOrder
         StrSQL += " FROM ls_outcome ls"
         StrSQL += " left join ls_User us on ls.s_Creator=us.s_UID"
         StrSQL += "  WHERE Datediff(day,dt_DayMonth,@dt_OrderDate)=0 and ls.s_PaymentReason =N'Chi khác'"
+        StrSQL += " AND ls.i_PaymentDebt<>1"
 
         'Nhóm nhân viên
         If EmpID <> "" AndAlso EmpID <> "-1" Then
