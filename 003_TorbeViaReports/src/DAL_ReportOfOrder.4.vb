@@ -76,7 +76,11 @@ Partial Public Class DAL_ReportOfOrder
         Dim _sql As String
         ' DISTINCT reduces the view's per-line rows to one row per order header.
         _sql = "SELECT distinct s_ID,s_Order_ID,dt_OrderDate,s_Employee_ID,s_Name from v_rptPurOrder where "
-        If s_Object_ID <> "" Then _sql &= " s_Object_ID=@s_Object_ID and "
+        If Me.IsObjSelectOption = False Then
+            If s_Object_ID <> "" Then _sql &= " s_Object_ID=@s_Object_ID and "
+        Else
+            _sql &= " s_Object_ID in " & Me.DanhSachChonKhachHang(CPUID) & " and "
+        End If
         ' DATEDIFF by day compares calendar dates only, so both end days are included in full.
         _sql &= " Datediff(day,dt_OrderDate,@fromDate)<=0 and Datediff(day,dt_OrderDate,@toDate)>=0 "
         ' isCancel selects state 2; otherwise state 0.
@@ -91,7 +95,7 @@ Partial Public Class DAL_ReportOfOrder
         If Me.IsObjSelectOption = False Then
             If s_Object_ID <> "" Then _sql &= " s_Object_ID=@s_Object_ID and "
         Else
-            _sql &= " AND ls.s_ID in " & Me.DanhSachChonKhachHang(CPUID)
+            _sql &= " s_Object_ID in " & Me.DanhSachChonKhachHang(CPUID) & " and "
         End If
 
 
@@ -109,6 +113,7 @@ Partial Public Class DAL_ReportOfOrder
         objParam(2) = New SqlParameter("@toDate", toDate)
 
         Dim dstContail As DataSet = getDatasetSQL(_sql, objParam)
+        If dstContail Is Nothing Then Return Nothing
         dstContail.Relations.Add("Ref", dstContail.Tables(0).Columns("s_ID"), dstContail.Tables(1).Columns("s_ID"))
         Return dstContail
     End Function
