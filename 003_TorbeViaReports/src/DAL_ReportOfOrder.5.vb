@@ -109,15 +109,9 @@ Partial Public Class DAL_ReportOfOrder
                     Pay131 = 0
                     PayReturnOutcome = R("Pay131")
                 Case 7 'Chi tiền công nợ
-                    Dim prms() As SqlParameter
-                    ReDim prms(1)
-                    prms(0) = New SqlParameter("@CPUID", CPUID)
-                    prms(1) = New SqlParameter("@KeyNumber", R("ID"))
-                    s = " Insert into rptProductOrder(ID, s_ID, Product_ID, ProductKey, Product_Name," & _
-                                    "Unit, Qty, Price, Total)"
-                    s &= " Select  @CPUID, @KeyNumber,s_product_ID, Product_IDChar ,s_Name,s_Unit, f_Quantity, m_PriceImport,m_Total "
-                    s &= " From V_ImportDetailReturn Where s_Import_ID=@KeyNumber"
-                    If Not execSQL(s, prms) Then Return Nothing
+                    Pay331 = R("Pay331")
+                    PayReturn = 0
+                    Pay131 = R("Pay131")
             End Select
             ' Purchases (331) raise the balance and sales (131) lower it; payments work the other
             ' way. For example, 100 + 50 (331) - 20 (131) = 130. Pay331 and PayReturn come from
@@ -209,9 +203,11 @@ Partial Public Class DAL_ReportOfOrder
         prms(5) = New SqlParameter("@dauky", dauky)
         If Not IsMulti Then
             sqlquery = " Delete from rptNumber where [ID]=@ID"
+        Else
+            k += 1
         End If
         sqlquery &= " Insert into rptNumber(nDay,[NumberID],[s_EmployeeID],[ID],[Instock],[IDSort],[InstockBegin],[PayOutcome],[PayReturnOutcome],[m_Per])"
-        ' The opening row takes IDSort k, and the vouchers below continue from k+1. k is an
+        ' The opening row takes IDSort k (advanced by one in multi mode), and the vouchers below continue after it. k is an
         ' Integer, so only digits go into the SQL text.
         sqlquery &= " values(-1,N'Đầu kỳ',@Object_ID,@ID,@dauky," & k.ToString & ",@dauky,0,-3,0)"
 
