@@ -160,7 +160,7 @@ Partial Public Class DAL_ReportOfOrder
         arrPara(0) = New SqlClient.SqlParameter("@ID", CPUID)
         arrPara(1) = New SqlClient.SqlParameter("@Object_ID", Object_ID)
         arrPara(2) = New SqlClient.SqlParameter("@GoidauDauky", GoidauPhatsinh)
-        arrPara(3) = New SqlClient.SqlParameter("@GoidauCuoiky", Goidau_cuoiky)
+        arrPara(3) = New SqlClient.SqlParameter("@GoidauCuoiky", Goidau_dauky)
         arrPara(4) = New SqlClient.SqlParameter("@Words", Words)
         arrPara(5) = New SqlClient.SqlParameter("@CongNoDauKy", Goidau_dauky_begin)
 
