@@ -377,7 +377,8 @@ Partial Public Class DAL_ReportOfOrder
             sngThutrongthang = 0
             sqlComm = "Select m_Total=SUM(v.m_Total) from Ls_Income v"
             sqlComm &= " Where v.s_Object_ID=@s_ID and v.i_PaymentDebt in (0,1) "
-            db_1 = getTableSQL(sqlComm, New SqlParameter() {New SqlParameter("@s_ID", dr("s_ID").ToString)})
+            sqlComm &= " and v.dt_DayMonth>=@fromDate and v.dt_DayMonth<@toDate"
+            db_1 = getTableSQL(sqlComm, New SqlParameter() {New SqlParameter("@s_ID", dr("s_ID").ToString), New SqlParameter("@fromDate", fromDate.Date), New SqlParameter("@toDate", toDate.Date.AddDays(1))})
             If Not db_1 Is Nothing AndAlso db_1.Rows.Count > 0 Then
                 sngThutrongthang = IsNull(db_1.Rows(0)("m_Total"), 0)
             End If
