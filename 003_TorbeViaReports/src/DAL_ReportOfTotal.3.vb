@@ -177,7 +177,7 @@ Partial Public Class DAL_ReportOfTotal
             sSQL = "Update rptInstock set CBegin=COrder/QOrder where QOrder<>0 AND ID=@ID"
             If Not execSQL(sSQL, New SqlParameter("@ID", CPUID)) Then Return False
         Else
-            TinhGiaMuaGN(CPUID, toDate)
+            If Not TinhGiaMuaGN(CPUID, toDate) Then Return False
         End If
 
         Objects = ""
@@ -353,7 +353,7 @@ Partial Public Class DAL_ReportOfTotal
                 If Object_ID <> "" Then sSQL &= " and obj.s_ID=@Object_ID" _
                 Else If ObjectGroup_ID <> "" Then sSQL &= " and obj.s_ObjectGroup_ID=@ObjectGroup_ID"
             Else
-
+                sSQL &= " and obj.s_ID IN" & Objects
             End If
 
             '========lọc nhân viên
