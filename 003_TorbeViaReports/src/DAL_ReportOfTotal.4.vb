@@ -348,7 +348,7 @@ Partial Public Class DAL_ReportOfTotal
             sSQL &= " values(0,@ID,@Object_ID,@Product_ID,@Unit,@Qty,@TotalOrder,@m_Discount,0,0,@TotalImport,0,0) "
         Else
             arrParamSQL(8) = New SqlParameter("@s_ID", tblCheck.Rows(0)("s_ID"))
-            sSQL = "Update rptTotalOrderProduct set Qty=isnull(Qty,0)+@Qty,TotalImport=isnull(TotalImport,0) + @TotalImport where s_ID=@s_ID"
+            sSQL = "Update rptTotalOrderProduct set Qty=isnull(Qty,0)+@Qty,TotalImport=isnull(TotalImport,0) + @TotalImport where (s_ID=@s_ID or (s_ID is null and @s_ID is null)) and ID=@ID"
             sSQL &= " and Object_ID=@Object_ID and Product_ID=@Product_ID"
         End If
         Return execSQL(sSQL, arrParamSQL)
@@ -390,7 +390,7 @@ Partial Public Class DAL_ReportOfTotal
             arrParamSQL(5) = New SqlParameter("@TotalImport", TotalImport)
             arrParamSQL(6) = New SqlParameter("@s_ID", tblCheck.Rows(0)("s_ID"))
             ' QtyReturn and m_Return are overwritten, not added to.
-            sSQL = "Update rptTotalOrderProduct set TotalImport=@TotalImport, QtyReturn=@Qty, m_Return=@Total where s_ID=@s_ID"
+            sSQL = "Update rptTotalOrderProduct set TotalImport=@TotalImport, QtyReturn=@Qty, m_Return=@Total where s_ID=@s_ID and ID=@ID"
             sSQL &= " and Object_ID=@Object_ID and Product_ID=@Product_ID"
         End If
 
