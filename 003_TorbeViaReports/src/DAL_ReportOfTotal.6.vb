@@ -309,7 +309,7 @@ Partial Public Class DAL_ReportOfTotal
 
         Param(0) = New SqlParameter("@dayMonth", dayMonth)
         Param(1) = New SqlParameter("@MaChiNhanh", maChiNhanh)
-        SQLQuery = "Select isnull(Sum(([331]-[131])),0) as Total"
+        SQLQuery = "Select isnull(Sum(([331]-[131])*m_Exchange),0) as Total"
         SQLQuery += " from " & ViewQuyTien & " AS V_Fund"
         SQLQuery += " WHERE isnull(s_Bank_ID,'')<>'' and (dayMonth<'" + Ngay + "')"
         dt = Me.getTableSQL(SQLQuery, Param)
