@@ -164,8 +164,8 @@ Partial Public Class DAL_ReportOfTotal
         Return tb
     End Function
     ''' <summary>
-    ''' Appends Qty identical rows whose sort numbers start at k. k advances by one per call, not
-    ''' per row: two rows from k=5 get 5 and 6, and the next call starts at 6.
+    ''' Appends Qty identical rows whose sort numbers start at k. k advances by one per row: two
+    ''' rows from k=5 get 5 and 6, and the next call starts at 7.
     ''' </summary>
     Private Sub Creattable(ByRef tb As DataTable, ByVal Qty As Integer, ByVal s_NameEn As String, ByVal s_NameVN As String, ByVal Total As Double, ByRef k As Integer, ByVal isTotal As Integer)
         For i As Integer = 0 To Qty - 1
@@ -177,7 +177,7 @@ Partial Public Class DAL_ReportOfTotal
             NewRow.Item("s_NameVN") = s_NameVN
             tb.Rows.Add(NewRow)
         Next
-        k += 1
+        k += Qty
     End Sub
     Public Function rptTongketBanHang_PhieuxuatDG3(ByVal CPUID As String, ByVal fromDate As Date, ByVal toDate As Date, ByVal Object_ID As String, ByVal ObjectGroup_ID As String, ByVal s_EmployeeID As String, ByVal s_EmployeeIDLogin As String, _
                                                   ByVal maChiNhanh As Integer) As DataTable  'Báo cáo Tổng Hợp _Thị Trường các đại lý (Excel)
@@ -286,7 +286,7 @@ Partial Public Class DAL_ReportOfTotal
         Total = 0
         If ds.Tables(1).Rows.Count > 0 Then
             For i As Integer = 0 To ds.Tables(1).Rows.Count - 1
-                CreatTable(tb, 1, CType(ds.Tables(1).Rows(i).Item("s_Name"), String), CType(ds.Tables(1).Rows(i).Item("s_Name"), String), CType(ds.Tables(1).Rows(i).Item("Transfer"), Double), iSTT, 0)
+                CreatTable(tb, 1, ds.Tables(1).Rows(i).Item("s_Name").ToString(), ds.Tables(1).Rows(i).Item("s_Name").ToString(), CType(ds.Tables(1).Rows(i).Item("Transfer"), Double), iSTT, 0)
                 Total += CType(ds.Tables(1).Rows(i).Item("Transfer"), Double)
             Next
         End If
