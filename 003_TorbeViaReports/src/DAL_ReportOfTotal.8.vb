@@ -347,11 +347,13 @@ Partial Public Class DAL_ReportOfTotal
             If Product_ID <> "" AndAlso Product_ID <> "-1" Then
                 str &= " and ls.s_ID=@Product_ID"
             End If
+            If (Group_ID = "" OrElse Group_ID = "-1") AndAlso (Product_ID = "" OrElse Product_ID = "-1") AndAlso Branch_ID <> "" Then
+                str &= " and ls.s_ProductGroupID IN " & DanhsachNhomhang(Branch_ID)
+            End If
         Else
             str &= " AND ls.s_ID in (Select Product_ID from tmpProductSelected where [ID]=@ID)"
         End If
-        str &= " and (v.ObjectID not in (select [Object_ID] from rptProductOrder where ID=@ID)"
-        str &= " or ls.s_ID not in (select Product_ID from rptProductOrder where ID=@ID))"
+        str &= " and not exists (select 1 from rptProductOrder r where r.ID=@ID and r.[Object_ID]=v.ObjectID and r.Product_ID=ls.s_ID)"
         If MaChiNhanh <> 0 Then
             str &= " and v.MaChiNhanh=@MaChiNhanh"
         ElseIf IsMultichinhanh Then
