@@ -261,12 +261,17 @@ Partial Public Class DAL_ReportOfTotal
             ElseIf IsMultichinhanh Then
                 sSQL &= PhanQuyenChinhanh("", "i")
             End If
+            If Not IsObjSelectOption Then
+                If ObjectID <> "" Then sSQL &= " and i.s_Object_ID=@ObjectID"
+            Else
+                sSQL &= " AND i.s_Object_ID in " & DanhSachChonKhachHang(CPUID)
+            End If
             ' isOther adds XK movements to the XH sales.
             If isOther Then
                 sSQL &= " and rpt.MaNghiepvu in ('XH','XK')"
             Else
-                ' Receipts from Ls_Imports are not filtered by ObjectID in this block. Only the
-                ' Ls_Import_Other block below applies it.
+                ' Receipts from Ls_Imports are filtered by ObjectID above, in the same way as the
+                ' Ls_Import_Other block below.
                 sSQL &= " and rpt.MaNghiepvu in ('XH')"
             End If
             sSQL &= " Group by i.s_Object_ID,ls.Product_ID,ls.Product_Name,ls.Unit"
@@ -289,6 +294,11 @@ Partial Public Class DAL_ReportOfTotal
                 sSQL &= " and rpt.MaNghiepvu in ('XH','XK')"
             Else
                 sSQL &= " and rpt.MaNghiepvu in ('XH')"
+            End If
+            If Not IsObjSelectOption Then
+                If ObjectID <> "" Then sSQL &= " and i.s_Object_ID=@ObjectID"
+            Else
+                sSQL &= " AND i.s_Object_ID in " & DanhSachChonKhachHang(CPUID)
             End If
             sSQL &= " Group by i.s_Object_ID,ls.Product_ID,ls.Product_Name"
             sSQL &= " Order by ls.Product_Name"
