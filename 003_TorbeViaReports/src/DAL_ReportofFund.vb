@@ -697,11 +697,11 @@ Public Class DAL_ReportofFund
         SQL += " left outer join LS_OtherOutcome p on isnull(i.i_Item_ID,'')=isnull(p.s_ID,'') "
         SQL += " left outer join LS_OtherOutcome p1 on isnull(i.i_GroupItem_ID,'')=isnull(p1.s_ID,'') "
         SQL += " WHERE i.s_PaymentReason=N'Chi khác' and Datediff(day,dt_DayMonth,@fromDate)<=0 and Datediff(day,dt_DayMonth,@toDate)>=0 "
-        ' Item and group are checked separately: each, when non-empty, must equal @PaymentID, and
-        ' an empty one passes. A row with item 'A' and group 'G' is kept only if PaymentID matches
-        ' both. A row with only group 'G' is kept for 'G'.
-        SQL += " and isnull(i.i_Item_ID,'')=(case when isnull(i.i_Item_ID,'')<>'' then @PaymentID else isnull(i.i_Item_ID,'') end)"
-        SQL += " and isnull(i.i_GroupItem_ID,'')=(case when isnull(i.i_GroupItem_ID,'')<>'' then @PaymentID else isnull(i.i_GroupItem_ID,'') end)"
+        ' A row is kept when its item or its group equals a non-empty @PaymentID, or when both are
+        ' empty. A row with item 'A' and group 'G' is kept for either 'A' or 'G'. A row with only
+        ' group 'G' is kept for 'G'.
+        SQL += " and ((@PaymentID<>'' and (isnull(i.i_Item_ID,'')=@PaymentID or isnull(i.i_GroupItem_ID,'')=@PaymentID))"
+        SQL += " or (isnull(i.i_Item_ID,'')='' and isnull(i.i_GroupItem_ID,'')=''))"
 
         If maChiNhanh <> 0 Then SQL += " And i.MaChiNhanh=@MaChiNhanh "
         If uid.ToLower <> "admin" Then
