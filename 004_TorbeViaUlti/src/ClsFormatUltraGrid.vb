@@ -407,6 +407,8 @@ Public Class ClsFormatUltraGrid
             Return True
         Catch ex As Exception
             MsgBox(ex.Message, vbOKOnly)
+            cmd.Dispose()
+            cn.Close()
             Return False
         End Try
 
@@ -441,6 +443,8 @@ Public Class ClsFormatUltraGrid
             cn.Close()
         Catch ex As Exception
             ' A failed fill shows no message, unlike a failed open.
+            da.Dispose()
+            cn.Close()
             Return Nothing
         End Try
         cn.Close()
