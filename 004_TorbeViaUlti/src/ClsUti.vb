@@ -156,7 +156,7 @@ Public Class ClsUti
                 Exit Sub
             End If
             If Not IsNumeric(txt.Text) Then
-                If txt.Text.Length > 1 Then
+                If txt.Text.Length > 1 AndAlso txt.SelectionStart > 0 Then
                     iCursel = txt.SelectionStart
                     Dim str1 As String = txt.Text.Substring(0, iCursel - 1)
                     Dim str2 As String = txt.Text.Substring(iCursel)
@@ -243,7 +243,7 @@ Public Class ClsUti
                 Exit Sub
             End If
             If Not IsNumeric(txt.Text) Then
-                If txt.Text.Length > 1 Then
+                If txt.Text.Length > 1 AndAlso txt.SelectionStart > 0 Then
                     iCursel = txt.SelectionStart
                     Dim str1 As String = txt.Text.Substring(0, iCursel - 1)
                     Dim str2 As String = txt.Text.Substring(iCursel)
@@ -545,7 +545,7 @@ Public Class ClsUti
         End If
         If DSSAU <> "" Then
 
-            DSSAU = "chấm " & convertt(CDec(DSSAU))
+            DSSAU = "chấm " & IIf(DSSAU.StartsWith("0"), ReadNumber(DSSAU), convertt(CDec(DSSAU)))
         End If
 
         If a Then
@@ -588,7 +588,7 @@ Public Class ClsUti
         End If
         If DSSAU <> "" Then
 
-            DSSAU = "chấm " & convertt(CDec(DSSAU))
+            DSSAU = "chấm " & IIf(DSSAU.StartsWith("0"), ReadNumber(DSSAU), convertt(CDec(DSSAU)))
         End If
 
         If a Then
@@ -635,11 +635,12 @@ Public Class ClsUti
         Else
             SNGUYEN = Temp
         End If
-        ds = (convertt(CDec(SNGUYEN))) + currr
+        ds = (convertt(CDec(SNGUYEN)))
+        If DSSAU <> "" Then DSSAU = "chấm " & ReadNumber(DSSAU)
         If a Then
-            KQ = Trim("Âm " + ds + " " + DSSAU)
+            KQ = Trim("Âm " + ds + " " + DSSAU) + currr
         Else
-            KQ = Trim(ds + " " + DSSAU)
+            KQ = Trim(ds + " " + DSSAU) + currr
         End If
         Return KQ
 
@@ -1192,7 +1193,7 @@ Public Class ClsUti
             schemaTable = Myconnect.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, New Object() {Nothing})
 
             If schemaTable.Rows.Count > 0 Then
-                ReDim SheetNames(schemaTable.Rows.Count)
+                ReDim SheetNames(schemaTable.Rows.Count - 1)
                 i = 0
 
                 For Each dtrow As DataRow In schemaTable.Rows
