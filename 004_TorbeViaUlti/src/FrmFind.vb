@@ -105,6 +105,17 @@ Public Class FrmFind
         r.Item("Name") = Name
         tbCompare.Rows.Add(r)
     End Sub
+    Private Function EscapeLike(ByVal s As String) As String
+        Dim sb As New System.Text.StringBuilder
+        For Each c As Char In s
+            If c = "*"c OrElse c = "%"c OrElse c = "["c OrElse c = "]"c Then
+                sb.Append("[").Append(c).Append("]")
+            Else
+                sb.Append(c)
+            End If
+        Next
+        Return sb.ToString
+    End Function
     Private Sub Search()
         Dim tb As DataTable
         ' The grid must be bound directly to a DataTable, because the search works by filtering
@@ -126,7 +137,7 @@ Public Class FrmFind
             ' RowFilter reads #...# date literals as month/day/year whatever the user's culture,
             ' hence this fixed format. The time part is dropped, so "=" matches only stored values
             ' at midnight.
-            Val = Format(dtVal.Value, "MM/dd/yyyy")
+            Val = dtVal.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
         End If
         Dim Compare As Integer = cmbCompare.SelectedValue
         Dim strF As String = ""
@@ -138,6 +149,7 @@ Public Class FrmFind
                     ' The numeric value goes into the filter unquoted, so it is checked first.
                     ' Example: column Qty, comparison 2, value 10 gives "[Qty]>=10".
                     If IsNumeric(Val) Then
+                        Val = CDec(Val).ToString(System.Globalization.CultureInfo.InvariantCulture)
                         Select Case Compare
                             Case 1
                                 strF = "[" + Col + "]=" + Val
@@ -161,11 +173,11 @@ Public Class FrmFind
                         ' cmbCol_SelectedIndexChanged and add no condition here.
                         Case 2, 3
                         Case 4
-                            strF = "[" + Col + "] like '" + Val + "%'"
+                            strF = "[" + Col + "] like '" + EscapeLike(Val) + "%'"
                         Case 5
-                            strF = "[" + Col + "] like '%" + Val + "'"
+                            strF = "[" + Col + "] like '%" + EscapeLike(Val) + "'"
                         Case 6
-                            strF = "[" + Col + "] like '%" + Val + "%'"
+                            strF = "[" + Col + "] like '%" + EscapeLike(Val) + "%'"
                     End Select
                 Case "System.DateTime"
                     Select Case Compare
