@@ -13,6 +13,7 @@ Public Class FrmFormatUltraGrid
     Dim GrChoose As Infragistics.Win.UltraWinGrid.UltraGrid
     Dim cl1 As Color
     Dim cl2 As Color
+    Dim clOpen As New System.Collections.Generic.Dictionary(Of Integer, Color())
     Dim fOrigin As Boolean = False
     ''' <summary>
     ''' This leaves GrChoose as Nothing, so no band is loaded.
@@ -54,11 +55,13 @@ Public Class FrmFormatUltraGrid
         End If
         LoadBand()
         ' These capture the opening alternate-row and row colours of the band picked by LoadBand,
-        ' which is band 0. CheckBox2 later writes them back as the "default" colours, whatever
-        ' band is selected then. Grid here is the constructor parameter, which shadows the form's
-        ' own Grid, so this reads the target grid.
-        cl1 = Grid.DisplayLayout.Bands(cmbBand.SelectedIndex).Override.RowAlternateAppearance.BackColor
-        cl2 = Grid.DisplayLayout.Bands(cmbBand.SelectedIndex).Override.RowAppearance.BackColor
+        ' which is band 0. LoadInfoBand keeps the opening colours of each band it loads, and
+        ' CheckBox2 writes back those of the selected band. Grid here is the constructor parameter,
+        ' which shadows the form's own Grid, so this reads the target grid.
+        If cmbBand.SelectedIndex >= 0 Then
+            cl1 = Grid.DisplayLayout.Bands(cmbBand.SelectedIndex).Override.RowAlternateAppearance.BackColor
+            cl2 = Grid.DisplayLayout.Bands(cmbBand.SelectedIndex).Override.RowAppearance.BackColor
+        End If
     End Sub
     Private Sub FrmFormatUltraGrid_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
@@ -93,10 +96,12 @@ Public Class FrmFormatUltraGrid
         fLoad = False
         lbr.BackColor = GrChoose.DisplayLayout.Bands(ind).Override.RowAppearance.BackColor
         lbh.BackColor = GrChoose.DisplayLayout.Bands(ind).Override.RowAlternateAppearance.BackColor
+        If Not clOpen.ContainsKey(ind) Then clOpen(ind) = New Color() {lbh.BackColor, lbr.BackColor}
+        cl1 = clOpen(ind)(0)
+        cl2 = clOpen(ind)(1)
         ' This mapping is many-to-one: AutoFixed and AutoFree both show as 0, and Free and Sync
-        ' both show as 3. When the index changes, CmbRowSizing_SelectedIndexChanged fires even
-        ' while fLoad is False. It writes AutoFixed or Free back, so a band that was AutoFree or
-        ' Sync is changed just by opening it here.
+        ' both show as 3. CmbRowSizing_SelectedIndexChanged does nothing while fLoad is False,
+        ' so the band keeps its own value when it is opened here.
         Select Case GrChoose.DisplayLayout.Bands(ind).Override.RowSizing
             Case RowSizing.AutoFixed
                 Me.CmbRowSizing.SelectedIndex = 0
@@ -480,13 +485,28 @@ Public Class FrmFormatUltraGrid
             ' Prefix match on the column key, with quotes doubled for the RowFilter literal. For
             ' example, O'B becomes "tblColName like 'O''B%'". This replaces any filter set by
             ' CheckBox1.
-            tb.DefaultView.RowFilter = "tblColName like '" & txtFind.Text.Trim.Replace("'", "''") & "%'"
+            tb.DefaultView.RowFilter = "tblColName like '" & EscapeLikeValue(txtFind.Text.Trim) & "%'"
         Else
             tb.DefaultView.RowFilter = ""
         End If
         Grid.DataSource = tb
         tb = Nothing
     End Sub
+
+    Private Function EscapeLikeValue(ByVal s As String) As String
+        Dim sb As New System.Text.StringBuilder
+        For Each ch As Char In s
+            Select Case ch
+                Case "*"c, "%"c, "["c, "]"c
+                    sb.Append("[").Append(ch).Append("]")
+                Case "'"c
+                    sb.Append("''")
+                Case Else
+                    sb.Append(ch)
+            End Select
+        Next
+        Return sb.ToString
+    End Function
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         Dim tb As DataTable = Grid.DataSource
@@ -728,10 +748,11 @@ Public Class FrmFormatUltraGrid
         End If
     End Sub
     ''' <summary>
-    ''' There is no fLoad check, so this also runs when LoadInfoBand sets the index. An index of -1
-    ''' falls to Case Else and writes Sync.
+    ''' Nothing is written while fLoad is False, so setting the index in LoadInfoBand changes
+    ''' nothing. An index of -1 falls to Case Else and writes Sync.
     ''' </summary>
     Private Sub CmbRowSizing_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbRowSizing.SelectedIndexChanged
+        If Not fLoad Then Exit Sub
         Select Case Me.CmbRowSizing.SelectedIndex
             Case 0  'Tu dong
                 GrChoose.DisplayLayout.Bands(cmbBand.SelectedIndex).Override.RowSizing = Infragistics.Win.UltraWinGrid.RowSizing.AutoFixed
@@ -857,20 +878,20 @@ Public Class FrmFormatUltraGrid
         AddSort()
     End Sub
     Private Sub AddSort()
-        ' The sort always starts from empty and works on band 0, whatever cmbBand shows. The
+        ' The sort always starts from empty and works on the band selected in cmbBand. The
         ' second argument of Add is "descending", so index 0 (ASC) passes False.
-        GrChoose.DisplayLayout.Bands(0).SortedColumns.Clear()
+        GrChoose.DisplayLayout.Bands(cmbBand.SelectedIndex).SortedColumns.Clear()
         If cboTypeSort.SelectedIndex = -1 Then Exit Sub
         If cboColSort.SelectedIndex = -1 Then Exit Sub
         ' The "None" entry means no sort.
         If cboColSort.Text.ToLower = "none" Then
-            GrChoose.DisplayLayout.Bands(0).SortedColumns.Clear()
+            GrChoose.DisplayLayout.Bands(cmbBand.SelectedIndex).SortedColumns.Clear()
             Exit Sub
         End If
         If cboTypeSort.SelectedIndex = 0 Then
-            GrChoose.DisplayLayout.Bands(0).SortedColumns.Add(cboColSort.Text, False)
+            GrChoose.DisplayLayout.Bands(cmbBand.SelectedIndex).SortedColumns.Add(cboColSort.Text, False)
         Else
-            GrChoose.DisplayLayout.Bands(0).SortedColumns.Add(cboColSort.Text, True)
+            GrChoose.DisplayLayout.Bands(cmbBand.SelectedIndex).SortedColumns.Add(cboColSort.Text, True)
         End If
     End Sub
     Private Sub cboTypeSort_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboTypeSort.SelectedIndexChanged
