@@ -84,9 +84,11 @@ Public Class frmConnectDB
             rows1("Name") = tNameCpu & "\BMSSERVER"
             table1.Rows.Add(rows1)
         End If
+        Dim cSavedSrv As String = txtSRV.Text
         txtSRV.DisplayMember = "Name"
         txtSRV.ValueMember = "Name"
         txtSRV.DataSource = table1
+        If cSavedSrv <> "" Then txtSRV.Text = cSavedSrv
         If txtSRV.Text = "" AndAlso table1.Rows.Count > 0 Then txtSRV.Text = table1.Rows(0)("Name").ToString
 
     End Sub
