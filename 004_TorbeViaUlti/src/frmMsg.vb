@@ -57,12 +57,20 @@ Public Class frmMsg
             sPath = Application.StartupPath & "\Icons\stop.png"
             Beep()
         End If
-        ' Set picture box image
-        pbxIcon.Image = Image.FromFile(sPath)
+        ' Set picture box image from a copy, so the file is not held open
+        Dim oldImage As Image = pbxIcon.Image
+        Using fileImage As Image = Image.FromFile(sPath)
+            pbxIcon.Image = New Bitmap(fileImage)
+        End Using
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         ' Show title for message box
         Me.Text = Title
         ' Show message
         Me.lblMsg.Text = Message
+    End Sub
+
+    Private Sub frmMsg_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If pbxIcon.Image IsNot Nothing Then pbxIcon.Image.Dispose()
     End Sub
 
 
