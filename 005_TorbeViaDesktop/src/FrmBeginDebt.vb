@@ -15,12 +15,15 @@ Public Class FrmBeginDebt
 
     ''' <summary>
     ''' The first activation comes straight after Load, which has already filled the combos and
-    ''' grid. Later activations reload both, so any unsaved grid edits are replaced.
+    ''' grid. Later activations reload both unless a row is flagged for saving, so unsaved grid
+    ''' edits are kept.
     ''' </summary>
     Private Sub FrmBeginDebt_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         If fload = False Then
             fload = True
         Else
+            Dim tbCur As DataTable = TryCast(Me.Grid.DataSource, DataTable)
+            If Not tbCur Is Nothing AndAlso tbCur.Select("IsSelect=True").Length > 0 Then Exit Sub
             Call Loadcombo()
             Call ReloadInfo()
 
@@ -90,14 +93,16 @@ Public Class FrmBeginDebt
         frm.Refresh()
     End Sub
     ''' <summary>
-    ''' Runs on the worker thread started by the import and repaints the progress form every 200 ms
+    ''' Runs on the worker thread started by the import and asks the UI thread to repaint the
+    ''' progress form every 200 ms
     ''' while that thread is running. The import ends it with Abort.
     ''' </summary>
     Private Sub ProgressRefresh()
         Try
             Do While Not (thread Is Nothing) AndAlso thread.ThreadState = Threading.ThreadState.Running
-                If Not frm Is Nothing Then
-                    frm.Refresh()
+                Dim f As FrmProcess = frm
+                If Not f Is Nothing Then
+                    If f.IsHandleCreated AndAlso Not f.IsDisposed Then f.BeginInvoke(New MethodInvoker(AddressOf f.Refresh))
                     Threading.Thread.Sleep(200)
                 End If
             Loop
@@ -649,6 +654,7 @@ Public Class FrmBeginDebt
     ''' </summary>
     Private Sub cboGroup_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboGroup.ValueChanged
         Call ReloadInfo()
+        If Not Me.cboGroup.Value Is Nothing Then Call cboOject_ValueChanged(sender, e)
     End Sub
 
 #End Region
