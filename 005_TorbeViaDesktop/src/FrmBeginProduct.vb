@@ -31,23 +31,29 @@ Public Class FrmBeginProduct
             ' Keeps repainting every 200 ms while the import thread is Running. The loop stops
             ' when progressThread is cleared or leaves Running.
             While Not (progressThread Is Nothing OrElse progressThread.ThreadState <> System.Threading.ThreadState.Running)
-                If Not frm Is Nothing Then
-                    frm.Refresh()
-                    Thread.Sleep(200)
+                Dim f As FrmProcess = frm
+                If Not f Is Nothing Then
+                    f.BeginInvoke(New MethodInvoker(AddressOf f.Refresh))
                 End If
+                Thread.Sleep(200)
             End While
         Catch ex As Exception
         End Try
     End Sub
     ''' <summary>
     ''' The first activation comes right after Load, which already loaded the lists. Every later
-    ''' activation reloads both combos and the grid, replacing unsaved edits.
+    ''' activation without unsaved edits reloads both combos, keeping the current store and group,
+    ''' and the grid.
     ''' </summary>
     Private Sub Frm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         If Not f_LoadForm Then
             f_LoadForm = True
             Return
         End If
+        Dim items As DataTable = TryCast(Grid.DataSource, DataTable)
+        If Not items Is Nothing AndAlso items.Select("IsEdit=True").Length > 0 Then Return
+        If Not cboGroup.Value Is Nothing Then My.Settings.cboGroupBeginProduct = cboGroup.Value
+        If Not cmbStore.Value Is Nothing Then My.Settings.cboStoreBeginProduct = cmbStore.Value
 
         Loadcombo()
         Loadlist()
@@ -76,10 +82,6 @@ Public Class FrmBeginProduct
         If e.Control AndAlso e.KeyCode = Keys.F1 Then
             OpenHelp(19)
         Else
-            If e.KeyCode = Keys.F3 Then
-                Dim frm As New Ulti.FrmFind(Grid, m_Lang)
-                frm.ShowDialog()
-            End If
             If e.KeyCode = Keys.Delete Then
                 T_Del.PerformClick()
             End If
@@ -296,7 +298,7 @@ Public Class FrmBeginProduct
                 ' With m_CheckInstock on, a row that would go negative is not saved. Yes skips it
                 ' and continues; No stops, but rows saved earlier in the loop stay saved.
                 If Store_Qty < 0 AndAlso m_CheckInstock Then
-                    lang_Check = "Việc cập nhật Số lượng đầu kỳ của mặt hàng: '" & row("Product_Name") & "' ở dòng thứ: " & (iStorein + 1) & vbCrLf & _
+                    lang_Check = "Việc cập nhật Số lượng đầu kỳ của mặt hàng: '" & row("Product_Name") & "' ở dòng thứ: " & (items.Rows.IndexOf(row) + 1) & vbCrLf & _
                         " sẽ làm cho mặt hàng này tại kho bị âm.Bỏ qua mặt hàng này,tiếp tục những mặt hàng khác." & vbCrLf & _
                     " Chọn YES nếu muốn tiếp tục." & vbCrLf & _
                     " Chọn NO nếu muốn dừng để kiểm tra lại."
