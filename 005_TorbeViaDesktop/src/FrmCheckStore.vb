@@ -68,6 +68,8 @@ Public Class FrmCheckStore
     End Sub
 
     Private Sub FrmCheckStore_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        If fLoad Then Exit Sub
+        fLoad = True
         LoadStore()
     End Sub
     Private Sub FrmCheckStore_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -130,8 +132,8 @@ Public Class FrmCheckStore
         With cmbStore
             .DisplayMember = "s_Name" : .ValueMember = "s_ID"
             .DataSource = dt
-            ' LoadStore runs on every Activated, including after a modal dialog closes. The store
-            ' list is re-read and the selection goes back to the first store each time.
+            ' LoadStore runs on the first Activated only. The store list is read and the first
+            ' store is selected unless an ID is given.
             If IDStore = "" Then
                 If dt.Rows.Count > 0 Then cmbStore.Value = dt.Rows(0).Item("s_ID")
             Else
@@ -267,7 +269,7 @@ Public Class FrmCheckStore
         If b.DELDB(s_CheckStore_ID) = True Then
             Dim strResult As String = ""
             If m_Lang = 1 Then
-                UpdateEvent(m_UIDLogin, "Xóa số liệu kiểm kho ngày " & cmbList.Value, TypeEvents.Delete_, strResult, "")
+                UpdateEvent(m_UIDLogin, "Xóa số liệu kiểm kho ngày " & cmbList.Text, TypeEvents.Delete_, strResult, "")
             Else
                 UpdateEvent(m_UIDLogin, clsLang.getLangEvent(m_Lang, 63) & "(" & cmbList.Text & ")", TypeEvents.Delete_, strResult, "")
             End If
