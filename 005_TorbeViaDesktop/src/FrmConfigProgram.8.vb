@@ -13,7 +13,8 @@ Partial Public Class frmConfigProgram
         Dim myPath As String
         Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
         Dim clsRpt As New ClsReport
-        Dim nChar As Integer = CInt(txtnChar.Text)
+        Dim nChar As Integer = 0
+        If IsNumeric(txtnChar.Text.Trim) Then nChar = CInt(txtnChar.Text)
         ' Builds a zero pattern as wide as the invoice number setting, e.g. txtnChar "5" gives
         ' "00000".
         Dim s1 As String = ""
@@ -249,9 +250,9 @@ Partial Public Class frmConfigProgram
         obj.nCharTax = CInt(txtnChar.Text)
         obj.s_iItem = txtItem.Text
         obj.b_ChooseTypePrint = chkChooseType.Checked
-        obj.i_QtyPrint = CInt(txtQtyPrint.Text)
+        If IsNumeric(txtQtyPrint.Text.Trim) Then obj.i_QtyPrint = CInt(txtQtyPrint.Text)
         obj.nRow = CInt(txtRow.Text)
-        obj.VATDefault = CDbl(txtVATDefault.Text)
+        If IsNumeric(txtVATDefault.Text.Trim) Then obj.VATDefault = CDbl(txtVATDefault.Text)
         obj.IsPriceVAT = ChIsTax.Checked
         obj.s_Version_Data = s_Version_Data
         obj.ShowIncomeOnOrder = Me.ChOrderShowIncome.Checked
