@@ -114,6 +114,7 @@ Public Class FrmContact
                             Exit Sub
                         End If
                     Else
+                        fFinish = False
                         FindItem(r, "s_ID", sID)
                         If fFinish Then
                             r.ExpandAll()
@@ -217,7 +218,7 @@ Public Class FrmContact
                     End If
                     If Not cls.DELETEDB(sID) Then
                         ShowMsg(m_DelError, m_MsgCaption)
-                        ShowMsg(smesss, m_MsgCaption)
+                        If smesss <> "" Then ShowMsg(smesss, m_MsgCaption)
                         LoadList()
                         Exit Sub
                     End If
@@ -225,7 +226,7 @@ Public Class FrmContact
             End If
             LoadList()
         Catch ex As Exception
-
+            ShowMsg(ex.Message, m_MsgCaption)
         End Try
 
     End Sub
@@ -292,7 +293,7 @@ Public Class FrmContact
     Private Sub GridObject_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles GridObject.InitializeLayout
         If fGridProduct Then Exit Sub
         fGridProduct = True
-        GridObject.DisplayLayout.Override.FilterOperatorDefaultValue = Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue.DoesNotContain
+        GridObject.DisplayLayout.Override.FilterOperatorDefaultValue = Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue.Contains
         clsuf.FormatGridFromDB(Me.Name, GridObject, m_Lang)
     End Sub
 
