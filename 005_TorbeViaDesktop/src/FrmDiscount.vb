@@ -280,7 +280,7 @@ Public Class FrmDiscount
         Else
             ' Group-by and other non-data rows leave before the context menu opens.
             If myORow.IsDataRow = False Then Exit Sub
-            If Not Me.GridLevel.Selected Is Nothing Then Me.GridLevel.Selected.Rows.Clear()
+            If Not Me.GridEnclose.Selected Is Nothing Then Me.GridEnclose.Selected.Rows.Clear()
             myORow.Activated = True
         End If
 
@@ -409,11 +409,11 @@ Public Class FrmDiscount
 
         Dim arrEn As System.Collections.Generic.IList(Of MPR_DiscountDetail_Enclose)
         For Each oDisLevel As MPR_DiscountDetail In listDisLevel
+            If oDisLevel.i_Ordinal <> Me.GridLevel.ActiveRow.Cells("i_Ordinal").Value Then Continue For
             arrEn = oDisLevel.arrEnclose
             If arrEn Is Nothing Then Exit Sub
-            ' Every level is searched, so a matching enclose ordinal is removed from each level
-            ' that has it. A level whose arrEnclose is Nothing ends the action before anything is
-            ' saved.
+            ' Only the level of the active level row is searched. If its arrEnclose is Nothing
+            ' the action ends before anything is saved.
             iOrdinalEn = getindexArrDisEnclose(arrEn, Me.GridEnclose.ActiveRow.Cells("i_Ordinal").Value)
             If iOrdinalEn <> -1 Then arrEn.RemoveAt(iOrdinalEn)
         Next
