@@ -38,7 +38,8 @@ Public Class FrmDiscountSup
 
     ''' <summary>
     ''' This handles KeyDown, and KeyPreview is on, so these shortcuts work from any child control.
-    ''' Delete asks to remove the whole period even when focus is in a grid.
+    ''' Delete asks to remove the whole period even when focus is in a grid, unless text is being
+    ''' edited in the supplier combo or a grid cell.
     ''' </summary>
     Private Sub FrmDiscount_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F5 Then
@@ -49,7 +50,9 @@ Public Class FrmDiscountSup
         If e.KeyCode = Keys.F6 Then
             T_Edit.PerformClick()
         End If
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso Not cboObject.ContainsFocus _
+            AndAlso Not (GridLevel.ActiveCell IsNot Nothing AndAlso GridLevel.ActiveCell.IsInEditMode) _
+            AndAlso Not (GridEnclose.ActiveCell IsNot Nothing AndAlso GridEnclose.ActiveCell.IsInEditMode) Then
             T_DEL.PerformClick()
         End If
         If e.Control Then
@@ -446,8 +449,8 @@ Public Class FrmDiscountSup
             xoaToolStripMenuItem.Enabled = False
         Else
             If Not row.IsDataRow Then Exit Sub
-            If Not GridLevel.Selected Is Nothing Then
-                GridLevel.Selected.Rows.Clear()
+            If Not GridEnclose.Selected Is Nothing Then
+                GridEnclose.Selected.Rows.Clear()
             End If
             row.Activated = True
         End If
@@ -676,9 +679,11 @@ Public Class FrmDiscountSup
 
         Dim arrDisLevel As IList(Of MPR_DiscountDetail) = iDiscountSub_Info.arrDiscount
 
-        ' Goods with the active i_Ordinal are removed from every threshold's list, not only the
-        ' active one. A threshold with no goods list ends the handler without saving.
+        ' Goods with the active i_Ordinal are removed only from the active threshold's list. If
+        ' that threshold has no goods list, the handler ends without saving.
+        Dim activeLevelOrdinal As Integer = CInt(Me.GridLevel.ActiveRow.Cells("i_Ordinal").Value)
         For Each DiscountDetail As MPR_DiscountDetail In arrDisLevel
+            If DiscountDetail.i_Ordinal <> activeLevelOrdinal Then Continue For
             Dim arrEncluse As IList(Of MPR_DiscountDetail_Enclose) = DiscountDetail.arrEnclose
             If arrEncluse Is Nothing Then Exit Sub
             Dim ind As Integer = getindexArrDisEnclose(arrEncluse, CInt(GridEnclose.ActiveRow.Cells("i_Ordinal").Value))
