@@ -105,7 +105,7 @@ Public Class FrmDiscount_EncloseSup
     End Sub
     ''' <summary>
     ''' Moves every selected row, not only the active one. The active row only checks that a row is
-    ''' current. GridProduct rows are matched to table rows by the same index.
+    ''' current. Selected GridProduct rows are matched to table rows through their bound data row.
     ''' </summary>
     Private Sub AddProduct()
         Dim tbl As DataTable = GridProduct.DataSource
@@ -113,12 +113,17 @@ Public Class FrmDiscount_EncloseSup
         Dim x As Infragistics.Win.UltraWinGrid.UltraGridRow = GridProduct.ActiveRow
         If x Is Nothing Then Exit Sub
         If x.Index = -1 Then Exit Sub
+        Dim selRows As New List(Of DataRow)
+        For Each sr As Infragistics.Win.UltraWinGrid.UltraGridRow In GridProduct.Selected.Rows
+            Dim drv As DataRowView = TryCast(sr.ListObject, DataRowView)
+            If drv IsNot Nothing Then selRows.Add(drv.Row)
+        Next sr
         Dim i As Integer = 0
         While i < tbl.Rows.Count
             ' i only advances when no row is removed, because Remove shifts the next row into
             ' position i.
             If tbl.Rows(i).RowState = DataRowState.Deleted = False Then
-                If GridProduct.Rows(i).Selected = True Then
+                If selRows.Contains(tbl.Rows(i)) Then
                     Dim pro As New TorbeVia.Model.MPR_DiscountDetail_Enclose
                     pro.m_MinRevenue = MinRevenue
                     pro.s_Product_ID = tbl.Rows(i).Item("s_ID")
@@ -153,10 +158,10 @@ Public Class FrmDiscount_EncloseSup
         If GridProduct.DataSource Is Nothing Then Exit Sub
         Dim proOK As TorbeVia.Model.MPR_DiscountDetail_Enclose
         Dim tbl As DataTable = GridProduct.DataSource
-        For i = 0 To arrPro.Count - 1 Step 1
-            proOK = arrPro.Item(i)
-            ' An item is marked only when the grid row at the same index shows that item.
-            If Grid.Rows(i).Cells("s_Product_ID").Value = proOK.s_Product_ID Then
+        For i = 0 To Grid.Rows.Count - 1 Step 1
+            proOK = TryCast(Grid.Rows(i).ListObject, TorbeVia.Model.MPR_DiscountDetail_Enclose)
+            ' An item is marked through the item bound to the selected grid row.
+            If proOK IsNot Nothing Then
                 If Grid.Rows(i).Selected = True Then
                     proOK.b_isSelect = True
                 End If
