@@ -204,7 +204,7 @@ Public Class FrmDiscount_LevelSup
     Private Sub txtPercent_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPercent.KeyPress
         ' Typing a percentage zeroes the fixed amount, and typing an amount zeroes the percentage,
         ' so the one-form rule in CheckOK holds as the user types.
-        txtDiscount.Text = CStr(0)
+        If e.KeyChar <> ControlChars.Cr Then txtDiscount.Text = CStr(0)
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
         clsu.UltraTextBox_KeyPress(KeyAscii, CType(txtPercent, Object))
         If KeyAscii = 0 Then
@@ -218,7 +218,7 @@ Public Class FrmDiscount_LevelSup
     '------------------
 
     Private Sub txtDiscount_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDiscount.KeyPress
-        txtPercent.Text = CStr(0)
+        If e.KeyChar <> ControlChars.Cr Then txtPercent.Text = CStr(0)
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
         clsu.UltraTextBox_KeyPress(KeyAscii, CType(txtDiscount, Object))
         If KeyAscii = 0 Then
