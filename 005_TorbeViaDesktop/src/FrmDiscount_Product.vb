@@ -70,7 +70,7 @@ Public Class FrmDiscount_Product
                 Case Keys.T
                     ADDITEM()
                 Case Keys.E
-                    T_Export.PerformClick()
+                    If Not GridLevel.ContainsFocus Then T_Export.PerformClick()
                 Case Keys.P
                     T_Print.PerformClick()
                 Case Keys.A
@@ -166,6 +166,7 @@ Public Class FrmDiscount_Product
     ''' </summary>
     Private Sub LoadInfo(ByVal s_ID As String)
         Grid.DataSource = b.LoadInfoProduct(s_ID)
+        LoadDetail("", "")
         mInfo = b.getInfo(s_ID, False)
         ' The date pickers change only when the campaign exists. Otherwise they keep the previous
         ' campaign's dates.
@@ -192,8 +193,8 @@ Public Class FrmDiscount_Product
                 End If
             Next
         End If
-        ' The detail grids are cleared here only when the goods grid is empty. Otherwise they
-        ' follow the next selection change.
+        ' The detail grids are cleared on every load. After that they follow the next selection
+        ' change.
         If Grid.Rows.Count = 0 Then
             LoadDetail("", "")
         End If
@@ -394,7 +395,7 @@ Public Class FrmDiscount_Product
             Dim frm As FrmFormatUltraGrid = New FrmFormatUltraGrid(Me.Name, CType(sender, Infragistics.Win.UltraWinGrid.UltraGrid), 1)
             frm.ShowDialog()
         End If
-        If e.Control AndAlso e.KeyCode = Keys.E Then
+        If e.Control AndAlso e.KeyCode = Keys.E AndAlso QuyenExportExcel Then
             ExportExcel(CType(sender, Infragistics.Win.UltraWinGrid.UltraGrid), "")
         End If
     End Sub
@@ -572,7 +573,7 @@ Public Class FrmDiscount_Product
     ''' <summary>
     ''' Needs a loaded campaign, an active goods row and edit rights. The gift list passed to the
     ''' form is the same list saved when the form returns True. Any exception ends the action
-    ''' without a message.
+    ''' and its message is shown.
     ''' </summary>
     Private Sub T_AddProduct_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_AddProduct.Click
         Try
@@ -600,6 +601,7 @@ Public Class FrmDiscount_Product
             End If
 
         Catch ex As Exception
+            ShowMsg(ex.Message, "Thông báo")
         End Try
     End Sub
     Private Sub XoaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_DeleteItemLevel.Click
@@ -610,6 +612,10 @@ Public Class FrmDiscount_Product
             Dim Product_ID As String = Grid.ActiveRow.Cells("Product_ID").Value.ToString
             Dim r As UltraGridRow = GridLevel.ActiveRow
             If r Is Nothing OrElse r.Index = -1 Then Exit Sub
+            If f_SecE = False Then
+                ShowMsg(m_MsgNotPermitUseThisFun, m_MsgCaption)
+                Exit Sub
+            End If
             ' Removes one level by its own s_ID, then reloads the detail of the same goods row.
             If b.Delete_Item_Level(r.Cells("s_ID").Value.ToString) = True Then
                 LoadDetail(discount_Id, Product_ID)
@@ -636,6 +642,10 @@ Public Class FrmDiscount_Product
             Dim r As UltraGridRow
             r = Me.Grid.ActiveRow
             If r Is Nothing OrElse r.Index = -1 Then Exit Sub
+            If f_SecE = False Then
+                ShowMsg(m_MsgNotPermitUseThisFun, m_MsgCaption)
+                Exit Sub
+            End If
             Dim discount_Id As String = r.Cells("s_ID").Value.ToString
             Dim Product_ID As String = r.Cells("Product_ID").Value.ToString
             Dim ArrLevel As IList(Of MPR_Discount_ProductDetail_Level) = b.getInfoLevel(discount_Id)
@@ -673,11 +683,15 @@ Public Class FrmDiscount_Product
             Dim Product_ID As String = Grid.ActiveRow.Cells("Product_ID").Value.ToString
             Dim r As UltraGridRow = GridEnclose.ActiveRow
             If r Is Nothing OrElse r.Index = -1 Then Exit Sub
+            If f_SecE = False Then
+                ShowMsg(m_MsgNotPermitUseThisFun, m_MsgCaption)
+                Exit Sub
+            End If
             If b.detail_Item_KM(r.Cells("s_ID").Value.ToString) = True Then
                 LoadDetail(discount_Id, Product_ID)
             End If
         Catch ex As Exception
-
+            ShowMsg(ex.Message, "Thông báo")
         End Try
     End Sub
 
@@ -734,6 +748,10 @@ Public Class FrmDiscount_Product
     Private Sub T_ImportKM_Add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_ImportKM_Add.Click
         Try
             If cmbList.Value Is Nothing Then Exit Sub
+            If f_SecE = False Then
+                ShowMsg(m_MsgNotPermitUseThisFun, m_MsgCaption)
+                Exit Sub
+            End If
             Dim r As UltraGridRow = Grid.ActiveRow
             Dim s_ID As String = "", Product_ID As String = ""
             If Not r Is Nothing AndAlso r.Index <> -1 Then
@@ -765,6 +783,10 @@ Public Class FrmDiscount_Product
     Private Sub T_ImportLevel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_ImportLevel.Click
         Try
             If cmbList.Value Is Nothing Then Exit Sub
+            If f_SecE = False Then
+                ShowMsg(m_MsgNotPermitUseThisFun, m_MsgCaption)
+                Exit Sub
+            End If
             Dim r As UltraGridRow = Grid.ActiveRow
             Dim s_ID As String = "", Product_ID As String = ""
             If Not r Is Nothing AndAlso r.Index <> -1 Then
