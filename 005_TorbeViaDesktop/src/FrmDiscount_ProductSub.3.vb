@@ -169,9 +169,9 @@ Partial Public Class FrmDiscount_ProductSub
                         rParent.ExpandAll()
                         row.Activated = True
                         ' lưới dặm
-                        GridLevel.DataSource = b.GetProductLevel(Grid.Rows(0).Cells("s_ID").Value)
+                        GridLevel.DataSource = b.GetProductLevel(row.Cells("s_ID").Value)
                         ' Lưới kèm theo
-                        GridEnclose.DataSource = b.GetProductEnclose(Grid.Rows(0).Cells("s_ID").Value, Grid.Rows(0).Cells("Product_ID").Value)
+                        GridEnclose.DataSource = b.GetProductEnclose(row.Cells("s_ID").Value, row.Cells("Product_ID").Value)
                         fFinish = True
                         Exit Sub
                     End If
@@ -200,9 +200,9 @@ Partial Public Class FrmDiscount_ProductSub
                     If row.Cells("s_ID").Value = s_ID Then
                         row.Activated = True
                         ' lưới dặm
-                        GridLevel.DataSource = b.GetProductLevel(Grid.Rows(0).Cells("s_ID").Value)
+                        GridLevel.DataSource = b.GetProductLevel(row.Cells("s_ID").Value)
                         ' Lưới kèm theo
-                        GridEnclose.DataSource = b.GetProductEnclose(Grid.Rows(0).Cells("s_ID").Value, Grid.Rows(0).Cells("Product_ID").Value)
+                        GridEnclose.DataSource = b.GetProductEnclose(row.Cells("s_ID").Value, row.Cells("Product_ID").Value)
                         Exit Sub
                     End If
                 Else
