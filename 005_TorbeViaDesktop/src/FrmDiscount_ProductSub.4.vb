@@ -293,13 +293,13 @@ Partial Public Class FrmDiscount_ProductSub
         End If
         Dim s As MLS_Discount_ProductSub = b.getInfo(cmbList.Value)
         Dim arrD As IList(Of MPR_Discount_ProductDetail) = s.arrProduct
-        ' The active tier's ordinal is matched in every product's tier list, not only in the
-        ' active product's list.
+        ' The active tier's ordinal is matched only in the active product's tier list.
         For Each a As MPR_Discount_ProductDetail In arrD
+            If a.s_Product_ID <> Grid.ActiveRow.Cells("Product_ID").Value Then Continue For
 
             Dim arrLevel As IList(Of MPR_Discount_ProductDetail_Level) = a.arrLevel
-            ' A product with no tier list ends the handler here, so nothing is saved.
-            If arrLevel Is Nothing Then Exit Sub
+            ' A product with no tier list has nothing to remove and is skipped.
+            If arrLevel Is Nothing Then Continue For
             ' A tier row must be active in GridLevel; its i_Ordinal identifies the tier to remove.
             Dim i As Integer = getindexArrDisLevel(arrLevel, GridLevel.ActiveRow.Cells("i_Ordinal").Value)
             If i <> -1 Then arrLevel.RemoveAt(i)
@@ -323,9 +323,10 @@ Partial Public Class FrmDiscount_ProductSub
         End If
         Dim s As MLS_Discount_ProductSub = b.getInfo(cmbList.Value)
         Dim arrD As IList(Of MPR_Discount_ProductDetail) = s.arrProduct
-        ' The bundled item's ordinal is matched in every product's list. A product whose list is
-        ' Nothing ends the handler without saving.
+        ' The bundled item's ordinal is matched only in the active product's list. If that list
+        ' is Nothing, the handler ends without saving.
         For Each a As MPR_Discount_ProductDetail In arrD
+            If a.s_Product_ID <> Grid.ActiveRow.Cells("Product_ID").Value Then Continue For
 
             Dim arrEnclose As IList(Of MPR_Discount_ProductDetail_Enclose) = a.arrEnclose
             If arrEnclose Is Nothing Then Exit Sub
