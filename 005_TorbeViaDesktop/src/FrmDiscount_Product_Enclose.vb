@@ -104,6 +104,12 @@ Public Class FrmDiscount_Product_Enclose
         Me.GridProduct.DataSource = DanhSachHangHoa(Me.cboGroup.Value, OptionAddOrNew.None, "", False, False, "", False, False, False)
         Dim dt As DataTable = Me.GridProduct.DataSource
         Dim i As Integer = 0
+        For i = 0 To dt.Rows.Count - 1
+            If dt.Rows.Item(i).Item("s_ID") = s_ProID Then
+                dt.Rows.RemoveAt(i)
+                Exit For
+            End If
+        Next
         If arrDisEnclose.Count > 0 Then
             Dim disEnc As Model.MPR_Discount_ProductDetail_Enclose
             For Each disEnc In arrDisEnclose
@@ -140,8 +146,8 @@ Public Class FrmDiscount_Product_Enclose
             ''Kiem tra neu hang trong dt bi xoa thi ko them vao
             If dt.Rows.Item(i).RowState <> DataRowState.Deleted Then
 
-                ' Relies on GridProduct.Rows(i) being the grid row for dt.Rows(i).
-                If GridProduct.Rows.Item(i).Selected = True Then
+                ' The selected grid rows are matched to dt.Rows(i) through their bound row.
+                If IsRowSelected(dt.Rows.Item(i)) Then
                     ''San pham duoc chon thi them vao danh sach
                     Dim discount As New Model.MPR_Discount_ProductDetail_Enclose
                     discount.s_Product_ID = s_ProID
@@ -168,6 +174,13 @@ Public Class FrmDiscount_Product_Enclose
         Loop
         Grid.Rows.Refresh(Infragistics.Win.UltraWinGrid.RefreshRow.ReloadData)
     End Sub
+    Private Function IsRowSelected(ByVal dr As DataRow) As Boolean
+        For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In GridProduct.Selected.Rows
+            Dim drv As DataRowView = TryCast(r.ListObject, DataRowView)
+            If drv IsNot Nothing AndAlso drv.Row Is dr Then Return True
+        Next
+        Return False
+    End Function
     Private Sub RemoveProduct()
         Dim arr As IList(Of Model.MPR_Discount_ProductDetail_Enclose) = Me.Grid.DataSource
         If arr Is Nothing Then
