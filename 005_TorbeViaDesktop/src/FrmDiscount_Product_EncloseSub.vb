@@ -87,6 +87,12 @@ Public Class FrmDiscount_Product_EncloseSub
         'Loai hang kem theo trong luoi ben phai
         Dim dtp As DataTable = GridProduct.DataSource
         Dim i As Integer = 0
+        For i = 0 To dtp.Rows.Count - 1
+            If dtp.Rows(i)("s_ID") = s_ProID Then
+                dtp.Rows.RemoveAt(i)
+                Exit For
+            End If
+        Next
         If arrDisEnclose.Count > 0 Then
             For Each DE As Model.MPR_Discount_ProductDetail_Enclose In arrDisEnclose
                 For i = 0 To dtp.Rows.Count - 1
@@ -120,8 +126,8 @@ Public Class FrmDiscount_Product_EncloseSub
         Dim i As Integer = 0
         Do While i < dt.Rows.Count
             If dt.Rows(i).RowState <> DataRowState.Deleted Then
-                ' Relies on GridProduct.Rows(i) being the grid row for dt.Rows(i).
-                If GridProduct.Rows(i).Selected Then
+                ' Looks up the grid row that shows dt.Rows(i).
+                If IsGridProductRowSelected(dt.Rows(i)) Then
                     Dim mDE As New Model.MPR_Discount_ProductDetail_Enclose
                     mDE.s_Product_ID = s_ProID
                     mDE.s_EncloseProduct_ID = dt.Rows(i)("s_ID")
@@ -143,6 +149,14 @@ Public Class FrmDiscount_Product_EncloseSub
         Grid.DataSource = DE
         Grid.Rows.Refresh(UltraWinGrid.RefreshRow.FireInitializeRow)
     End Sub
+
+    Private Function IsGridProductRowSelected(ByVal dr As DataRow) As Boolean
+        For Each r As UltraWinGrid.UltraGridRow In GridProduct.Rows
+            Dim drv As DataRowView = TryCast(r.ListObject, DataRowView)
+            If drv IsNot Nothing AndAlso drv.Row Is dr Then Return r.Selected
+        Next
+        Return False
+    End Function
 
     ''' <summary>
     ''' Works in two passes. The first pass only flags selected items, because removing items while
@@ -222,14 +236,14 @@ Public Class FrmDiscount_Product_EncloseSub
     End Sub
 
     ''' <summary>
-    ''' Esc also lands here, because this is the CancelButton. i stays 0: each pass selects the
-    ''' first row and RemoveProduct moves it back to the pick list. The loop ends only when Grid has
+    ''' Esc also lands here, because this is the CancelButton. i stays 0: each pass flags the
+    ''' first item and RemoveProduct moves it back to the pick list. The loop ends only when Grid has
     ''' no rows, which leaves the bound list empty.
     ''' </summary>
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Dim i As Integer = 0
         Do While i <= Grid.Rows.Count - 1
-            Grid.Rows(i).Selected = True
+            arrDisEnclose(i).b_isSelect = True
             RemoveProduct()
         Loop
         Me.Close()
