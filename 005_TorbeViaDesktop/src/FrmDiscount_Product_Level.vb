@@ -4,6 +4,7 @@ Public Class FrmDiscount_Product_Level
     Private WithEvents b As New BDiscount_Product
     Private mInfo As TorbeVia.Model.MPR_Discount_ProductDetail_Level = Nothing
     Private _Detail_ID As String = ""
+    Private _Saved As Boolean = False
     Private Sub b__errorRaise(ByVal messege As String) Handles b._errorRaise
         MsgBox(messege, MsgBoxStyle.Critical)
     End Sub
@@ -15,6 +16,7 @@ Public Class FrmDiscount_Product_Level
     ''' </summary>
     Public Function ShowForm(ByVal Detail_ID As String, ByVal dlevel As TorbeVia.Model.MPR_Discount_ProductDetail_Level) As TorbeVia.Model.MPR_Discount_ProductDetail_Level
         _Detail_ID = Detail_ID
+        _Saved = False
         mInfo = dlevel
         If Not dlevel Is Nothing Then
             Me.txtRevenue.Text = Format(dlevel.m_MinRevenue, m_strFormatCur)
@@ -31,6 +33,7 @@ Public Class FrmDiscount_Product_Level
             Me.btnSave.Text = "Cập nhật(F2)"
         End If
         Me.ShowDialog()
+        If dlevel Is Nothing AndAlso Not _Saved Then Return Nothing
         Return mInfo
     End Function
 
@@ -109,6 +112,7 @@ Public Class FrmDiscount_Product_Level
         ' The dialog closes only on a successful save. On failure, the business layer raises
         ' _errorRaise and the dialog stays open.
         If b.UPDATEDBItemLevel(_Detail_ID, mInfo) Then
+            _Saved = True
             ShowMsgInfoMultiLang("Đã lưu dữ liệu!", 10)
             Me.Close()
         End If
