@@ -111,6 +111,7 @@ Public Class FrmDiscount_Product_LevelList
         If e.Control And e.KeyCode = Keys.Z Then
             Dim fmGrid As New FrmFormatUltraGrid(Me.Name, Grid, m_Lang)
             fmGrid.ShowDialog()
+            fmGrid.Dispose()
         End If
     End Sub
 
@@ -156,7 +157,7 @@ Public Class FrmDiscount_Product_LevelList
         arrDisLevel.RemoveAt(index)
         ' The list is reassigned and the rows are refreshed so the grid shows the shortened list.
         Grid.DataSource = arrDisLevel
-        Grid.Rows.Refresh(Infragistics.Win.UltraWinGrid.RefreshRow.FireInitializeRow)
+        Grid.Rows.Refresh(Infragistics.Win.UltraWinGrid.RefreshRow.ReloadData)
     End Sub
 
 End Class
