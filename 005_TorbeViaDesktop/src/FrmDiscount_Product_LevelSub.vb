@@ -58,6 +58,7 @@ Public Class FrmDiscount_Product_LevelSub
             txtRevenue.Text = Format(dlevel.m_MinRevenue, ModMain.m_strFormatCur)
             txtPercent.Text = Format(dlevel.f_Percentage, ModMain.m_strFormatNum)
             txtDiscount.Text = Format(dlevel.m_Discount, ModMain.m_strFormatCur)
+            txtPromotionalQuantity.Text = Format(dlevel.f_PromotionalQuantity, ModMain.m_strFormatNum)
             txtNote.Text = dlevel.s_Note
             btnSave.Text = ModMain.TextMultiLang(ModMain.m_Lang, "Cập nhật", 1498)
         End If
@@ -124,7 +125,7 @@ Public Class FrmDiscount_Product_LevelSub
     Private Function CheckOK() As Boolean
         ' The Leave handler turns an empty box into "0", so an empty minimum quantity is rejected
         ' here as well.
-        If CDec(txtRevenue.Text) = 0 Then
+        If txtRevenue.Text = "" OrElse CDec(txtRevenue.Text) = 0 Then
             ModMain.ShowMsgMultiLang("Nhập doanh số min!", 955)
             txtRevenue.Focus()
             Return False
