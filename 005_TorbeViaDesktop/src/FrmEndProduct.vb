@@ -91,8 +91,8 @@ Public Class FrmEndProduct
         'Hiển thị thông tin hóa đơn
         Try
             ' The filter row and similar special rows report Index -1 and have no product ID. For
-            ' those, the material list is bound to "-1". Any exception is swallowed, so a failed
-            ' lookup leaves the previous material list on screen.
+            ' those, the material list is bound to "-1". Any exception is reported to the user, so a
+            ' failed lookup is not left silently on screen.
             Dim row As UltraGridRow = Grid.ActiveRow
             If row Is Nothing Then
                 GridMaterial.DataSource = cls.getListMakeProduct("-1")
@@ -105,6 +105,7 @@ Public Class FrmEndProduct
             GridMaterial.DataSource = cls.getListMakeProduct(row.Cells("s_ID").Value)
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -429,6 +430,7 @@ Public Class FrmEndProduct
         cbo.SelectedIndex = 0
         k = cbo.SelectedIndex
         Dim c As String = ""
+        fFinish = False
 
         ' The active product's s_ID must be read before rebinding, because replacing DataSource
         ' discards the active row.
