@@ -113,7 +113,7 @@ Public Class FrmFind
                 Dim gcActive As UltraGridCell = grid.ActiveCell
                 If Not gcActive Is Nothing Then
                     ' Preselects the column of the grid's active cell, if there is one.
-                    cmbCol.SelectedValue = gcActive.Column.Key
+                    cmbCol.SelectedValue = getColAlias(gcActive.Column.Key)
                 End If
 
                 ' The boolean value defaults to "True".
@@ -258,7 +258,7 @@ Public Class FrmFind
                         ' txtVal_TextChanged inserts, so "1,234.5" becomes 1234.5. Non-numeric
                         ' input leaves the condition empty.
                         Dim value As Double = CDbl(Val)
-                        Val = value.ToString
+                        Val = value.ToString(System.Globalization.CultureInfo.InvariantCulture)
                         Select Case iCompare
                             Case 1 ' =
                                 s = "[" & sCol & "]=" & Val
