@@ -383,13 +383,16 @@ Public Class FrmFormatLangForm
                     rd("Valid") = rdfind(0)("Valid")
                     rd("textOri") = rdfind(0)("Caption")
                     rd("tooltipOri") = rdfind(0)("Tooltip")
-                    ' The translated caption and tooltip are set only when a translation exists.
-                    ' Otherwise they are left as they are.
+                    ' The translated caption and tooltip are set when a translation exists.
+                    ' Otherwise they are cleared.
                     If Lang <> 1 Then
                         rdfind = tmp.Select("FormName='" & rd("formName").ToString.Replace("'", "''") & "' and CtrName='" & rd("Name").ToString.Replace("'", "''") & "'")
                         If rdfind.Length > 0 Then
                             rd("Text") = IsNull(rdfind(0)("Caption"), "")
                             rd("Tooltip") = IsNull(rdfind(0)("Tooltip"), "")
+                        Else
+                            rd("Text") = ""
+                            rd("Tooltip") = ""
                         End If
                     End If
                 Else
