@@ -118,6 +118,7 @@ Public Class FrmImportData
                     ShowMsgMultiLang("Dữ liệu đã bị xóa, chọn lại file nhập dữ liệu!", 1300)
                     Exit Sub
                 End If
+                Dim saved As System.Collections.Generic.List(Of DataRow) = New System.Collections.Generic.List(Of DataRow)
                 For Each row As DataRow In dt.Rows
                     ' A row marked Deleted throws when its fields are read, so it has to be
                     ' skipped before row(6) is touched.
@@ -131,7 +132,8 @@ Public Class FrmImportData
                             ModMain.ShowMsg(ModMain.clsLang.getLang(ModMain.m_Lang, 1304) & "(" & row(1) & ")", ModMain.m_MsgCaption)
                         End If
                         ' Earlier rows in this loop have already been passed to UPDATEDB, and
-                        ' nothing here undoes them.
+                        ' nothing here undoes them; they leave the grid, so a second Save skips them.
+                        RemoveRows(saved)
                         Exit Sub
                     End If
                     Dim b As BProduct = New BProduct
@@ -154,8 +156,10 @@ Public Class FrmImportData
                         Else
                             ModMain.ShowMsg(ModMain.clsLang.getLang(ModMain.m_Lang, 227) & "(" & row(0) & ")", ModMain.m_MsgCaption)
                         End If
+                        RemoveRows(saved)
                         Exit Sub
                     End If
+                    saved.Add(row)
                 Next
                 ModMain.ShowMsgInfoMultiLang("Đã nhập dữ liệu thành công!", 1302)
                 ' Clearing the grid means a second Save reports that there is no data, instead of
@@ -168,6 +172,11 @@ Public Class FrmImportData
         End Select
 
         
+    End Sub
+    Private Sub RemoveRows(ByVal rows As System.Collections.Generic.List(Of DataRow))
+        For Each r As DataRow In rows
+            r.Delete()
+        Next
     End Sub
     Private Function CheckOK() As Boolean
         Dim dt As DataTable = DirectCast(Grid.DataSource, DataTable)
