@@ -33,10 +33,11 @@ Public Class FrmImports
 
     ''' <summary>
     ''' Permissions and the list are refreshed every time the form regains focus after the first
-    ''' load. Any modal dialog opened from this form therefore triggers a reload when it closes.
+    ''' load. Any modal dialog opened from this form, except during a delete, therefore triggers a
+    ''' reload when it closes.
     ''' </summary>
     Private Sub FrmImports_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        If fPageload = True Then
+        If fPageload = True AndAlso Not fDel Then
             Security()
             LoadList()
         End If
@@ -230,8 +231,8 @@ Public Class FrmImports
             Next
             ' A Nothing table leaves the grid bound to the previous rows.
             Grid.DataSource = table
+            SetColorGrid()
         End If
-        SetColorGrid()
         ' fFinish must be cleared before each search, or FindItem returns at once with the old
         ' result.
         fFinish = False
@@ -491,6 +492,9 @@ Public Class FrmImports
                         Exit For
                     End If
 
+                    If Not CheckStoreDelete(s_ID) Then
+                        Exit For
+                    End If
                     If Not CheckDelete_Edit(s_ID, s_Import_ID, False) Then
                         Exit For
                     End If
@@ -551,7 +555,7 @@ Public Class FrmImports
                 End If
 
                 'Xác định mã ID cần Xóa
-                aRow = Grid.Rows(iIndexDeleteRow)
+                aRow = aRow.ParentCollection(iIndexDeleteRow)
                 Dim s_IDFromHQ As String = IsNull(aRow.Cells("s_IDFromHQ").Value, "")
                 Dim frm As New frmLydoHuy
                 Dim sReason As String = frm.showform
@@ -586,6 +590,8 @@ Public Class FrmImports
         Catch ex As Exception
             fDel = False
             MsgBox(ex.Message)
+        Finally
+            fDel = False
         End Try
     End Sub
 
