@@ -187,6 +187,7 @@ Public Class FrmInstall
             Dim stm As String = Frm.ShowDialog(False)
             If stm <> "" Then LoadList()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     ''' <summary>
@@ -290,6 +291,7 @@ Public Class FrmInstall
             End If
             Call LoadList()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub ViewReport()
@@ -316,6 +318,8 @@ Public Class FrmInstall
                         frm.ShowDialog(Me.dtFrom.Value, Me.dtTo.Value, fC)
                         ' When the dialog is cancelled, the list stays as it was.
                         If fC = False Then Exit Sub
+                        LoadList()
+                    Else
                         LoadList()
                     End If
             End Select
@@ -458,7 +462,7 @@ Public Class FrmInstall
 
         If Not f_SecXemgiamua Then
             e.Layout.Bands(0).Columns("m_Price").Hidden = True
-            e.Layout.Bands(1).Columns("m_Price").Hidden = True
+            If e.Layout.Bands.Count > 1 Then e.Layout.Bands(1).Columns("m_Price").Hidden = True
         End If
 
     End Sub
