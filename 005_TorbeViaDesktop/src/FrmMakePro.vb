@@ -52,8 +52,8 @@ Public Class FrmMakePro
     End Function
 
     ''' <summary>
-    ''' Loads the product by ID and saves through BProduct. The result is True only once CheckOK has
-    ''' passed in btnSave.
+    ''' Loads the product by ID and saves through BProduct. The result is True only once the update
+    ''' in btnSave has succeeded.
     ''' </summary>
     Public Function ShowForm(ByVal ProID As String) As Boolean
         _ProID = ProID
@@ -168,8 +168,7 @@ Public Class FrmMakePro
             rowT = GridMaterial.Selected.Rows(j)
             ' CheckChoose returns False when the material is already in the chosen list.
             If CheckChoose(rowT.Cells("S_ID").Value) = False Then
-                ' For a duplicate that is not the last selected row, No stops the whole add and
-                ' Yes skips only this row.
+                ' For a duplicate, No stops the whole add and Yes skips only this row.
                 If GridMaterial.Selected.Rows.Count - 1 > j Then
                     If ShowMsgMultiLangYesNo("Nguyên liệu: [" & rowT.Cells("s_Name").Value & "] đã được chọn! Tiếp tục hay dừng lại ? ", 1203) = Windows.Forms.DialogResult.No Then
                         Exit Sub
@@ -179,6 +178,7 @@ Public Class FrmMakePro
                     If ShowMsgMultiLangYesNo("Nguyên liệu: [" & rowT.Cells("s_Name").Value & "] đã được chọn! Tiếp tục hay dừng lại ? ", 1203) = Windows.Forms.DialogResult.No Then
                         Exit Sub
                     End If
+                    Continue For
                 End If
             End If
             nr = New MPR_MakeProduct
@@ -214,7 +214,7 @@ Public Class FrmMakePro
         If rowT.Index = -1 Then Exit Sub
 
         For j = 0 To GridChooseMaterial.Selected.Rows.Count - 1
-            rowT = GridChooseMaterial.Selected.Rows(j)
+            rowT = GridChooseMaterial.Selected.Rows(0)
             ' Delete(False) deletes without the grid's confirmation prompt; the row also leaves
             ' the Selected collection, and the loop ends once that is empty.
             rowT.Delete(False)
@@ -502,10 +502,10 @@ Public Class FrmMakePro
             If clsp.UpdateMakeProduct(mInfo) Then
                 UpdateEvent(m_UIDLogin, "Cập nhật cấu tạo thành phẩm cho hàng hóa có mã '" & mInfo.s_Product_ID & "'", 11, "", "")
                 ShowMsgInfo(m_MsgSaveSuccess, m_MsgCaption)
+                fSAVE = True
                 Me.Close()
             End If
         End If
-        fSAVE = True
         Me.Close()
     End Sub
 
