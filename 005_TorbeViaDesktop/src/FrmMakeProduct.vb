@@ -25,7 +25,8 @@ Public Class FrmMakeProduct
     Sub New(ByVal sProductID As String, ByVal slmau As Double)
         MyBase.New()
         InitializeComponent()
-
+        s_ID = sProductID
+        fslmau = slmau
     End Sub
     Private Sub clsp__errorRaise(ByVal message As String) Handles clsp._errorRaise
         MsgBox(message, MsgBoxStyle.Critical)
@@ -47,10 +48,12 @@ Public Class FrmMakeProduct
         Return ArrM
     End Function
     ''' <summary>
-    ''' Runs on every activation, including return from the find and grid-format dialogs. It binds a
-    ''' freshly loaded table whose ticks and quantities come from ArrM, which changes only on save.
+    ''' Runs on every activation, including return from the find and grid-format dialogs. Once the grid
+    ''' holds a table it is kept; otherwise it binds a freshly loaded table whose ticks and quantities
+    ''' come from ArrM, which changes only on save.
     ''' </summary>
     Private Sub FrmMakeProduct_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        If Grid.DataSource IsNot Nothing Then Exit Sub
         Dim dt As DataTable = clsp.getListIsMaterial
         Dim row() As DataRow
         If ArrM IsNot Nothing Then
@@ -75,6 +78,7 @@ Public Class FrmMakeProduct
         If e.KeyCode = Keys.F3 Then
             Dim f As New FrmFind(Grid, m_Lang)
             f.ShowDialog()
+            f.Dispose()
         End If
         If e.Control = True Then
             If e.KeyCode = Keys.L Then
@@ -184,7 +188,7 @@ Public Class FrmMakeProduct
 
     Private Sub Grid_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles Grid.InitializeLayout
         ' Column setup and the saved layout are applied only on the first InitializeLayout,
-        ' although Activated rebinds repeatedly.
+        ' although the grid may be bound more than once.
         If fGrid Then Exit Sub
         fGrid = True
         Me.Grid.DisplayLayout.Override.RowAlternateAppearance.BackColor = m_sysColor
