@@ -1,9 +1,13 @@
 Public Class frmMyDesk
     Private WithEvents b As New BLL.BPublic
     Public im_Back As Byte() = Nothing
+    Private ms_Back As System.IO.MemoryStream = Nothing
 
     Private Sub frmMyDesk_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        Dim oldImage As Image = TryCast(pic.Image, Image)
         If pic.Image IsNot Nothing Then pic.Image = Nothing
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        If ms_Back IsNot Nothing Then ms_Back.Dispose() : ms_Back = Nothing
         If im_Back IsNot Nothing Then
             ' Decoding runs on every activation, so a new im_Back shows the next time the window
             ' is activated.
@@ -18,6 +22,7 @@ Public Class frmMyDesk
         ' The stream is left open because Image.FromStream needs it for as long as the image is
         ' used.
         Dim s As New System.IO.MemoryStream(ArrByte)
+        ms_Back = s
         Return System.Drawing.Image.FromStream(s)
     End Function
 
