@@ -139,8 +139,8 @@ Public Class FrmNewBank
         Dim fItem As MFuncRight = ModMain.getPermitFunc(m_UIDLogin, 23)
         f_SecA = fItem.A
         f_SecE = fItem.U
-        ' Saving is blocked only when both flags from function 23 are false.
-        If f_SecA = False And f_SecE = False Then
+        ' Saving is blocked when the flag from function 23 for the current mode (add or update) is false.
+        If (Me.txtSID.Text = "" And f_SecA = False) Or (Me.txtSID.Text <> "" And f_SecE = False) Then
             Me.btnSave.Enabled = False
             Me.btnSaveClose.Enabled = False
         End If
@@ -251,7 +251,7 @@ Public Class FrmNewBank
         End If
         ' The current SID is passed so the record being edited is not counted as a duplicate of
         ' itself.
-        If b.checkSave(Me.txtBank_ID.Text, Me.txtSID.Text) = False Then
+        If b.checkSave(Me.txtBank_ID.Text.Trim(), Me.txtSID.Text) = False Then
             ShowMsgMultiLang("Mã tài khoản đã tồn tại !", 157)
             Me.txtBank_ID.Focus()
             Return False
@@ -325,7 +325,7 @@ Public Class FrmNewBank
             If m_Lang = 1 Then
                 strAction = "Hiệu chỉnh tài khoản có mã '" & info.s_Bank_ID & "'"
             Else
-                strAction = clsLang.getLang(m_Lang, 16) & " '" & info.s_Bank_ID & "'"
+                strAction = clsLang.getLangEvent(ModMain.m_Lang, 16) & " '" & info.s_Bank_ID & "'"
             End If
         End If
         If b.UPDATEDB(info) Then
