@@ -150,7 +150,7 @@ Public Class FrmNewCheckStore
         f_SecA = fper.A
         f_SecE = fper.U
         ' Save is disabled only when neither add nor update is permitted.
-        If f_SecA = False And f_SecE = False Then Me.btnSave.Enabled = False
+        If f_SecA = False And f_SecE = False Then Me.btnSave.Enabled = False : Me.btnSaveClose.Enabled = False
         Me.T_Export.Visible = QuyenExportExcel
     End Sub
     Private Sub LoadLang()
@@ -210,12 +210,12 @@ Public Class FrmNewCheckStore
         ' Restores the last store used. If none is saved, or it is not in this user's list, the
         ' first store is selected.
         If My.Settings.ChooseviewStoreCheck Is Nothing Then
-            If Me.cmbStore.Rows.Count > 0 Then Me.cmbStore.Rows(0).Selected = True
+            If Me.cmbStore.Rows.Count > 0 Then Me.cmbStore.Value = Me.cmbStore.Rows(0).Cells("s_ID").Value
         Else
             Dim dt As DataTable = Me.cmbStore.DataSource
             Dim dr() As DataRow = dt.Select("s_ID='" & My.Settings.ChooseviewStoreCheck.ToString().Replace("'", "''") & "'")
             If dr.Length = 0 Then
-                If Me.cmbStore.Rows.Count > 0 Then Me.cmbStore.Rows(0).Selected = True
+                If Me.cmbStore.Rows.Count > 0 Then Me.cmbStore.Value = Me.cmbStore.Rows(0).Cells("s_ID").Value
             Else
                 Me.cmbStore.Value = My.Settings.ChooseviewStoreCheck
             End If
@@ -254,7 +254,8 @@ Public Class FrmNewCheckStore
             Next
             If i = -1 Or j = -1 Then
                 ShowMsgMultiLang("Trong file Excel phải tồn tại 2 cột 'Mã hàng' và 'Hàng tồn thực tế' !", 1284)
-                frm.Close()
+                If Not frm Is Nothing Then frm.Close() : frm = Nothing
+                If Not thread Is Nothing Then thread.Abort() : thread = Nothing
             Else
                 Dim d As Int32 = 0
                 For Each dr As DataRow In tbImport.Rows
