@@ -207,9 +207,13 @@ Partial Public Class FrmNewContact
             ' which filters the districts.
             If cboProvince.Rows.Count > 1 Then cboProvince.Value = cboProvince.Rows(1).Cells("s_ID").Value Else cboProvince.Value = ""
             Dim strListProvince As String = getlistProvince()
-            ' This runs after the province change above, so this wider filter is the one that
-            ' remains. getlistProvince must return a parenthesised list for the IN operator.
-            dtDistrict.DefaultView.RowFilter = "s_ID='-1' or s_Province_ID in " & strListProvince
+            ' This runs after the province change above. The wider filter applies only when no real
+            ' province is selected. getlistProvince must return a parenthesised list for the IN operator.
+            If cboProvince.Value = "" Or cboProvince.Value = "-1" Then
+                dtDistrict.DefaultView.RowFilter = "s_ID='-1' or s_Province_ID in " & strListProvince
+            Else
+                dtDistrict.DefaultView.RowFilter = "s_ID='-1' or s_Province_ID='" & (cboProvince.Value.ToString.Replace("'", "''")) & "'"
+            End If
         End If
     End Sub
 
