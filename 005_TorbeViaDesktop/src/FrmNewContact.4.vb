@@ -20,25 +20,25 @@ Partial Public Class FrmNewContact
     End Sub
 
     Private Sub txtPhone1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPhone1.KeyDown
-        ' Enter is turned into a Tab here, and KeyPress on this field also moves focus on the same
-        ' key, so where focus lands depends on both handlers.
-        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+        ' Enter is left to KeyPress on this field, which moves focus to the next field on the same
+        ' key, so focus moves only once.
+        If e.KeyCode = Keys.Enter Then Return
     End Sub
 
     Private Sub txtPhone2_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPhone2.KeyDown
-        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+        If e.KeyCode = Keys.Enter Then Return
     End Sub
 
     Private Sub txtFax_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtFax.KeyDown
-        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+        If e.KeyCode = Keys.Enter Then Return
     End Sub
 
     Private Sub txtEmail_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtEmail.KeyDown
-        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+        If e.KeyCode = Keys.Enter Then Return
     End Sub
 
     Private Sub txtAddress_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAddress.KeyDown
-        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+        If e.KeyCode = Keys.Enter Then Return
     End Sub
 
     ''' <summary>
