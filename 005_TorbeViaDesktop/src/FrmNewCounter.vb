@@ -99,7 +99,7 @@ Public Class FrmNewCounter
         Me.Text = Formtitle
         Me.Icon = My.Resources.Resources.TorbeVia_logo
 
-        LoadCombo()
+        If Not blnEdit Then LoadCombo()
         If keySelect = "" Then
             If showDAL Then
                 Me.btnSaveClose.Visible = False
