@@ -347,9 +347,9 @@ Public Class FrmNewDiscountSup
             Case "btnsaveandexit"
                 If SAVE() = True Then ShowMsgInfoMultiLang("Đã lưu dữ liệu!", 10) : Me.Close()
             Case "btnsave"
-                ' txtIDSort stays "0" for a new entry, so the form clears for another one. A
+                ' txtSID stays empty for a new entry, so the form clears for another one. A
                 ' loaded period closes instead.
-                If SAVE() = True Then ShowMsgInfoMultiLang("Đã lưu dữ liệu!", 10) : If txtIDSort.Text = "0" Then ClearInfo() Else Me.Close()
+                If SAVE() = True Then ShowMsgInfoMultiLang("Đã lưu dữ liệu!", 10) : If txtSID.Text = "" Then ClearInfo() Else Me.Close()
             Case "btnexit" : Me.Close()
         End Select
     End Sub
