@@ -261,7 +261,7 @@ Partial Public Class FrmNewImports
                 sKeyCell = grid.ActiveCell.Column.Key
                 If grid.ActiveCell.CanEnterEditMode Then
                     grid.PerformAction(UltraGridAction.EnterEditMode)
-                    oRow.Cells(sKeyCell).IsInEditMode = True
+                    grid.ActiveCell.Row.Cells(sKeyCell).IsInEditMode = True
                 End If
 
             ElseIf e.KeyCode <> Keys.Escape AndAlso e.KeyCode <> Keys.Tab AndAlso
