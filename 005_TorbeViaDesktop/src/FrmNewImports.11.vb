@@ -207,7 +207,7 @@ Partial Public Class FrmNewImports
         e.Layout.Bands(0).Columns("m_Total").Header.VisiblePosition = index
         e.Layout.Bands(0).Columns("m_Total").Header.Caption = "Tiền chi"
         e.Layout.Bands(0).Columns("m_Total").Header.Appearance.TextHAlign = HAlign.Center
-        e.Layout.Bands(0).Columns("m_Total").Layout.Appearance.TextHAlign = Infragistics.Win.HAlign.Right
+        e.Layout.Bands(0).Columns("m_Total").CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
         e.Layout.Bands(0).Columns("m_Total").Width = 100
         e.Layout.Bands(0).Columns("m_Total").TabStop = False
         e.Layout.Bands(0).Columns("m_Total").CellClickAction = CellClickAction.RowSelect
