@@ -46,6 +46,7 @@ Partial Public Class FrmNewImports
                 ' lines. Qty is in base units (for example 3 boxes with f_Convert 12 gives 36),
                 ' while Total uses the entered quantity times the price.
                 For Each rw_grid As DataRow In ct_grid.Rows
+                    If rw_grid.RowState = DataRowState.Deleted Then Continue For
                     ' Single quotes are doubled so a product ID containing a quote stays a valid
                     ' Select filter.
                     rowct = ct_dt.Select("Product_ID='" & rw_grid("s_Product_ID").ToString.Replace("'", "''") & "'")
@@ -86,8 +87,10 @@ Partial Public Class FrmNewImports
                                 If _rGv.RowState = DataRowState.Deleted Then
                                     Continue For
                                 End If
-                                _rGv("m_Discount") = gdt.Rows(0)("Money")
-                                _rGv("f_Discount") = gdt.Rows(0)("Per")
+                                If _rGv("s_Product_ID") = rw("Product_ID") Then
+                                    _rGv("m_Discount") = 0
+                                    _rGv("f_Discount") = 0
+                                End If
                             Next
                         End If
                     End If
@@ -316,7 +319,7 @@ Partial Public Class FrmNewImports
                 End If
             End If
         Catch ex As Exception
-
+            ShowMsg(ex.Message, "Thông báo")
         End Try
     End Sub
     Private Sub bntIncome_Click(sender As Object, e As System.EventArgs) Handles bntIncome.Click
