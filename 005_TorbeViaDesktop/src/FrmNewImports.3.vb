@@ -215,7 +215,7 @@ Partial Public Class FrmNewImports
                 data = bO.getInfoDetailPayment("")
                 Me.GridDetailPayment.DataSource = data
                 Me.GridService.DataSource = New List(Of MPR_ImportDetail)
-                Select Case My.Settings.ChoosePaymentImport
+                Select Case If(f_SecGiamua, My.Settings.ChoosePaymentImport, 0)
                     Case 0
                         RDept.Checked = True
                     Case 1
