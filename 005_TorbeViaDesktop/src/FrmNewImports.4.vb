@@ -178,7 +178,7 @@ Partial Public Class FrmNewImports
         Dim t_Quantity As Double = 0
         If grid.Rows.Count > 0 Then
             For i As Integer = 0 To grid.Rows.Count - 1
-                t_Quantity += grid.Rows(i).Cells("f_Quantity").Value
+                t_Quantity += IsNull(grid.Rows(i).Cells("f_Quantity").Value, 0)
             Next
         End If
 
@@ -410,7 +410,7 @@ Partial Public Class FrmNewImports
                     Else 'neu la lan dau
                         If cboGroup.Rows.Count > 1 Then
                             cboGroup.Rows(1).Selected = True
-                        Else
+                        ElseIf cboGroup.Rows.Count > 0 Then
                             cboGroup.Rows(0).Selected = True
                         End If
                     End If
