@@ -274,12 +274,12 @@ Partial Public Class FrmNewImports
             End If
 
         End If
-        If (Me.RPreCash.Checked) And CDbl(Me.txtMoney.Text) < 0 Then
+        If (Me.RPreCash.Checked) AndAlso CDbl(Me.txtMoney.Text) < 0 Then
             ShowMsgMultiLang("Giá trị không hợp lệ!", 112)
             Me.txtMoney.Focus()
             Return False
         End If
-        If (Me.RFromDeposit.Checked) And CDbl(Me.txtMoney.Text) < 0 Then
+        If (Me.RFromDeposit.Checked) AndAlso CDbl(Me.txtMoney.Text) < 0 Then
             ShowMsgMultiLang("Giá trị không hợp lệ!", 112)
             Me.txtMoney.Focus()
             Return False
