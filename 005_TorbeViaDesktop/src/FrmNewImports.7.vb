@@ -48,16 +48,16 @@ Partial Public Class FrmNewImports
                     End If
                 End If
             Next
-            strNotDel = strNotDel.Substring(0, Len(strNotDel) - 1)
+            If strNotDel <> "" Then strNotDel = strNotDel.Substring(0, Len(strNotDel) - 1)
             ' Saved lines whose i_IDSort is not in the current grid are taken as deleted from the
             ' receipt.
-            da = dto.Select("i_IDSort not in (" & strNotDel & ")")
+            da = If(strNotDel = "", dto.Select(), dto.Select("i_IDSort not in (" & strNotDel & ")"))
             Dim i As Integer
             Dim dr As DataRow
             Dim udr() As DataRow
             If da.Length > 0 Then
                 For i = 0 To da.Length - 1
-                    udr = dtValue.Select("s_Product_ID='" & da(i)("s_Product_ID") & "'")
+                    udr = dtValue.Select("s_Product_ID='" & da(i)("s_Product_ID").ToString().Replace("'", "''") & "' and s_Store_ID='" & da(i)("s_Store_ID").ToString().Replace("'", "''") & "'")
                     If udr.Length = 0 Then
                         dr = dtValue.NewRow()
                         dr("s_Product_ID") = da(i)("s_Product_ID")
