@@ -27,7 +27,6 @@ Partial Public Class FrmNewImports
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
         'LOG
 
-        If txtSID.Text = "" Then UpdateEvent(m_UIDLogin, "Thêm mới phiếu nhập hàng '" + mi.s_Import_ID + "'", TypeEvents.Import, "", "")
         ' Editing an existing receipt needs a reason. An empty reason, as from cancelling the
         ' dialog, aborts the whole save.
         If txtSID.Text <> "" Then
@@ -37,11 +36,13 @@ Partial Public Class FrmNewImports
 
             strEvent = "Hiệu chỉnh nhập hàng số '" & mi.s_Import_ID & "'(" & str & ")"
             Dim sB As String = ""
-            ' The detailed history is written only when UpdateEvent reports success.
+            ' The detailed history copies the stored receipt before UPDATEDB overwrites it, and is
+            ' written only when UpdateEvent reports success.
             If UpdateEvent(m_UIDLogin, strEvent, TypeEvents.Import, sB, "NH") = True Then bEvent.WriteHisImport(txtSID.Text, sB) 'log chi tiết
         End If
-        'end LOG
         If b.UPDATEDB(mi) = True Then
+            If txtSID.Text = "" Then UpdateEvent(m_UIDLogin, "Thêm mới phiếu nhập hàng '" + mi.s_Import_ID + "'", TypeEvents.Import, "", "")
+            'end LOG
             ''''''''update Download List''''''''
             If s_NumberDownload <> "" Then
                 ' Clearing the number after marking it keeps a second save from marking the same
@@ -176,6 +177,8 @@ Partial Public Class FrmNewImports
                             Else
                                 UpdateEvent(m_UIDLogin, clsLang.getLang(m_Lang, MsgText.txtPayment) & "(" & mi.s_Import_ID & ")", TypeEvents.Import, "", "")
                             End If
+                        Else
+                            ShowMsgMultiLang("Không thực hiện chi tiền mặt được!", MsgText.txtError1)
                         End If
                     ElseIf RToDeposit.Checked = True Then
                         'Dat Coc
