@@ -146,6 +146,9 @@ Partial Public Class FrmNewIncome
             ' btnsaveprint still goes on to clear and close the form.
             myReport.PrintToPrinter(1, False, 0, 0)
         Catch ex As Exception
+        Finally
+            myReport.Close()
+            myReport.Dispose()
         End Try
     End Sub
     Private Sub XemChiTietToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles XemChiTietToolStripMenuItem.Click
@@ -168,6 +171,7 @@ Partial Public Class FrmNewIncome
             f.tbManager.Tools("btnSaveandPrint").SharedProps.Visible = False
             f.tbManager.Tools("btnSaveandPrint").SharedProps.Enabled = False
             f.ShowDialog(True)
+            f.Dispose()
         End If
     End Sub
 
