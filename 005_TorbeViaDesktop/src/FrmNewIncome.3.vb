@@ -472,7 +472,7 @@ Partial Public Class FrmNewIncome
         '---------Tổng Nợ------------------
         tb = ModMain.GetDebt(ObjectID)
         ' The first row is read as the payable amount and the second as the receivable amount.
-        If tb IsNot Nothing And tb.Rows.Count > 0 Then
+        If tb IsNot Nothing AndAlso tb.Rows.Count > 0 Then
             _Phaitra = ModMain.IsNull(tb.Rows(0)(0), 0)
             _Phaithu = ModMain.IsNull(tb.Rows(1)(0), 0)
         End If
@@ -480,8 +480,8 @@ Partial Public Class FrmNewIncome
         If mOld IsNot Nothing AndAlso ObjectID = mOld.s_Object_ID Then
             ' When the same object is being edited, this receipt's own effect is added back so the
             ' balance excludes it. For example, a debt of 5,000,000, a saved total of 1,000,000, a
-            ' discount of 100,000 and a prepay of 0 gives 5,900,000.
-            _Phaithu = _Phaithu + mOld.m_Total - mOld.m_Discount - mOld.m_PrepayNext
+            ' discount of 100,000 and a prepay of 0 gives 6,100,000.
+            _Phaithu = _Phaithu + mOld.m_Total + mOld.m_Discount - mOld.m_PrepayNext
         End If
 
         'Cong tien Dat coc vao
