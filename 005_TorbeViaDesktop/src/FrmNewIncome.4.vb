@@ -14,7 +14,7 @@ Partial Public Class FrmNewIncome
         Dim tbl As DataTable = GetDebt(id)
         Dim m_KyQuy As Double = bout.getTienGoiDau("", id)
 
-        If (Not tbl Is Nothing) And tbl.Rows.Count > 0 Then
+        If (Not tbl Is Nothing) AndAlso tbl.Rows.Count > 0 Then
             ' Row 0 holds the payable and row 1 the receivable.
             d_NO_CompanyTrans = CDec(IsNull(tbl.Rows(0).Item(0), 0))
             d_NO_Customer = CDec(IsNull(tbl.Rows(1).Item(0), 0))
@@ -62,9 +62,12 @@ Partial Public Class FrmNewIncome
                     End If
                 End If
             Next
-            ' When no row qualifies, txtDiscount keeps its previous text and no reallocation runs.
+            ' When no row qualifies, txtDiscount is reset to zero and the amount is reallocated.
             If total > 0 Then
                 txtDiscount.Text = Format(total, FormatTotal)
+                HoachToanTudong()
+            Else
+                txtDiscount.Text = Format(0, FormatTotal)
                 HoachToanTudong()
             End If
         End If
