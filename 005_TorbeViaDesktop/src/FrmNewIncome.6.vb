@@ -443,7 +443,7 @@ Partial Public Class FrmNewIncome
         Me.cboBank.DisplayLayout.Bands(0).Columns("curName").PerformAutoResize(4)
     End Sub
     Private Sub cboBank_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboBank.KeyDown
-        If cboPaymentReason.SelectedIndex = 0 Then
+        If e.KeyCode = Keys.Enter AndAlso cboPaymentReason.SelectedIndex = 0 Then
             cboObject.Focus()
         End If
     End Sub
