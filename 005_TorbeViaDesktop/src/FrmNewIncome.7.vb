@@ -9,7 +9,6 @@ Partial Public Class FrmNewIncome
     Inherits System.Windows.Forms.Form
 
     Private Sub cboMethodParent_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboMethodParent.ValueChanged
-        If cboMethodParent.Value Is Nothing Then Return
         If cboMethodParent.Value Is Nothing Then
             Me.lnkEmp.Visible = False
             Me.cboEmp.Value = Nothing : Me.cboEmp.Visible = False
