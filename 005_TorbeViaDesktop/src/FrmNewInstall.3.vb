@@ -290,7 +290,7 @@ Partial Public Class FrmNewInstall
                 End If
                 If m.s_Employee_ID <> ml.s_Employee_ID Then
                     Dim dtTmp As DataTable = cboEmployee.DataSource
-                    Dim r() As DataRow = dtTmp.Select("s_ID='" & m.s_Employee_ID.Replace("'", "''") & "'")
+                    Dim r() As DataRow = dtTmp.Select("s_ID='" & ml.s_Employee_ID.Replace("'", "''") & "'")
                     If r.Length > 0 Then
                         strEvent &= "Và thay đổi nhân viên phụ trách (" & r(0)("s_Name").ToString & ")=>(" & cboEmployee.Text.ToString & ")."
                     End If
