@@ -11,6 +11,7 @@ Partial Public Class FrmNewInstall
 #Region "Customer"
     Private Sub btnAdd_Click(sender As Object, e As EventArgs) Handles btnAdd.Click
         If cboEndPro.Value Is Nothing Then Exit Sub
+        If Not IsNumeric(txtQty.Text) Then Exit Sub
         Dim ds As DataSet = Grid.DataSource
         ' Product IDs are passed into a DataTable filter, so single quotes are doubled to keep the
         ' filter expression valid.
@@ -56,14 +57,16 @@ Partial Public Class FrmNewInstall
                     ' Material quantity is the template quantity scaled to the assembled count.
                     ' For example, a template with f_TemplNum 2 uses 4 of a material, so
                     ' assembling 5 needs 4 * 5 / 2 = 10.
-                    r2("Qty") = CDbl(dr3("f_Qty")) * CDbl(txtQty.Text) / CDbl(dr3("f_TemplNum"))
+                    Dim TemplNum As Double = CDbl(dr3("f_TemplNum"))
+                    If TemplNum = 0 Then TemplNum = 1
+                    r2("Qty") = CDbl(dr3("f_Qty")) * CDbl(txtQty.Text) / TemplNum
                     r2("InitQty") = CDbl(dr3("InitQty"))
                     r2("Exchange") = 1
                     r2("m_Price") = dr3("m_UnitPurchase")
                     PriceADD += r2("Qty") * r2("m_Price")
 
                     r2("s_Store_ID") = cboStoreMaterial.Value
-                    r2("StoreName") = cboStoreMaterial.ActiveRow.Cells("s_Name").Value
+                    If Not cboStoreMaterial.ActiveRow Is Nothing Then r2("StoreName") = cboStoreMaterial.ActiveRow.Cells("s_Name").Value
                     r2("Note") = ""
                     r2("IDSort") = b.getIDSort(False)
                     ds.Tables(1).Rows.Add(r2)
@@ -77,15 +80,15 @@ Partial Public Class FrmNewInstall
 
         If KeyID <> "" Then
             For Each r1 As UltraGridRow In Grid.Rows
-                ' Rows with a material band are expanded and the loop goes on. It stops early only
-                ' on a matching row that has no material band.
+                ' Rows with a material band are expanded and the loop goes on, activating only the
+                ' matching row. It stops early only on a matching row that has no material band.
                 If r1.ChildBands Is Nothing Then
                     If r1.Cells("s_ID").Value = KeyID Then
                         r1.Activated = True : Exit For
                     End If
                 Else
                     r1.ExpandAll()
-                    r1.Activated = True
+                    If r1.Cells("s_ID").Value = KeyID Then r1.Activated = True
                 End If
             Next
         End If
@@ -140,7 +143,7 @@ Partial Public Class FrmNewInstall
                 r2("Exchange") = 1
                 r2("m_Price") = r0("m_UnitPurchase")
                 r2("s_Store_ID") = cboStoreMaterial.Value
-                r2("StoreName") = cboStoreMaterial.ActiveRow.Cells("s_Name").Value
+                If Not cboStoreMaterial.ActiveRow Is Nothing Then r2("StoreName") = cboStoreMaterial.ActiveRow.Cells("s_Name").Value
                 r2("Note") = ""
                 r2("IDSort") = b.getIDSort(False)
                 dt.Rows.Add(r2)
