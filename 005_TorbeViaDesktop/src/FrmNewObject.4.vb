@@ -202,7 +202,7 @@ Partial Public Class FrmNewObject
     Private Function getArrByte(ByVal IM As Image) As Byte()
         Dim memStream As New System.IO.MemoryStream
         IM.Save(memStream, IM.RawFormat)
-        Dim Buffer() As Byte = memStream.GetBuffer
+        Dim Buffer() As Byte = memStream.ToArray
         memStream.Close()
         Return Buffer
     End Function
@@ -218,7 +218,7 @@ Partial Public Class FrmNewObject
         Dim FileName As String = OpenFileName.FileName
         If FileName = "" Then Exit Sub
         If (System.IO.File.Exists(FileName) = False) Then Exit Sub
-        Dim FStream As New System.IO.FileStream(FileName, System.IO.FileMode.Open)
+        Dim FStream As New System.IO.FileStream(FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
         Dim Buffer(FStream.Length) As Byte
         FStream.Read(Buffer, 0, FStream.Length)
         FStream.Close()
@@ -237,7 +237,7 @@ Partial Public Class FrmNewObject
         Dim FileName As String = OpenFileName.FileName
         If FileName = "" Then Exit Sub
         If (System.IO.File.Exists(FileName) = False) Then Exit Sub
-        Dim FStream As New System.IO.FileStream(FileName, System.IO.FileMode.Open)
+        Dim FStream As New System.IO.FileStream(FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
         Dim Buffer(FStream.Length) As Byte
         FStream.Read(Buffer, 0, FStream.Length)
         FStream.Close()
