@@ -45,7 +45,8 @@ Partial Public Class FrmNewObject
             Right = getPermitFunc(m_UIDLogin, 32)
             If Not Right.R Then ShowMsgMultiLang("Người dùng không được cấp quyền chạy chức năng này !", 43) : Exit Sub
             Dim f = New FrmNewIncome()
-            f.ShowForm(CStr(k.Cells("s_ID").Value), "", "")
+            f.tbManager.Tools("btnSaveClose").SharedProps.Visible = False : f.tbManager.Tools("btnSave").SharedProps.Enabled = False : f.tbManager.Tools("btnEdit").SharedProps.Visible = True
+            m_Value = f.ShowForm(CStr(k.Cells("s_ID").Value), "", "")
         ElseIf k.Cells("iType").Value = 3 Then
             Right = getPermitFunc(m_UIDLogin, 38)
             If Not Right.R Then ShowMsgMultiLang("Người dùng không được cấp quyền chạy chức năng này !", 43) : Exit Sub
@@ -134,7 +135,7 @@ Partial Public Class FrmNewObject
 
     Private Sub chCustomer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles chCustomer.KeyDown
         If e.KeyCode = Keys.Space Then
-            If chValid.Checked = False Then chValid.Checked = True Else chValid.Checked = False
+            If chCustomer.Checked = False Then chCustomer.Checked = True Else chCustomer.Checked = False
             txtCurIncome.Focus()
         End If
     End Sub
@@ -154,7 +155,7 @@ Partial Public Class FrmNewObject
 
     Private Sub chSupplier_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles chSupplier.KeyDown
         If e.KeyCode = Keys.Space Then
-            If chValid.Checked = False Then chValid.Checked = True Else chValid.Checked = False
+            If chSupplier.Checked = False Then chSupplier.Checked = True Else chSupplier.Checked = False
             txtCurOutcome.Focus()
         End If
     End Sub
