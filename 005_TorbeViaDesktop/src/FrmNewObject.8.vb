@@ -130,7 +130,7 @@ Partial Public Class FrmNewObject
             Dim i As Integer
             cboDay.Items.Clear()
             imonth = cboMonth.Text
-            DayofMonth = DateTime.DaysInMonth(strMonth, imonth)
+            DayofMonth = DateTime.DaysInMonth(2000, imonth)
             For i = 1 To DayofMonth
                 cboDay.Items.Add(i.ToString)
             Next
@@ -184,10 +184,11 @@ Partial Public Class FrmNewObject
             Exit Sub
         End If
         Try
-            Dim Email As New Process
-            ' The same address is used as recipient, cc and bcc. The subject and body are fixed.
-            Email.StartInfo.FileName = "mailto:" & txtEmail.Text & "?subject=Hello&cc=" + txtEmail.Text + " &bcc=" + txtEmail.Text + "&body=welcome"
-            Email.Start()
+            Using Email As New Process
+                ' The same address is used as recipient, cc and bcc. The subject and body are fixed.
+                Email.StartInfo.FileName = "mailto:" & txtEmail.Text & "?subject=Hello&cc=" + txtEmail.Text + "&bcc=" + txtEmail.Text + "&body=welcome"
+                Email.Start()
+            End Using
         Catch ex As Exception
             ShowMsgMultiLang("Email này không tồn tại", 265)
             txtEmail.Focus()
@@ -312,8 +313,9 @@ Partial Public Class FrmNewObject
     Private Sub GridAddress_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridAddress.KeyDown
         ' Ctrl+Z opens the column format dialog for this grid.
         If e.Control = True AndAlso e.KeyCode = Keys.Z Then
-            Dim frmFm As New FrmFormatUltraGrid(Me.Name, sender, 1)
-            frmFm.ShowDialog()
+            Using frmFm As New FrmFormatUltraGrid(Me.Name, sender, 1)
+                frmFm.ShowDialog()
+            End Using
         End If
     End Sub
 
