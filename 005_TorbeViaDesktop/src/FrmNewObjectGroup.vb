@@ -240,7 +240,7 @@ Public Class FrmNewObjectGroup
             Return False
         End If
         'nếu trùng mã
-        If b.CheckDulicate(Me.txtGroup_ID.Text, Me.txtSID.Text) = True Then
+        If b.CheckDulicate(Me.txtGroup_ID.Text.Trim, Me.txtSID.Text) = True Then
             ShowMsgMultiLang("Mã nhóm đối tượng bị trùng!", 183)
             Me.txtGroup_ID.Focus()
             Return False
@@ -276,6 +276,11 @@ Public Class FrmNewObjectGroup
     End Function
 
     Function Save() As Boolean
+        If Me.txtSID.Text = "" And f_SecA = False Then
+            ModMain.ShowMsgMultiLang("Người dùng không được cấp quyền thêm mới!", 8)
+            Return False
+        End If
+        If Me.txtSID.Text <> "" And f_SecE = False Then Return False
         If CheckOK() = False Then Exit Function
         Dim obj = setInfo()
         Dim strNote As String = ""
