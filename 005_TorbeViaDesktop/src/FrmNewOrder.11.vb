@@ -208,7 +208,7 @@ Partial Public Class FrmNewOrder
         'Bây giờ kiểm tra dữ liệu trên Grid nếu đã nhập trước đó
         If GridService.Rows.Count > 0 Then
             ' Rows already in the grid are merged into the same product and store totals, using
-            ' their stored f_Quantity.
+            ' their stored f_Quantity converted by f_Convert.
             Dim iList As IList(Of MPR_OrderDetail) = GridService.DataSource
             idx = 0
             Do While idx < iList.Count
@@ -220,10 +220,10 @@ Partial Public Class FrmNewOrder
                     Dr("s_Product_IDchar") = obj.Product_IDchar
                     Dr("s_Name") = obj.Product_Name
                     Dr("Store_ID") = obj.s_Store_ID
-                    Dr("f_Quantity") = obj.f_Quantity
+                    Dr("f_Quantity") = obj.f_Quantity * obj.f_Convert
                     dtIn.Rows.Add(Dr)
                 Else
-                    Drs(0)("f_Quantity") += obj.f_Quantity
+                    Drs(0)("f_Quantity") += obj.f_Quantity * obj.f_Convert
                 End If
                 idx = idx + 1
             Loop
