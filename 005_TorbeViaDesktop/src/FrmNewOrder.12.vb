@@ -33,7 +33,10 @@ Partial Public Class FrmNewOrder
                 ' DataTable filter string. Only the first matching row is used, both here and in
                 ' tb.
                 drs = tbOld.Select("s_Product_ID='" & dr("s_Product_ID").ToString().Replace("'", "''") & "'")
-                ' A product that is not yet on the saved slip gets no order check in this branch.
+                ' A product that is not yet on the saved slip is checked with a saved quantity of 0.
+                If drs.Length = 0 Then
+                    drs = New DataRow() {tbOld.NewRow()}
+                End If
                 If drs.Length > 0 Then
                     If _PurchaseID <> "" Then
                         If tb IsNot Nothing Then
@@ -207,10 +210,8 @@ Partial Public Class FrmNewOrder
         If i_Check Then
             For Each dr As DataRow In tbNew.Rows
                 Dim mPro As MProduct = clsPro.getInfo(dr("s_Product_ID"), False)
-                ' An unknown product stops the save without showing any message.
-                If mPro.s_ID = "" Then
-                    Return False
-                ElseIf mPro.s_ID <> "" Then
+                ' An unknown product stops the save with a not-found message.
+                If mPro.s_ID <> "" Then
                     ' Service items have no stock, so they are not counted.
                     If mPro.b_IsService = True Then
                         'Không check hàng Service
