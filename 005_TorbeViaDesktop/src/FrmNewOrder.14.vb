@@ -223,13 +223,13 @@ Partial Public Class FrmNewOrder
                 item.CashPay = txtThanhtoan.Text
             End If
             If Not cboCurrTM.SelectedValue Is Nothing Then item.CurrPayment = CType(cboCurrTM.SelectedValue, String)
-            If Not cboCurrCK.SelectedValue Is Nothing Then item.CurrTransfer = CType(cboCurrCK.SelectedValue, String)
         End If
         If chChuyenkhoan.Checked Then
             If IsNumeric(txtchuyenkhoan.Text) AndAlso CType(txtchuyenkhoan.Text, Double) > 0 Then
                 item.Transfer = txtchuyenkhoan.Text
             End If
             If Not cbotaikhoan.SelectedValue Is Nothing Then item.Bank_ID = CType(cbotaikhoan.SelectedValue, String)
+            If Not cboCurrCK.SelectedValue Is Nothing Then item.CurrTransfer = CType(cboCurrCK.SelectedValue, String)
             ' Card number, type and fee are taken only when both transfer and card are ticked.
             If chCathe.Checked Then
                 item.CardNumber = txtMathe.Text
@@ -269,10 +269,16 @@ Partial Public Class FrmNewOrder
 
 
             AddProduct(ID, "", 1, -1, False, False, 0, 0, "", False, 0) 'Dịch vụ
-            If SAVE() = True Then ClearInfo(0) Else Return False
+            If SAVE() = True Then
+                ClearInfo(0)
+            Else
+                f_EditNumber = bEdit
+                Return False
+            End If
         Next
         ShowMsgInfo("Done", "Thông báo")
         f_EditNumber = bEdit
+        Return True
     End Function
 
     Private Function SAVE() As Boolean
@@ -311,6 +317,7 @@ Partial Public Class FrmNewOrder
                 If txtNumID.Text = "" OrElse txtDateID.Text = "" Then
                     Return False
                 End If
+                item.s_Order_ID = txtNumID.Text & "-" & txtDateID.Text
             End If
 
             ' The edit history event is written before UPDATEDB. The new-order event is written
