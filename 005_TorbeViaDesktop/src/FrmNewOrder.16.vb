@@ -53,17 +53,16 @@ Partial Public Class FrmNewOrder
                 If m.s_ContactID = "" Then
                     Dim cnt As New BLL.BContacts
                     Dim dtContacts As DataTable = Nothing
-                    ' Contacts are listed for the customer now selected. If the customer also
-                    ' changed, the old contact is usually not found and the contact change is left
-                    ' out.
-                    dtContacts = cnt.getList(False, cboObject.Value)
+                    ' Contacts are listed for the customer the saved order had, so the old contact
+                    ' is found even when the customer also changed.
+                    dtContacts = cnt.getList(False, m_OrderOld.s_ObjectID)
                     Dim rowctTempRO() As DataRow = Nothing
                     rowctTempRO = dtContacts.Select("s_ID='" & m_OrderOld.s_ContactID & "'")
                     If rowctTempRO.Length > 0 Then s_info = s_info & " thay đổi người liên hệ" & " từ " & rowctTempRO(0)("s_Name") & " thành không có người liên hệ" & "; "
                 Else
                     Dim cnt As New BLL.BContacts
                     Dim dtContacts As DataTable = Nothing
-                    dtContacts = cnt.getList(False, cboObject.Value)
+                    dtContacts = cnt.getList(False, m_OrderOld.s_ObjectID)
                     Dim rowctTempRO() As DataRow = Nothing
                     rowctTempRO = dtContacts.Select("s_ID='" & m_OrderOld.s_ContactID & "'")
                     If rowctTempRO.Length > 0 Then s_info = s_info & " thay đổi người liên hệ" & " từ " & rowctTempRO(0)("s_Name") & " thành " & cboContact.Text & "; "
@@ -154,7 +153,7 @@ Partial Public Class FrmNewOrder
                 If objArr.Length > 0 Then
                     s_itemDetail = ""
                     If objArr(0)("s_Unit").ToString.Trim.Replace("'", "''").ToLower <> m_OrderDetail.s_Unit.Trim.Replace("'", "''").ToLower Then
-                        s_itemDetail = s_itemDetail + m_OrderDetail.Product_Name & "(dvt " & objArr(0)("s_Unit") & "->" & m_OrderDetail.s_Unit & ", "
+                        s_itemDetail = s_itemDetail & "dvt " & objArr(0)("s_Unit") & "->" & m_OrderDetail.s_Unit & ", "
                     End If
                     If CDbl(objArr(0)("f_Quantity")) <> m_OrderDetail.f_Quantity Then
                         s_itemDetail = s_itemDetail & "sl " & CDbl(objArr(0)("f_Quantity")) & "->" & m_OrderDetail.f_Quantity & ", "
