@@ -165,6 +165,7 @@ Partial Public Class FrmNewOrder
         Private Sub cboObject_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles cboObject.Leave, cboObjectID.Leave
             ' Applies the repricing that ObjectChange deferred while the list was dropped down.
             If fChangeObject Then
+                fChangeObject = False
                 Call ChangeObject()
                 Call ShowPriceLevel("")
                 Call ChangeDiscountProduct()
