@@ -464,8 +464,9 @@ Partial Public Class FrmNewOrder
     Private Sub GridService_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles GridService.KeyDown
         ' Ctrl+Z opens the column format dialog for GridService under this form's name.
         If e.Control And e.KeyCode = Keys.Z Then
-            Dim GridFormat As New FrmFormatUltraGrid(Me.Name, GridService, m_Lang)
-            GridFormat.ShowDialog()
+            Using GridFormat As New FrmFormatUltraGrid(Me.Name, GridService, m_Lang)
+                GridFormat.ShowDialog()
+            End Using
         End If
     End Sub
 
