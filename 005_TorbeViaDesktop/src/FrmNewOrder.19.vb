@@ -283,7 +283,7 @@ Partial Public Class FrmNewOrder
                 Dim f1 As Boolean = grid.ActiveCell.CanEnterEditMode
                 If f1 = True Then
                     grid.PerformAction(UltraGridAction.ExitEditMode)
-                    row.Cells(key).IsInEditMode = True
+                    grid.ActiveCell.IsInEditMode = True
                 End If
 
             ElseIf Not e.KeyCode = Keys.Left And Not e.KeyCode = Keys.Up And Not e.KeyCode = Keys.Right And Not e.KeyCode = Keys.Down And Not e.KeyCode = Keys.Delete And Not e.KeyCode = Keys.F2 And Not e.KeyCode = Keys.Escape And Not e.KeyCode = Keys.Tab And Not e.KeyCode = Keys.F9 Then
@@ -303,7 +303,7 @@ Partial Public Class FrmNewOrder
     End Sub
 
     Private Sub Grid_CellChange(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles grid.CellChange
-        Dim row As UltraGridRow = GridProduct.ActiveRow
+        Dim row As UltraGridRow = e.Cell.Row
         If row Is Nothing Then Exit Sub
         If row.Index = -1 Then Exit Sub
         Dim col As String
