@@ -214,13 +214,13 @@ Partial Public Class FrmNewOrder
         If Not str_Product_ID = "" Then
             If Not str_Name = "" Then
                 ' Single quotes are doubled so the typed text stays inside the filter literal.
-                filter = "s_Product_ID='%" & str_Product_ID.Replace("'", "''") & "' and s_Name='%" & str_Name.Replace("'", "''") & "'"
+                filter = "s_Product_ID LIKE '%" & str_Product_ID.Replace("'", "''") & "%' and s_Name LIKE '%" & str_Name.Replace("'", "''") & "%'"
             Else
-                filter = "s_Product_ID='%" & str_Product_ID.Replace("'", "''") & "'"
+                filter = "s_Product_ID LIKE '%" & str_Product_ID.Replace("'", "''") & "%'"
             End If
         Else
             If (Not str_Name = "") Then
-                filter = "s_Name='%" & str_Name.Replace("'", "''") & "'"
+                filter = "s_Name LIKE '%" & str_Name.Replace("'", "''") & "%'"
             Else
                 ' Nothing clears the row filter when both texts are empty.
                 filter = Nothing
