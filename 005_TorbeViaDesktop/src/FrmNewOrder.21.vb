@@ -74,8 +74,8 @@ Partial Public Class FrmNewOrder
                         msg = "[" & sNumberID & "]" & clsLang.getLang(m_Lang, 1458)
                     End If
                     ShowMsg(msg, m_MsgCaption)
+                    Return
                 End If
-                Return
             End If
 
             ' The event log entry and the grid refresh happen only when DELETEDB reports success.
