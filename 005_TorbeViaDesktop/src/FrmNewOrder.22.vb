@@ -253,7 +253,7 @@ Partial Public Class FrmNewOrder
     Private Function AddProductFromFile(ByVal Product_ID As String, ByVal Qty As Double) As Boolean
         Dim sLevel_ID As String = ""
         Dim rowLevel As UltraGridRow = cboPrice.ActiveRow
-        If Not (rowLevel.Cells("Level_ID").Value Is Nothing) Then sLevel_ID = rowLevel.Cells("Level_ID").Value
+        If Not (rowLevel Is Nothing) AndAlso Not (rowLevel.Cells("Level_ID").Value Is Nothing) Then sLevel_ID = rowLevel.Cells("Level_ID").Value
 
         Dim sObjectGroup_ID As String = ""
         Dim sObject_ID As String = ""
