@@ -158,7 +158,7 @@ Partial Class FrmNewOrder
                 End If
             End If
         Catch ex As Exception
-
+            ShowMsg(ex.Message, "Thông báo")
         End Try
     End Sub
     Private Sub FrmNewOrder_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
