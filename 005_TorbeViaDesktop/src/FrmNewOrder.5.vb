@@ -203,7 +203,7 @@ Partial Public Class FrmNewOrder
                     If b.checkPrepay(_ID, strSophietu) Then
                         strMessages = "Phiếu xuất hàng: [" & x.s_Order_ID & "] có liên quan đến phiếu thu đặt cọc." & vbCrLf & " Không được hiệu chỉnh !"
                         If Not m_Lang = 1 Then
-                            strMessages = clsLang.getLang(m_Lang, 489) & ": [" & x.s_Order_ID & "] " & clsLang.getLang(m_Lang, 1342) & ": [" & sChung_tu & "]." & clsLang.getLang(m_Lang, 289)
+                            strMessages = clsLang.getLang(m_Lang, 489) & ": [" & x.s_Order_ID & "] " & clsLang.getLang(m_Lang, 1342) & ": [" & strSophietu & "]." & clsLang.getLang(m_Lang, 289)
                         End If
                         ShowMsg(strMessages, m_MsgCaption)
 
@@ -256,6 +256,7 @@ Partial Public Class FrmNewOrder
                 If objrpt Is Nothing Then
                     Exit Sub
                 End If
+                Try
                 Dim No_truoc As Double = 0
                 Dim No_truoc2 As Double = 0
                 Dim Qua_han As Double = 0
@@ -278,6 +279,10 @@ Partial Public Class FrmNewOrder
                     objrpt.PrintToPrinter(1, False, 0, 0)
                 Next
                 UpdatePrintNumber(sIDOld, "PBH")
+                Finally
+                    objrpt.Close()
+                    objrpt.Dispose()
+                End Try
             Else
 
                 Dim f As New frmPrint_New(sNumberIDOld, sIDOld)
@@ -317,7 +322,7 @@ Partial Public Class FrmNewOrder
         Me.cboObjectID.ValueMember = "s_ID"
         ' The code combo gets its own copy of the table, so the two combos do not share one data
         ' source.
-        Me.cboObjectID.DataSource = table.Copy
+        Me.cboObjectID.DataSource = If(table Is Nothing, Nothing, table.Copy)
         If Not cboObject.Value Is Nothing Then
             cboObject.Value = Nothing
             Me.cboObjectID.Value = Nothing
@@ -434,6 +439,7 @@ Partial Public Class FrmNewOrder
             For i As Integer = 0 To cboPrice.DisplayLayout.Bands(0).Columns.Count - 1
                 If Not cboPrice.DisplayLayout.Bands(0).Columns(i).Key.ToLower = "level_name" And Not cboPrice.DisplayLayout.Bands(0).Columns(i).Key.ToLower = "note" Then
                     cboPrice.DisplayLayout.Bands(0).Columns(i).Hidden = True
+                Else
                     cboPrice.DisplayLayout.Bands(0).Columns(i).CellMultiLine = Infragistics.Win.DefaultableBoolean.True
                 End If
             Next
