@@ -91,6 +91,7 @@ Partial Public Class FrmNewOrder
             For Each dr As DataRow In dt.Rows
                 ' Rows with a blank voucher number are skipped without any message.
                 If dr(iCol_Sophieu).ToString() = "" Then
+                    iRow += 1
                     Continue For
                 End If
 
@@ -110,7 +111,7 @@ Partial Public Class FrmNewOrder
 
                 Dim sIDEmp As String = ""
                 Dim dtEmp As DataTable = cboEmployee.DataSource
-                If Not dtEmp Is Nothing Then
+                If Not dtEmp Is Nothing AndAlso dr(iCol_NVien).ToString() <> "" Then
                     ' Employees are matched by partial name, and the first match wins. Quotes are
                     ' doubled so the name stays a literal in the Select filter. With no match,
                     ' EmpID stays empty and no message is shown.
@@ -120,7 +121,7 @@ Partial Public Class FrmNewOrder
                     End If
                 End If
                 Dim sIDSto As String = ""
-                If dr(iCol_Khohang) <> "" Then
+                If dr(iCol_Khohang).ToString() <> "" Then
                     Dim dtSto As DataTable = cboStore.DataSource
                     If Not dtSto Is Nothing Then
                         ' Stores are matched the same way, so a blank store name is rejected but
@@ -205,6 +206,7 @@ Partial Public Class FrmNewOrder
                 rowsHead = dt.Select("[" & sColSophieu & "]='" & row("Sophieu").ToString().Replace("'", "''") & "'")
 
                 For Each rowX As DataRow In rowsHead
+                    iRow = dt.Rows.IndexOf(rowX) + 2
                     Dim sIDPro As String = ""
                     ' A missing or unknown product code skips only that item row, and the voucher
                     ' is still saved without it.
@@ -227,7 +229,7 @@ Partial Public Class FrmNewOrder
                     ' item row with a message.
                     If IsDBNull(rowX(iCol_Sl)) = False AndAlso IsNumeric(rowX(iCol_Sl)) = True Then
                         dSL = rowX(iCol_Sl)
-                    ElseIf rowX(iCol_Sl) = "" Then
+                    ElseIf rowX(iCol_Sl).ToString() = "" Then
                         ShowMsg("Mặt hàng tại dòng (" & iRow.ToString() & ") chưa nhập số lượng !", "Thông báo")
                         iRow += 1
                         Continue For
