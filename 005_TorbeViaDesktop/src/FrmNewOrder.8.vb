@@ -101,7 +101,7 @@ Partial Public Class FrmNewOrder
                 'Kiểm tra nhân viên phụ trách
                 Dim strEmpKey As String = ""
                 Dim dtData As DataTable = cboEmployee.DataSource
-                If dtData IsNot Nothing Then
+                If dtData IsNot Nothing AndAlso r(cTenNV).ToString.Trim <> "" Then
                     ' Substring match on the name: the first hit wins, and no hit leaves the
                     ' employee empty without an error.
                     Dim row() As DataRow = dtData.Select("s_Name like '%" & r(cTenNV).ToString.Replace("'", "''") & "%'")
@@ -113,7 +113,7 @@ Partial Public Class FrmNewOrder
                 Dim strStoreKey As String = ""
                 ' A blank warehouse name stops the import, but a name that matches no warehouse
                 ' only leaves the store key empty.
-                If r(cTenKho) <> "" Then
+                If r(cTenKho).ToString <> "" Then
                     Dim dtStore As DataTable = cboStore.DataSource
                     If dtStore IsNot Nothing Then
                         Dim rowStore() As DataRow = dtStore.Select("s_Name like '%" & r(cTenKho).ToString.Replace("'", "''") & "%'")
@@ -201,7 +201,7 @@ Partial Public Class FrmNewOrder
                     '==========Kiem tra so luong hang
                     If Not IsDBNull(row(cSL)) AndAlso IsNumeric(row(cSL)) Then
                         dQuantity = CDbl(row(cSL))
-                    ElseIf row(cSL) = "" Then
+                    ElseIf row(cSL).ToString = "" Then
                         ShowMsg("Mặt hàng tại dòng (" & iRowIndex.ToString & ") chưa nhập số lượng !", "Thông báo")
                         iRowIndex += 1
                         Continue For
