@@ -290,7 +290,11 @@ Partial Public Class FrmNewOrder
                 ' Each selected row is added without totals or focus. Totals run once after the
                 ' loop.
                 For Each row In GridProduct.Selected.Rows
-                    Product = GetPriceLevel(row.Cells("s_ID").Value.ToString, sPriceLevel_ID, sObjectGroup_ID, sObject_ID)
+                    Dim sRowLevel_ID As String = sPriceLevel_ID
+                    If cboPrice.ActiveRow Is Nothing OrElse cboPrice.ActiveRow.Cells("s_Product_ID").Value.ToString <> row.Cells("s_ID").Value.ToString Then
+                        sRowLevel_ID = ""
+                    End If
+                    Product = GetPriceLevel(row.Cells("s_ID").Value.ToString, sRowLevel_ID, sObjectGroup_ID, sObject_ID)
                     Price = Product.m_UnitPrice
                     Dis = Product.f_Discount
                     bExistsPriceLevel = Product.b_Visible
