@@ -239,7 +239,7 @@ Partial Public Class FrmNewOtherImport
                     Else
                         If cboGroup.Rows.Count > 1 Then
                             cboGroup.Rows(1).Selected = True
-                        Else
+                        ElseIf cboGroup.Rows.Count > 0 Then
                             cboGroup.Rows(0).Selected = True
                         End If
                     End If
