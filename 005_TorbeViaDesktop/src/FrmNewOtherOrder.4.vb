@@ -75,21 +75,19 @@ Partial Public Class FrmNewOtherOrder
         txtEndTotal.Text = Format(d.m_Ordertotal, m_strFormatCur)
 
         If d.arrDetail.Count > 0 Then
-            ' The store is taken from the first line only. An order with no lines leaves both the
-            ' store and the grid source as they were.
+            ' The store is taken from the first line only. An order with no lines leaves the
+            ' store as it was.
             If d.arrDetail(0).s_Store_ID <> "" Then
                 cboStore.Value = d.arrDetail(0).s_Store_ID
             End If
-            grid.DataSource = d.arrDetail
         End If
+        grid.DataSource = d.arrDetail
 
         Dim f_Quantity As Double = 0
         For i As Integer = 0 To grid.Rows.Count - 1
             f_Quantity += CDbl(grid.Rows(i).Cells("f_Quantity").Value)
             grid.Rows(i).Cells("m_Price").Value = Format(IsNull(grid.Rows(i).Cells("m_Price").Value, 0), m_strFormatCur)
-            If m_isSendHQ And s_NumberDownload <> "" Then
-                Exit For
-            Else
+            If Not (m_isSendHQ And s_NumberDownload <> "") Then
                 grid.Rows(i).Cells("f_Quantity").Value = Format(IsNull(grid.Rows(i).Cells("f_Quantity").Value, 0), m_strFormatNum)
             End If
         Next
