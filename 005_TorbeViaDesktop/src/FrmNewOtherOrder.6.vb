@@ -49,10 +49,10 @@ Partial Public Class FrmNewOtherOrder
                 drUnit = dtUnit.Select("s_Product_ID='" & it.s_Product_ID.Replace("'", "''") & "'")
                 If drUnit.Length > 0 Then
                     it.s_Unit = IsNull(drUnit(0)("s_Unit"), "")
-                    it.f_Convert = IsNull(drUnit(0)("f_ConvertedQuantity"), 0)
+                    it.f_Convert = IsNull(drUnit(0)("f_ConvertedQuantity"), 1)
                 Else
                     it.s_Unit = IsNull(drDetail(2), "")
-                    it.f_Convert = drDetail(3)
+                    it.f_Convert = IsNull(drDetail(3), 1)
                 End If
                 ' Line price is the product's purchase price per base unit times the conversion
                 ' factor; m_OriPrice divides it back to the base price. For example, a purchase
@@ -102,6 +102,7 @@ Partial Public Class FrmNewOtherOrder
             strID = frm.ShowDialog(True)
             If strID <> "" Then
                 dt = b.getListObject("", False)
+                cboObject.DataSource = dt
                 drSelect = dt.Select("s_ID='" & strID.Trim.Replace("'", "''") & "'")
                 If drSelect.Length > 0 Then cboObject.Value = strID
             Else
