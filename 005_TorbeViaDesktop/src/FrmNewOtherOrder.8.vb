@@ -332,6 +332,7 @@ Partial Public Class FrmNewOtherOrder
                                     b = False
                                 Else
                                     If Not (lst Is Nothing) Then lst.Clear()
+                                    SubTotal()
                                     Exit Sub
                                 End If
                             Else
