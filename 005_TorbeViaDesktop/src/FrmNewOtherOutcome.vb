@@ -103,15 +103,15 @@ Public Class FrmNewOtherOutcome
         End If
     End Sub
     ''' <summary>
-    ''' Permission 21: A allows adding and U allows updating. Saving is disabled only when both are
-    ''' missing.
+    ''' Permission 21: A allows adding and U allows updating. Saving is disabled when the right for
+    ''' a new or an existing record is missing.
     ''' </summary>
     Private Sub Security()
         Dim moFuncRight As Model.MFuncRight = getPermitFunc(m_UIDLogin, 21)
         f_SecA = moFuncRight.A
         f_SecE = moFuncRight.U
 
-        If f_SecA = False And f_SecE = False Then
+        If (txtSID.Text = "" And f_SecA = False) Or (txtSID.Text <> "" And f_SecE = False) Then
             btnSave.Enabled = False
             btnSaveClose.Enabled = False
         End If
@@ -259,6 +259,7 @@ Public Class FrmNewOtherOutcome
     Private Function SAVE() As Boolean
         If CheckOK() = False Then Return False
         Dim m As Model.MOtherItem = setInfo()
+        If (m.s_ID = "" And f_SecA = False) Or (m.s_ID <> "" And f_SecE = False) Then Return False
         Dim descreTrans As String = ""
         If m.s_ID = "" Then
             descreTrans = "Thêm mới phương thức chi khác có mã '" & m.s_IDKH & "'"
