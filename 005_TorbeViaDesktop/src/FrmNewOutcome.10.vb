@@ -115,9 +115,9 @@ Partial Public Class FrmNewOutcome
                 e.Layout.Bands(0).Columns(k).Hidden = True
             Next
             e.Layout.Bands(0).Override.RowSelectorWidth = 20
-            grid.DisplayLayout.Override.AllowDelete = DefaultableBoolean.False
+            GridCommission.DisplayLayout.Override.AllowDelete = DefaultableBoolean.False
 
-            grid.DisplayLayout.Override.RowAppearance.BorderColor = System.Drawing.Color.CornflowerBlue
+            GridCommission.DisplayLayout.Override.RowAppearance.BorderColor = System.Drawing.Color.CornflowerBlue
 
             i = 0
             e.Layout.Bands(0).Columns("dayMonth").Header.VisiblePosition = i
@@ -220,6 +220,7 @@ Partial Public Class FrmNewOutcome
         If e.Control And e.KeyCode = Keys.Z Then
             Dim frm As New FrmFormatUltraGrid(Me.Name, CType(sender, UltraGrid), m_Lang)
             frm.ShowDialog()
+            frm.Dispose()
         Else
         End If
     End Sub
@@ -430,6 +431,7 @@ Partial Public Class FrmNewOutcome
         If e.Control And e.KeyCode = Keys.Z Then
             Dim frm As New FrmFormatUltraGrid(Me.Name, GridPayment, m_Lang)
             frm.ShowDialog()
+            frm.Dispose()
         Else
         End If
     End Sub
