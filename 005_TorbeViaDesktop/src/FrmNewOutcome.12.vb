@@ -6,19 +6,20 @@ Imports Infragistics.Win
 Partial Public Class FrmNewOutcome
     Inherits System.Windows.Forms.Form
 
-    Private Sub thanhtoan(ByVal col As String)
-        Dim ur As UltraGridRow = grid.ActiveRow()
+    Private Sub thanhtoan(ByVal g As UltraGrid)
+        Dim ur As UltraGridRow = g.ActiveRow()
         If ur Is Nothing OrElse ur.Index() = -1 Then Exit Sub
         IsAuto = False
         ' Selecting the active row makes sure it is paid even when the user never selected it,
         ' along with any other selected rows.
         ur.Selected = True
-        For Each u As UltraGridRow In grid.Selected.Rows
-            ' Each selected row is paid in full by copying its TotalPay into PayMoney.
+        For Each u As UltraGridRow In g.Selected.Rows
+            ' Each selected row is paid in full by copying its TotalPay (what is still owed plus
+            ' this voucher's own share, for receipts and commissions alike) into PayMoney.
             u.Cells("PayMoney").Value = u.Cells("TotalPay").Value
         Next
         ' Commits the edited cells to the bound data before the following step runs.
-        grid.UpdateData()
+        g.UpdateData()
         HoachToanChungTu()
     End Sub
 
@@ -27,10 +28,10 @@ Partial Public Class FrmNewOutcome
         ' pays commission slips.
         If grid.Visible AndAlso GridCommission.Visible = False Then
             'Thanh toán theo phiếu nhập
-            thanhtoan("TotalPay")
+            thanhtoan(grid)
         Else
             'Thanh toán theo phiếu hoa hồng
-            thanhtoan("m_Commission")
+            thanhtoan(GridCommission)
         End If
     End Sub
 
