@@ -198,7 +198,7 @@ Partial Public Class FrmNewOutcome
         Dim _Phaitra As Decimal = 0
         Dim partner As DataTable = ModMain.GetDebt(cboObject.Value)
         ' Expects row 0 to hold the payable balance and row 1 the receivable balance.
-        If Not partner Is Nothing And partner.Rows.Count > 0 Then
+        If Not partner Is Nothing AndAlso partner.Rows.Count > 0 Then
             _Phaitra = IsNull(partner.Rows(0)(0), 0)
             _Phaithu = IsNull(partner.Rows(1)(0), 0)
         End If
@@ -224,7 +224,7 @@ Partial Public Class FrmNewOutcome
         partner = ModMain.GetDebt(ID)
         Dim Dat As Double = b.getTienGoiDau(txtSID.Text, ID)
 
-        If Not partner Is Nothing And partner.Rows.Count > 0 Then
+        If Not partner Is Nothing AndAlso partner.Rows.Count > 0 Then
             _Phaitra = IsNull(partner.Rows(0)(0), 0)
             _Phaithu = IsNull(partner.Rows(1)(0), 0)
         End If
@@ -278,7 +278,10 @@ Partial Public Class FrmNewOutcome
         Try
             rpt.PrintToPrinter(1, False, 0, 0)
         Catch ex As System.Exception
-
+            ShowMsg(ex.Message, m_MsgCaption)
+        Finally
+            rpt.Close()
+            rpt.Dispose()
         End Try
     End Sub
     Private Sub CalculateDiscount()
