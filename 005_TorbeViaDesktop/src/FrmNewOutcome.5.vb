@@ -125,9 +125,13 @@ Partial Public Class FrmNewOutcome
             _Discount = txtDiscount.Text
         End If
         txtEndTotal.Text = Format(_MoneyChild, m_strFormatCur)
-        ' txtMoney becomes the allocated sum minus the discount, and the prepayment is not
-        ' subtracted. With a prepayment P, ResetBalance then shows -P.
-        txtMoney.Text = Format(_MoneyChild - _Discount, m_strFormatCur)
+        Dim _PrePay As Double = 0
+        If IsNumeric(txtPrePayNext.Text) Then
+            _PrePay = txtPrePayNext.Text
+        End If
+        ' txtMoney becomes the allocated sum minus the discount plus the prepayment, so
+        ' ResetBalance shows no difference.
+        txtMoney.Text = Format(_MoneyChild - _Discount + _PrePay, m_strFormatCur)
 
         ResetBalance()
         f_CellUpdate = True
