@@ -172,11 +172,11 @@ Partial Public Class FrmNewOutcome
                         End If
 
                         'if p_Money kgt Hoa hong thi bat thong bao
-                        If CDbl(txtMoney.Text) > CDbl(txtEndTotal.Text) Then
+                        If p_Money > CDbl(txtEndTotal.Text) Then
                             If ShowMsgMultiLangYesNoCancel("Tiền chi lớn hơn tiền hoa hồng phải chi!" & vbNewLine & "Chấp nhận chi có chênh lệch?", 461) <> Windows.Forms.DialogResult.Yes Then
                                 Return False
                             End If
-                            conlai = CDbl(txtMoney.Text) - CDbl(txtEndTotal.Text)
+                            conlai = p_Money - CDbl(txtEndTotal.Text)
                             nType = 3
                         End If
 
@@ -218,9 +218,9 @@ Partial Public Class FrmNewOutcome
                         ShowMsgMultiLang("Nhân viên không tồn tại!", 463)
                         cboEmployee.Focus()
                         Return False
-                    ElseIf cboEmpCreater.Enabled = True AndAlso cboEmpCreater.Value Is Nothing Then
+                    ElseIf cboEmployee.Enabled = True AndAlso cboEmployee.SelectedRow Is Nothing Then
                         ShowMsgMultiLang("Chưa chọn nhân viên!", 877)
-                        cboEmpCreater.Focus()
+                        cboEmployee.Focus()
                         Return False
                     End If
                 End If
