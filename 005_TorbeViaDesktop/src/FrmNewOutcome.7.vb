@@ -249,7 +249,7 @@ Partial Public Class FrmNewOutcome
         If cboBank.Rows.Count >= 2 Then cboBank.Rows(1).Selected = True
         If RCash.Checked Then
             LabelCurBank.Visible = False
-            cboBank.Value = ""
+            cboBank.Value = Nothing
         End If
         ' Switching payment type always discards any multi-currency lines entered so far.
         GridPayment.DataSource = New List(Of MPR_OutcomePaymentType)
