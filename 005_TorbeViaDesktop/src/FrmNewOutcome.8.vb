@@ -397,7 +397,7 @@ Partial Public Class FrmNewOutcome
     If strParent = "" AndAlso strChildren = "" Then Exit Sub
 
 
-    If strParent = m_s_PayTermHH OrElse strChildren = m_s_PayTermHH Then
+    If m_s_PayTermHH <> "" AndAlso (strParent = m_s_PayTermHH OrElse strChildren = m_s_PayTermHH) Then
 
       If GridDiscount.Rows.Count > 0 Then DirectCast(GridDiscount.DataSource, DataTable).Rows.Clear()
 
