@@ -190,10 +190,10 @@ Public Class FrmNewPaymentTerm
         m.s_Name = txtName.Text
         ' Read through CDbl, then CInt, so a fractional entry is rounded half to even: 30.5
         ' becomes 30 and 31.5 becomes 32.
-        m.i_DayNum = CInt(CDbl(txtDayNum.Text))
+        m.i_DayNum = If(IsNumeric(txtDayNum.Text), CInt(CDbl(txtDayNum.Text)), 0)
         m.s_Note = txtNote.Text
-        m.f_Discount = CDbl(txtDiscount.Text)
-        m.i_PrepaidDay = CInt(CDbl(txtPrepaidDay.Text))
+        m.f_Discount = If(IsNumeric(txtDiscount.Text), CDbl(txtDiscount.Text), 0)
+        m.i_PrepaidDay = If(IsNumeric(txtPrepaidDay.Text), CInt(CDbl(txtPrepaidDay.Text)), 0)
         ' Writes "0" back into the box, so a blank order number shows as 0 after any save or
         ' close.
         If Not IsNumeric(txtOrderNo.Text) Then
@@ -274,10 +274,13 @@ Public Class FrmNewPaymentTerm
     End Function
 
     ''' <summary>
-    ''' Returns False both when CheckOK fails (Exit Function leaves the default) and when UPDATEDB
-    ''' fails. BLL errors reach the user through _errorRaise.
+    ''' Returns False when the add or update right is missing, when CheckOK fails (Exit Function
+    ''' leaves the default) and when UPDATEDB fails. BLL errors reach the user through _errorRaise.
     ''' </summary>
     Private Function SAVE() As Boolean
+        If (txtSID.Text = "" AndAlso Not f_SecA) OrElse (Not txtSID.Text = "" AndAlso Not f_SecE) Then
+            Exit Function
+        End If
         If Not CheckOK() Then
             Exit Function
         End If
