@@ -343,10 +343,10 @@ Partial Public Class FrmNewPriceLevel
 
         If cboLowHight.SelectedIndex = 0 Then
             info.b_Increase = False
-            info.f_Percent = -CDbl(txtVal.Text)
+            info.f_Percent = If(chkMethod.Checked, -CDbl(txtVal.Text), 0)
         Else
             info.b_Increase = True
-            info.f_Percent = CDbl(txtVal.Text)
+            info.f_Percent = If(chkMethod.Checked, CDbl(txtVal.Text), 0)
         End If
         info.i_Cost = cboPrice.SelectedIndex
         ' Commits any pending cell edit first, so a box ticked just before saving is counted.
