@@ -31,6 +31,7 @@ Partial Public Class FrmNewPriceLevel
         enew = setInfo()
         Dim detail As TorbeVia.Model.MPR_PriceLevel_Detail
         Dim desc As String = ""
+        Dim isNew As Boolean = (enew.s_ID = "")
 
         ' An empty s_ID means a new level. The dropped-products check below runs only for a level
         ' that already exists.
@@ -82,9 +83,9 @@ Partial Public Class FrmNewPriceLevel
                     ' A null b_Visible counts as False. The Note text chosen depends on that flag.
                     Dim visible As Boolean = IsNull(rOld.Item("b_Visible"), False)
                     If visible Then
-                        rOld.Item("Note") = "Mặt hàng không có hiệu lực"
-                    Else
                         rOld.Item("Note") = "Bỏ mặt hàng khỏi mức giá"
+                    Else
+                        rOld.Item("Note") = "Mặt hàng không có hiệu lực"
                     End If
                     ' Note is written on the dtOld row before ImportRow, so the copied row carries
                     ' it.
@@ -112,6 +113,13 @@ Partial Public Class FrmNewPriceLevel
         End If
 
         If b.UPDATEDB(enew, m_UIDLogin) Then
+            If isNew Then
+                If (m_Lang = 1) Then
+                    desc = "Thêm mới mức giá có mã '" + enew.s_ID + "'"
+                Else
+                    desc = clsLang.getLangEvent(m_Lang, 31) & " '" & enew.s_ID & "'"
+                End If
+            End If
             UpdateEvent(m_UIDLogin, desc, 2, "", "")
             ' keySelect is set only after a successful update.
             keySelect = enew.s_ID
@@ -189,7 +197,7 @@ Partial Public Class FrmNewPriceLevel
     ''' key is excluded, so it does not loop.
     ''' </summary>
     Private Sub grProduct_AfterCellUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles grProduct.AfterCellUpdate
-        Dim u As Infragistics.Win.UltraWinGrid.UltraGridRow = grProduct.ActiveRow
+        Dim u As Infragistics.Win.UltraWinGrid.UltraGridRow = e.Cell.Row
         If (Not u Is Nothing) AndAlso (u.Index <> -1) AndAlso (e.Cell.Column.Key <> "isSelect") Then
             u.Cells("isSelect").Value = True
             u.Update()
