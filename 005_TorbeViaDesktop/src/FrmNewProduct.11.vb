@@ -58,9 +58,13 @@ Partial Public Class FrmNewProduct
         Dim lst As IList(Of MPR_Product_Color) = CType(GridColor.DataSource, IList(Of MPR_Product_Color))
         Dim o As New MPR_Product_Color
         o.Color_ID = CType(cboMauSac.Value, String)
-        ' CDbl throws on empty or non-numeric text, so both price boxes must hold a number.
-        o.PriceBuy = CDbl(txtPriceBuyCL.Text)
-        o.PriceSales = CDbl(txtPriceSaleCL.Text)
+        ' CDbl throws on empty or non-numeric text, so nothing is added unless both price boxes hold a number.
+        Try
+            o.PriceBuy = CDbl(txtPriceBuyCL.Text)
+            o.PriceSales = CDbl(txtPriceSaleCL.Text)
+        Catch ex As InvalidCastException
+            Exit Sub
+        End Try
         o.Note = txtNoteCL.Text
         lst.Add(o)
         ' Clearing and then reassigning the same list makes the grid rebind, so the added row
