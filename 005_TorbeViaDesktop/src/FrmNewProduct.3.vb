@@ -365,8 +365,10 @@ Partial Public Class FrmNewProduct
         chIsMaterial.Checked = True
 
         'Thêm ghi chú mặc định
-        If m_NXSerial = True Then
+        If m_IsSMS OrElse m_NXSerial = True Then
             txtNoteTemp.Text = m_NoteTemp
+        End If
+        If m_NXSerial = True Then
             chkSerial.Checked = False
         End If
 
