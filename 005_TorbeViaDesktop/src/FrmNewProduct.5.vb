@@ -145,6 +145,7 @@ Partial Public Class FrmNewProduct
 
         ' Commits cell edits still in progress, so the DataSource lists read below include them.
         GridUnit.UpdateData()
+        GridUnitPrice.UpdateData()
         GridPrice.UpdateData()
         GridColor.UpdateData()
 
