@@ -100,7 +100,7 @@ Partial Public Class FrmNewProduct
 
         cboImport.DisplayMember = "s_Unit"
         cboImport.ValueMember = "i_Ordinal"
-        cboImport.DataSource = tb
+        cboImport.DataSource = tb_import
         cboImport.Value = defautimport
 
         cboInstock.DisplayMember = "s_Unit"
@@ -128,7 +128,7 @@ Partial Public Class FrmNewProduct
         Dim ms As New MemoryStream
         ' The image is saved in its own RawFormat rather than re-encoded to a fixed format.
         IM.Save(ms, IM.RawFormat)
-        Dim bytes As Byte() = ms.GetBuffer()
+        Dim bytes As Byte() = ms.ToArray()
         ms.Close()
         Return bytes
     End Function
@@ -148,8 +148,8 @@ Partial Public Class FrmNewProduct
         End If
         ' The whole file is read into memory and closed before decoding, so the picture does not
         ' keep the file open.
-        Dim file As FileStream = New FileStream(pathfile, FileMode.Open)
-        Dim ArrBye As Byte() = New Byte(CInt(file.Length)) {}
+        Dim file As FileStream = New FileStream(pathfile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+        Dim ArrBye As Byte() = New Byte(CInt(file.Length) - 1) {}
         file.Read(ArrBye, 0, CInt(file.Length))
         file.Close()
         Dim mstream As System.IO.MemoryStream
