@@ -170,6 +170,7 @@ Partial Public Class FrmNewProduct
         e.Layout.Bands(0).Columns("b_DefaultInstock").Hidden = False
         e.Layout.Bands(0).Columns("b_DefaultInstock").CellAppearance.TextHAlign = HAlign.Left
         e.Layout.Bands(0).Columns("b_DefaultInstock").Header.Caption = TextMultiLang(m_Lang, "Tồn", 1570)
+        m += 1
 
 
         e.Layout.Bands(0).Columns("s_Note").Header.VisiblePosition = m
@@ -247,6 +248,7 @@ Partial Public Class FrmNewProduct
         If e.Control And e.KeyCode = Keys.Z Then
             Dim frm As New FrmFormatUltraGrid(Me.Name, GridProductStock, m_Lang)
             frm.ShowDialog()
+            frm.Dispose()
         End If
 
     End Sub
