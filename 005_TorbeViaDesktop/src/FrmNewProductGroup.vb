@@ -247,10 +247,10 @@ Public Class FrmNewProductGroup
         Dim m As MLS_ProductGroups = setInfo()
         Dim strKey As String = ""
         If b.UPDATEDB(m, False) Then
-            If m.s_ID = "" Then
+            If txtSID.Text = "" Then
                 UpdateEvent(m_UIDLogin, clsLang.getLangEvent(m_Lang, 6) & " '" & m.s_ProductGroup_ID & "'", TypeEvents.Add, "", "")
             Else
-                UpdateEvent(m_UIDLogin, clsLang.getLangEvent(m_Lang, 7) & " '" & m.s_ProductGroup_ID & "'", TypeEvents.Add, "", "")
+                UpdateEvent(m_UIDLogin, clsLang.getLangEvent(m_Lang, 7) & " '" & m.s_ProductGroup_ID & "'", TypeEvents.Edit, "", "")
             End If
             keySelect = m.s_ID
             UpLoadHQ(m.s_ID)
@@ -302,6 +302,7 @@ Public Class FrmNewProductGroup
             End If
             Dim frm As New FrmNewBranchProduct
             Dim s As String = frm.ShowDialog(True)
+            frm.Dispose()
             If s <> "" Then
                 Dim dt As DataTable = b.getListBranch
                 cboBranch.DataSource = dt
@@ -339,6 +340,7 @@ Public Class FrmNewProductGroup
         frm.LabelBottom.Text = ""
         frm.ctMenu.Items("T_DEL").Visible = False
         Dim s As String = frm.ShowDialog(True)
+        frm.Dispose()
         If s <> "" Then
             cboBranch.DataSource = b.getListBranch
             cboBranch.Value = s
