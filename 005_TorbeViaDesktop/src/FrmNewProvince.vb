@@ -254,10 +254,10 @@ Public Class FrmNewProvince
     End Function
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         If SAVE() Then
-            ' txtIDSort stays "0" in add mode, so an add clears the form for the next entry, while
+            ' txtSID stays empty in add mode, so an add clears the form for the next entry, while
             ' an edit closes. ClearInfo runs before Close so FormClosing finds a blank form and
             ' does not prompt again.
-            If Me.txtIDSort.Text = "0" Then
+            If Me.txtSID.Text = "" Then
                 ClearInfo()
                 If showDAL Then Me.Close()
                 ShowMsgInfo(m_MsgSaveSuccess, m_MsgCaption)
