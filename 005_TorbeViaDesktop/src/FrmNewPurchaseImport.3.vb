@@ -264,10 +264,10 @@ Partial Public Class FrmNewPurchaseImport
             Case LoadModes.LoadEdit
             Case LoadModes.LoadNew
                 Me.txtSID.Text = ""
-                getNumberID()
                 txtStatus.Text = "Đang đặt hàng"
                 flagEdit = False
-                dtpCreateDate.Value = Now
+                dtpCreateDate.Value = ModMain.ngayserver
+                getNumberID()
                 dtpOrderDate.Value = Now
 
                 With tbManager
