@@ -360,8 +360,8 @@ Partial Public Class FrmNewPurchaseImport
             If m1.f_VAT <> m2.f_VAT Then Return True
             If m1.m_VAT <> m2.m_VAT Then Return True
             If m1.m_Total1 <> m2.m_Total1 Then Return True
-            If m1.f_Expense <> m2.f_Expense Then Return False
-            If m1.m_Expense <> m2.m_Expense Then Return False
+            If m1.f_Expense <> m2.f_Expense Then Return True
+            If m1.m_Expense <> m2.m_Expense Then Return True
             If m1.m_Ordertotal <> m2.m_Ordertotal Then Return True
             If m1.s_Note <> m2.s_Note Then Return True
             If m1.s_Status <> m2.s_Status Then Return True
