@@ -87,7 +87,7 @@ Partial Public Class FrmNewPurchaseImport
             If dtrr.Length > 0 Then
                 sa.s_Unit = dtrr(0)("s_ID").ToString
             Else
-                sa.s_Unit = IsNull(row.Cells("s_Unit").ToString, "")
+                sa.s_Unit = IsNull(row.Cells("s_Unit").Value, "")
             End If
             sa.f_QD1 = IsNull(row.Cells("f_QD1").Value, 0)
             sa.f_QD2 = IsNull(row.Cells("f_QD2").Value, 0)
@@ -328,7 +328,7 @@ Partial Public Class FrmNewPurchaseImport
         For Each dr As DataRow In ds.Tables(1).Rows
             AddProduct(dr("Product_ID"), dr("Qty"), dr("Price"), -1, True, "", 0, 0, "", False)
         Next
-        If s_NumberDownload = "" Then SubTotal()
+        SubTotal()
 
     End Sub
     Public Sub UltraCombo_KeyPress(ByRef KeyAscii As Short, ByVal cbo As UltraComboEditor)
