@@ -194,6 +194,7 @@ Partial Public Class FrmNewPurchaseImport
                     Exit Sub
                 End If
                 sKey = grid.ActiveCell.Column.Key
+                row = grid.ActiveRow
                 If grid.ActiveCell.CanEnterEditMode Then
                     grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
                     row.Cells(sKey).IsInEditMode = True
@@ -295,8 +296,10 @@ Partial Public Class FrmNewPurchaseImport
                     Dim pQuantity As Double = 0
                     ' A missing or non-numeric quantity is imported as 0 instead of stopping the
                     ' import.
-                    If Not IsDBNull(dr(2)) AndAlso IsNumeric(dr(2)) Then
-                        pQuantity = CDbl(dr(2))
+                    If tb.Columns.Count > 2 Then
+                        If Not IsDBNull(dr(2)) AndAlso IsNumeric(dr(2)) Then
+                            pQuantity = CDbl(dr(2))
+                        End If
                     End If
                     '-- Kiem tra don gia
                     Dim pPrice As Double = -1
