@@ -302,7 +302,7 @@ Partial Public Class FrmNewPurchaseImport
         If e.KeyCode = Keys.Enter Then
             ' A zero quantity keeps focus here, so the price box is reached only with a non-zero
             ' quantity.
-            If CDbl(txtQuantity.Text) <> 0 Then txtPrice.Focus()
+            If txtQuantity.Text.Trim <> "" AndAlso CDbl(txtQuantity.Text) <> 0 Then txtPrice.Focus()
         End If
     End Sub
 
