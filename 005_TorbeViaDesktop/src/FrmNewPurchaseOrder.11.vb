@@ -219,7 +219,7 @@ Partial Public Class FrmNewPurchaseOrder
             ' f_Quantity is rebuilt from all conversion columns f_QD1 to f_QDn, where n is
             ' m_i_NumColExchange, so each of those columns must exist on the grid. A negative
             ' entry is reset to 0 before it is read.
-            Case "f_QD2", "f_QD3", "f_QD4", "f_QD5"
+            Case "f_QD1", "f_QD2", "f_QD3", "f_QD4", "f_QD5"
                 ''''' Áp dụng quy đổi từ cục (Quy đổi bên dưới grid giống form chi tiết phiếu nhập và đơn đặt hàng )
                 If mbc.b_Method = True Then
                     Dim dbQD(m_i_NumColExchange - 1) As Double
@@ -285,7 +285,7 @@ Partial Public Class FrmNewPurchaseOrder
 
                 If grid.ActiveCell.CanEnterEditMode Then
                     grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
-                    row.Cells(strColumn).IsInEditMode = True
+                    grid.ActiveRow.Cells(strColumn).IsInEditMode = True
                 End If
             Else
                 ' These codes are the arrow keys, Delete, F2, Escape, Tab and F9. Any other key
@@ -328,7 +328,7 @@ Partial Public Class FrmNewPurchaseOrder
     ''' </summary>
     Private Sub Grid_BeforeCellActivate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelableCellEventArgs) Handles grid.BeforeCellActivate
         If e.Cell.Column.Key = "s_Unit" Then
-            Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow = grid.ActiveRow
+            Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow = e.Cell.Row
             If row Is Nothing OrElse row.Index = -1 Then Exit Sub
 
             LoadUnit(row.Cells("s_Product_ID").Value)
@@ -385,7 +385,7 @@ Partial Public Class FrmNewPurchaseOrder
         End If
     End Sub
     Private Sub grid_CellChange(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles grid.CellChange
-        Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow = GridProduct.ActiveRow
+        Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow = e.Cell.Row
         If row Is Nothing Then Exit Sub
         If row.Index = -1 Then Exit Sub
 
