@@ -278,7 +278,7 @@ Partial Public Class FrmNewPurchaseOrder
     Private Sub txtQuantity_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtQuantity.KeyUp
         If e.KeyCode = Keys.Enter Then
             ' A zero quantity keeps focus here instead of moving on to the price.
-            If txtQuantity.Text = 0 Then
+            If txtQuantity.Text = "" OrElse txtQuantity.Text = 0 Then
                 Exit Sub
             End If
             cboPrice.Focus()
@@ -332,11 +332,15 @@ Partial Public Class FrmNewPurchaseOrder
                 FilterProduct()
                 txtBarcode.Text = "" : Exit Sub
             End If
+            fTextChange = True
+            FilterProduct()
         ElseIf e.KeyCode = Keys.Delete Then
             If txtBarcode.Text = "" Then
                 FilterProduct()
                 txtBarcode.Text = "" : Exit Sub
             End If
+            fTextChange = True
+            FilterProduct()
         ElseIf e.KeyCode = Keys.Down Then
             Dim row As UltraGridRow = GridProduct.ActiveRow
             If row Is Nothing OrElse row.Index = -1 Then Exit Sub
