@@ -245,6 +245,7 @@ Partial Public Class FrmNewPurchaseOrder
             ' in the second pass.
             For Each rw As DataRow In tb.Rows
                 If rw(iCol_sophieu).ToString = "" Then
+                    r = r + 1
                     Continue For
                 Else
                     Dim s_obj As String = "" 'Mã khách hàng
@@ -263,10 +264,9 @@ Partial Public Class FrmNewPurchaseOrder
 
                     Dim s_nvID As String = "" 'id nhân viên
                     Dim tbSt1 As DataTable = cboEmployee.DataSource
-                    If Not tbSt1 Is Nothing Then
+                    If Not tbSt1 Is Nothing AndAlso rw(iCol_nv).ToString <> "" Then
                         ' Employee is matched by name substring, and the first hit wins. A blank
-                        ' name cell matches every row, so it picks the first employee in the
-                        ' combo's table.
+                        ' name cell is not searched, so no employee is taken from it.
                         Dim rr() As DataRow = tbSt1.Select("s_Name like '%" & rw(iCol_nv).ToString.Replace("'", "''") & "%'")
                         If Not rr.Length = 0 Then
                             s_nvID = IsNull(rr(0)("s_ID"), "")
@@ -352,7 +352,7 @@ Partial Public Class FrmNewPurchaseOrder
                     ' row and skips the line.
                     If Not IsDBNull(rw(iCol_slg)) AndAlso IsNumeric(rw(iCol_slg)) Then
                         m_num = rw(iCol_slg)
-                    ElseIf rw(iCol_slg) = "" Then
+                    ElseIf IsDBNull(rw(iCol_slg)) OrElse rw(iCol_slg).ToString = "" Then
                         ShowMsg("Mặt hàng tại dòng (" & r.ToString & ") chưa nhập số lượng !", "Thông báo")
                         r = r + 1
                         Continue For
