@@ -184,7 +184,6 @@ Partial Public Class FrmNewPurchaseOrder
         End If
     End Sub
     Private Sub LinkPaymentTerm_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkPaymentTerm.LinkClicked
-        If cboPaymentTerm.Rows.Count = 0 Then Exit Sub
         Dim f As New FrmPaymentTerm
         f.tbManager.Visible = False
         Dim rID As String = f.ShowDialog(True)
