@@ -286,6 +286,8 @@ Partial Public Class FrmNewPurchaseOrder
             [myclass].SetParameter(rp, ModMain.m_CompanyName.ToUpper, ModMain.m_CompanyAddress, ModMain.mbc.s_SysCur, ModMain.mbc.i_FormatNum, ModMain.mbc.i_FormatCur, sIDOld)
             If isShowView = True Then
                 rp.PrintToPrinter(1, False, 0, 0)
+                rp.Close()
+                rp.Dispose()
             Else
                 Dim FrmReport As New FrmReport
                 FrmReport.rpt.ReportSource = rp
@@ -411,8 +413,8 @@ Partial Public Class FrmNewPurchaseOrder
             For i As Integer = 0 To Me.cboPrice.DisplayLayout.Bands(0).Columns.Count - 1
                 If Me.cboPrice.DisplayLayout.Bands(0).Columns(i).Key.ToLower <> "level_name" And Me.cboPrice.DisplayLayout.Bands(0).Columns(i).Key.ToLower <> "note" Then
                     Me.cboPrice.DisplayLayout.Bands(0).Columns(i).Hidden = True
-                    Me.cboPrice.DisplayLayout.Bands(0).Columns(i).CellMultiLine = Infragistics.Win.DefaultableBoolean.True
                 End If
+                Me.cboPrice.DisplayLayout.Bands(0).Columns(i).CellMultiLine = Infragistics.Win.DefaultableBoolean.True
             Next
 
             ' The row chosen before rebinding is restored only if that index still exists in the
