@@ -181,7 +181,7 @@ Partial Public Class FrmNewPurchaseOrder
                 Else
                     If Me.cboGroup.Rows.Count > 1 Then
                         Me.cboGroup.Rows(1).Selected = True
-                    Else
+                    ElseIf Me.cboGroup.Rows.Count > 0 Then
                         Me.cboGroup.Rows(0).Selected = True
                     End If
                 End If
