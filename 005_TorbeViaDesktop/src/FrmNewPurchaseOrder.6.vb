@@ -221,7 +221,7 @@ Partial Public Class FrmNewPurchaseOrder
                         ' Whole larger units, then the remainder in the base unit. With stock 25
                         ' and conversion 12, d = 2 and m = 1, shown as "2 UnitDefault+1 s_Unit".
                         ' Negative stock gives both parts the minus sign.
-                        d = SlgHang \ conversion
+                        d = Math.Truncate(SlgHang / conversion)
                         m = SlgHang - d * conversion
                         If d <> 0 Then
                             If m <> 0 Then
@@ -440,11 +440,13 @@ Partial Public Class FrmNewPurchaseOrder
             AddProduct(currRow.Cells("s_ID").Value, d_VAT, UnitPrice, True, True, myp.f_Discount, 0, "", "", False, myp.f_Discount2)
         Else
             For Each row As UltraGridRow In GridProduct.Selected.Rows
-                ' Once cleared, the price level stays empty for all remaining selected rows.
+                ' The price level is dropped for each selected row whose product differs from the
+                ' active price row.
+                Dim rowPriceLevel_ID As String = s_PriceLevel_ID
                 If cboPrice.ActiveRow Is Nothing OrElse Not cboPrice.ActiveRow.Cells("s_Product_ID").Value.ToString = row.Cells("s_ID").Value.ToString Then
-                    s_PriceLevel_ID = ""
+                    rowPriceLevel_ID = ""
                 End If
-                myPriceLevel = ModMain.GetPriceLevel(row.Cells("s_ID").Value.ToString, s_PriceLevel_ID, s_ObjectGroup_ID, s_Object_ID)
+                myPriceLevel = ModMain.GetPriceLevel(row.Cells("s_ID").Value.ToString, rowPriceLevel_ID, s_ObjectGroup_ID, s_Object_ID)
                 UnitPrice = myPriceLevel.m_UnitPrice
                 bExistsPriceLevel = myPriceLevel.b_Visible
                 AddProduct(row.Cells("s_ID").Value, d_VAT, UnitPrice, True, True, myPriceLevel.f_Discount, 0, "", "", False, myPriceLevel.f_Discount2)
