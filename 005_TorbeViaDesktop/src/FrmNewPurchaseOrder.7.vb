@@ -323,7 +323,7 @@ Partial Public Class FrmNewPurchaseOrder
             Return False
         End If
         If Not AllowZero Then
-            If txtEndTotal.Text < 0 Then
+            If txtEndTotal.Text = "" OrElse txtEndTotal.Text <= 0 Then
                 ShowMsgMultiLang("Tổng thành tiền của đơn đặt hàng số: [" & txtNumID.Text & "-" & txtDateID.Text & "] không hợp lệ !", 1180)
                 txtPercent.Focus()
                 Return False
