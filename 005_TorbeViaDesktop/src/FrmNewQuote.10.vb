@@ -36,8 +36,9 @@ Partial Public Class FrmNewQuote
         ' codes are skipped without asking. No stops the import at that row.
         Dim flagtb As Boolean = True
         ' The row number shown in the message starts at 2.
-        Dim l As Integer = 2
+        Dim l As Integer = 1
         For Each r As DataRow In tb.Rows
+            l += 1
             Dim ProductCode As String = r(0).ToString
             ' Rows with no product code are skipped without asking.
             If ProductCode = "" Then Continue For
@@ -47,6 +48,7 @@ Partial Public Class FrmNewQuote
                     If ShowMsgYesNo("Mã hàng '" & ProductCode & "' dòng(" & l.ToString & ") trong file excel chưa được định nghĩa" & vbCrLf & _
                                     "Chọn YES để tiếp tục(Bỏ qua dòng không hợp lệ)" & vbCrLf & "Chọn NO dừng lại để kiểm tra", m_MsgCaption) = Windows.Forms.DialogResult.Yes Then
                         flagtb = False
+                        Continue For
                     Else
                         Exit For
                     End If
@@ -78,7 +80,6 @@ Partial Public Class FrmNewQuote
             If tb.Columns.Count > 7 Then note = r(7).ToString
             Dim ChangePrice As Boolean = False
             AddProduct(ProductID, f_Quality, f_Price, False, False, ChangePrice, f_VAT_Per, f_VAT_Value, s_Unit, note, True, 0)
-            l += 1
         Next
         ' Totals are recomputed once, after the loop. This also runs when the user chose No, so
         ' rows added before that stop are included.
