@@ -42,12 +42,16 @@ Partial Public Class FrmNewQuote
                 Dim drObjec() As DataRow
                 dtObjec = cboObject.DataSource
                 If dtObjec Is Nothing Then
-                    SelectObject(hd.s_Object_ID)
+                    LoadObject()
                     dtObjec = cboObject.DataSource
                 End If
                 ' Single quotes are doubled so the ID can sit inside a quoted DataTable.Select
                 ' filter.
-                drObjec = dtObjec.Select("s_ID='" & hd.s_Object_ID.Replace("'", "''") & "'")
+                If dtObjec Is Nothing Then
+                    drObjec = New DataRow() {}
+                Else
+                    drObjec = dtObjec.Select("s_ID='" & hd.s_Object_ID.Replace("'", "''") & "'")
+                End If
                 ' Row 0 of cboObject is the "-1" add-new entry that LoadObject inserts, so row 1
                 ' is the first real customer. A copy whose customer is no longer valid falls back
                 ' to that row.
@@ -463,7 +467,7 @@ Partial Public Class FrmNewQuote
                             End If
                         End If
                     Else
-                        If cboGroup.Rows.Count > 1 Then cboGroup.Rows(1).Selected = True Else cboGroup.Rows(0).Selected = True
+                        If cboGroup.Rows.Count > 1 Then cboGroup.Rows(1).Selected = True Else If cboGroup.Rows.Count > 0 Then cboGroup.Rows(0).Selected = True
                     End If
                 End If
             Case 1
