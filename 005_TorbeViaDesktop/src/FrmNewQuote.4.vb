@@ -404,6 +404,7 @@ Partial Public Class FrmNewQuote
             ShowPriceLevel("")
             ChangeDiscountProduct()
             SubTotal()
+            fChangeObject = False
         End If
     End Sub
 
