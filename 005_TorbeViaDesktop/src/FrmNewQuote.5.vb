@@ -38,6 +38,7 @@ Partial Public Class FrmNewQuote
             Dim permF As MFuncRight = getPermitFunc(m_UIDLogin, 24)
             If Not permF.A Then
                 ShowMsg(m_MsgNotPermitUseThisFun, m_MsgCaption)
+                cboPaymentTerm.Value = Nothing
                 Exit Sub
             End If
             Dim dlg As New FrmNewPaymentTerm
