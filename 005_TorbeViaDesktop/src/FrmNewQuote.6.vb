@@ -74,6 +74,10 @@ Partial Public Class FrmNewQuote
             Dim frm As New Ulti.FrmFormatUltraGrid(Me.Name, gridProduct, m_Lang)
             frm.ShowDialog()
         ElseIf e.KeyCode = Keys.Enter Then
+            If m_isSendHQ And txtSIDFromHQ.Text <> "" Then
+                ShowMsgInfoMultiLang("Báo giá được download từ HQ về, không được thay đổi thông tin hàng hóa.", 1323)
+                Exit Sub
+            End If
             AddMultiProduct()
         End If
     End Sub
@@ -125,7 +129,7 @@ Partial Public Class FrmNewQuote
                         grid.PerformAction(UltraGridAction.ExitEditMode)
                         ' Reopens the editor on the cell just reached, so Enter moves the editing
                         ' cursor from cell to cell.
-                        activeRow.Cells(key).IsInEditMode = True
+                        grid.ActiveRow.Cells(key).IsInEditMode = True
                     End If
                 End If
             ElseIf e.KeyCode <> Keys.Left And e.KeyCode <> Keys.Up And e.KeyCode <> Keys.Right And _
@@ -312,11 +316,13 @@ Partial Public Class FrmNewQuote
             End If
         Else
             For Each row As UltraGridRow In gridProduct.Selected.Rows
-                ' Once cleared, level stays empty for all later rows in this loop.
+                ' The chosen price level is kept only for the product that the cboPrice row belongs
+                ' to.
+                Dim rowLevel As String = level
                 If Not (cboPrice.ActiveRow Is Nothing OrElse cboPrice.ActiveRow.Cells("s_Product_ID").Value.ToString = row.Cells("s_ID").Value.ToString) Then
-                    level = ""
+                    rowLevel = ""
                 End If
-                Dim mPrice As MProduct = GetPriceLevel(row.Cells("s_ID").Value.ToString, level, s_ObjectGroup_ID, s_Object_ID)
+                Dim mPrice As MProduct = GetPriceLevel(row.Cells("s_ID").Value.ToString, rowLevel, s_ObjectGroup_ID, s_Object_ID)
                 Span = CDbl(mPrice.m_UnitPrice)
                 bExistsPriceLevel = mPrice.b_Visible
                 ' If one product fails, the method returns without reaching SubTotal and
