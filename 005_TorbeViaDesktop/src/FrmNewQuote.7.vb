@@ -72,7 +72,7 @@ Partial Public Class FrmNewQuote
                 Else
                     ' Otherwise Price is a base-unit price scaled by the unit's conversion, e.g.
                     ' 10 with f_ConvertedQuantity 12 gives 120.
-                    row("m_Price") = Price * row("f_Exchange")
+                    row("m_Price") = If(Price = -1, 0, Price) * row("f_Exchange")
                     If Price = 0 OrElse Price = -1 Then
                         Dim dblPrice As Double = CDbl(IsNull(dr(0)("Giaban"), 0))
                         If dblPrice > 0 Then row("m_Price") = dblPrice
@@ -193,7 +193,11 @@ Partial Public Class FrmNewQuote
     Private Sub btnRemove_Pro_Click()
         ' An active row is required, but every selected row is deleted, not only the active one.
         If grid.ActiveRow Is Nothing OrElse grid.ActiveRow.Index = -1 Then Exit Sub
+        Dim selectedRows As New List(Of UltraGridRow)
         For Each row As UltraGridRow In grid.Selected.Rows
+            selectedRows.Add(row)
+        Next
+        For Each row As UltraGridRow In selectedRows
             row.Delete()
         Next
     End Sub
@@ -202,8 +206,10 @@ Partial Public Class FrmNewQuote
         Dim Frm As TorbeVia.Ulti.FrmFormatUltraGrid
         Frm = New TorbeVia.Ulti.FrmFormatUltraGrid(Me.Name, Me.grid, m_Lang)
         Frm.ShowDialog()
+        Frm.Dispose()
         Frm = New TorbeVia.Ulti.FrmFormatUltraGrid(Me.Name, Me.gridProduct, m_Lang)
         Frm.ShowDialog()
+        Frm.Dispose()
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
