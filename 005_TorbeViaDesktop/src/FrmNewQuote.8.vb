@@ -381,6 +381,7 @@ Partial Public Class FrmNewQuote
             For i As Integer = 0 To cboPrice.DisplayLayout.Bands(0).Columns.Count - 1
                 If cboPrice.DisplayLayout.Bands(0).Columns(i).Key.ToLower <> "level_name" And cboPrice.DisplayLayout.Bands(0).Columns(i).Key.ToLower <> "note" Then
                     cboPrice.DisplayLayout.Bands(0).Columns(i).Hidden = True
+                Else
                     cboPrice.DisplayLayout.Bands(0).Columns(i).CellMultiLine = DefaultableBoolean.True
                 End If
             Next
