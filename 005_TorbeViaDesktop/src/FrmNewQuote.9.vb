@@ -345,6 +345,7 @@ Partial Public Class FrmNewQuote
     End Sub
 
     Private Sub txtDiscount_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDiscount.ValueChanged
+        If txtDiscount.Text = "" Then Exit Sub
         txtDiscount.Text = Format(CDec(txtDiscount.Text), FormatTotal)
     End Sub
     Private Sub txtPreOrderID_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNumID.KeyDown
