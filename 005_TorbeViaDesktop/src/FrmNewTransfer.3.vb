@@ -334,13 +334,18 @@ Partial Public Class FrmNewTransfer
     End Sub
     Public Sub AddProductFromListProduct(ByVal r As UltraGridRow)
         ' This runs only on the first added product. It empties the detail lines and rebinds the
-        ' source store to the full store list, not the per-user list, then selects the first
-        ' store.
+        ' source store to the per-user store list, keeping the chosen store, or the first store
+        ' when none is chosen.
         If Not fAddProduct Then
             Me.grid.DataSource = New List(Of MPR_TranDetail)
             fAddProduct = True
-            Me.cboStoreSource.DataSource = Me.b.getListStore()
-            If Me.cboStoreSource.Rows.Count > 0 Then Me.cboStoreSource.Rows(0).Selected = True
+            Dim oldStore As Object = Me.cboStoreSource.Value
+            Me.cboStoreSource.DataSource = getListStoreForUser()
+            If oldStore IsNot Nothing Then
+                Me.cboStoreSource.Value = oldStore
+            ElseIf Me.cboStoreSource.Rows.Count > 0 Then
+                Me.cboStoreSource.Rows(0).Selected = True
+            End If
         End If
         Dim tb As DataTable = CType(Me.GridProduct.DataSource, DataTable)
         ' The grid must be bound to an IList(Of MPR_TranDetail) here, or this cast throws.
@@ -365,9 +370,9 @@ Partial Public Class FrmNewTransfer
         Dim arrDr() As DataRow = tbUnitExchage.Select("s_Product_ID='" & r.Cells("s_ID").Value.ToString().Replace("'", "''") & "'")
         If arrDr.Length > 0 Then
             m_Detail.s_Unit = IsNull(arrDr(0)("s_Unit"), "")
-            ' A missing conversion becomes 0 here. A product with no unit rows falls back to its
+            ' A missing conversion becomes 1 here. A product with no unit rows falls back to its
             ' own unit with a conversion of 1.
-            m_Detail.f_Exchange = IsNull(arrDr(0)("f_ConvertedQuantity"), 0)
+            m_Detail.f_Exchange = IsNull(arrDr(0)("f_ConvertedQuantity"), 1)
             ' Price starts at 0, so the line total starts at 0 too.
             m_Detail.m_Price = 0
         Else
