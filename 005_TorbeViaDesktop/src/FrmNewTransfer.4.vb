@@ -300,7 +300,7 @@ Partial Public Class FrmNewTransfer
         End If
         If cboStoreSource.Value.ToString.Trim().Replace("'", "''") = cboStoreDes.Value.ToString.Trim().Replace("'", "''") Then
             ShowMsgMultiLang(Msg:="Kho lấy hàng và kho nhận hàng trùng nhau !", mCode:=402)
-            cboEmpSource.Focus() : Return False
+            cboStoreDes.Focus() : Return False
         End If
         ' Store permission is checked only for the source store.
         Dim permit As MFuncRight = getPermitStore(m_UIDLogin, CStr(cboStoreSource.Value))
@@ -409,7 +409,7 @@ Partial Public Class FrmNewTransfer
                 detail.s_StoreSource = mP.s_StoreSource
                 detail.s_StoreDes = mP.s_StoreDes
                 detail.s_UnitID = CStr(rows(0)("s_ID"))
-                detail.f_Exchange = CDbl(rows(0)("f_ConvertedQuantity"))
+                detail.f_Exchange = CDbl(IsNull(rows(0)("f_ConvertedQuantity"), 1))
             Else
                 detail.s_StoreSource = mP.s_StoreSource
                 detail.s_StoreDes = mP.s_StoreDes
