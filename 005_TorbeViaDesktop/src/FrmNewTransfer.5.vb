@@ -187,7 +187,7 @@ Partial Public Class FrmNewTransfer
             ' A line without s_ID has not been saved yet, so it is reported as added.
             If d.s_ID = "" Then
                 s = ""
-                s = d.s_Product_Name & "(dvt " & d.s_Unit & ", sl " & d.f_Quantity
+                s = d.s_Product_Name & "(dvt " & d.s_Unit & ", sl " & d.f_Quantity & "), "
                 st = st & s
                 Continue For
             End If
@@ -216,6 +216,19 @@ Partial Public Class FrmNewTransfer
 
             End If
         Next
+        ' A stored line whose s_ID is no longer in m is reported as deleted.
+        For Each rO As DataRow In dtDetail.Rows
+            Dim bFound As Boolean = False
+            For Each d As MPR_TranDetail In m.arrDetail
+                If d.s_ID = rO("s_ID").ToString Then bFound = True
+            Next
+            If Not bFound Then
+                sx = sx & rO("s_Product_ID").ToString & "(dvt " & rO("s_Unit").ToString & ", sl " & rO("f_Quantity").ToString & "), "
+            End If
+        Next
+        If sx.Length > 10 Then
+            so = so & sx.Substring(0, sx.Length - 2) & "; "
+        End If
         ' 19 and 17 are the lengths of the starting texts of st and sd. A longer string means at
         ' least one line was appended.
         If so <> "" Or st.Length > 19 Or sd.Length > 17 Then
