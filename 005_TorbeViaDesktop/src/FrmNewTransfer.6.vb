@@ -95,10 +95,10 @@ Partial Public Class FrmNewTransfer
             ExportExcel(sender, "")
         Else
             If e.KeyCode = Keys.Left Then
-                grid.PerformAction(UltraGridAction.AboveCell)
+                grid.PerformAction(UltraGridAction.PrevCell)
             End If
             If e.KeyCode = Keys.Right Then
-                grid.PerformAction(UltraGridAction.BelowCell)
+                grid.PerformAction(UltraGridAction.NextCell)
             End If
             If e.KeyCode = Keys.Up Then
                 grid.PerformAction(UltraGridAction.PrevRow)
@@ -144,7 +144,7 @@ Partial Public Class FrmNewTransfer
                 ' that column.
                 If grid.ActiveCell.CanEnterEditMode Then
                     grid.PerformAction(UltraGridAction.ExitEditMode)
-                    row.Cells(col).IsInEditMode = True
+                    grid.ActiveRow.Cells(col).IsInEditMode = True
                 End If
 
             Else
