@@ -652,6 +652,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Function GetRowAtVisibleIndex(i As Integer) As UltraGridRow
             Return Item(i)
         End Function
+        Public Function GetRowWithListIndex(i As Integer) As UltraGridRow
+            Return AllRows().FirstOrDefault(Function(r) r.ListIndex = i)
+        End Function
         ' ReloadData rereads the data source, as does any action once a list without change events has
         ' other rows than the grid shows; FireInitializeRow raises InitializeRow again for every row.
         Public Sub Refresh(action As RefreshRow)
@@ -753,6 +756,12 @@ Namespace Infragistics.Win.UltraWinGrid
         Public ReadOnly Property ParentRow As UltraGridRow
             Get
                 Return Parent
+            End Get
+        End Property
+        Public ReadOnly Property ParentCollection As RowsCollection
+            Get
+                If Parent Is Nothing Then Return Grid.Rows
+                Return Parent.ChildBands.List.First(Function(cb) cb.Rows.Contains(Me)).Rows
             End Get
         End Property
         Public ReadOnly Property Cells As New CellsCollection(Me)
