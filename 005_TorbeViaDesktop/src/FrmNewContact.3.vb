@@ -516,12 +516,13 @@ Partial Public Class FrmNewContact
 #End Region
 
     Private Sub txtContact_ID_KeyDown(sender As Object, e As KeyEventArgs) Handles txtContact_ID.KeyDown
-        ' Enter moves focus like Tab.
-        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+        ' Enter is left to KeyPress on this field, which moves focus to the next field, so focus
+        ' moves only once.
+        If e.KeyCode = Keys.Enter Then Return
     End Sub
 
     Private Sub txtName_KeyDown(sender As Object, e As KeyEventArgs) Handles txtName.KeyDown
-        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+        If e.KeyCode = Keys.Enter Then Return
     End Sub
 
     Private Sub cboType_KeyDown(sender As Object, e As KeyEventArgs) Handles cboType.KeyDown
