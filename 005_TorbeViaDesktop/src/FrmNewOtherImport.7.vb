@@ -88,7 +88,7 @@ Partial Public Class FrmNewOtherImport
             sName = grid.ActiveCell.Column.Key
             If grid.ActiveCell.CanEnterEditMode Then
                 grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
-                row.Cells(sName).IsInEditMode = True
+                grid.ActiveRow.Cells(sName).IsInEditMode = True
             End If
         ElseIf e.KeyCode <> Keys.Left And e.KeyCode <> Keys.Up And e.KeyCode <> Keys.Right And e.KeyCode <> Keys.Down And e.KeyCode <> Keys.Delete And e.KeyCode <> Keys.F2 And e.KeyCode <> Keys.Escape And e.KeyCode <> Keys.Tab And e.KeyCode <> Keys.F9 Then
             If grid.ActiveCell Is Nothing Then Exit Sub

@@ -335,7 +335,7 @@ Partial Public Class FrmNewOtherOrder
                 Column_Key = grid.ActiveCell.Column.Key
                 If grid.ActiveCell.CanEnterEditMode Then
                     grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
-                    ac.Cells(Column_Key).IsInEditMode = True
+                    grid.ActiveRow.Cells(Column_Key).IsInEditMode = True
                 End If
             Else
                 ' Any other key that is not a navigation or control key starts editing at once.

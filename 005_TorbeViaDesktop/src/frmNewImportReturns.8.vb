@@ -159,7 +159,7 @@ Partial Public Class frmNewImportReturns
             strKey = grid.ActiveCell.Column.Key
             If grid.ActiveCell.CanEnterEditMode Then
                 grid.PerformAction(UltraGridAction.EnterEditMode)
-                row.Cells(strKey).IsInEditMode = True
+                grid.ActiveRow.Cells(strKey).IsInEditMode = True
                 Exit Sub
             End If
 

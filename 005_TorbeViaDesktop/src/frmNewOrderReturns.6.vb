@@ -502,7 +502,7 @@ Partial Public Class frmNewOrderReturns
                     sActive = grid.ActiveCell.Column.Key
                     If grid.ActiveCell.CanEnterEditMode Then
                         grid.PerformAction(UltraGridAction.EnterEditMode)
-                        ultraRow.Cells(sActive).IsInEditMode = True
+                        grid.ActiveRow.Cells(sActive).IsInEditMode = True
                     End If
                 End If
             ElseIf (e.KeyCode <> Keys.Left And e.KeyCode <> Keys.Up And e.KeyCode <> Keys.Right _
