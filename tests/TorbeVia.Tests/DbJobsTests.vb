@@ -46,6 +46,68 @@ Public Class DbJobsTests
         Assert.Equal(8000.0, CDbl(Col("Select m_PrepaySup from LS_Objects where s_ID=@id", sup)))
     End Sub
 
+    ' A receipt line whose quantity was cleared, and an emptied amount box on a debt receipt: the next product
+    ' is still added, and once the quantity is typed again the receipt saves.
+    <Fact>
+    Public Sub Import_ClearedQuantityAndAmountBoxesDoNotStopTheReceipt()
+        Dim supplier As New MLS_Objects With {.s_ID = "", .s_Object_ID = "DJ-NCCX", .s_Name = "Nhà cung cấp X", .b_Supplier = True, .b_valid = True}
+        Assert.True(New BObject().UPDATEDB(supplier, False), LastError())
+        Dim store = NewStore("DJ-KNHX"), term = NewTerm("DJ-KHX"), emp = NewEmployee("DJ-NVNHX")
+        Dim p1 = Bought("DJ-SPX1", 1000D), p2 = Bought("DJ-SPX2", 2000D)
+        Scalar("Insert into PR_FunRight_EXT(UID,FuncID,R,U,A,D) values('admin',@id,1,1,1,1)", New SqlParameter("@id", store))
+        Dim saved = OnScreen(Function()
+                                 Dim f As New FrmNewImports
+                                 f.PageLoad()
+                                 Member(f, "cboObject").Value = supplier.s_ID
+                                 Member(f, "cboStore").Value = store
+                                 Member(f, "cboPaymentTerm").Value = term
+                                 Member(f, "cboEmployee").Value = emp
+                                 Member(f, "RDept").Checked = True
+                                 f.AddProduct(p1, 2, 1000, True, False)
+                                 Dim lines = DirectCast(Member(f, "grid").DataSource, DataTable)
+                                 lines.Rows(0)("f_Quantity") = DBNull.Value
+                                 f.AddProduct(p2, 3, 2000, True, False)
+                                 lines.Rows(0)("f_Quantity") = 2
+                                 Member(f, "txtMoney").Text = ""
+                                 Dim ok = CBool(Invoke(f, "SAVE"))
+                                 f.Close()
+                                 Return ok
+                             End Function)
+        Assert.True(saved, LastError() & " | " & String.Join(" | ", messages.Where(Function(m) Not m.Contains("HETHONG"))))
+        Assert.Equal(3.0, CDbl(Col("Select f_CurInstock from PR_Product_Store where s_Product_ID=@id", p2)))
+    End Sub
+
+    ' Tính chiết khấu on a receipt with a deleted line and a product below the lowest level of its purchase
+    ' discount: the product that reaches its level still gets the level's discount, the other none.
+    <Fact>
+    Public Sub Import_DiscountSkipsADeletedLineAndALevelNotReached()
+        Dim under = Bought("DJ-SPCK1", 1000D), gone = Bought("DJ-SPCK2", 1000D), reached = Bought("DJ-SPCK3", 1000D)
+        Dim b As New BDiscount_Product
+        Dim m As New MLS_Discount_Product With {.s_ID = "", .s_Name = "CK nhập DJ", .d_FromDate = Today.AddDays(-1), .d_ToDate = Today.AddDays(1), .b_Valid = True, .isSale = False, .s_Note = "",
+            .arrProduct = {under, reached}.Select(Function(p) New MPR_Discount_ProductDetail With {.s_Product_ID = p, .s_Note = ""}).ToList()}
+        Assert.True(b.UPDATEDB(m), LastError())
+        For Each d In b.getInfo(m.s_ID, True).arrProduct
+            Assert.True(b.UPDATEDBLevel(d.s_ID, New List(Of MPR_Discount_ProductDetail_Level) From {
+                New MPR_Discount_ProductDetail_Level With {.m_MinRevenue = If(d.s_Product_ID = under, 100, 1), .f_Percentage = 5, .s_Note = ""}}), LastError())
+        Next
+        Try
+            Dim discounts = OnScreen(Function()
+                                         Dim f As New FrmNewImports
+                                         f.PageLoad()
+                                         For Each p In {under, gone, reached} : f.AddProduct(p, 2, 1000, True, False) : Next
+                                         Dim lines = DirectCast(Member(f, "grid").DataSource, DataTable)
+                                         lines.Select("s_Product_ID='" & gone & "'").Single().Delete()
+                                         Invoke(f, "AddAllDiscount_Service")
+                                         Dim r = {under, reached}.Select(Function(p) CDbl(lines.Select("s_Product_ID='" & p & "'").Single()("f_Discount"))).ToArray()
+                                         f.Close()
+                                         Return r
+                                     End Function)
+            Assert.Equal({0.0, 5.0}, discounts)
+        Finally
+            Assert.True(b.DELETEDB(m.s_ID), LastError())
+        End Try
+    End Sub
+
     ' A quote of two products on its screen: lines added as the product picker adds them, saved.
     <Fact>
     Public Sub Quote_TwoProductsAddedOnTheScreenSave()
