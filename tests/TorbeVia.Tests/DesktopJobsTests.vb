@@ -128,4 +128,29 @@ Public Class DesktopJobsTests
         Assert.Equal({"DJ-SP1"}, labels)
         Assert.Equal("Thay màn hình DJ", CStr(services.Rows.Cast(Of DataRow)().Single(Function(r) Not IsDBNull(r("ID")))("Name")))
     End Sub
+
+    ' Nhập dữ liệu từ Excel stopped by a row with an unknown group: once the group is put right, saving again
+    ' imports that row without stopping on the rows already saved.
+    <Fact>
+    Public Sub ImportExcel_SavedAgainAfterAWrongGroupIsPutRight()
+        Dim g As New MLS_ProductGroups With {.s_ID = "", .s_ProductGroup_ID = "DJ-NHX", .s_Name = "Nhóm DJ X"}
+        Assert.True(New BProductGroup().UPDATEDB(g, False), LastError())
+        InMain(Sub(f)
+                   If f.GetType().Name <> "FrmImportData" Then Return
+                   Dim dt As New DataTable
+                   For i = 0 To 6 : dt.Columns.Add("c" & i) : Next
+                   dt.Rows.Add("DJ-SPX1", "Hàng X1", "X1", "Cái", "1000", "2000", "DJ-NHX")
+                   dt.Rows.Add("DJ-SPX2", "Hàng X2", "X2", "Cái", "1000", "2000", "DJ-KHONG")
+                   DirectCast(Member(f, "Grid"), UltraGrid).DataSource = dt
+                   DirectCast(Member(f, "btnSave"), Button).PerformClick()
+                   dt.Select("c0='DJ-SPX2'").Single()("c6") = "DJ-NHX"
+                   DirectCast(Member(f, "btnSave"), Button).PerformClick()
+               End Sub,
+               Function(main)
+                   Click(main, "ImportExcel")
+                   Return True
+               End Function)
+        Dim p As New BProduct
+        Assert.True({"DJ-SPX1", "DJ-SPX2"}.All(Function(c) p.getID(c) <> ""), String.Join(" | ", dialogs.Concat(errors)))
+    End Sub
 End Class
