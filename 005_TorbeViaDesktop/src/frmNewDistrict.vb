@@ -147,9 +147,8 @@ Public Class frmNewDistrict
         f_SecA = func.A
         f_SecE = func.U
 
-        ' Buttons are disabled only when both rights are missing. Either right leaves saving
-        ' enabled for adds and edits alike.
-        If f_SecA = False And f_SecE = False Then
+        ' Buttons are disabled when the right for the current mode (add or update) is missing.
+        If (Me.txtSID.Text = "" And f_SecA = False) Or (Me.txtSID.Text <> "" And f_SecE = False) Then
             Me.btnSave.Enabled = False
             Me.btnSaveClose.Enabled = False
         End If
