@@ -340,6 +340,8 @@ NextStep1:
         clsR.SetParameter(rpt, m_CompanyName.ToUpper, m_CompanyAddress, mbc.s_SysCur.ToUpper, mbc.i_FormatCur, sIDOld.Trim, mbc.i_FormatNum)
         ' One copy, uncollated; start and end page 0 prints all pages.
         rpt.PrintToPrinter(1, False, 0, 0)
+        rpt.Close()
+        rpt.Dispose()
     End Sub
 
     Private Sub EditNumber()

@@ -1088,6 +1088,9 @@ Public Class frmNewTransCurr
                 ' here, while load errors are shown below.
                 report.PrintToPrinter(1, False, 0, 0)
             Catch ex As Exception
+            Finally
+                report.Close()
+                report.Dispose()
             End Try
 
         Catch exp As Exception
