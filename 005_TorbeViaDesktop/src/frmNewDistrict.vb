@@ -191,7 +191,6 @@ Public Class frmNewDistrict
         Me.cboNation.DataSource = b.getListNation()
 
         Me.txtOrdinal.Text = obj.i_Ordinal
-        ' Unless the ordinal is 0, this takes btnSave out of add mode.
         Me.txtIDSort.Text = obj.i_Ordinal
         Me.txtSID.Text = obj.s_ID
         Me.txtDistrict_ID.Text = obj.s_District_ID
@@ -376,10 +375,9 @@ Public Class frmNewDistrict
 #Region "Action Event "
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         If SAVE() Then
-            ' "0" marks add mode: ClearInfo and the designer set it, and LoadInfo replaces it with
-            ' the ordinal. In add mode the form is cleared for the next entry; otherwise it closes
-            ' after saving.
-            If Me.txtIDSort.Text = "0" Then
+            ' An empty txtSID marks add mode: ClearInfo clears it, and LoadInfo fills it. In add
+            ' mode the form is cleared for the next entry; otherwise it closes after saving.
+            If Me.txtSID.Text = "" Then
                 ' Clearing first also keeps FormClosing from asking again when showDAL closes the
                 ' form below.
                 Me.ClearInfo()
