@@ -210,17 +210,23 @@ Partial Public Class FrmNewPurchaseImport
                     Case Keys.Left, Keys.Right
                         Exit Sub
                     Case Keys.Back
-                        ' With text left in the box, Backspace does not refilter. Only emptying
-                        ' the box does.
+                        ' With text left in the box, Backspace refilters on it; emptying the box
+                        ' brings back the full list.
                         If Me.txtBarcode.Text = "" Then
                             FilterProduct()
                             txtBarcode.Text = ""
+                        Else
+                            fTextChange = True
+                            FilterProduct()
                         End If
                         Exit Sub
                     Case Keys.Delete
                         If txtBarcode.Text = "" Then
                             FilterProduct()
                             txtBarcode.Text = ""
+                        Else
+                            fTextChange = True
+                            FilterProduct()
                         End If
                         Exit Sub
                     Case Keys.Down
