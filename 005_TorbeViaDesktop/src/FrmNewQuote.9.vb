@@ -189,16 +189,22 @@ Partial Public Class FrmNewQuote
             End Select
             Select Case e.KeyCode
                 Case Keys.Back
-                    ' Back and Delete refilter only once the box is empty, so the full list comes
-                    ' back.
+                    ' Back and Delete refilter on the text left; an emptied box brings the full
+                    ' list back.
                     If txtBarcode.Text = "" Then
                         FilterProduct()
                         txtBarcode.Text = ""
+                    Else
+                        fTextChange = True
+                        FilterProduct()
                     End If
                 Case Keys.Delete
                     If txtBarcode.Text = "" Then
                         FilterProduct()
                         txtBarcode.Text = ""
+                    Else
+                        fTextChange = True
+                        FilterProduct()
                     End If
                 Case Keys.Down
                     Dim r As Infragistics.Win.UltraWinGrid.UltraGridRow
