@@ -188,11 +188,17 @@ Partial Public Class FrmNewOtherImport
                 If txtBarcode.Text = "" Then
                     FilterProduct()
                     txtBarcode.Text = ""
+                Else
+                    fTextChange = True
+                    FilterProduct()
                 End If
             Case Keys.Delete
                 If txtBarcode.Text = "" Then
                     FilterProduct()
                     txtBarcode.Text = ""
+                Else
+                    fTextChange = True
+                    FilterProduct()
                 End If
             Case Keys.Down
                 Dim rowF As Infragistics.Win.UltraWinGrid.UltraGridRow = GridProduct.ActiveRow
