@@ -61,16 +61,22 @@ Partial Public Class frmNewImportReturns
                     Exit Sub
 
                 Case Keys.Back
-                    ' Back and Delete refilter only once the box is empty. Non-empty edits are
-                    ' left to the typing branch.
+                    ' Back and Delete refilter on the text left; an emptied box brings the full
+                    ' list back.
                     If txtBarcode.Text = "" Then
                         FilterProduct()
                         txtBarcode.Text = ""
+                    Else
+                        fTextChange = True
+                        FilterProduct()
                     End If
                 Case Keys.Delete
                     If txtBarcode.Text = "" Then
                         FilterProduct()
                         txtBarcode.Text = ""
+                    Else
+                        fTextChange = True
+                        FilterProduct()
                     End If
                 Case Keys.Down
                     Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow
