@@ -145,15 +145,21 @@ Partial Public Class frmNewInMaintenance
             ' Caret moves must not refilter the product list.
             Return
         ElseIf e.KeyCode = Keys.Back Then
-            ' Refilters only once the box is empty, to bring back the full list.
+            ' Refilters on the text left; an emptied box brings back the full list.
             If Me.txtBarcode.Text = "" Then
                 Call FilterProduct()
                 Me.txtBarcode.Text = ""
+            Else
+                Me.fTextChange = True
+                Call FilterProduct()
             End If
         ElseIf e.KeyCode = Keys.Delete Then
             If Me.txtBarcode.Text = "" Then
                 Call FilterProduct()
                 Me.txtBarcode.Text = ""
+            Else
+                Me.fTextChange = True
+                Call FilterProduct()
             End If
         ElseIf e.KeyCode = Keys.Down Then
             mrow = Me.GridProduct.ActiveRow
