@@ -372,17 +372,23 @@ Partial Public Class frmNewInMaintenance_Supplier
                 End If
             Case Keys.Left, Keys.Right
                 Exit Sub
-            ' Backspace and Delete refilter only once the box is empty, which restores the
+            ' Backspace and Delete refilter on the text left; an emptied box restores the
             ' unfiltered list.
             Case Keys.Back
                 If txtBarcode.Text = "" Then
                     FilterProduct()
                     txtBarcode.Text = ""
+                Else
+                    fTextChange = True
+                    FilterProduct()
                 End If
             Case Keys.Delete
                 If txtBarcode.Text = "" Then
                     FilterProduct()
                     txtBarcode.Text = ""
+                Else
+                    fTextChange = True
+                    FilterProduct()
                 End If
             Case Keys.Down
                 Dim active As UltraGridRow = GridProduct.ActiveRow
