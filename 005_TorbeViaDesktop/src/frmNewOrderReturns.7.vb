@@ -357,12 +357,15 @@ Partial Public Class frmNewOrderReturns
         End Select
 
 
-        ' Backspace or Delete re-filters only once the box is empty, which restores the full
+        ' Backspace or Delete re-filters on the text left; an emptied box restores the full
         ' product list.
         If e.KeyCode = Keys.Back Then
             If txtBarcode.Text = "" Then
                 FilterProduct()
                 txtBarcode.Text = ""
+            Else
+                fTextChange = True
+                FilterProduct()
             End If
             Exit Sub
         End If
@@ -370,6 +373,9 @@ Partial Public Class frmNewOrderReturns
             If txtBarcode.Text = "" Then
                 FilterProduct()
                 txtBarcode.Text = ""
+            Else
+                fTextChange = True
+                FilterProduct()
             End If
             Exit Sub
         End If
