@@ -180,16 +180,22 @@ Partial Public Class FrmNewTransfer
                 Case Keys.Left, Keys.Right
                     Exit Sub
                 Case Keys.Back
-                    ' Back and Delete refilter only once the box is empty, so the full list
-                    ' returns.
+                    ' Back and Delete refilter on the text left; an emptied box brings the full
+                    ' list back.
                     If txtBarcode.Text = "" Then
                         Me.FilterProduct()
                         txtBarcode.Text = ""
+                    Else
+                        fTextChange = True
+                        Me.FilterProduct()
                     End If
                 Case Keys.Delete
                     If txtBarcode.Text = "" Then
                         Me.FilterProduct()
                         txtBarcode.Text = ""
+                    Else
+                        fTextChange = True
+                        Me.FilterProduct()
                     End If
                 Case Keys.Down
                     Dim row As UltraWinGrid.UltraGridRow = GridProduct.ActiveRow
