@@ -129,8 +129,8 @@ Partial Public Class FrmNewTransfer
 
     Private Sub txtQuantity_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtQuantity.KeyUp
         If e.KeyCode <> Keys.Enter Then Return
-        ' A zero quantity does not trigger Add on Enter.
-        If txtQuantity.Text = 0 Then Return
+        ' An empty or zero quantity does not trigger Add on Enter.
+        If txtQuantity.Text = "" OrElse txtQuantity.Text = 0 Then Return
         btnAdd.PerformClick()
     End Sub
 
