@@ -256,8 +256,6 @@ Partial Public Class FrmNewQuote
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub lnkPaymentTerm_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkPaymentTerm.LinkClicked
-        ' Nothing happens when the payment term list is empty.
-        If cboPaymentTerm.Rows.Count = 0 Then Exit Sub
         Dim frmPayment As New FrmPaymentTerm
         frmPayment.tbManager.Visible = False
         Dim s_ID As String = frmPayment.ShowDialog(True)
