@@ -484,6 +484,8 @@ Public Class frmPrint_New
                         objReport.PrintToPrinter(1, False, 0, 0)
                     Next
                 End If
+                objReport.Close()
+                objReport.Dispose()
                 ' For sales-slip types, UpdatePrintNumber runs only after direct printing. Preview
                 ' instead hands the slip number to FrmReport as "PBH".
                 Select Case Me.cboName.Value
