@@ -156,7 +156,7 @@ Partial Public Class FrmNewPurchaseOrder
                     Dim _m_Num As Double = 0
                     ' A blank or non-numeric quantity becomes 0. A blank or non-numeric column 3
                     ' is passed as -1.
-                    If Not IsDBNull(ro(2)) AndAlso IsNumeric(ro(2)) Then _m_Num = ro(2)
+                    If tb.Columns.Count > 2 AndAlso Not IsDBNull(ro(2)) AndAlso IsNumeric(ro(2)) Then _m_Num = ro(2)
                     Dim _f_Dis As Double = -1
                     ' Columns 3 to 7 are optional and are read only when the sheet has them.
                     ' Column 1 is never read.
