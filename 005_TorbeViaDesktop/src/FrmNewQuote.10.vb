@@ -59,7 +59,7 @@ Partial Public Class FrmNewQuote
             ' A blank or non-numeric quantity becomes 0. The second column (name) is never read;
             ' the product is found by code alone.
             Dim f_Quality As Double = 0
-            If Not IsDBNull(r(2)) AndAlso (IsNumeric(r(2))) Then f_Quality = r(2)
+            If tb.Columns.Count > 2 AndAlso Not IsDBNull(r(2)) AndAlso (IsNumeric(r(2))) Then f_Quality = r(2)
             ' -1 is passed on when the file has no price column or the cell is not numeric. The
             ' VAT percent below uses the same rule.
             Dim f_Price As Double = -1
