@@ -107,6 +107,7 @@ Partial Public Class FrmNewPurchaseImport
             Dim mFunc As MFuncRight = getPermitFunc(m_UIDLogin, 24)
             If mFunc.A = False Then
                 ShowMsg(m_MsgNotPermitUseThisFun, m_MsgCaption)
+                cboPaymentTerm.Value = Nothing
                 Exit Sub
             End If
             Dim msg As String
