@@ -25,6 +25,7 @@ Partial Public Class FrmNewPurchaseOrder
             Dim funcR As MFuncRight = getPermitFunc(m_UIDLogin, 24)
             If Not funcR.A Then
                 ShowMsg(m_MsgNotPermitUseThisFun, m_MsgCaption)
+                cboPaymentTerm.Value = Nothing
                 Exit Sub
             End If
 
