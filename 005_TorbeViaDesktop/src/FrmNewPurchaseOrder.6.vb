@@ -284,9 +284,9 @@ Partial Public Class FrmNewPurchaseOrder
             dr = Records.Select("s_Product_ID='" & Product.s_ID.Replace("'", "''") & "' AND s_Unit='" & sUnit.Replace("'", "''") & "'", "b_DefaultOrders desc")
         End If
 
-        ' This is the default. It stays when the price is 0 or -1 and the unit row has no positive
-        ' Giaban.
-        newPurchase.m_Price = Price
+        ' This is the default, -1 (no price) being 0. It stays when the price is 0 or -1 and the
+        ' unit row has no positive Giaban.
+        newPurchase.m_Price = If(Price = -1, 0, Price)
         If dr.Length > 0 Then
             newPurchase.s_Unit = ModMain.IsNull(dr(0)("s_Unit"), "")
             newPurchase.f_Convert = ModMain.IsNull(dr(0)("f_ConvertedQuantity"), 0)
