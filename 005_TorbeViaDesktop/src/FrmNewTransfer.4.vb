@@ -58,7 +58,7 @@ Partial Public Class FrmNewTransfer
             Dim row() As DataRow = .Select("s_Product_ID='" & pd.s_ID.ToString.Replace("'", "''") & "'")
             If row.Length > 0 Then
                 detail.s_Unit = CStr(IsNull(row(0)("s_Unit"), ""))
-                detail.f_Exchange = CDbl(IsNull(row(0)("f_ConvertedQuantity"), 0))
+                detail.f_Exchange = CDbl(IsNull(row(0)("f_ConvertedQuantity"), 1))
                 detail.m_Price = Decimal.Zero
             Else
                 detail.s_Unit = pd.s_Unit
@@ -243,11 +243,11 @@ Partial Public Class FrmNewTransfer
                 ' rows has at least one entry here, because an empty match returned above. The
                 ' total is kept in base units per product: 2 boxes of 12 plus 5 pieces of 1 gives
                 ' 29.
-                f_Amount = detail.f_Quantity * CDbl(IsNull(rows(0)("f_ConvertedQuantity"), 0))
+                f_Amount = detail.f_Quantity * CDbl(IsNull(rows(0)("f_ConvertedQuantity"), 1))
                 dr("f_Quantity") = f_Amount
                 tbCopy.Rows.Add(dr)
             Else
-                f_Amount = detail.f_Quantity * CDbl(IsNull(rows(0)("f_ConvertedQuantity"), 0))
+                f_Amount = detail.f_Quantity * CDbl(IsNull(rows(0)("f_ConvertedQuantity"), 1))
                 row(0)("f_Quantity") += f_Amount
             End If
         Next
