@@ -295,10 +295,10 @@ Partial Public Class FrmNewOtherOrder
 
         Else
             If e.KeyCode = Keys.Left Then
-                grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.AboveCell)
+                grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.PrevCell)
 
             ElseIf e.KeyCode = Keys.Right Then
-                grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.BelowCell)
+                grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.NextCell)
 
             ElseIf e.KeyCode = Keys.Up Then
                 grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.NextRow)
