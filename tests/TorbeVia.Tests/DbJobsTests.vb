@@ -204,6 +204,31 @@ Public Class DbJobsTests
         Assert.Equal(br2.s_ID, New BProductGroup().getInfo(grp.s_ID).s_BranchID)
     End Sub
 
+    ' A product group added on its screen is logged as an add, and the same group edited there as an edit.
+    <Fact>
+    Public Sub ProductGroup_AddAndEditAreLoggedAsSuch()
+        Dim br As New MBranchProduct With {.s_ID = "", .s_BranchProduct_ID = "DJ-NLOG", .s_Name = "Ngành log"}
+        Assert.True(New BBranchProduct().UPDATEDB(br), LastError())
+        Dim id = OnScreen(Function()
+                              Dim fa As New FrmNewProductGroup With {.BrandID = br.s_ID}
+                              fa.Show() : Application.DoEvents()
+                              Member(fa, "txtPG_ID").Text = "DJ-NHLOG"
+                              Member(fa, "txtName").Text = "Nhóm log"
+                              Invoke(fa, "btnSave_Click", Nothing, EventArgs.Empty)
+                              Dim s = CStr(Member(fa, "keySelect"))
+                              fa.Close()
+                              Dim fe As New FrmNewProductGroup
+                              fe.LoadInfo(s)
+                              fe.Show() : Application.DoEvents()
+                              Member(fe, "txtName").Text = "Nhóm log sửa"
+                              Invoke(fe, "btnSave_Click", Nothing, EventArgs.Empty)
+                              Return s
+                          End Function)
+        Assert.Equal("Nhóm log sửa", New BProductGroup().getInfo(id).s_Name)
+        Dim logged = Function(type As Integer) CInt(Scalar("Select count(*) from PR_Events where s_Desc like @d and i_TypeID=@t", New SqlParameter("@d", "%'DJ-NHLOG'%"), New SqlParameter("@t", type)))
+        Assert.Equal({1, 1}, {logged(TypeEvents.Add), logged(TypeEvents.Edit)})
+    End Sub
+
     ' On a new database the first customer saved gets a numbered id, and so does the next.
     <Fact>
     Public Sub Object_FirstCustomerOnANewDatabaseGetsANumberedId()
