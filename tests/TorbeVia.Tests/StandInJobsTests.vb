@@ -148,6 +148,19 @@ Public Class StandInJobsTests
         Assert.True("SI-NH" = CStr(Scalar("Select s_ProductGroupID from LS_Products where s_Name=N'Bia SI'")), String.Join(" | ", shown))
     End Sub
 
+    ' Job: Enter in the emptied quantity box of a sales order, a purchase order or a transfer is taken without an error.
+    <Fact>
+    Public Sub EntryScreens_EnterInAnEmptiedQuantityBoxIsTaken()
+        Dim enter As Action(Of Form) = Sub(f)
+                                           Dim q = Field(Of Control)(f, "txtQuantity")
+                                           q.Text = ""
+                                           Key(q, Keys.Enter)
+                                       End Sub
+        OnScreen(Of FrmNewPurchaseOrder)(AddressOf enter.Invoke)
+        OnScreen(Of FrmNewPurchaseImport)(AddressOf enter.Invoke)
+        OnScreen(Of FrmNewTransfer)(AddressOf enter.Invoke)
+    End Sub
+
     ' Jobs: a purchase order saves the two lines added with Enter and the quantities typed into them.
     <Fact>
     Public Sub NewPurchaseImport_OrderSavesTwoTypedLines()
