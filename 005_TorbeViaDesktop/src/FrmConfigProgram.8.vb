@@ -251,7 +251,7 @@ Partial Public Class frmConfigProgram
         obj.s_iItem = txtItem.Text
         obj.b_ChooseTypePrint = chkChooseType.Checked
         If IsNumeric(txtQtyPrint.Text.Trim) Then obj.i_QtyPrint = CInt(txtQtyPrint.Text)
-        obj.nRow = CInt(txtRow.Text)
+        If IsNumeric(txtRow.Text.Trim) Then obj.nRow = CInt(txtRow.Text)
         If IsNumeric(txtVATDefault.Text.Trim) Then obj.VATDefault = CDbl(txtVATDefault.Text)
         obj.IsPriceVAT = ChIsTax.Checked
         obj.s_Version_Data = s_Version_Data
