@@ -230,7 +230,7 @@ Public Class FrmDiscount_Product_LevelSub
     Private Sub txtPercent_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPercent.KeyPress
         ' Percentage and amount exclude each other. Typing a percentage zeroes the amount, and the
         ' discount KeyPress does the reverse, so the last field typed into wins.
-        txtDiscount.Text = 0
+        If e.KeyChar <> ControlChars.Cr Then txtDiscount.Text = 0
         Dim keyAscii As Short = Asc(e.KeyChar)
         ModMain.clsu.UltraTextBox_KeyPress(keyAscii, txtPercent)
         If keyAscii = 0 Then e.Handled = True
@@ -244,7 +244,7 @@ Public Class FrmDiscount_Product_LevelSub
     End Sub
     '#######################################################################################################
     Private Sub txtDiscount_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDiscount.KeyPress
-        txtPercent.Text = 0
+        If e.KeyChar <> ControlChars.Cr Then txtPercent.Text = 0
         Dim keyAscii As Short = Asc(e.KeyChar)
         ModMain.clsu.UltraTextBox_KeyPress(keyAscii, txtDiscount)
         If keyAscii = 0 Then e.Handled = True
