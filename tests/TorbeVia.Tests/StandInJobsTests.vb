@@ -99,6 +99,79 @@ Public Class StandInJobsTests
         Assert.True(150000 = CDbl(Scalar("Select m_FirstIncome from LS_Objects where s_ID=@id", New SqlParameter("@id", cus))), String.Join(" | ", shown))
     End Sub
 
+    ' Jobs: opening stock and opening debts keep the values typed when the screen is activated again before the
+    ' save, as it is after a message box or the import's progress window.
+    <Fact>
+    Public Sub BeginProductAndDebt_KeepTypedValuesWhenActivatedAgain()
+        Dim store = OwnStore("SI-KDA"), cus = NewObject("SI-KHDA")
+        NewProduct("SI-SPDA", "Cái")
+        OnScreen(Of FrmBeginProduct)(Sub(f)
+                                         Field(Of UltraCombo)(f, "cmbStore").Value = store
+                                         Field(Of UltraCombo)(f, "cboGroup").Value = "0"
+                                         Activate(f) ' the first activation, right after Load
+                                         Dim grid = Field(Of UltraGrid)(f, "Grid")
+                                         TypeCell(grid, grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CStr(r.Cells("proID").Value) = "SI-SPDA"), "f_QuantityBegin", "9")
+                                         grid.UpdateData() ' the row is committed as the grid loses the focus to the other window
+                                         Activate(f)
+                                         Field(Of IButtonControl)(f, "btnSave").PerformClick()
+                                     End Sub)
+        Assert.True(Instock("SI-SPDA") = 9, String.Join(" | ", shown))
+        OnScreen(Of FrmBeginDebt)(Sub(f)
+                                      Activate(f)
+                                      Dim grid = Field(Of UltraGrid)(f, "Grid")
+                                      TypeCell(grid, grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CStr(r.Cells("s_ID").Value) = cus), "m_FirstIncome", "120000")
+                                      grid.UpdateData()
+                                      Activate(f)
+                                      Field(Of IButtonControl)(f, "btnSave").PerformClick()
+                                  End Sub)
+        Assert.True(120000 = CDbl(Scalar("Select m_FirstIncome from LS_Objects where s_ID=@id", New SqlParameter("@id", cus))), String.Join(" | ", shown))
+    End Sub
+
+    ' Jobs: the discount dialogs that pick products (enclosed goods of a level, a supplier's level, a product's gifts, and
+    ' a supplier's product list) add the product selected in a pick list sorted by a column, as its header sorts it.
+    <Fact>
+    Public Sub DiscountPickLists_AddTheProductSelectedInASortedList()
+        Dim ids = {"SI-SPS1", "SI-SPS2", "SI-SPS3"}.Select(Function(c) NewProduct(c, "Cái")).ToList()
+        Dim added As New List(Of String), chosen As New List(Of String)
+        Dim cwd = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Fx.DataFolder
+        Try
+            OnUi(Sub()
+                     Login()
+                     Dim l1 As New List(Of TorbeVia.Model.MPR_DiscountDetail_Enclose), l2 As New List(Of TorbeVia.Model.MPR_DiscountDetail_Enclose)
+                     Dim g1 As New List(Of TorbeVia.Model.MPR_Discount_ProductDetail_Enclose), g2 As New List(Of TorbeVia.Model.MPR_Discount_ProductDetail_Enclose)
+                     Dim sup As New FrmNewDiscount_ProductSub
+                     ' Each screen with what it added, by product id.
+                     Dim screens As New List(Of KeyValuePair(Of Form, Func(Of IEnumerable(Of String)))) From {
+                         New KeyValuePair(Of Form, Func(Of IEnumerable(Of String)))(New FrmDiscount_Enclose(l1, 0), Function() l1.Select(Function(x) x.s_Product_ID)),
+                         New KeyValuePair(Of Form, Func(Of IEnumerable(Of String)))(New FrmDiscount_EncloseSup(l2, 0), Function() l2.Select(Function(x) x.s_Product_ID)),
+                         New KeyValuePair(Of Form, Func(Of IEnumerable(Of String)))(New FrmDiscount_Product_Enclose(g1, ""), Function() g1.Select(Function(x) x.s_EncloseProduct_ID)),
+                         New KeyValuePair(Of Form, Func(Of IEnumerable(Of String)))(New FrmDiscount_Product_EncloseSub(g2, ""), Function() g2.Select(Function(x) x.s_EncloseProduct_ID)),
+                         New KeyValuePair(Of Form, Func(Of IEnumerable(Of String)))(sup, Function() CType(Field(Of UltraGrid)(sup, "Grid").DataSource, IList(Of TorbeVia.Model.MPR_Discount_ProductDetail)).Select(Function(x) x.s_Product_ID))}
+                     For Each s In screens
+                         Using f = s.Key
+                             f.Show() : Application.DoEvents()
+                             Dim products = Field(Of UltraGrid)(f, "GridProduct")
+                             products.DisplayLayout.Bands(0).SortedColumns.Add("s_Product_ID", True)
+                             Dim table = CType(products.DataSource, DataTable)
+                             ' A product the sort moved away from its place in the table.
+                             Dim row = products.Rows.Cast(Of UltraGridRow).First(Function(r) ids.Contains(CStr(r.Cells("s_ID").Value)) AndAlso r.Index <> table.Rows.IndexOf(DirectCast(r.ListObject, DataRowView).Row))
+                             chosen.Add(f.Name & ":" & CStr(row.Cells("s_ID").Value))
+                             products.ActiveRow = row
+                             products.Selected.Rows.Clear()
+                             products.Selected.Rows.Add(row)
+                             Field(Of IButtonControl)(f, If(TypeOf f Is FrmNewDiscount_ProductSub, "btnSelect", "btnAdd")).PerformClick()
+                             Application.DoEvents()
+                             added.Add(f.Name & ":" & String.Join(",", s.Value.Invoke()))
+                         End Using
+                     Next
+                 End Sub)
+        Finally
+            Environment.CurrentDirectory = cwd
+        End Try
+        Assert.Equal(chosen, added)
+    End Sub
+
     ' Job: product discount lines (for customers, and a supplier's) keep the quantities typed; each edit formats the lines again.
     <Fact>
     Public Sub DiscountProduct_LinesKeepTypedQuantities()
@@ -345,6 +418,12 @@ Public Class StandInJobsTests
                               If form.GetType().Name = "MessageBoxForm" Then form.DialogResult = DialogResult.Yes Else form.Close()
                           End Sub)
         Next
+    End Sub
+
+    ' The form activated, as when it gets the focus back from a message box or another window.
+    Private Shared Sub Activate(ByVal f As Form)
+        f.GetType().GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
+        Application.DoEvents()
     End Sub
 
     ' A click on a tool of the form's toolbars manager.
