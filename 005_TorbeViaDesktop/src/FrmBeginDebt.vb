@@ -334,6 +334,7 @@ Public Class FrmBeginDebt
         End If
         ReloadInfo()
 
+        fFinish = False
         If ID <> "" Then
             If Me.Grid.Rows.Count > 0 Then
                 Dim r As UltraGridRow
