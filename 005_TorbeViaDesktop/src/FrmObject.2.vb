@@ -233,6 +233,7 @@ Partial Public Class FrmObject
         End If
         ' For a given ID, the matching row is activated. Group-by rows have child bands, so those
         ' are searched recursively through FindItem.
+        fFinish = False
         If s_ID <> "" Then
             If Grid.Rows.Count > 0 Then
                 For i As Integer = 0 To Grid.Rows.Count - 1
