@@ -424,6 +424,7 @@ Partial Public Class FrmOrder
         End If
 
         Filter()
+        fFinish = False
         If s_ID <> "" Then
 
             ' Plain rows are matched on s_ID directly. Rows with child bands are searched by
