@@ -325,6 +325,7 @@ Partial Public Class FrmProduct
         Grid.DataSource = _dt
         Me.FilterVisible()
 
+        fFinish = False
         If Not s_ID = "" Then
             If Grid.Rows.Count > 0 Then
 
