@@ -366,6 +366,7 @@ Public Class frmIncomeTotal
         If Not tbl Is Nothing Then
             Grid.DataSource = tbl
         End If
+        fFinish = False
         If s_ID <> "" Then
             For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In Grid.Rows
                 ' A row with no child bands is a plain voucher row. Group rows are searched
