@@ -358,6 +358,7 @@ Public Class frmOrderTotal
 
         ' In a flat list the match is found directly. In group-by view the rows carry child bands,
         ' and FindItem searches them.
+        fFinish = False
         If s_ID <> "" Then
             For Each row As UltraGridRow In Grid.Rows
                 If row.ChildBands Is Nothing Then
