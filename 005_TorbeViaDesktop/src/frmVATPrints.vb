@@ -349,6 +349,7 @@ Public Class frmVATPrints
         FillColorHD_Huy()
         ' A non-empty s_ID reselects that invoice after a save, copy or upload. Rows with child
         ' bands are searched through FindItem.
+        fFinish = False
         If s_ID <> "" Then
             Dim I As Integer
             For I = 0 To Grid.Rows.Count - 1
