@@ -64,6 +64,25 @@ Public Class ServersTests
         End Try
     End Sub
 
+    ' Issue 32: a product's colour, taken from the colour list, arrives with the product in another branch.
+    <Fact>
+    Public Sub HeadOffice_AProductsColourArrivesWithIt()
+        Fx.AddDatabase("Branch3")
+        Try
+            Dim up = Branch("TorbeVia", "CH1")
+            Assert.True(New BLS_color().UPDATEDB(New MLS_color With {.s_ID = "MAU-HQ32", .s_Name = "Đỏ"}), LastError())
+            Dim p As New MProduct With {.s_ID = "", .s_Product_ID = "SP-HQ32", .s_Name = "Hàng SP-HQ32", .s_Unit = "Cái", .m_UnitPrice = 10000D, .s_Color_ID = "MAU-HQ32"}
+            Assert.True(New BProduct().UPDATEDB(p, False), LastError())
+            Assert.True(up.UploadProduct(ClsUpload.CaseSend.NoneSend), Srv.Log)
+
+            Dim down = Branch("Branch3", "CH3")
+            Assert.True(down.DownloadProduct(), Srv.Log)
+            Assert.Equal("MAU-HQ32", New BProduct().getInfo(p.s_ID, True).s_Color_ID)
+        Finally
+            Branch("TorbeVia", "CH1")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Mail_SentWithTheUsersMailSettingsArrivesAsEmlFile()
         Dim bc As New B_ConfigEmail
