@@ -208,6 +208,35 @@ Public Class ReportJobsTests
         Assert.True(counts.All(Function(c) c > 0), String.Join(",", counts))
     End Sub
 
+    ' Issue 32: the advance detail (2027) shows an advance paid out under Debt and its repayment under Pay,
+    ' as the summary (2026) and the running balance count them.
+    <Fact>
+    Public Sub ReportOfEmployee_TheAdvanceDetailShowsAdvancesAsDebtAndRepaymentsAsPay()
+        Dim e As New MLS_Employees With {.s_ID = "", .s_Employee_ID = "RJ32-NV", .s_Name = "NV RJ32", .b_IsActive = True}
+        Assert.True(New BEmployees().UPDATEDB(e), LastError())
+        Dim adv As New MLS_Outcome With {.s_NumberID = "RJ32-PC", .s_Object_ID = e.s_ID, .i_Item_ID = "RJ-TU", .m_Total = 300000, .dt_DayMonth = #2044-03-05#, .b_isCash = True,
+            .arrOutcomePaymentType = New List(Of MPR_OutcomePaymentType) From {New MPR_OutcomePaymentType With {.m_Total = 300000D, .m_Exchange = 1}}}
+        Assert.True(New BOutcome().UPDATEDB(adv), LastError())
+        Dim rep As New MLS_Income With {.s_NumberID = "RJ32-PT", .s_Object_ID = e.s_ID, .i_Item_ID = "RJ-TTU", .m_Total = 100000, .dt_DayMonth = #2044-03-20#, .b_isCash = True}
+        rep.arrIncomePaymentType.Add(New MPR_IncomePaymentType With {.m_Total = 100000, .m_Exchange = 1})
+        Assert.True(New BIncome().UPDATEDB(rep), LastError())
+        Dim rows = New B_ReportOfEmployee().rptChiTietThuChiTamUng("CPU-RJ32", e.s_ID, "RJ-TTU", "RJ-TU", #2044-03-01#, #2044-03-31#).Rows.Cast(Of DataRow).ToList()
+        Assert.Equal({300000.0, 100000.0, 200000.0}, {rows.Sum(Function(r) CDbl(IsNull(r("Debt")))), rows.Sum(Function(r) CDbl(IsNull(r("Pay")))), CDbl(rows.Last()("Instock"))})
+    End Sub
+
+    ' Issue 32: the reconciliation of every supplier (2040 with no supplier chosen) keeps a supplier that has an
+    ' opening balance but nothing in the period, instead of failing as a whole.
+    <Fact>
+    Public Sub ReportOfImport_TheReconciliationOfAllSuppliersShowsOneWithOnlyAnOpeningBalance()
+        Data_()
+        Dim sup As New MLS_Objects With {.s_Object_ID = "RJ32-NCC", .s_Name = "NCC RJ32", .b_valid = True, .b_Customer = False, .b_Supplier = True, .m_FirstOutcome = 70000D}
+        Assert.True(New BObject().UPDATEDB(sup, False), LastError())
+        Dim tbl = New B_ReportOfImport().rptDoiChieuCongNoNCC_Multi("CPU-RJ32", "", "", FromDay, ToDay, "admin", "VND", 0)
+        Assert.True(tbl IsNot Nothing, LastError())
+        Assert.Equal(70000.0, CDbl(tbl.Rows.Cast(Of DataRow).Single(Function(r) CStr(r("s_Object_ID")) = "RJ32-NCC")("Instock")))
+        Assert.Contains(tbl.Rows.Cast(Of DataRow), Function(r) CStr(r("s_Object_ID")) = "RJ-NCC")
+    End Sub
+
     Private Shared Function IsNull(ByVal v As Object) As Object
         Return If(IsDBNull(v), 0, v)
     End Function
