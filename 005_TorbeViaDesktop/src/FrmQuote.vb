@@ -52,11 +52,11 @@ Public Class FrmQuote
                 ' RowFilter date literals go between # in month/day/year order. If dt_CreateDate
                 ' carries a time of day, quotes created after midnight on the order date itself
                 ' fall outside "<=".
-                sFilter = "  b_valid=true and dt_CreateDate <=#" & Format(dt_OrderDate, "MM/dd/yyyy") & "#"
+                sFilter = "  b_valid=true and dt_CreateDate <=#" & dt_OrderDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#"
             Else
                 ' Single quotes are doubled so an object ID containing one stays a single string
                 ' literal in the filter.
-                sFilter = " b_valid=true and  s_Object_ID='" & s_Object_ID.Replace("'", "''") & "' and dt_CreateDate <=#" & Format(dt_OrderDate, "MM/dd/yyyy") & "#"
+                sFilter = " b_valid=true and  s_Object_ID='" & s_Object_ID.Replace("'", "''") & "' and dt_CreateDate <=#" & dt_OrderDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#"
             End If
             tb.DefaultView.RowFilter = sFilter
             Grid.DataSource = tb
