@@ -238,7 +238,7 @@ Public Class FrmFind
                 Val = cmbVal.Text
             Else
                 ' Month comes first here, although the picker shows day first.
-                Val = Format(dtVal.Value, "MM/dd/yyyy")
+                Val = dtVal.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
             End If
         End If
         Dim iCompare As Integer = CType(cmbCompare.SelectedValue, Integer) ' chuyển sang kiểu integer
