@@ -347,7 +347,7 @@ Partial Public Class frmNewImportReturns
         Dim obj As New BIncome
         goidau = obj.getTienGoiDau("", CStr(cboObject.Value))
         Dim dt As DataTable = ModMain.GetDebt(CStr(cboObject.Value))
-        If Not dt Is Nothing And dt.Rows.Count > 0 Then
+        If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
             ' Row 0 of the debt table is shown as payable and row 1 as receivable; a null value
             ' counts as 0.
             bango = ModMain.IsNull(dt.Rows(0).Item(0), 0)
