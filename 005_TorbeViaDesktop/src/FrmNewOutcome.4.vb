@@ -71,7 +71,7 @@ Partial Public Class FrmNewOutcome
                 ' The voucher stores one object ID, so the payment type or method code decides
                 ' whether it is a customer or an employee. Codes matching neither leave both
                 ' combos empty.
-                If selectedType = m_s_PayTermHH Or selectedPayCode = m_s_PayTermHH Then
+                If m_s_PayTermHH <> "" AndAlso (selectedType = m_s_PayTermHH Or selectedPayCode = m_s_PayTermHH) Then
                     cboCustomer.Value = m_Ex.s_Object_ID
                 ElseIf selectedType = m_s_PayTermCL Or selectedType = m_s_PayTermTU _
                     Or selectedPayCode = m_s_PayTermCL Or selectedPayCode = m_s_PayTermTU Then
@@ -159,7 +159,7 @@ Partial Public Class FrmNewOutcome
             Dim tmpMethod As String = ""
             If Not cboMethod.Value Is Nothing Then tmpMethod = cboMethod.Value
 
-            If tmpMethodParent = m_s_PayTermHH OrElse tmpMethod = m_s_PayTermHH Then
+            If m_s_PayTermHH <> "" AndAlso (tmpMethodParent = m_s_PayTermHH OrElse tmpMethod = m_s_PayTermHH) Then
                 If Not cboCustomer.Value Is Nothing Then
                     GridCommission.DataSource = b.getListOrderCommission(txtSID.Text, cboCustomer.Value)
                     GridCommission.Visible = True

@@ -22,7 +22,7 @@ Partial Public Class FrmNewOutcome
                 If Not cboMethod.Value Is Nothing Then
                     Md_ID_Child = cboMethod.Value
                 End If
-                If Md_ID = m_s_PayTermHH OrElse Md_ID_Child = m_s_PayTermHH Then
+                If m_s_PayTermHH <> "" AndAlso (Md_ID = m_s_PayTermHH OrElse Md_ID_Child = m_s_PayTermHH) Then
                     _da = GridCommission.DataSource
                 End If
             End If
@@ -105,7 +105,7 @@ Partial Public Class FrmNewOutcome
             If Not cboMethod.Value Is Nothing Then
                 Md_ID_Child = cboMethod.Value
             End If
-            If Md_ID = m_s_PayTermHH OrElse Md_ID_Child = m_s_PayTermHH Then
+            If m_s_PayTermHH <> "" AndAlso (Md_ID = m_s_PayTermHH OrElse Md_ID_Child = m_s_PayTermHH) Then
                 da = GridCommission.DataSource
             End If
         End If
