@@ -85,8 +85,9 @@ Partial Public Class frmNewImportReturns
             ' increment at the end of the loop.
             Dim i As Integer = 2
             For Each dr As DataRow In exDt.Rows
-                ' A row with no voucher number is skipped without advancing the row counter.
+                ' A row with no voucher number is skipped without any message.
                 If dr.Item(iSoPhieu).ToString = "" Then
+                    i += 1
                     GoTo NextDoing
                 End If
                 Dim sIDObj As String = ""
@@ -104,7 +105,7 @@ Partial Public Class frmNewImportReturns
                 End If
                 Dim sIDSale As String = ""
                 Dim dtS As DataTable = cboEmployee.DataSource
-                If dtS IsNot Nothing Then
+                If dtS IsNot Nothing AndAlso dr.Item(iNVien).ToString <> "" Then
                     ' The employee is matched by part of its name, and the first match wins. With
                     ' no match, the voucher is saved without an employee.
                     Dim drsS() As DataRow = dtS.Select("s_Name like '%" & dr.Item(iNVien) & "%'")
@@ -113,7 +114,7 @@ Partial Public Class frmNewImportReturns
                     End If
                 End If
                 Dim sIDStore As String = ""
-                If dr.Item(iKhohang) <> "" Then
+                If dr.Item(iKhohang).ToString <> "" Then
                     Dim dtSto As DataTable = cboStore.DataSource
                     If dtSto IsNot Nothing Then
                         ' The store is matched the same way. A blank store name rejects the row,
@@ -192,6 +193,7 @@ NextDoing:
                 ' passed.
                 drS = exDt.Select("[" & soPhieu & "]='" & d.Item("Sophieu").ToString.Replace("'", "''") & "'")
                 For Each dr As DataRow In drS
+                    i = exDt.Rows.IndexOf(dr) + 2
                     Dim sIDPro As String = ""
                     If IsDBNull(dr.Item(iMaHang)) = False AndAlso dr.Item(iMaHang).ToString.Trim <> "" Then
                         sIDPro = bPro.getID(dr.Item(iMaHang).ToString, "")
@@ -212,7 +214,7 @@ NextDoing:
                     If Not IsDBNull(dr.Item(islg)) AndAlso IsNumeric(dr.Item(islg)) Then
                         iNum = dr.Item(islg)
                     Else
-                        If dr.Item(islg) = "" Then
+                        If dr.Item(islg).ToString = "" Then
                             ModMain.ShowMsg("Mặt hàng tại dòng (" & i.ToString & ") chưa nhập số lượng !", "Thông báo")
                             i += 1
                             GoTo NextDo

@@ -115,6 +115,7 @@ Partial Public Class FrmNewImports
             Dim Row As Integer = 2
             For Each r As DataRow In dtExcel.Rows
                 If r(Sophieu).ToString = "" Then
+                    Row += 1
                     GoTo NextStep
                 End If
                 '' cp du lieu mau
@@ -138,11 +139,10 @@ Partial Public Class FrmNewImports
                 Dim sEmp As String = ""
 
                 Dim tbEmp As DataTable = cboEmployee.DataSource
-                If Not tbEmp Is Nothing Then
+                If Not tbEmp Is Nothing AndAlso r(k_NVien).ToString <> "" Then
                     ' Staff are matched by a name substring, and the first hit wins. A blank cell
-                    ' gives the pattern '%%', which matches any non-null name, so the first staff
-                    ' member in the list is used. Quotes are doubled so a name cannot break the
-                    ' filter expression.
+                    ' is not searched, so no staff member is taken from it. Quotes are doubled so
+                    ' a name cannot break the filter expression.
                     Dim RecEmp() As DataRow = tbEmp.Select("s_Name like '%" & r(k_NVien).ToString.Replace("'", "''") & "%'")
                     If RecEmp.Length <> 0 Then
                         sEmp = IsNull(RecEmp(0)("s_ID"), "")
@@ -152,7 +152,7 @@ Partial Public Class FrmNewImports
                 Dim sStore As String = ""
                 ' The store name is required, but an unmatched name still creates the header with
                 ' an empty StoID, and the store combo is then left unchanged.
-                If r(k_kho) <> "" Then
+                If r(k_kho).ToString <> "" Then
                     Dim tbStore As DataTable = cboStore.DataSource
                     If Not tbStore Is Nothing Then
                         Dim RecStore() As DataRow = tbStore.Select("s_Name like '%" & r(k_kho).ToString.Replace("'", "''") & "%'")
@@ -239,6 +239,7 @@ NextStep:
                 Dim oRec1() As DataRow = dtExcel.Select("[" + strP + "]='" + rw("Sophieu").ToString.Replace("'", "''") + "'")
 
                 For Each rHang As DataRow In oRec1
+                    Row = dtExcel.Rows.IndexOf(rHang) + 2
                     Dim r_NewID As String = ""
                     If rHang(MaHang).ToString <> "" Then
                         ' An empty ID means the product code is unknown. Only that line is
@@ -263,7 +264,7 @@ NextStep:
                     If Not IsDBNull(rHang(col_slg)) AndAlso IsNumeric(rHang(col_slg)) Then
                         rHangSL = CDbl(rHang(col_slg))
                     Else
-                        If rHang(col_slg) = "" Then
+                        If rHang(col_slg).ToString = "" Then
                             ShowMsg("Mặt hàng tại dòng (" + Row.ToString + ") chưa nhập số lượng !", strInfo)
                             Row += 1
                             GoTo NextStep1
