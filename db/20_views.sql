@@ -647,7 +647,7 @@ FROM LS_Imports i
 GO
 -- V_NumberOutcome_Commission: order commissions still to pay (DALLS_Outcome.vb)
 CREATE VIEW V_NumberOutcome_Commission AS
-SELECT o.s_ID AS NumberID, o.s_Order_ID, o.s_ObjectID AS Object_ID, o.dt_OrderDate AS daymonth,
+SELECT o.s_ID AS NumberID, o.s_Order_ID, o.s_ObjectID AS Object_ID, o.dt_OrderDate AS daymonth, o.m_Ordertotal AS m_OrderTotal, o.s_Note,
   o.m_Commission - ISNULL((SELECT SUM(c.m_Total) FROM PR_NumberOutcome_Commission c WHERE c.s_NumberID = o.s_ID), 0) AS m_Commission
 FROM V_FullOrder o WHERE ISNULL(o.m_Commission, 0) <> 0
 GO
