@@ -305,6 +305,36 @@ Public Class StandInJobsTests
         Assert.True(ok.SequenceEqual({True, True}) AndAlso shown.Count = 0, String.Join(" | ", shown) & vbLf & Srv.Log)
     End Sub
 
+    ' Job: a commission payment pays the order commission chosen on its list ("Thanh toán") in full, with
+    ' advances (TU) set up and salaries (CL) not.
+    <Fact>
+    Public Sub NewOutcome_CommissionPaidFromItsListIsSaved()
+        Dim cus = NewObject("SI-KHHH"), emp = NewEmployee("SI-NVHH"), hh = "SI-HH"
+        Scalar("Insert into LS_OtherOutcome(s_ID,s_IDKH,s_Name) values(@id,@id,N'Chi hoa hồng SI')", New SqlParameter("@id", hh))
+        Scalar("Insert into LS_OtherOutcome(s_ID,s_IDKH,s_Name) values('SI-TU','SI-TU',N'Chi tạm ứng SI')")
+        Dim o As New TorbeVia.Model.MLS_Order With {.TypeOrder = 4, .s_ObjectID = cus, .m_Ordertotal = 300000D, .m_Commission = 30000D, .dt_OrderDate = Now}
+        Assert.True(New TorbeVia.BLL.BOrder().UPDATEDB(o), LastError())
+        Dim old = {ModMain.m_s_PayTermHH, ModMain.m_s_PayTermTU, ModMain.m_s_PayTermCL}
+        Try
+            OnScreen(Of FrmNewOutcome)(Sub(f)
+                                           ModMain.m_s_PayTermHH = hh : ModMain.m_s_PayTermTU = "SI-TU" : ModMain.m_s_PayTermCL = ""
+                                           Field(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, "cboPaymentReason").SelectedIndex = 1
+                                           Field(Of UltraCombo)(f, "cboMethodParent").Value = hh
+                                           Field(Of UltraCombo)(f, "cboCustomer").Value = cus
+                                           Field(Of UltraCombo)(f, "cboEmpCreater").Value = emp
+                                           Dim g = Field(Of UltraGrid)(f, "GridCommission")
+                                           Assert.Equal(1, g.Rows.Count)
+                                           g.Rows(0).Activate()
+                                           Field(Of ToolStripMenuItem)(f, "T_Payment").PerformClick()
+                                           Application.DoEvents()
+                                           Tool(f, "btnSave")
+                                       End Sub)
+        Finally
+            ModMain.m_s_PayTermHH = old(0) : ModMain.m_s_PayTermTU = old(1) : ModMain.m_s_PayTermCL = old(2)
+        End Try
+        Assert.True(30000 = CDbl(Scalar("Select isnull(sum(m_Total),0) from PR_NumberOutcome_Commission where s_NumberID=@id", New SqlParameter("@id", o.s_ID))), String.Join(" | ", shown))
+    End Sub
+
     Private Function NewSupplier(ByVal code As String) As String
         Dim sup As New TorbeVia.Model.MLS_Objects With {.s_ID = "", .s_Object_ID = code, .s_Name = "NCC " & code, .b_Supplier = True, .b_Customer = False}
         Assert.True(New TorbeVia.DAL.DALLS_Objects().UPDATEDB(sup, False), LastError())
