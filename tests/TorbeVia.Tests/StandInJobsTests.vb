@@ -335,6 +335,16 @@ Public Class StandInJobsTests
         Assert.True(30000 = CDbl(Scalar("Select isnull(sum(m_Total),0) from PR_NumberOutcome_Commission where s_NumberID=@id", New SqlParameter("@id", o.s_ID))), String.Join(" | ", shown))
     End Sub
 
+    ' Job: a new payment term whose day box was cleared is closed without an error.
+    <Fact>
+    Public Sub NewPaymentTerm_ClosesWithItsDayBoxCleared()
+        OnScreen(Of FrmNewPaymentTerm)(Sub(f)
+                                           Field(Of Control)(f, "txtDayNum").Text = ""
+                                           f.Close()
+                                           Assert.False(f.Visible)
+                                       End Sub)
+    End Sub
+
     Private Function NewSupplier(ByVal code As String) As String
         Dim sup As New TorbeVia.Model.MLS_Objects With {.s_ID = "", .s_Object_ID = code, .s_Name = "NCC " & code, .b_Supplier = True, .b_Customer = False}
         Assert.True(New TorbeVia.DAL.DALLS_Objects().UPDATEDB(sup, False), LastError())
