@@ -345,6 +345,22 @@ Public Class StandInJobsTests
                                        End Sub)
     End Sub
 
+    ' Job: a price level of custom prices saves without a formula (its box unticked, its value empty).
+    <Fact>
+    Public Sub NewPriceLevel_SavesWithoutAFormula()
+        Dim prod = NewProduct("SI-SPML", "Cái")
+        OnScreen(Of FrmNewPriceLevel)(Sub(f)
+                                          Field(Of Control)(f, "txtPriceName").Text = "SI Mức sỉ"
+                                          Field(Of CheckBox)(f, "chkMethod").Checked = False
+                                          Field(Of Control)(f, "txtVal").Text = ""
+                                          Dim row = Field(Of UltraGrid)(f, "grProduct").Rows.Cast(Of UltraGridRow)().Single(Function(r) CStr(r.Cells("proID").Value) = prod)
+                                          row.Cells("isSelect").Value = True
+                                          row.Cells("m_CustomPrice").Value = 9000
+                                          Tool(f, "btnSave")
+                                      End Sub)
+        Assert.True(9000 = CDbl(Scalar("Select d.m_CustomPrice from PR_PriceLevel_Detail d join Ls_PriceLevel l on l.s_ID=d.s_PriceLevel_ID where l.s_Name=N'SI Mức sỉ' and d.s_Product_ID=@p", New SqlParameter("@p", prod))), String.Join(" | ", shown))
+    End Sub
+
     Private Function NewSupplier(ByVal code As String) As String
         Dim sup As New TorbeVia.Model.MLS_Objects With {.s_ID = "", .s_Object_ID = code, .s_Name = "NCC " & code, .b_Supplier = True, .b_Customer = False}
         Assert.True(New TorbeVia.DAL.DALLS_Objects().UPDATEDB(sup, False), LastError())
