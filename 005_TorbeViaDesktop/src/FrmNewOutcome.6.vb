@@ -211,7 +211,7 @@ Partial Public Class FrmNewOutcome
             End If
 
             'Xet khau tru luong phuong thuc thu hay luong tu dong
-            If CatPayTermParent = m_s_PayTermCL OrElse CatPayTermParent = m_s_PayTermTU OrElse CatPayTerm = m_s_PayTermCL OrElse CatPayTerm = m_s_PayTermTU Then
+            If (m_s_PayTermCL <> "" AndAlso (CatPayTermParent = m_s_PayTermCL OrElse CatPayTerm = m_s_PayTermCL)) OrElse (m_s_PayTermTU <> "" AndAlso (CatPayTermParent = m_s_PayTermTU OrElse CatPayTerm = m_s_PayTermTU)) Then
                 If m_s_PayTermCL <> "" OrElse m_s_PayTermTU <> "" Then
                     'Neu cau hinh is tra luong/ tra thuong check khong dung thi bat buoc phai chon nhan vien
                     If cboEmployee.SelectedRow Is Nothing AndAlso Not cboEmployee.Text.Trim = "" Then
