@@ -342,7 +342,7 @@ Partial Public Class frmConfigProgram
     Private Function getArrByte(ByVal IM As Image) As Byte()
         Dim MS As New MemoryStream()
         IM.Save(MS, IM.RawFormat)
-        Dim arrB() As Byte = MS.GetBuffer
+        Dim arrB() As Byte = MS.ToArray
         MS.Close()
         Return arrB
     End Function

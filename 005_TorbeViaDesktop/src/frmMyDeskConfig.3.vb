@@ -236,7 +236,7 @@ Partial Public Class frmMyDeskConfig
    Private Function getArrByte(ByVal IM As Image) As Byte()
       Dim ImageStream As New System.IO.MemoryStream
       IM.Save(ImageStream, IM.RawFormat)
-      Dim shot As Byte() = ImageStream.GetBuffer
+      Dim shot As Byte() = ImageStream.ToArray
       ImageStream.Close()
       getArrByte = shot
    End Function

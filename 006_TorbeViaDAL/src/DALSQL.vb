@@ -1479,7 +1479,7 @@ Public Class DALSQL
             Dim bmp As New Bitmap(img, w, h)
             Dim msOut As New MemoryStream()
             bmp.Save(msOut, System.Drawing.Imaging.ImageFormat.Png)
-            Dim result() As Byte = msOut.GetBuffer()
+            Dim result() As Byte = msOut.ToArray()
             ms.Close()
             msOut.Close()
             Return result
