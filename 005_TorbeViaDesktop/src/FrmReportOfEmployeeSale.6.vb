@@ -284,7 +284,7 @@ Partial Public Class FrmReportOfEmployeeSale
             End If
             Dim arrImage As Byte()
 
-            Dim fs As New System.IO.FileStream(sPatchFile, System.IO.FileMode.Open)
+            Dim fs As New System.IO.FileStream(sPatchFile, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
             ReDim arrImage(CInt(fs.Length))
             fs.Read(arrImage, 0, CInt(fs.Length))
             fs.Close()

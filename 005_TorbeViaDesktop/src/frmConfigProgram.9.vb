@@ -262,7 +262,7 @@ Partial Public Class frmConfigProgram
             If filesource = "" Then Exit Sub
             If Not System.IO.File.Exists(filesource) Then Exit Sub
             Dim arrB() As Byte
-            Dim F As New System.IO.FileStream(filesource, IO.FileMode.Open)
+            Dim F As New System.IO.FileStream(filesource, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
             ReDim arrB(0 To F.Length)
             F.Read(arrB, 0, F.Length)
             F.Close()

@@ -219,7 +219,7 @@ Partial Public Class frmMyDeskConfig
       End If
       ' The file is read into memory and closed before the image is built, so the picture does not
       ' keep the file locked.
-      Dim m As FileStream = New FileStream(PATH, FileMode.Open)
+      Dim m As FileStream = New FileStream(PATH, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
       ReDim bytes(m.Length)
       m.Read(bytes, 0, m.Length)
       m.Close()

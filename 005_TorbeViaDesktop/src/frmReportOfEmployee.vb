@@ -699,7 +699,7 @@ Public Class frmReportOfEmployee
             If sFile = "" Then Exit Sub
 
             If Not System.IO.File.Exists(sFile) Then Exit Sub
-            Dim fs As FileStream = New FileStream(sFile, FileMode.Open)
+            Dim fs As FileStream = New FileStream(sFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
             Dim bReportBlank() As Byte = New Byte(fs.Length) {}
             fs.Read(bReportBlank, 0, fs.Length)
             fs.Close()

@@ -78,7 +78,7 @@ Partial Public Class frmReportOfOrder
             If FileName = "" Then Exit Sub
             If Not File.Exists(FileName) Then Exit Sub
 
-            Dim fsImage As New FileStream(FileName, FileMode.Open)
+            Dim fsImage As New FileStream(FileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
 
             Dim MyData(0 To CType(fsImage.Length, Integer)) As Byte  ' setting byte into picture
             fsImage.Read(MyData, 0, CType(fsImage.Length, Integer))

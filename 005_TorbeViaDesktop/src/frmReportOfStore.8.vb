@@ -61,7 +61,7 @@ ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles cmbP
             If Not System.IO.File.Exists(PH) Then Exit Sub
             'Doc file nhi phan
             Dim fs As System.IO.FileStream
-            fs = New System.IO.FileStream(PH, IO.FileMode.Open)
+            fs = New System.IO.FileStream(PH, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
             Dim b(fs.Length) As Byte
             fs.Read(b, 0, CInt(fs.Length))
             fs.Close()

@@ -830,7 +830,7 @@ Public Class frmReportOfTax
             ' Catch below reports it.
             If System.IO.File.Exists(filename) = False Then Exit Sub
 
-            Dim fs As New System.IO.FileStream(filename, System.IO.FileMode.Open)
+            Dim fs As New System.IO.FileStream(filename, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
             Dim byData(fs.Length) As Byte
             fs.Read(byData, 0, fs.Length)
             fs.Close()
