@@ -215,7 +215,7 @@ Partial Public Class FrmProduct
                             ' Only the first match's s_ID is used.
                             sProductsID = dtProducts.Select("s_Product_ID='" & ReplaceSpecialCharacter(strFileName).Replace("'", "''") & "'")
                             If sProductsID.Length > 0 Then
-                                oFile = New FileStream(strDirectory, FileMode.Open)
+                                oFile = New FileStream(strDirectory, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                                 ReDim bImg(oFile.Length)
                                 oFile.Read(bImg, 0, oFile.Length)
                                 oFile.Close()

@@ -382,7 +382,7 @@ Public Class FrmReportOfCounter
             End If
             ' VB sizes an array by its upper bound, so this holds Length + 1 bytes. A 1000-byte
             ' file gives 1001 bytes, the last one stays zero, and it is saved with the rest.
-            Dim fInfo As New FileStream(strFile, FileMode.Open)
+            Dim fInfo As New FileStream(strFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
             Dim binary(CInt(fInfo.Length)) As Byte
             fInfo.Read(binary, 0, CInt(fInfo.Length))
             'Close FileStream object

@@ -572,7 +572,7 @@ Partial Public Class frmReportOfImport
                 End If
             End If
 
-            infile = New System.IO.FileStream(sFile, System.IO.FileMode.Open)
+            infile = New System.IO.FileStream(sFile, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
             Dim data(infile.Length) As Byte ' mang chua noi dung anh!
             infile.Read(data, 0, infile.Length)
 

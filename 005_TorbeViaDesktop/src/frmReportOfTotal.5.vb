@@ -71,7 +71,7 @@ Partial Public Class frmReportOfTotal
             If strFilefullpath = "" Then Exit Sub
             If Not System.IO.File.Exists(strFilefullpath) Then Exit Sub
 
-            Dim fs As New IO.FileStream(strFilefullpath, IO.FileMode.Open)
+            Dim fs As New IO.FileStream(strFilefullpath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
             ReDim bImage(CInt(fs.Length))
             fs.Read(bImage, 0, CInt(fs.Length))
             fs.Close()
