@@ -132,6 +132,27 @@ Public Class DbJobsTests
         Assert.Equal(2, New BLS_Quote().getInfo(id).ArrPRQuote.Count)
     End Sub
 
+    ' A customer group's code typed with a space before it on the group screen is refused as another group's code.
+    <Fact>
+    Public Sub ObjectGroup_CodeTypedWithASpaceIsRefusedAsAnothersCode()
+        Assert.True(New BObjectGroups().UPDATEDB(New MLS_ObjectGroups With {.s_ID = "", .s_ObjectGroup_ID = "DJ-NKH", .s_Name = "Khách sỉ"}, False), LastError())
+        Dim saved = OnScreen(Function()
+                                 Dim f As New FrmNewObjectGroup
+                                 f.Show() : Application.DoEvents()
+                                 Member(f, "txtGroup_ID").Text = " DJ-NKH"
+                                 Member(f, "txtName").Text = "Khách lẻ"
+                                 Dim ok = f.Save()
+                                 Member(f, "txtGroup_ID").Text = "" : Member(f, "txtName").Text = ""
+                                 f.Close()
+                                 Return ok
+                             End Function)
+        Dim groups = CInt(Scalar("Select count(*) from LS_ObjectGroups where s_ObjectGroup_ID='DJ-NKH'"))
+        ' The groups go again: a screen with a group list starts on the first group there is (the receipt test's supplier list).
+        Scalar("Delete from LS_ObjectGroups where s_ObjectGroup_ID='DJ-NKH'")
+        Assert.False(saved)
+        Assert.Equal(1, groups)
+    End Sub
+
     ' The product-discount lists (programme and per-customer) reload with their lines.
     <Fact>
     Public Sub DiscountProduct_ListsReloadWithTheirLines()
