@@ -274,6 +274,25 @@ Public Class StandInJobsTests
         Assert.True({2.0, 3.0}.SequenceEqual(Quantities("PR_ChitietHoadon", "SI-SPV", "Qty", "Product_ID")), String.Join(" | ", shown))
     End Sub
 
+    ' Job: an assembly voucher lists the materials of a finished product saved with template count 0, with no material store chosen.
+    <Fact>
+    Public Sub NewInstall_MaterialsOfAProductWithTemplateCountZeroWithoutAMaterialStore()
+        Dim store = OwnStore("SI-KLR"), nl = NewProduct("SI-NLLR", "Cái")
+        Dim tp As New TorbeVia.Model.MProduct With {.s_ID = "", .s_Product_ID = "SI-TPLR", .s_Name = "Hàng SI-TPLR", .s_Unit = "Cái", .b_IsEndProduct = True, .f_TemplNum = 0,
+            .ArrMakeProduct = New List(Of TorbeVia.Model.MPR_MakeProduct) From {New TorbeVia.Model.MPR_MakeProduct With {.s_Product_ID_1 = nl, .f_Qty = 2, .s_Note = ""}}}
+        Assert.True(New TorbeVia.BLL.BProduct().UPDATEDB(tp, False), LastError())
+        Dim qty As New List(Of Double)
+        OnScreen(Of FrmNewInstall)(Sub(f)
+                                       Field(Of UltraCombo)(f, "cboStore").Value = store
+                                       Field(Of UltraCombo)(f, "cboStoreMaterial").Value = Nothing
+                                       Field(Of UltraCombo)(f, "cboEndPro").Value = tp.s_ID
+                                       Field(Of Control)(f, "txtQty").Text = "5"
+                                       Field(Of IButtonControl)(f, "btnAdd").PerformClick()
+                                       qty.AddRange(DirectCast(Field(Of UltraGrid)(f, "Grid").DataSource, DataSet).Tables(1).Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("Qty"))))
+                                   End Sub)
+        Assert.True(qty.SequenceEqual({10.0}), String.Join(", ", qty) & " | " & String.Join(" | ", shown))
+    End Sub
+
     ' Job: the export of a list writes the file the user named .xls in the save dialog.
     <Fact>
     Public Sub ExportExcel_WritesTheFileNamedXls()
