@@ -293,6 +293,35 @@ Public Class StandInJobsTests
         Assert.True(qty.SequenceEqual({10.0}), String.Join(", ", qty) & " | " & String.Join(" | ", shown))
     End Sub
 
+    ' Job: a saved receipt of 500,000 with a discount of 100,000 against an order of 1,000,000, opened for editing,
+    ' shows what the customer owes without the receipt: the whole 1,000,000.
+    <Fact>
+    Public Sub NewIncome_EditedReceiptWithDiscountShowsTheDebtWithoutIt()
+        Dim store = NewStore("SI-KPT"), cus = NewObject("SI-KHPT")
+        Dim o As New TorbeVia.Model.MLS_Order With {.TypeOrder = 4, .s_ObjectID = cus, .Store_ID = store, .m_Ordertotal = 1000000D, .dt_OrderDate = Now}
+        o.arrDetail.Add(New TorbeVia.Model.MPR_OrderDetail With {.s_Product_ID = NewProduct("SI-SPPT", "Cái"), .f_Quantity = 1, .m_Price = 1000000D, .s_Store_ID = store, .s_Unit = "Cái", .f_Convert = 1})
+        Assert.True(New TorbeVia.BLL.BOrder().UPDATEDB(o), LastError())
+        Dim r As New TorbeVia.Model.MLS_Income With {.s_NumberID = "1-SIPT", .dt_DayMonth = Now, .b_isCash = True, .s_Object_ID = cus, .m_Total = 500000D, .m_Discount = 100000D}
+        r.arrIncomePaymentType.Add(New TorbeVia.Model.MPR_IncomePaymentType With {.m_Total = 500000D, .m_Exchange = 1})
+        r.arrNumberIncome.Add(New TorbeVia.Model.MPR_NumberIncome With {.s_NumberID = o.s_ID, .m_Total = 600000D})
+        Assert.True(New TorbeVia.BLL.BIncome().UPDATEDB(r), LastError())
+        Dim owed As String = "", cwd = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Fx.DataFolder
+        Try
+            OnUi(Sub()
+                     Login()
+                     Using f As New FrmNewIncome
+                         Field(Of Control)(f, "txtSID").Text = r.s_ID ' as ShowForm opens a saved receipt
+                         f.Show() : Application.DoEvents()
+                         owed = Field(Of Control)(f, "Ulalttin").Text
+                     End Using
+                 End Sub)
+        Finally
+            Environment.CurrentDirectory = cwd
+        End Try
+        Assert.True(owed.Contains(": " & Format(1000000D, ModMain.m_strFormatCur) & " "), owed & " | " & String.Join(" | ", shown))
+    End Sub
+
     ' Job: the export of a list writes the file the user named .xls in the save dialog.
     <Fact>
     Public Sub ExportExcel_WritesTheFileNamedXls()
