@@ -230,7 +230,7 @@ Partial Public Class FrmNewOutcome
         End If
         'Neu sua chung tu
         If Not m_Ex Is Nothing AndAlso ID = m_Ex.s_Object_ID Then
-            _Phaitra = _Phaitra + m_Ex.m_Total - m_Ex.m_Discount - m_Ex.m_PrepayNext
+            _Phaitra = _Phaitra + m_Ex.m_Total + m_Ex.m_Discount - m_Ex.m_PrepayNext
         End If
 
         UltraLabel2.Text = TextMultiLang(m_Lang, "Phải thu", 349) & ": " & Format(_Phaithu, m_strFormatCur) & " " & m_SysCur
