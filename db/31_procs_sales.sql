@@ -35,7 +35,7 @@ GO
 CREATE PROCEDURE sp_getListDetail_OldOrder @s_ID nvarchar(50)
 AS
 BEGIN
-  SELECT d.s_Product_ID, d.s_Store_ID, SUM(d.f_Quantity * d.f_Convert) AS f_Quantity
+  SELECT d.s_Product_ID, d.s_Store_ID, SUM(d.f_Quantity * d.f_Convert) AS f_SumQuantity
   FROM V_FullOrderDetails d WHERE d.s_OrderID = @s_ID GROUP BY d.s_Product_ID, d.s_Store_ID
 END
 GO
