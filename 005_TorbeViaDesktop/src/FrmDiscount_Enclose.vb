@@ -127,7 +127,7 @@ Public Class FrmDiscount_Enclose
         Dim I As Integer = 0
         While I < arrOrderDetailDatatable.Rows.Count
             If arrOrderDetailDatatable.Rows(I).RowState <> DataRowState.Deleted Then
-                If IsProductRowSelected(arrOrderDetailDatatable.Rows(I)) Then
+                If IsRowSelected(GridProduct, arrOrderDetailDatatable.Rows(I)) Then
                     Dim item As New MPR_DiscountDetail_Enclose
                     'Tính doanh số nếu để làm điều kiện chiết khấu hàng kèm theo.
                     item.m_MinRevenue = MinRevenue
@@ -152,13 +152,6 @@ Public Class FrmDiscount_Enclose
         ' The list was edited directly, so the grid is reloaded from it.
         Grid.Rows.Refresh(RefreshRow.ReloadData)
     End Sub
-    Private Function IsProductRowSelected(ByVal row As DataRow) As Boolean
-        For Each gridRow As UltraGridRow In GridProduct.Selected.Rows
-            Dim view As DataRowView = TryCast(gridRow.ListObject, DataRowView)
-            If view IsNot Nothing AndAlso view.Row Is row Then Return True
-        Next
-        Return False
-    End Function
     Private Sub RemoveProduct()
         Dim arrOrderDetail As IList(Of MPR_DiscountDetail_Enclose) = CType(Grid.DataSource, IList(Of MPR_DiscountDetail_Enclose))
         If arrOrderDetail Is Nothing Then Exit Sub

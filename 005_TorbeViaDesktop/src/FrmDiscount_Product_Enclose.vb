@@ -147,7 +147,7 @@ Public Class FrmDiscount_Product_Enclose
             If dt.Rows.Item(i).RowState <> DataRowState.Deleted Then
 
                 ' The selected grid rows are matched to dt.Rows(i) through their bound row.
-                If IsRowSelected(dt.Rows.Item(i)) Then
+                If IsRowSelected(GridProduct, dt.Rows.Item(i)) Then
                     ''San pham duoc chon thi them vao danh sach
                     Dim discount As New Model.MPR_Discount_ProductDetail_Enclose
                     discount.s_Product_ID = s_ProID
@@ -174,13 +174,6 @@ Public Class FrmDiscount_Product_Enclose
         Loop
         Grid.Rows.Refresh(Infragistics.Win.UltraWinGrid.RefreshRow.ReloadData)
     End Sub
-    Private Function IsRowSelected(ByVal dr As DataRow) As Boolean
-        For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In GridProduct.Selected.Rows
-            Dim drv As DataRowView = TryCast(r.ListObject, DataRowView)
-            If drv IsNot Nothing AndAlso drv.Row Is dr Then Return True
-        Next
-        Return False
-    End Function
     Private Sub RemoveProduct()
         Dim arr As IList(Of Model.MPR_Discount_ProductDetail_Enclose) = Me.Grid.DataSource
         If arr Is Nothing Then

@@ -127,7 +127,7 @@ Public Class FrmDiscount_Product_EncloseSub
         Do While i < dt.Rows.Count
             If dt.Rows(i).RowState <> DataRowState.Deleted Then
                 ' Looks up the grid row that shows dt.Rows(i).
-                If IsGridProductRowSelected(dt.Rows(i)) Then
+                If IsRowSelected(GridProduct, dt.Rows(i)) Then
                     Dim mDE As New Model.MPR_Discount_ProductDetail_Enclose
                     mDE.s_Product_ID = s_ProID
                     mDE.s_EncloseProduct_ID = dt.Rows(i)("s_ID")
@@ -150,13 +150,6 @@ Public Class FrmDiscount_Product_EncloseSub
         Grid.Rows.Refresh(UltraWinGrid.RefreshRow.FireInitializeRow)
     End Sub
 
-    Private Function IsGridProductRowSelected(ByVal dr As DataRow) As Boolean
-        For Each r As UltraWinGrid.UltraGridRow In GridProduct.Rows
-            Dim drv As DataRowView = TryCast(r.ListObject, DataRowView)
-            If drv IsNot Nothing AndAlso drv.Row Is dr Then Return r.Selected
-        Next
-        Return False
-    End Function
 
     ''' <summary>
     ''' Works in two passes. The first pass only flags selected items, because removing items while

@@ -301,7 +301,7 @@ Public Class FrmNewDiscount_ProductSub
         ' is removed. A table row counts as selected when a selected grid row shows it.
         While i < tb.Rows.Count
             If Not tb.Rows(i).RowState = DataRowState.Deleted Then
-                If IsProductRowSelected(tb.Rows(i)) Then
+                If IsRowSelected(GridProduct, tb.Rows(i)) Then
                     Dim pDetail As New MPR_Discount_ProductDetail
                     pDetail.s_Product_IDchar = tb.Rows(i)("s_Product_ID")
                     pDetail.s_Product_ID = tb.Rows(i)("s_ID")
@@ -322,13 +322,6 @@ Public Class FrmNewDiscount_ProductSub
         Grid.Rows.Refresh(UltraWinGrid.RefreshRow.RefreshDisplay)
 
     End Sub
-    Private Function IsProductRowSelected(ByVal row As DataRow) As Boolean
-        For Each gridRow As UltraWinGrid.UltraGridRow In GridProduct.Selected.Rows
-            Dim view As DataRowView = TryCast(gridRow.ListObject, DataRowView)
-            If view IsNot Nothing AndAlso view.Row Is row Then Return True
-        Next
-        Return False
-    End Function
 
     Private Sub RemoveProduct()
         Dim arr As IList(Of MPR_Discount_ProductDetail) = Grid.DataSource

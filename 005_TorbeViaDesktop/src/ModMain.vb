@@ -748,6 +748,14 @@ Public Module ModMain
             cbo.ValueList.ValueListItems.Add(i, s(i))
         Next
     End Sub
+    ''' <summary>The grid row that shows the table row is selected (a sorted grid's positions are not the table's).</summary>
+    Public Function IsRowSelected(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal row As DataRow) As Boolean
+        For Each gridRow As Infragistics.Win.UltraWinGrid.UltraGridRow In grid.Selected.Rows
+            Dim view As DataRowView = TryCast(gridRow.ListObject, DataRowView)
+            If view IsNot Nothing AndAlso view.Row Is row Then Return True
+        Next
+        Return False
+    End Function
 #End Region
 
 #Region "Debt"
