@@ -508,7 +508,7 @@ Partial Public Class FrmNewImports
     End Sub
 
 
-    Private Sub RPrepay_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RFromDeposit.CheckedChanged
+    Private Sub RPrepay_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RToDeposit.CheckedChanged
         lbDeposit.Visible = RFromDeposit.Checked
     End Sub
     Private Sub RPreCash_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RPreCash.CheckedChanged
