@@ -51,7 +51,7 @@ Public Class FrmNewCheckStore
             ' thread leaves the Running state. Exceptions end the loop without a message.
             Do While Not thread Is Nothing AndAlso thread.ThreadState = System.Threading.ThreadState.Running
                 If Not (frm Is Nothing) Then
-                    frm.Refresh()
+                    frm.BeginInvoke(New MethodInvoker(AddressOf frm.Refresh))
                     System.Threading.Thread.Sleep(200)
                 End If
             Loop

@@ -75,7 +75,7 @@ Partial Public Class FrmNewPriceLevel
             ' loop at once.
             While thread IsNot Nothing AndAlso thread.ThreadState = Threading.ThreadState.Running
                 If frm IsNot Nothing Then
-                    frm.Refresh()
+                    frm.BeginInvoke(New MethodInvoker(AddressOf frm.Refresh))
                     ' Repaints about every 200 ms while the worker thread is in the Running state.
                     Threading.Thread.Sleep(200)
                 End If

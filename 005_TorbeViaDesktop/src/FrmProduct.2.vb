@@ -220,7 +220,7 @@ Partial Public Class FrmProduct
             ' does once it finds the new row.
             While thread IsNot Nothing AndAlso thread.ThreadState = ThreadState.Running
                 If Not frm Is Nothing Then
-                    frm.Refresh()
+                    frm.BeginInvoke(New MethodInvoker(AddressOf frm.Refresh))
                     System.Threading.Thread.Sleep(200)
                 End If
             End While

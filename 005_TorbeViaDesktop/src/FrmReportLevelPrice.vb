@@ -52,7 +52,7 @@ Public Class FrmReportLevelPrice
             ' T_Import_Click; the empty Catch absorbs that abort.
             While Not thread Is Nothing AndAlso thread.ThreadState = Threading.ThreadState.Running
                 If Not frm Is Nothing Then
-                    frm.Refresh()
+                    frm.BeginInvoke(New MethodInvoker(AddressOf frm.Refresh))
                     Threading.Thread.Sleep(200)
                 End If
             End While

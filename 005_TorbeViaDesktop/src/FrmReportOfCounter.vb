@@ -41,7 +41,7 @@ Public Class FrmReportOfCounter
             ' ViewData aborts the thread.
             While thread IsNot Nothing AndAlso thread.ThreadState = Threading.ThreadState.Running
                 If frm IsNot Nothing Then
-                    frm.Refresh()
+                    frm.BeginInvoke(New MethodInvoker(AddressOf frm.Refresh))
                     System.Threading.Thread.Sleep(200)
                 End If
             End While

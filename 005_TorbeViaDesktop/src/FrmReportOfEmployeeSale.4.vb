@@ -105,7 +105,7 @@ Partial Public Class FrmReportOfEmployeeSale
             ' sleep limits how often the window refreshes.
             While Not thread Is Nothing AndAlso thread.ThreadState = Threading.ThreadState.Running
                 If Not frm Is Nothing Then
-                    frm.Refresh()
+                    frm.BeginInvoke(New MethodInvoker(AddressOf frm.Refresh))
                     System.Threading.Thread.Sleep(200)
                 End If
             End While

@@ -256,7 +256,7 @@ Partial Public Class frmMain
         Try
             While Not thread Is Nothing AndAlso thread.ThreadState = Threading.ThreadState.Running
                 If Not frmPro Is Nothing Then
-                    frmPro.Refresh()
+                    frmPro.BeginInvoke(New MethodInvoker(AddressOf frmPro.Refresh))
                     Threading.Thread.Sleep(200)
                 End If
             End While

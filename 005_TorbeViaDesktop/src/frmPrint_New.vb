@@ -132,7 +132,7 @@ Public Class frmPrint_New
             ' including the abort from ShowReport, from escaping the thread.
             Do While (Not (thread Is Nothing)) AndAlso thread.ThreadState = Threading.ThreadState.Running
                 If Not (frmPro Is Nothing) Then
-                    frmPro.Refresh()
+                    frmPro.BeginInvoke(New MethodInvoker(AddressOf frmPro.Refresh))
                     System.Threading.Thread.Sleep(200)
                 End If
             Loop

@@ -127,7 +127,7 @@ Public Class frmReportOfEmployee
         Try
             Do While Not progressThread Is Nothing AndAlso progressThread.ThreadState = System.Threading.ThreadState.Running
                 If Not frm Is Nothing Then
-                    frm.Refresh()
+                    frm.BeginInvoke(New MethodInvoker(AddressOf frm.Refresh))
                     Thread.Sleep(200)
                 End If
             Loop

@@ -112,7 +112,7 @@ Partial Public Class frmReportOfImport
         Try
             While thread IsNot Nothing AndAlso thread.ThreadState = Threading.ThreadState.Running
                 If Not frm Is Nothing Then
-                    frm.Refresh()
+                    frm.BeginInvoke(New MethodInvoker(AddressOf frm.Refresh))
                     System.Threading.Thread.Sleep(200)
                 End If
             End While

@@ -143,7 +143,7 @@ End Sub
             ' swallowed.
             While Not progressThread Is Nothing AndAlso progressThread.ThreadState = ThreadState.Running
                 If Not frm Is Nothing Then
-                    frm.Refresh()
+                    frm.BeginInvoke(New MethodInvoker(AddressOf frm.Refresh))
                     Thread.Sleep(200)
                 End If
             End While

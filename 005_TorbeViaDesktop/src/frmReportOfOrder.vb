@@ -123,7 +123,7 @@ Partial Public Class frmReportOfOrder
             ' waiting.
             While thread IsNot Nothing AndAlso thread.ThreadState = (System.Threading.ThreadState.Running)
                 If frm IsNot Nothing Then
-                    frm.Refresh()
+                    frm.BeginInvoke(New MethodInvoker(AddressOf frm.Refresh))
                     System.Threading.Thread.Sleep(200)
                 End If
             End While

@@ -32,7 +32,7 @@ Partial Public Class frmReportOfStore
         Try
             While (Not thread Is Nothing AndAlso thread.ThreadState = System.Threading.ThreadState.Running)
                 If Not frm Is Nothing Then
-                    frm.Refresh()
+                    frm.BeginInvoke(New MethodInvoker(AddressOf frm.Refresh))
                     System.Threading.Thread.Sleep(200)
                 End If
             End While

@@ -123,7 +123,7 @@ Public Class frmReportOfTax
             ' here, including the abort raised by ViewData.
             While Not thread Is Nothing AndAlso thread.ThreadState = Threading.ThreadState.Running
                 If Not frm Is Nothing Then
-                    frm.Refresh()
+                    frm.BeginInvoke(New MethodInvoker(AddressOf frm.Refresh))
                     System.Threading.Thread.Sleep(200)
                 End If
             End While

@@ -118,7 +118,7 @@ Partial Public Class frmReportOfTotal
             ' The progress form is repainted every 200 ms while the worker thread is running.
             While (Not thread Is Nothing AndAlso thread.ThreadState = Threading.ThreadState.Running)
                 If Not frmP Is Nothing Then
-                    frmP.Refresh()
+                    frmP.BeginInvoke(New MethodInvoker(AddressOf frmP.Refresh))
                     Threading.Thread.Sleep(200)
                 End If
             End While

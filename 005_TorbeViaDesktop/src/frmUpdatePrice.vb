@@ -56,7 +56,7 @@ Public Class frmUpdatePrice
             ' The loop ends once the worker is no longer Running, for example after Abort.
             While thread IsNot Nothing AndAlso thread.ThreadState = Threading.ThreadState.Running
                 If frm IsNot Nothing Then
-                    frm.Refresh()
+                    frm.BeginInvoke(New MethodInvoker(AddressOf frm.Refresh))
                     Threading.Thread.Sleep(200)
                 End If
             End While
