@@ -150,7 +150,6 @@ Public Class FrmDiscount_Product_EncloseSub
         Grid.Rows.Refresh(UltraWinGrid.RefreshRow.FireInitializeRow)
     End Sub
 
-
     ''' <summary>
     ''' Works in two passes. The first pass only flags selected items, because removing items while
     ''' walking Grid.Rows would shift the indices that pair Grid.Rows(i) with DE(i).
