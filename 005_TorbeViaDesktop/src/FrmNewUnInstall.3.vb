@@ -140,7 +140,7 @@ Partial Public Class FrmNewUnInstall
                     Dim tbb As DataTable = cboEmployee.DataSource
                     ' Single quotes are doubled because the id goes into a DataTable.Select filter
                     ' string.
-                    Dim foundrow As DataRow() = tbb.Select("s_ID='" + m.s_Employee_ID.Replace("'", "''") + "'")
+                    Dim foundrow As DataRow() = tbb.Select("s_ID='" + old.s_Employee_ID.Replace("'", "''") + "'")
                     If foundrow.Length > 0 Then
                         rtn = rtn & "Hiệu chỉnh nhân viên (" & foundrow(0).Item("s_Name").ToString() & ")=>(" & cboEmployee.Text.ToString() & ")."
                     End If
