@@ -44,8 +44,8 @@ Partial Public Class FrmNewUnInstall
         ' A second band exists only when the dataset carries the product-to-material relation. Its
         ' columns are styled here.
         If e.Layout.Bands.Count > 1 Then
-            e.Layout.Bands(0).Columns("StoreName").Style = ColumnStyle.DropDownList
-            e.Layout.Bands(0).Columns("StoreName").ValueList = GridStore
+            e.Layout.Bands(1).Columns("StoreName").Style = ColumnStyle.DropDownList
+            e.Layout.Bands(1).Columns("StoreName").ValueList = GridStore
             e.Layout.Bands(1).Override.RowSelectorWidth = 20
             e.Layout.Bands(1).Columns("InitQty").CellAppearance.BackColor = System.Drawing.Color.MistyRose
         End If
@@ -262,7 +262,9 @@ Partial Public Class FrmNewUnInstall
                         row1.Item("s_Unit") = dr("s_Unit")
                         ' Material quantity is the recipe amount scaled to the requested quantity.
                         ' For example, 2 per batch of 4, with 10 requested, gives 5.
-                        row1.Item("Qty") = CDbl(dr("f_Qty")) * CDbl(txtQty.Text) / CDbl(dr("f_TemplNum"))
+                        Dim templNum As Double = CDbl(IsNull(dr("f_TemplNum"), 1))
+                        If templNum = 0 Then templNum = 1
+                        row1.Item("Qty") = CDbl(dr("f_Qty")) * CDbl(txtQty.Text) / templNum
                         row1.Item("InitQty") = CDbl(dr("InitQty"))
                         row1.Item("Exchange") = 1
                         row1.Item("m_Price") = CDbl(dr("m_UnitPurchase"))
@@ -318,9 +320,9 @@ Partial Public Class FrmNewUnInstall
             Dim ProID1 As String = dr("s_ID")
             ' A null quantity from the selection form counts as 0.
             Dim qty As Double = IsNull(dr("Qty"), 0)
-            ' The search covers every material row in the detail table, not only this product's
-            ' children. A material already listed under any product gets the quantity added there.
-            Dim row1() As DataRow = tbDetail.Select("s_Product_ID='" & ProID1.Replace("'", "''") & "'")
+            ' The search covers only this product's children. A material already listed under
+            ' this product gets the quantity added there.
+            Dim row1() As DataRow = tbDetail.Select("ExportDetail_ID='" & id.Replace("'", "''") & "' AND s_Product_ID='" & ProID1.Replace("'", "''") & "'")
             If row1.Length > 0 Then
                 row1(0)("Qty") += qty
             Else
