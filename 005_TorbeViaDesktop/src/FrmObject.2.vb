@@ -216,10 +216,10 @@ Partial Public Class FrmObject
             End If
         End If
         Dim dtOld As DataTable = Grid.DataSource
-        ' When an ID is given and the grid already holds data, only the returned row is merged
-        ' into the current table. The old rows, and whatever row filter the table carries, are
-        ' kept instead of being replaced.
-        If Not dtOld Is Nothing AndAlso s_ID <> "" AndAlso dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
+        ' When the full object list is loaded with an ID and the grid already holds data, only
+        ' the returned row is merged into the current table. The old rows, and whatever row
+        ' filter the table carries, are kept instead of being replaced.
+        If caseFilter = 0 AndAlso Not dtOld Is Nothing AndAlso s_ID <> "" AndAlso dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
             CopyRow(dtOld, "s_ID", dt.Rows(0))
             dt = dtOld
         End If
