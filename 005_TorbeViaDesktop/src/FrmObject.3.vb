@@ -86,6 +86,7 @@ Partial Public Class FrmObject
                 LoadList("")
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub ViewReport(ByVal IsCustomer As Boolean)
