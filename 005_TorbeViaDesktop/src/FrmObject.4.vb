@@ -330,10 +330,11 @@ Partial Public Class FrmObject
             For Each drI As DataRow In dt.Rows
                 If drI.RowState = DataRowState.Deleted Then Continue For
                 Dim strObjKey As String = drI("strObjKey").ToString
+                If strObjKey = "" Then Continue For
                 Dim strJob As String = drI(1).ToString
 
                 ' A failed update exits without the summary or reload. Rows skipped in the first
-                ' pass arrive here with an empty strObjKey.
+                ' pass have an empty strObjKey and are skipped above.
                 If cls.UpdateInfo(strObjKey, "CCCD", strJob) = False Then Exit Sub
                 Index += 1
             Next
@@ -389,6 +390,7 @@ Partial Public Class FrmObject
             For Each drI As DataRow In dt.Rows
                 If drI.RowState = DataRowState.Deleted Then Continue For
                 Dim strObjKey As String = drI("strObjKey").ToString
+                If strObjKey = "" Then Continue For
                 Dim strJob As String = drI(1).ToString
 
                 ' The same field-name pattern as the ID number import, with "Company" as the
@@ -467,6 +469,7 @@ Partial Public Class FrmObject
             For Each drI As DataRow In dt.Rows
                 If drI.RowState = DataRowState.Deleted Then Continue For
                 Dim strObjKey As String = drI("strObjKey").ToString
+                If strObjKey = "" Then Continue For
                 Dim strPriceLevel As String = drI("strPriceLevelKey").ToString
 
                 ' The first failed update stops the import without the summary or reload.
