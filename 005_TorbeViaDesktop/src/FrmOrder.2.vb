@@ -156,7 +156,7 @@ Partial Public Class FrmOrder
         T_UpdateDebtOld.Visible = False
         bntSendHQ.Visible = m_isSendHQ
         T_SelectProductVAT.Visible = m_IsBillVAT
-        T_CreateVAT.Visible = m_IsBillVAT
+        T_CreateVAT.Visible = m_IsBillVAT AndAlso f_CreateVAT
 
         tbManager.Tools("btnBanLe").SharedProps.Visible = mbc.isShowPOS
         T_EditBanLe.Visible = mbc.isShowPOS
@@ -214,7 +214,7 @@ Partial Public Class FrmOrder
             ' A non-empty id returned from the dialog reloads the list with that id.
             If id <> "" Then Call LoadList(id, "")
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub FindItem(ByVal rParent As Infragistics.Win.UltraWinGrid.UltraGridRow, ByVal ColName As String, ByVal Value As String)  'tim kiem dệ qui
