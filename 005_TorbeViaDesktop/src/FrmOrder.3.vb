@@ -124,7 +124,7 @@ Partial Public Class FrmOrder
                             Continue For
                         Else
 
-                            ShowMsg(clsLang.getLang(m_Lang, 1417) & "(" & pnhaptra & ")", m_MsgCaption)
+                            ShowMsg(clsLang.getLang(m_Lang, 1416) & "(" & pnhaptra & ")", m_MsgCaption)
                             Exit Sub
                         End If
                     End If
@@ -293,7 +293,7 @@ Partial Public Class FrmOrder
             End If
 
         Catch ex As Exception
-
+            ShowMsg(ex.Message, m_MsgCaption)
         End Try
         fDel = False
         ' s_PurchaseID holds the value from the last row read, so the purchase list reloads only
