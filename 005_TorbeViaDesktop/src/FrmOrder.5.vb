@@ -212,6 +212,7 @@ Partial Public Class FrmOrder
             End If
 
         Catch ex As Exception
+            ShowMsg(ex.Message, "Thông báo")
 
         End Try
 
