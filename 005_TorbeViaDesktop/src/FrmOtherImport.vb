@@ -254,9 +254,9 @@ Public Class FrmOtherImport
     End Sub
     ''' <summary>
     ''' For each slip the steps run in this order: closed-books check, stock cut-off check,
-    ''' confirmation, delete on HQ, reason dialog, event log, history, local delete, then the
-    ''' download number update. The HQ delete happens before the reason dialog, so cancelling the
-    ''' reason after a successful HQ delete leaves the slip only in the local data.
+    ''' confirmation, reason dialog, delete on HQ, event log, history, local delete, then the
+    ''' download number update. The reason dialog comes before the HQ delete, so cancelling the
+    ''' reason leaves the slip both on HQ and in the local data.
     ''' </summary>
     Private Sub Del()
         Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow = Grid.ActiveRow
@@ -291,17 +291,17 @@ Public Class FrmOtherImport
                         End If
                         Dim SoHQ As String = Grid.Selected.Rows(i).Cells("s_NumberDownLoad").Value
 
+                        Dim fr As New frmLydoHuy
+                        Dim sss As String = fr.showform()
+                        If sss = "" Then
+                            Exit Sub
+                        End If
                         ' DELHQ returns True when HQ sending is off, so this prompt only appears
                         ' when a remote delete was attempted and failed.
                         If Not DELHQ(ID) Then
                             If ShowMsgMultiLangYesNo("Không thể xóa phiếu: [" & Code & "] trên HQ !" & vbNewLine & " Có chấp nhận xóa phiếu này không ?", 1197) = Windows.Forms.DialogResult.No Then
                                 GoTo sp
                             End If
-                        End If
-                        Dim fr As New frmLydoHuy
-                        Dim sss As String = fr.showform()
-                        If sss = "" Then
-                            Exit Sub
                         End If
 
                         Dim mess = ""
@@ -344,15 +344,15 @@ sp:
 
                 Dim SoHQ As String = row.Cells("s_NumberDownLoad").Value
 
-                If Not DELHQ(row.Cells("s_ID").Value) Then
-                    If ShowMsgMultiLangYesNo("Không thể xóa phiếu: [" & Code & "] trên HQ !" & vbNewLine & " Có chấp nhận xóa phiếu này không ?", 1197) = Windows.Forms.DialogResult.No Then
-                        Exit Sub
-                    End If
-                End If
                 Dim f As New frmLydoHuy
                 Dim ss As String = f.showform()
                 If ss = "" Then
                     Exit Sub
+                End If
+                If Not DELHQ(row.Cells("s_ID").Value) Then
+                    If ShowMsgMultiLangYesNo("Không thể xóa phiếu: [" & Code & "] trên HQ !" & vbNewLine & " Có chấp nhận xóa phiếu này không ?", 1197) = Windows.Forms.DialogResult.No Then
+                        Exit Sub
+                    End If
                 End If
 
                 Dim mess = ""
@@ -485,7 +485,7 @@ sp:
                 fF.ShowDialog()
             End If
         End If
-        If e.Control AndAlso e.KeyCode = Keys.E Then
+        If e.Control AndAlso e.KeyCode = Keys.E AndAlso QuyenExportExcel Then
             ExportExcel(sender, "")
         End If
     End Sub
@@ -512,6 +512,7 @@ sp:
                     LoadList()
             End Select
         Catch ex As Exception
+            ShowMsg(ex.Message, m_MsgCaption)
 
         End Try
     End Sub
@@ -676,7 +677,7 @@ sp:
             If col1 <> "" Then
                 Select Case col1.ToLower()
                     Case "s_Import_ID".ToLower() : MaHang = row.Cells("s_Import_ID").Value.ToString
-                    Case "MaNCC".ToLower() : MaHang = row.Cells("IDObject").Value.ToString
+                    Case "MaNCC".ToLower() : MaHang = row.Cells("MaNCC").Value.ToString
                     Case "dt_ImportDate".ToLower() : MaHang = Format(row.Cells("dt_ImportDate").Value, "dd/MM/yyyy")
                     Case "dt_Create".ToLower() : MaHang = Format(row.Cells("dt_Create").Value, "dd/MM/yyyy")
                     Case Else
@@ -746,7 +747,7 @@ sp:
     End Sub
 
     Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown
-        If e.Control AndAlso e.KeyCode = Keys.E Then
+        If e.Control AndAlso e.KeyCode = Keys.E AndAlso QuyenExportExcel Then
             ExportExcel(sender, "")
         End If
     End Sub
