@@ -29,10 +29,11 @@ Public Class FrmOtherOrder
   End Sub
 
   ''' <summary>
-  ''' Reloading and re-reading permissions on every activation picks up changes made in child
-  ''' dialogs.
+  ''' Reloading and re-reading permissions on activation picks up changes made in child
+  ''' dialogs. Activation is ignored while a delete or approval is in progress.
   ''' </summary>
   Private Sub Frm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    If fDel Then Exit Sub
     LoadList()
     Security()
   End Sub
@@ -332,8 +333,6 @@ Public Class FrmOtherOrder
     If row Is Nothing Then Exit Sub
     If row.Index = -1 Then Exit Sub
 
-    fDel = True
-
     ' Group-by rows carry no voucher and cannot be deleted.
     If row.IsGroupByRow Then Exit Sub
 
@@ -343,6 +342,7 @@ Public Class FrmOtherOrder
     Dim s_Order_ID As String = ""
 
     Try
+      fDel = True
       ' With several rows selected, one confirmation covers all of them, and each row is then
       ' checked on its own.
       If Grid.Selected.Rows.Count > 1 Then
@@ -434,7 +434,7 @@ Public Class FrmOtherOrder
 
         If ShowMsgYesNo(TextMultiLang(m_Lang, "Có thật sự xóa phiếu xuất hàng số:", 294) & " '" & s_Order_ID & "' ?", m_MsgCaption) = Windows.Forms.DialogResult.No Then Exit Sub
 
-        Dim NumberDownload As String = CStr(row.Cells("s_NumberDownLoad").Value)
+        Dim NumberDownload As String = row.Cells("s_NumberDownLoad").Value.ToString()
         If Not DELHQ(s_ID) Then
           If m_Lang = 1 Then
             msg = "Không thể xóa phiếu '" & s_Order_ID & "' trên HQ !" & vbCrLf & _
@@ -470,6 +470,8 @@ Public Class FrmOtherOrder
       Call LoadList()
     Catch ex As Exception
       ShowMsgMultiLang("Quá trình xóa phát sinh lỗi ! Kiểm tra và thực hiện lại", 1193)
+    Finally
+      fDel = False
     End Try
   End Sub
 
@@ -652,7 +654,9 @@ Public Class FrmOtherOrder
         s_id = row.Cells("s_ID").Value.ToString()
         If Not bo.UpdateDuyet(s_id, trangthai) Then Exit Sub
       Next
+      fDel = True
       ShowMsgInfo(m_MsgSaveSuccess, m_MsgCaption)
+      fDel = False
       ' Reselects the last row processed after the reload.
       LoadList(s_id)
     End If
