@@ -336,6 +336,11 @@ Public Class FrmOutcome
                         End If
                         If ShowMsgYesNo(s, m_MsgCaption) = Windows.Forms.DialogResult.No Then Exit Sub
                     Else
+                        ' A reason is asked for each voucher, and an empty reason stops the whole
+                        ' run.
+                        Dim fDeloutcome As New frmLydoHuy     '----B4
+                        Dim s_reason As String = fDeloutcome.showform 'yeu cau nhap ly do huy
+                        If s_reason = "" Then Exit Sub
                         ' The HQ copy is deleted before the local one. If that fails, the voucher
                         ' is skipped and kept locally.
                         If m_isSendHQ = True Then
@@ -350,11 +355,6 @@ Public Class FrmOutcome
                             End If
                         End If
 
-                        ' A reason is asked for each voucher, and an empty reason stops the whole
-                        ' run.
-                        Dim fDeloutcome As New frmLydoHuy     '----B4
-                        Dim s_reason As String = fDeloutcome.showform 'yeu cau nhap ly do huy
-                        If s_reason = "" Then Exit Sub
                         Dim sEvent As String = ""
                         ' Steps B1 to B3 run in order and each gates the next, so the history
                         ' entry exists before the voucher row is removed. A failure at any step
@@ -419,9 +419,12 @@ tt:             Next
                         s = clsLang.getLang(m_Lang, 1130) & ": " & r.Cells("s_NumberID").Value & "?"
                     End If
                     If ShowMsgYesNo(s, m_MsgCaption) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+                    Dim fDeloutcome As New frmLydoHuy     '----B4
+                    Dim s_reason As String = fDeloutcome.showform 'yeu cau nhap ly do huy
+                    If s_reason = "" Then Exit Sub
                     If m_isSendHQ = True Then
                         If clsUploadHQ Is Nothing Then clsUploadHQ = New ClsUpload(m_Srv, m_UID, m_PWD, m_DB)
-                        If Not clsUploadHQ.DeleteOutcome(r.Cells("s_ID").Value) Then
+                        If Not clsUploadHQ.DeleteOutcome(s_PC_ID) Then
                             If m_Lang = 1 Then
                                 s = "Quá trình xóa phiếu (" & s_No & ") HQ đã xảy ra lỗi! Vui lòng kiểm tra lại thông tin"
                             Else
@@ -434,9 +437,6 @@ tt:             Next
                     End If
 
                     r = Grid.Rows(iRowCurrent)   '-----Neu khong goi lan nua thi bi loi index=-1
-                    Dim fDeloutcome As New frmLydoHuy     '----B4
-                    Dim s_reason As String = fDeloutcome.showform 'yeu cau nhap ly do huy
-                    If s_reason = "" Then Exit Sub
                     Dim sEvent As String = ""
                     If UpdateEvent(m_UIDLogin, "Xóa phiếu chi số: " & s_No & "'(" & s_reason & ")", TypeEvents.Import, sEvent, "PC") Then 'B1
                         If bEvent.WriteHisOutcome(s_PC_ID, sEvent) Then          'B2
