@@ -216,7 +216,7 @@ Partial Public Class FrmProduct
                             sProductsID = dtProducts.Select("s_Product_ID='" & ReplaceSpecialCharacter(strFileName).Replace("'", "''") & "'")
                             If sProductsID.Length > 0 Then
                                 oFile = New FileStream(strDirectory, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-                                ReDim bImg(oFile.Length)
+                                ReDim bImg(oFile.Length - 1)
                                 oFile.Read(bImg, 0, oFile.Length)
                                 oFile.Close()
                                 Dim oM As New MPR_PhotoProducts
