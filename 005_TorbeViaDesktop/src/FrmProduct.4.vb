@@ -328,9 +328,9 @@ Partial Public Class FrmProduct
         If (Not IsNumeric(sQty)) Then
             Exit Sub
         End If
-        ' A zero count gets a message. Every selected product gets the same count, and the count
+        ' A zero or negative count gets a message. Every selected product gets the same count, and the count
         ' is also passed to the print form on its own.
-        If CDbl(sQty) = 0 Then
+        If CDbl(sQty) <= 0 Then
             ShowMsgMultiLang("Số lượng in tem không hợp lệ !", 992)
             Exit Sub
         End If
