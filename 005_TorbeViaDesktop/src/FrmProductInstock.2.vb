@@ -13,9 +13,12 @@ Partial Public Class FrmProductInstock
     Private Sub b__errorRaise(ByVal messege As String) Handles b._errorRaise, bSt._errorRaise
         MsgBox(messege, MsgBoxStyle.Critical)
     End Sub
+    Private fActivatedLoaded As Boolean = False
     Private Sub FrmProductInstock_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        ' Runs every time the form regains focus, so the list is re-read after edits made in other
-        ' windows.
+        ' Loads the list on the first activation only, so later focus changes keep the grid and
+        ' its filter as they are.
+        If fActivatedLoaded Then Exit Sub
+        fActivatedLoaded = True
         LoadProduct()
     End Sub
     Private Sub Frm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
