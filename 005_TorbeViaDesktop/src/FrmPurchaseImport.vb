@@ -51,11 +51,11 @@ Public Class FrmPurchaseImport
 
     ''' <summary>
     ''' Rights are read again and the list reloads each time the form is activated, so returning
-    ''' from any child dialog refreshes the grid.
+    ''' from any child dialog refreshes the grid. While a deletion runs, the reload waits until it ends.
     ''' </summary>
     Private Sub FrmPurchaseImport_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Security()
-        LoadList()
+        If Not fDel Then LoadList()
     End Sub
 
     Private Sub FrmPurchaseImport_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
@@ -476,14 +476,13 @@ Public Class FrmPurchaseImport
         Dim Index As Integer
         Index = r.Index
 
-        fDel = True
-
         If r.IsGroupByRow Then Exit Sub
         Dim MDH As String = ""
         Dim IDParent As String = ""
         Dim sID1 As String = ""
         Dim ErrCloseBook As String = ""
         Try
+            fDel = True
             ' In multi-row deletion, a closed-period row can be skipped only when m_Lang is 1,
             ' where the user is asked. Otherwise the loop stops and the list reloads. An approved
             ' row or one already converted stops the loop, but orders deleted earlier in the loop
@@ -530,7 +529,7 @@ Public Class FrmPurchaseImport
                     End If
 
                     If Grid.Selected.Rows(i).Cells("s_ID").Value <> IDParent Then
-                        Dim sIDHQ As String = CStr(Grid.Selected.Rows(i).Cells("s_IDFromHQ").Value)
+                        Dim sIDHQ As String = CStr(IsNull(Grid.Selected.Rows(i).Cells("s_IDFromHQ").Value, ""))
 
 
                         ' The copy on HQ is deleted first. If that fails, the user decides whether
@@ -577,7 +576,7 @@ Public Class FrmPurchaseImport
                     If m_Lang = 1 Then
                         ShowMsg("Không thể xóa phiếu '" & CStr(r.Cells("s_Order_ID").Value) & "'" & vbCrLf & " Vì người dùng không được cấp quyền thay đổi thông tin khi đã khóa sổ", m_MsgCaption)
                     Else
-                        ShowMsg(clsLang.getLang(m_Lang, 303) & "(" & MDH & ")", m_MsgCaption)
+                        ShowMsg(clsLang.getLang(m_Lang, 303) & "(" & CStr(r.Cells("s_Order_ID").Value) & ")", m_MsgCaption)
                     End If
 
                     Exit Sub
@@ -614,7 +613,7 @@ Public Class FrmPurchaseImport
                     End If
                 End If
 
-                Dim sIDHQ As String = IsNull(CStr(r.Cells("s_IDFromHQ").Value), "")
+                Dim sIDHQ As String = CStr(IsNull(r.Cells("s_IDFromHQ").Value, ""))
 
 
                 If Not DELHQ(CType(r.Cells("s_ID").Value, String)) Then
@@ -665,6 +664,11 @@ Public Class FrmPurchaseImport
         Catch ex As Exception
             fDel = False
             MsgBox(ex.Message)
+        Finally
+            If fDel Then
+                fDel = False
+                LoadList()
+            End If
         End Try
     End Sub
 
