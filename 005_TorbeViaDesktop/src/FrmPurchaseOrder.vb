@@ -110,9 +110,9 @@ Public Class FrmPurchaseOrder
             cboStatus.ValueList.ValueListItems.Add("1", "Đang xuất")
             cboStatus.ValueList.ValueListItems.Add("2", "Đã hủy")
             If m_Lang <> 1 Then
-                cboStatus.ValueList.ValueListItems.Add("0", clsLang.getLang(m_Lang, 553))
-                cboStatus.ValueList.ValueListItems.Add("1", clsLang.getLang(m_Lang, 594))
-                cboStatus.ValueList.ValueListItems.Add("2", clsLang.getLang(m_Lang, 595))
+                cboStatus.ValueList.ValueListItems(1).DisplayText = clsLang.getLang(m_Lang, 553)
+                cboStatus.ValueList.ValueListItems(2).DisplayText = clsLang.getLang(m_Lang, 594)
+                cboStatus.ValueList.ValueListItems(3).DisplayText = clsLang.getLang(m_Lang, 595)
             End If
             ' The saved status position is restored before the first LoadList, so the first list
             ' is already filtered.
@@ -166,14 +166,18 @@ Public Class FrmPurchaseOrder
         Dim cb As ComboBoxTool = CType(tbManager.Toolbars("tool1").Tools("cboTime"), ComboBoxTool)
         clsLang.FormatCboTime(m_Lang, cb)
         Dim cboStatus As ComboBoxTool = CType(tbManager.Toolbars("tool1").Tools("cboStatus"), ComboBoxTool)
-        cboStatus.ValueList.ValueListItems.Add("-1", m_SelectAll)
-        cboStatus.ValueList.ValueListItems.Add("0", "Đang đặt hàng")
-        cboStatus.ValueList.ValueListItems.Add("1", "Đang xuất")
-        cboStatus.ValueList.ValueListItems.Add("2", "Đã hủy")
-        If m_Lang <> 1 Then
-            cboStatus.ValueList.ValueListItems(1).DisplayText = clsLang.getLang(m_Lang, 553)
-            cboStatus.ValueList.ValueListItems(2).DisplayText = clsLang.getLang(m_Lang, 594)
-            cboStatus.ValueList.ValueListItems(3).DisplayText = clsLang.getLang(m_Lang, 595)
+        If Not fSelect Then
+            If cboStatus.ValueList.ValueListItems.Count = 0 Then
+                cboStatus.ValueList.ValueListItems.Add("-1", m_SelectAll)
+                cboStatus.ValueList.ValueListItems.Add("0", "Đang đặt hàng")
+                cboStatus.ValueList.ValueListItems.Add("1", "Đang xuất")
+                cboStatus.ValueList.ValueListItems.Add("2", "Đã hủy")
+            End If
+            If m_Lang <> 1 Then
+                cboStatus.ValueList.ValueListItems(1).DisplayText = clsLang.getLang(m_Lang, 553)
+                cboStatus.ValueList.ValueListItems(2).DisplayText = clsLang.getLang(m_Lang, 594)
+                cboStatus.ValueList.ValueListItems(3).DisplayText = clsLang.getLang(m_Lang, 595)
+            End If
         End If
     End Sub
     Private Sub FormatLang()
@@ -286,6 +290,7 @@ Public Class FrmPurchaseOrder
                 LoadList(ss)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub ADDITEM()
@@ -359,7 +364,7 @@ Public Class FrmPurchaseOrder
                     ' deleted stay deleted.
                     If b.CheckDuyet(ID) = True Then
                         ShowMsg("Đơn hàng [" & Grid.Selected.Rows(i).Cells("s_Order_ID").Value & "] đã duyệt", m_MsgCaption)
-                        Exit Sub
+                        Exit For
                     End If
                     If b.CheckIncome(ID, OrderInput) Then
                         ShowMsgMultiLang("[" & Grid.Selected.Rows(i).Cells("s_Order_ID").Value & "]: Đơn đặt hàng này có liên quan đến thu đặt cọc(" & OrderInput & ").Không thể xóa.", 1121)
@@ -370,6 +375,9 @@ Public Class FrmPurchaseOrder
                         Continue For
                     End If
 
+                    Dim Frm As New frmLydoHuy
+                    Dim Reason As String = Frm.showform()
+                    If Reason = "" Then Exit For
                     Dim S_IDFromHQ As String = Grid.Selected.Rows(i).Cells("s_IDFromHQ").Value.ToString
                     ' The HQ copy is removed before the local row. A failure there skips this row
                     ' and leaves it in place locally.
@@ -378,9 +386,6 @@ Public Class FrmPurchaseOrder
                         Continue For
                     End If
                     Dim s_ID_Quote = b.GetIDQuote(ID)
-                    Dim Frm As New frmLydoHuy
-                    Dim Reason As String = Frm.showform()
-                    If Reason = "" Then Exit Sub
                     Dim ss As String = ""
                     ' UpdateEvent hands back the event key in ss, and the history row is written
                     ' against it. The order is deleted only after both succeed, so a deleted order
@@ -428,13 +433,13 @@ Public Class FrmPurchaseOrder
                 Dim Order_ID As String = row.Cells("s_Order_ID").Value
                 Dim s_ID_Quote = b.GetIDQuote(row.Cells("s_ID").Value)
                 Dim S_IDFromHQ As String = row.Cells("s_IDFromHQ").Value.ToString
+                Dim Frm As New frmLydoHuy
+                Dim Reason As String = Frm.showform()
+                If Reason = "" Then Exit Sub
                 If DELHQ(row.Cells("s_ID").Value) = False Then
                     ShowMsgMultiLang("Không thể xóa phiếu trên HQ !", 1063)
                     Exit Sub
                 End If
-                Dim Frm As New frmLydoHuy
-                Dim Reason As String = Frm.showform()
-                If Reason = "" Then Exit Sub
                 Dim ss As String = ""
                 If UpdateEvent(m_UIDLogin, "Xóa đơn đặt hàng số '" & Order_ID & "'(" & Reason & ")", TypeEvents.Order, ss, "DHX") Then
                     If bEvent.WriteHisPurchaseOrder(ID, ss) Then
@@ -526,6 +531,7 @@ Public Class FrmPurchaseOrder
                     FilterStat()
             End Select
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub tbManager_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles tbManager.ToolClick
@@ -622,6 +628,7 @@ Public Class FrmPurchaseOrder
         T_SelectAll.Enabled = True
         T_Export.Enabled = True
         T_Status.Enabled = True
+        T_Print.Enabled = True
         Dim m_Element As UIElement = Grid.DisplayLayout.UIElement.ElementFromPoint(e.Location)
         If m_Element Is Nothing Then Exit Sub
         Dim Row As UltraGridRow = CType(m_Element.GetContext(GetType(UltraGridRow)), UltraGridRow)
