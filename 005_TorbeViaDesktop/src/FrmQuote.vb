@@ -68,10 +68,10 @@ Public Class FrmQuote
     End Function
     ''' <summary>
     ''' Activated fires every time the form regains focus, including after each child dialog closes,
-    ''' so the list is queried again each time.
+    ''' so outside picker mode the list is queried again each time.
     ''' </summary>
     Private Sub FrmQuote_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        LoadList()
+        If Not fSelect Then LoadList()
     End Sub
 
 #Region " Su kien cua form"
@@ -115,7 +115,7 @@ Public Class FrmQuote
                     Case Keys.X
                         T_View.PerformClick()
                     Case Keys.P
-                        T_View.PerformClick()
+                        T_Print.PerformClick()
                     Case Keys.A
                         T_SelectAll.PerformClick()
                     Case Keys.L
@@ -414,7 +414,7 @@ Public Class FrmQuote
                     Else
                         s_IDHQ = Grid.Selected.Rows(i).Cells("s_IDFromHQ").Value
                         If Not DELHQ(ID) Then
-                            If ShowMsgMultiLangYesNo("Không thể xóa phiếu: [" & r.Cells("s_Order_ID").Value & "] trên HQ !" & vbCrLf & " Có chấp nhận xóa phiếu này không ?", 1197) = Windows.Forms.DialogResult.No Then Continue For
+                            If ShowMsgMultiLangYesNo("Không thể xóa phiếu: [" & Grid.Selected.Rows(i).Cells("s_Order_ID").Value & "] trên HQ !" & vbCrLf & " Có chấp nhận xóa phiếu này không ?", 1197) = Windows.Forms.DialogResult.No Then Continue For
                         End If
                         ' A reason is asked for each row, and a blank reason aborts the remaining
                         ' rows.
