@@ -203,7 +203,7 @@ Public Class FrmReportLevelPrice
         For Each rowLevel In GridLevelPrice.Rows
             ' Only ticked levels get editable price columns. This handler runs on every rebind
             ' because the column set depends on the ticks.
-            If rowLevel.Cells("IsSelect").Value = False Then Continue For
+            If Not CBool(ModMain.IsNull(rowLevel.Cells("IsSelect").Value, False)) Then Continue For
 
             'Tên Mức giá
             e.Layout.Bands(0).Columns(rowLevel.Cells("s_Name").Value).Header.Appearance.TextHAlign = Infragistics.Win.HAlign.Center
@@ -310,7 +310,7 @@ Public Class FrmReportLevelPrice
             Dim rowLevel As Infragistics.Win.UltraWinGrid.UltraGridRow
             Dim rowReport As Infragistics.Win.UltraWinGrid.UltraGridRow
             For Each rowLevel In GridLevelPrice.Rows
-                If rowLevel.Cells("IsSelect").Value = False Then Continue For
+                If Not CBool(ModMain.IsNull(rowLevel.Cells("IsSelect").Value, False)) Then Continue For
                 For Each rowReport In GridReport.Rows
                     ' Report columns are keyed by the level's s_Name, so each ticked level
                     ' rewrites its own column's values as Double.
@@ -345,13 +345,16 @@ Public Class FrmReportLevelPrice
         ShowProgress(ModMain.TextMultiLang(ModMain.m_Lang, "Đang đọc dữ liệu...", 174))
         thread = New System.Threading.Thread(AddressOf ProgressRefresh)
         thread.Start()
-        Import()
-        If Not frm Is Nothing Then frm.Close()
-        frm = Nothing
-        If Not thread Is Nothing Then
-            thread.Abort()
-            thread = Nothing
-        End If
+        Try
+            Import()
+        Finally
+            If Not frm Is Nothing Then frm.Close()
+            frm = Nothing
+            If Not thread Is Nothing Then
+                thread.Abort()
+                thread = Nothing
+            End If
+        End Try
     End Sub
     Private Sub T_Export_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Export.Click
         ModMain.ExportExcel(GridReport, "")
