@@ -102,6 +102,8 @@ Partial Public Class FrmReportOfEmployeeSale
                 ' The multi-employee button appears only when this file exists in the current
                 ' working directory, because the path is relative.
                 If IO.File.Exists("txtCusQuabeVio.txt") = True Then Me.bntMultiEmp.Visible = True
+                ChAllG.Enabled = True
+                cbobranch.Enabled = True
             Case 1178 ' Nhap hang khuyen mai
             Case 1179 ' Xuat hang khuyen mai
                 ' This report disables the whole filter group.
@@ -285,7 +287,7 @@ Partial Public Class FrmReportOfEmployeeSale
             Dim arrImage As Byte()
 
             Dim fs As New System.IO.FileStream(sPatchFile, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
-            ReDim arrImage(CInt(fs.Length))
+            ReDim arrImage(CInt(fs.Length) - 1)
             fs.Read(arrImage, 0, CInt(fs.Length))
             fs.Close()
             ' The database is updated before the picture. If the update fails, the old picture
@@ -480,7 +482,6 @@ Partial Public Class FrmReportOfEmployeeSale
         End If
     End Sub
     Private Sub cls__errorRaise(ByVal messege As String) Handles cls._errorRaise
-        ShowMsg(messege, m_MsgCaption)
         ShowMsg(messege, m_MsgCaption)
     End Sub
     Private Sub CmbEmployee_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CmbEmployee.KeyUp
