@@ -121,7 +121,7 @@ Public Class FrmScandBarcodeCheckStore
             End If
             ' The grid is changed only when the store call succeeds. On failure the barcode text
             ' stays in the box.
-            If (b.UpdateCheckStoreBarcode(PRo.s_ID, 1)) Then
+            If (b.UpdateCheckStoreBarcode(PRo.s_ID, Soluong)) Then
                 Dim tb As DataTable = Grid.DataSource
                 If Not tb Is Nothing Then
                     ' Quotes are doubled so an ID containing an apostrophe stays valid in the
