@@ -72,16 +72,36 @@ Public Class frmScheduleEmail
         NotifyIcon1.ContextMenuStrip = ContextMenuStrip1
     End Sub
 
+    Private Delegate Sub ShowMsgCallback(ByVal sText As String, ByVal fAppend As Boolean)
+
+    Private Sub ShowMsg(ByVal sText As String, ByVal fAppend As Boolean)
+        If txtMsg.InvokeRequired Then
+            txtMsg.BeginInvoke(New ShowMsgCallback(AddressOf ShowMsg), sText, fAppend)
+        ElseIf fAppend Then
+            txtMsg.Text &= sText
+        Else
+            txtMsg.Text = sText
+        End If
+    End Sub
+
+    Private Sub ClearLongMsg()
+        If txtMsg.InvokeRequired Then
+            txtMsg.BeginInvoke(New MethodInvoker(AddressOf ClearLongMsg))
+        ElseIf txtMsg.Text.Length > 10000 Then
+            txtMsg.Text = ""
+        End If
+    End Sub
+
     Private Sub Form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If Not IO.Directory.Exists("AttachFile") Then IO.Directory.CreateDirectory("AttachFile")
+        If Not IO.Directory.Exists(Application.StartupPath & "\AttachFile") Then IO.Directory.CreateDirectory(Application.StartupPath & "\AttachFile")
         mCfEmail = New BLL.B_ConfigEmail().GetInfo(m_UIDLogin)
         LoadVariablesGlobally()
         ' Port stays 0 when the setting is empty or not numeric.
         If My.Settings.Port <> "" AndAlso IsNumeric(My.Settings.Port) Then Port = CInt(My.Settings.Port)
         ' Line one is the manager's address and line two is the send time. With fewer than two
         ' lines both stay empty, and the manager reports are never sent.
-        If IO.File.Exists("cfEmailquanly.txt") Then
-            Dim strContent() As String = IO.File.ReadAllLines("cfEmailquanly.txt")
+        If IO.File.Exists(Application.StartupPath & "\cfEmailquanly.txt") Then
+            Dim strContent() As String = IO.File.ReadAllLines(Application.StartupPath & "\cfEmailquanly.txt")
             If strContent.Length > 1 Then
                 Emailquanly = strContent(0)
                 Thoigiangoi = strContent(1)
@@ -120,15 +140,15 @@ Public Class frmScheduleEmail
         fPageLoad = True
     End Sub
     Private Sub ProcessSendMail()
-        ' The Try wraps the whole loop, so any exception that escapes ends the loop and this
-        ' thread. No more reports go out until the form is loaded again.
-        Try
-            fRun = True
-            Do While fRun
+        ' The Try wraps each pass, so an exception that escapes is logged and the loop goes on
+        ' with the next pass.
+        fRun = True
+        Do While fRun
+            Try
                 ' With no sender configured, nCountEmail is not advanced, so no report check runs
                 ' until Email is set.
                 If mCfEmail.Email = "" Then
-                    txtMsg.Text = "Chưa cấu hình gởi mail"
+                    ShowMsg("Chưa cấu hình gởi mail", False)
                 ElseIf nCountEmail > 30 Then
                     Dim dNow As Date = ngayserver()
                     ' Finds the last day of the current month. For the 10th of a 30-day month, d1
@@ -172,13 +192,13 @@ Public Class frmScheduleEmail
                 Else
                     nCountEmail += 1
                 End If
-                System.Threading.Thread.Sleep(1000)
-            Loop
-        Catch ex As Exception
-            nCountEmail = 1
-            txtMsg.Text &= ex.Message & Chr(13) + Chr(10)
-            UpdateEvent(m_UIDLogin, ex.Message, TypeEvents.Error, "", "")
-        End Try
+            Catch ex As Exception
+                nCountEmail = 1
+                ShowMsg(ex.Message & Chr(13) + Chr(10), True)
+                UpdateEvent(m_UIDLogin, ex.Message, TypeEvents.Error, "", "")
+            End Try
+            System.Threading.Thread.Sleep(1000)
+        Loop
     End Sub
 
     Private Sub NotifyIcon1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseDoubleClick
@@ -213,7 +233,7 @@ Public Class frmScheduleEmail
     Private Sub SendEmailBaocaoQuahan(ByVal dNow As DateTime, ByVal dr As DataRow)
         Try
             ' Clears the log when it grows past 10000 characters, so it cannot keep growing.
-            If txtMsg.Text.Length > 10000 Then txtMsg.Text = ""
+            ClearLongMsg()
             Dim sReport As String = Application.StartupPath & "\Reports\BaoCaoTongHop\BaoCaoBanHang\rptDebtIncomeOver_QuaHan.rpt"
             If Not IO.File.Exists(sReport) Then
                 UpdateEvent(m_UIDLogin, "File not found(" & sReport & ")", TypeEvents.Error, "", "")
@@ -230,13 +250,17 @@ Public Class frmScheduleEmail
                 Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument
                 rpt = clsrpt.InitReport(sReport, True)
                 If rpt Is Nothing Then Exit Sub
-                clsrpt.SetParameter(rpt, dr("s_Name").ToString(), m_CompanyAddress, Format(dNow, "yyyy-MM-dd"), m_CPUID, mbc.i_FormatNum, mbc.i_FormatCur)
-                ' The date has its dashes removed, giving an 8-digit date. The employee ID keeps
-                ' files from different employees on the same day apart.
-                Dim sFileAttach As String = Application.StartupPath & "\AttachFile\Baocaoquahan_" & Format(dNow, "yyyy-MM-dd").Replace("-", String.Empty) & "_" & dr("s_Employee_ID").ToString & ".pdf"
-                rpt.ExportToDisk(CrystalDecisions.[Shared].ExportFormatType.PortableDocFormat, sFileAttach)
-                rpt.Close()
-                rpt.Dispose()
+                Dim sFileAttach As String = ""
+                Try
+                    clsrpt.SetParameter(rpt, dr("s_Name").ToString(), m_CompanyAddress, Format(dNow, "yyyy-MM-dd"), m_CPUID, mbc.i_FormatNum, mbc.i_FormatCur)
+                    ' The date has its dashes removed, giving an 8-digit date. The employee ID keeps
+                    ' files from different employees on the same day apart.
+                    sFileAttach = Application.StartupPath & "\AttachFile\Baocaoquahan_" & Format(dNow, "yyyy-MM-dd").Replace("-", String.Empty) & "_" & dr("s_Employee_ID").ToString & ".pdf"
+                    rpt.ExportToDisk(CrystalDecisions.[Shared].ExportFormatType.PortableDocFormat, sFileAttach)
+                Finally
+                    rpt.Close()
+                    rpt.Dispose()
+                End Try
                 Dim arrAttach(0) As String
                 arrAttach(0) = sFileAttach
                 Dim sSubject As String = "Báo cáo nợ quá hạn đến ngày: " & Format(dNow, "dd/MM/yyyy")
@@ -245,20 +269,20 @@ Public Class frmScheduleEmail
                 ' is tried again at the next check.
                 If status = "ok" Then
                     b.UpdateSend("baocaoquahan", dNow, sEmail)
-                    txtMsg.Text = txtMsg.Text & "Đã gởi email " & sSubject & " cho người nhận: " & sEmail & Chr(13) + Chr(10)
+                    ShowMsg("Đã gởi email " & sSubject & " cho người nhận: " & sEmail & Chr(13) + Chr(10), True)
                     If sFileAttach <> "" AndAlso IO.File.Exists(sFileAttach) Then IO.File.Delete(sFileAttach)
                 Else
-                    txtMsg.Text = txtMsg.Text & status & Chr(13) + Chr(10)
+                    ShowMsg(status & Chr(13) + Chr(10), True)
                 End If
             End If
         Catch ex As Exception
-            txtMsg.Text &= ex.Message & Chr(13) + Chr(10)
+            ShowMsg(ex.Message & Chr(13) + Chr(10), True)
             UpdateEvent(m_UIDLogin, ex.Message, TypeEvents.Error, "", "")
         End Try
     End Sub
     Private Sub SendEmailBaocaoBanhang(ByVal dNow As DateTime)
         Try
-            If txtMsg.Text.Length > 10000 Then txtMsg.Text = ""
+            ClearLongMsg()
             Dim sReport As String = Application.StartupPath & "\Reports\BaoCaoTongHop\BaoCaoBanHang\rptDetailProductOrder.rpt"
             If Not IO.File.Exists(sReport) Then
                 UpdateEvent(m_UIDLogin, "File not found(" & sReport & ")", TypeEvents.Error, "", "")
@@ -281,20 +305,20 @@ Public Class frmScheduleEmail
                 Dim status As String = clsSend.SendMailConfig(mCfEmail.Email, mCfEmail.Pwd, My.Settings.EnableSsl, Emailquanly, sSubject, sSubject, mCfEmail.smtp, "", "", arrAttach, Port)
                 If status = "ok" Then
                     b.UpdateSend("Baocaobanhang", dNow, Emailquanly)
-                    txtMsg.Text = txtMsg.Text & "Đã gởi email " & sSubject & " cho người nhận: " & Emailquanly & Chr(13) + Chr(10)
+                    ShowMsg("Đã gởi email " & sSubject & " cho người nhận: " & Emailquanly & Chr(13) + Chr(10), True)
                     If sFileAttach <> "" AndAlso IO.File.Exists(sFileAttach) Then IO.File.Delete(sFileAttach)
                 Else
-                    txtMsg.Text = txtMsg.Text & status & Chr(13) + Chr(10)
+                    ShowMsg(status & Chr(13) + Chr(10), True)
                 End If
             End If
         Catch ex As Exception
-            txtMsg.Text &= ex.Message & Chr(13) + Chr(10)
+            ShowMsg(ex.Message & Chr(13) + Chr(10), True)
             UpdateEvent(m_UIDLogin, ex.Message, TypeEvents.Error, "", "")
         End Try
     End Sub
     Private Sub SendEmailBaocaoQuytien(ByVal dNow As DateTime)
         Try
-            If txtMsg.Text.Length > 10000 Then txtMsg.Text = ""
+            ClearLongMsg()
             Dim sReport As String = Application.StartupPath & "\Reports\BaoCaoTongHop\BaoCaoQuyTien\rptFund.rpt"
             If Not IO.File.Exists(sReport) Then
                 UpdateEvent(m_UIDLogin, "File not found(" & sReport & ")", TypeEvents.Error, "", "")
@@ -317,14 +341,14 @@ Public Class frmScheduleEmail
                 Dim status As String = clsSend.SendMailConfig(mCfEmail.Email, mCfEmail.Pwd, My.Settings.EnableSsl, Emailquanly, sSubject, sSubject, mCfEmail.smtp, "", "", arrAttach, Port)
                 If status = "ok" Then
                     b.UpdateSend("BaocaoQuytien", dNow, Emailquanly)
-                    txtMsg.Text = txtMsg.Text & "Đã gởi email " & sSubject & " cho người nhận: " & Emailquanly & Chr(13) + Chr(10)
+                    ShowMsg("Đã gởi email " & sSubject & " cho người nhận: " & Emailquanly & Chr(13) + Chr(10), True)
                     If sFileAttach <> "" AndAlso IO.File.Exists(sFileAttach) Then IO.File.Delete(sFileAttach)
                 Else
-                    txtMsg.Text = txtMsg.Text & status & Chr(13) + Chr(10)
+                    ShowMsg(status & Chr(13) + Chr(10), True)
                 End If
             End If
         Catch ex As Exception
-            txtMsg.Text &= ex.Message & Chr(13) + Chr(10)
+            ShowMsg(ex.Message & Chr(13) + Chr(10), True)
             UpdateEvent(m_UIDLogin, ex.Message, TypeEvents.Error, "", "")
         End Try
     End Sub
