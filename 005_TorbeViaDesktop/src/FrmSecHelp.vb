@@ -29,7 +29,7 @@ Public Class FrmSecHelp
         Loadlist()
         ' Runs after Loadlist so the bound columns exist to be formatted.
         clsuf.FormatGridFromDB(Me.Name, Grid, m_Lang)
-        Me.txtID.Text = CStr(cls.getNextID)
+        Me.txtID.Text = CStr(cls.getNextIDHelp)
     End Sub
 
     Private Sub Loadlist()
