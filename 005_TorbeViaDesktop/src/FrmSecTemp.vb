@@ -486,6 +486,8 @@ Public Class FrmSecTemp
         ' the zero check above ensures.
         If NumBarcode > 10 Then
             ShowMsgMultiLang("Số tem/dòng hiện tại tối đa là 10 !", 1220)
+            txtQty_Row.Focus()
+            Exit Sub
         End If
 
         Dim CurrentRowTable As Integer = 1
@@ -644,6 +646,7 @@ Public Class FrmSecTemp
     End Sub
     Private Sub txtQty_Row_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtQty_Row.ValueChanged
         clsu.UltraTextBox_Change("#,##0", txtQty_Row)
+        If txtQty_Row.Text = "" Then Exit Sub
         Dim i As Integer = CInt(txtQty_Row.Text)
         If i <> 0 Then
             ' Changing labels per row replaces the template path. For example, 3 gives
