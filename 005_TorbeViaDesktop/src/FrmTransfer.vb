@@ -535,8 +535,8 @@ Public Class FrmTransfer
     End Sub
 
     Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown
-        If e.KeyCode = Keys.Delete Then T_DEL.PerformClick()
-        If e.Control AndAlso e.KeyCode = Keys.E Then ExportExcel(CType(sender, UltraGrid), "")
+        If e.KeyCode = Keys.Delete AndAlso Not Me.KeyPreview Then T_DEL.PerformClick()
+        If e.Control AndAlso e.KeyCode = Keys.E AndAlso QuyenExportExcel Then ExportExcel(CType(sender, UltraGrid), "")
     End Sub
 
     ''' <summary>
@@ -645,7 +645,7 @@ Public Class FrmTransfer
             f.ShowDialog()
         End If
 
-        If e.Control AndAlso e.KeyCode = Keys.E Then ExportExcel(CType(sender, UltraGrid), "")
+        If e.Control AndAlso e.KeyCode = Keys.E AndAlso QuyenExportExcel Then ExportExcel(CType(sender, UltraGrid), "")
     End Sub
 
     ''' <summary>
