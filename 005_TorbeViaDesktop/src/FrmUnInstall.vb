@@ -266,7 +266,8 @@ Public Class FrmUnInstall
             ' The list is reloaded once after all deletions, whether or not any succeeded.
             LoadList()
         Catch ex As Exception
-            Exit Sub
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            LoadList()
         End Try
     End Sub
     Private Sub ViewReport()
