@@ -57,16 +57,16 @@ Public Class HoaDonDramevia
     Public Function DownloadFilePDF(ByVal Transaction_ID As String, SoHD As String) As Boolean
         Try
 
-            If Not System.IO.Directory.Exists("FileHoadon") Then
-                System.IO.Directory.CreateDirectory("FileHoadon")
+            If Not System.IO.Directory.Exists(Application.StartupPath & "\FileHoadon") Then
+                System.IO.Directory.CreateDirectory(Application.StartupPath & "\FileHoadon")
             End If
             Dim mFileName As String = Application.StartupPath & "\FileHoadon\" & SoHD & ".pdf"
             ' A PDF already downloaded for this invoice number is opened from disk without
             ' calling the service.
             If System.IO.File.Exists(mFileName) Then
                 Process.Start(mFileName)
-                ' Exit Try continues at Return False.
-                Exit Try
+                ' Opening an existing file counts as success.
+                Return True
             End If
             If wwwDramevia IsNot Nothing Then
                 Dim res As M_FileHD = wwwDramevia.DownloadHD(mUserDramevia, Transaction_ID, PwdSV)
@@ -76,16 +76,18 @@ Public Class HoaDonDramevia
                         Exit Try
                     End If
                     ' Data holds the PDF as base64. A malformed string throws, and the
-                    ' exception is swallowed by the empty Catch.
+                    ' exception is shown to the user by the Catch.
                     Dim by() As Byte = Convert.FromBase64String(res.Data)
                     Dim files As System.IO.FileStream = System.IO.File.Create(mFileName)
                     files.Write(by, 0, by.Length)
                     files.Flush()
                     files.Close()
                     Process.Start(mFileName)
+                    Return True
                 End If
             End If
         Catch ex As Exception
+            ShowMsg(ex.Message, "Thông báo")
         End Try
         Return False
     End Function
@@ -286,7 +288,7 @@ Public Class HoaDonDramevia
                 End If
             Next
             If Add = False Then
-                LstTaxRate.Add(New TaxRateInfo With {.VATRateName = det.VATRateName, .VATAmountOC = det.VATAmountOC, .AmountWithoutVATOC = det.AmountWithoutVATOC})
+                LstTaxRate.Add(New TaxRateInfo With {.VATRateName = det.VATRateName, .VATAmountOC = If(det.ItemType = 3, -det.VATAmountOC, det.VATAmountOC), .AmountWithoutVATOC = If(det.ItemType = 3, -det.AmountWithoutVATOC, det.AmountWithoutVATOC)})
             End If
         Next
         Dim tt(LstTaxRate.Count - 1) As TaxRateInfo
