@@ -425,6 +425,7 @@ Public Class HoaDonHilo
                 End If
             End If
         Catch ex As Exception
+            ShowMsg(ex.Message, "Thông báo")
         End Try
     End Function
 
@@ -451,8 +452,8 @@ Public Class HoaDonHilo
             End If
             Dim rs As ApiResultHilo = wwwVT.DownloadInvoiceHilo(vat.sKey, sPaternNo, vat.SoHieuHD, mUser)
             If Not rs.data Is Nothing AndAlso rs.data <> "" Then
-                If Not System.IO.Directory.Exists("FileHoadon") Then
-                    System.IO.Directory.CreateDirectory("FileHoadon")
+                If Not System.IO.Directory.Exists(Application.StartupPath & "\FileHoadon") Then
+                    System.IO.Directory.CreateDirectory(Application.StartupPath & "\FileHoadon")
                 End If
                 ' The file is named by SoHD, and File.Create overwrites an earlier download of the
                 ' same number.
