@@ -24,7 +24,7 @@ Public Class HoaDonVNPT
         ShowMsg(messege, "Thông báo")
     End Sub
     ''' <summary>
-    ''' Any exception is caught and ends the call with False, without a message.
+    ''' Any exception is caught, its message is shown, and the call ends with False.
     ''' </summary>
     Public Function Upload(ByVal mIv As M_Hoadon) As Boolean
 
@@ -274,7 +274,7 @@ Public Class HoaDonVNPT
                 End If
             End If
         Catch ex As Exception
-
+            ShowMsg(ex.Message, m_MsgCaption)
         End Try
     End Function
     ''' <summary>
@@ -508,7 +508,7 @@ Public Class HoaDonVNPT
                 End If
             End If
         Catch ex As Exception
-
+            ShowMsg(ex.Message, m_MsgCaption)
         End Try
     End Function
 
