@@ -607,7 +607,7 @@ Public Class HoadonVietTel
     ''' <summary>
     ''' Fetches the invoice's PDF from the service and opens it with the program Windows associates
     ''' with .pdf. No statement sets the return value, so callers receive False on every path, and
-    ''' exceptions are discarded.
+    ''' exceptions are shown to the user.
     ''' </summary>
     Public Function DownloadFilePDF(ByVal ID As String) As Boolean
         Try
@@ -627,8 +627,8 @@ Public Class HoadonVietTel
             ' The request uses s_ID, the template number from configuration and SoHD.
             Dim rs As Ketqua = wwwVT.getInvoiceRepresentationFile(infoHD.s_ID, sohieuhhd, infoHD.SoHD, mUser)
             If Not rs.fileName Is Nothing AndAlso rs.fileName <> "" Then
-                If (System.IO.Directory.Exists("FileHoadon") = False) Then
-                    System.IO.Directory.CreateDirectory("FileHoadon")
+                If (System.IO.Directory.Exists(Path.Combine(Application.StartupPath, "FileHoadon")) = False) Then
+                    System.IO.Directory.CreateDirectory(Path.Combine(Application.StartupPath, "FileHoadon"))
                 End If
                 If Not rs.fileToBytes Is Nothing Then
                     Dim thuMuc As String = Path.GetFullPath(Path.Combine(Application.StartupPath, "FileHoadon"))
@@ -644,7 +644,7 @@ Public Class HoadonVietTel
                 End If
             End If
         Catch ex As Exception
-
+            ShowMsg(ex.Message, "Thông báo")
         End Try
     End Function
 
