@@ -164,7 +164,8 @@ Module ModExportExcel
                                             ' cell.
                                             If dt.Rows.Count > 0 Then
                                                 Dim data = getDataFormat(dt.Rows(0), c.ColumnName)
-                                                wS.Cells(i, j).value = cellValue.Replace(stName, data)
+                                                cellValue = cellValue.Replace(stName, data)
+                                                wS.Cells(i, j).value = cellValue
                                             End If
                                             Exit For
                                         End If
@@ -263,7 +264,7 @@ Module ModExportExcel
                                         ' The picture is embedded (SaveWithDocument true,
                                         ' LinkToFile false), which is why the temporary file can
                                         ' be deleted right after.
-                                        wS.Shapes.AddPicture(tmpFileName, MsoTriState.msoFalse, MsoTriState.msoCTrue, imgLeft, 30, 288, 290)
+                                        wS.Shapes.AddPicture(tmpFileName, MsoTriState.msoFalse, MsoTriState.msoCTrue, imgLeft, imgTop, 288, 290)
                                         IO.File.Delete(tmpFileName)
                                     End If
                                 Case Else
@@ -273,13 +274,13 @@ Module ModExportExcel
 
                         ElseIf xtype = "M" Then
                             Dim sRangeLast As String = colChar & idtChar_last.ToString
-                            Dim sFormula As String = wS.Range(sRangeLast, sRangeLast).Formula
-                            ' Copies the formula found in the first data row into later rows by
-                            ' replacing its row number as text. Example: "=B5*C5" taken from row 5
-                            ' becomes "=B7*C7" on row 7.
+                            Dim sFormula As String = wS.Range(sRangeLast, sRangeLast).FormulaR1C1
+                            ' Copies the formula found in the first data row into later rows in
+                            ' relative R1C1 form, so its references follow the row. Example: "=B5*C5"
+                            ' taken from row 5 becomes "=B7*C7" on row 7.
                             If sFormula <> "" AndAlso i_last <> idtChar_last Then
-                                Dim sFormulaNew As String = sFormula.Replace(idtChar_last.ToString, i_last.ToString)
-                                wS.Range(colChar & i_last.ToString, colChar & i_last.ToString).Formula = sFormulaNew
+                                Dim sFormulaNew As String = sFormula
+                                wS.Range(colChar & i_last.ToString, colChar & i_last.ToString).FormulaR1C1 = sFormulaNew
                             End If
                         End If
 
@@ -301,6 +302,8 @@ Module ModExportExcel
             ex_WB.Save()
 
         Catch ex As Exception
+            ShowMsg(ex.Message, "Thông báo")
+            sFile = ""
         Finally
             If ex_WB IsNot Nothing Then
                 ex_WB.Close(Type.Missing, Type.Missing, Type.Missing)
@@ -316,8 +319,8 @@ Module ModExportExcel
         End Try
 
 
-        ' An empty string means no file was written: the dialog was cancelled, the template is
-        ' missing or the copy failed.
+        ' An empty string means no usable file was written: the dialog was cancelled, the template
+        ' is missing, the copy failed or filling the workbook failed.
         Return sFile
     End Function
     Public Sub ExportExcel2(ByVal Grid As Infragistics.Win.UltraWinGrid.UltraGrid, Optional ByVal Caption As String = "")
@@ -351,6 +354,7 @@ Module ModExportExcel
         End If
 
         Dim ProcessId As Integer = -1
+        Dim bOk As Boolean = True
 
         If isRowGroup Then
             Dim ex_App As New Excel.Application()
@@ -421,6 +425,8 @@ Module ModExportExcel
 
                 ex_WB.Save()
             Catch ex As Exception
+                ShowMsg(ex.Message, "Thông báo")
+                bOk = False
             Finally
                 ex_WB.Close(Type.Missing, Type.Missing, Type.Missing)
                 ex_WB = Nothing
@@ -429,7 +435,7 @@ Module ModExportExcel
         End If
 
 
-        ShowMsgInfo("Export Complete!", "")
+        If bOk Then ShowMsgInfo("Export Complete!", "")
         Try
             ' ProcessId stays -1 when Excel was not reopened. The file is then opened with its
             ' associated program.

@@ -1,6 +1,7 @@
 ' Stand-in for Microsoft Excel automation (Microsoft.Office.Interop.Excel): workbooks and sheets kept in memory, no Excel program and no file reading.
 Imports System.IO
 Imports System.Runtime.InteropServices
+Imports System.Text.RegularExpressions
 
 Namespace Microsoft.Office.Interop.Excel
 
@@ -115,7 +116,7 @@ Namespace Microsoft.Office.Interop.Excel
         End Property
 
         ' "B12" gives (12, 2).
-        Private Shared Function ParseAddress(s As String) As (Integer, Integer)
+        Friend Shared Function ParseAddress(s As String) As (Integer, Integer)
             s = s.Replace("$", "").Trim().ToUpperInvariant()
             Dim col = 0, i = 0
             While i < s.Length AndAlso Char.IsLetter(s(i))
@@ -209,6 +210,39 @@ Namespace Microsoft.Office.Interop.Excel
                 SetCells(If(CStr(v).StartsWith("="), Nothing, v), CStr(v))
             End Set
         End Property
+
+        ' The same formula with its references written from this range's top left: R[n]C[n] relative, RnCn with $.
+        Public Property FormulaR1C1 As Object
+            Get
+                Dim f = CStr(Formula)
+                If Not f.StartsWith("=") Then Return f
+                Return Regex.Replace(f, """[^""]*""|" & RefEdge & "(\$?)([A-Z]{1,3})(\$?)([0-9]+)" & RefEnd, Function(m) If(m.Value.StartsWith(""""), m.Value, "R" & Part(m.Groups(3).Value, CInt(m.Groups(4).Value), r1) & "C" & Part(m.Groups(1).Value, Worksheet.ParseAddress(m.Groups(2).Value & "1").Item2, c1)))
+            End Get
+            Set(v As Object)
+                Dim f = CStr(v)
+                If f.StartsWith("=") Then f = Regex.Replace(f, """[^""]*""|" & RefEdge & "R(\[-?[0-9]+\]|[0-9]+)?C(\[-?[0-9]+\]|[0-9]+)?" & RefEnd, Function(m) If(m.Value.StartsWith(""""), m.Value, A1(m.Groups(2).Value, c1, True) & A1(m.Groups(1).Value, r1, False)))
+                Formula = f
+            End Set
+        End Property
+
+        ' A reference stands on its own: not inside a text in quotes, a function name (LOG10, SEARCH), a sheet name or a number (1E5).
+        Private Const RefEdge As String = "(?<![A-Za-z0-9_.])", RefEnd As String = "(?![A-Za-z0-9_.(!])"
+
+        Private Shared Function Part(absolute As String, n As Integer, here As Integer) As String
+            Return If(absolute = "$", n.ToString(), If(n = here, "", "[" & (n - here) & "]"))
+        End Function
+
+        Private Shared Function A1(part As String, here As Integer, isColumn As Boolean) As String
+            Dim n = If(part = "", here, If(part.StartsWith("["), here + CInt(part.Trim("["c, "]"c)), CInt(part)))
+            Dim s = If(part <> "" AndAlso Not part.StartsWith("["), "$", "")
+            If Not isColumn Then Return s & n
+            Dim letters = ""
+            While n > 0
+                letters = ChrW(65 + (n - 1) Mod 26) & letters
+                n = (n - 1) \ 26
+            End While
+            Return s & letters
+        End Function
 
         Public Property RowHeight As Object
             Get
