@@ -485,11 +485,11 @@ Public Class clsSyncData
         Dim up As New BBranchProduct
         If Tb IsNot Nothing Then
             If Tb.Rows.Count > 0 Then
-                ' These columns are assigned straight from the row, with no null defaults.
-                bG.s_BranchProduct_ID = Tb.Rows(0)("s_BranchProduct_ID")
-                bG.s_Name = Tb.Rows(0)("s_Name")
-                bG.s_Note = Tb.Rows(0)("s_Note")
-                bG.i_Ordinal = Tb.Rows(0)("i_Ordinal")
+                ' A null column takes an empty or zero default.
+                bG.s_BranchProduct_ID = IsNull(Tb.Rows(0)("s_BranchProduct_ID"), "")
+                bG.s_Name = IsNull(Tb.Rows(0)("s_Name"), "")
+                bG.s_Note = IsNull(Tb.Rows(0)("s_Note"), "")
+                bG.i_Ordinal = IsNull(Tb.Rows(0)("i_Ordinal"), 0)
                 If up.UPDATEDB(bG, False) Then
                     Return bG.s_ID
                 End If
@@ -684,8 +684,12 @@ Public Class clsSyncData
             ' Stores the new local ID on the branch receipt, inside the same branch transaction.
             ' The link becomes visible there only after the commit.
             ss = "Update Ls_Imports set s_IDFromHQ=@s_IDFromHQ where s_ID=@s_ID"
-            execSQL(ss, New SqlParameter("@s_IDFromHQ", Info.s_ID), New SqlParameter("@s_ID", s_ID))
-            CommitTranstion()
+            If Not execSQL(ss, New SqlParameter("@s_IDFromHQ", Info.s_ID), New SqlParameter("@s_ID", s_ID)) Then
+                Return False
+            End If
+            If Not CommitTranstion() Then
+                Return False
+            End If
             Return True
         Catch ex As Exception
             UpdateEvent("Sync", ex.Message, ModMain.TypeEvents.Errors, "", "")
