@@ -375,9 +375,8 @@ Public Class frmAddRemoveContent
 
     ''' <summary>
     ''' Sets the Up and Down buttons from the selected row: the first row disables Up and the last
-    ''' disables Down. Both lists are tested as one chain starting with the left list. While any
-    ''' left row is still selected, only the left buttons change, even after a click in the right
-    ''' list. If nothing is selected, no button changes.
+    ''' disables Down. Each list is tested on its own and sets only its own buttons. If nothing is
+    ''' selected in a list, its buttons do not change.
     ''' </summary>
     Private Sub IsCheckPositionItem()
         If listLeft.Items.Item(0).Selected = True Then
@@ -392,7 +391,8 @@ Public Class frmAddRemoveContent
         ElseIf listLeft.Items.Item(3).Selected = True Then
             Me.btnMoveUpLeft.Enabled = True
             Me.btnMoveDownLeft.Enabled = False
-        ElseIf listRight.Items.Item(0).Selected = True Then
+        End If
+        If listRight.Items.Item(0).Selected = True Then
             Me.btnMoveUpRight.Enabled = False
             Me.btnMoveDownRight.Enabled = True
         ElseIf listRight.Items.Item(1).Selected = True Then
