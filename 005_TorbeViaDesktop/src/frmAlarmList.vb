@@ -401,7 +401,7 @@ Public Class frmAlarmList
         Me.Close()
     End Sub
     Private Sub btnAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAccept.Click
-        ' Any exception is caught with no message. When it is raised inside the loop, the removal
+        ' Any exception is caught and its message shown. When it is raised inside the loop, the removal
         ' step is skipped, but refreshData still runs.
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -426,11 +426,11 @@ Public Class frmAlarmList
                                 ' Only Yes goes on to the next row. No or Cancel jumps straight to
                                 ' the removal step.
                                 If ShowMsgMultiLangYesNoCancel("Không thể cập nhật tại dòng thứ: [" & dem & "]", VMSG.msg_0038) <> Windows.Forms.DialogResult.Yes Then GoTo end_fun
+                            Else
+                                ' This runs only when the step succeeded, so a failed row stays in
+                                ' the list. The index counts all rows, as RemoveAt does.
+                                sk.Add(tb.Rows.IndexOf(dr))
                             End If
-                            ' This runs whether or not the step succeeded. A failed row is
-                            ' therefore queued for removal too when the user answers Yes to
-                            ' continue.
-                            sk.Add(dem - 1)
                         End If
                     Next
                 End If
@@ -446,7 +446,7 @@ end_fun:
                 tb.Rows.RemoveAt(sk(i))
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         Finally
             ' Runs even after an exception. If the grid is then empty, the dialog reports success
             ' and closes.
