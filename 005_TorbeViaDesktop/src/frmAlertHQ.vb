@@ -128,7 +128,7 @@ Public Class frmAlertHQ
 
     Private Sub btnXuatHang_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXuatHang.Click
         Dim frm As New frmListTransHQ
-        Dim dsTam As DataSet = frm.ShowDialog(frmListTransHQ.Func.xuattrahang, False)
+        Dim dsTam As DataSet = frm.ShowDialog(frmListTransHQ.Func.xuathang, False)
         If IsNothing(dsTam) Then
             ckXuatHang.Checked = False
             btnXuatHang.Enabled = False
@@ -141,7 +141,7 @@ Public Class frmAlertHQ
 
     Private Sub btnDatHangXuat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDatHangXuat.Click
         Dim frm As New frmListTransHQ
-        Dim dsTam As DataSet = frm.ShowDialog(frmListTransHQ.Func.dathangnhap, False)
+        Dim dsTam As DataSet = frm.ShowDialog(frmListTransHQ.Func.dathangxuat, False)
         If IsNothing(dsTam) Then
             ckDatHangXuat.Checked = False
             btnDatHangXuat.Enabled = False
@@ -253,6 +253,10 @@ Public Class frmAlertHQ
             chDonvitiente.Checked = False
             btnDonvitiente.Enabled = chDonvitiente.Checked
             ShowMsgInfoMultiLang("Download thành công!", 1356)
+
+            If (Not IsExistDownload()) Then
+                Me.Close()
+            End If
         End If
 
     End Sub
