@@ -77,18 +77,26 @@ Partial Public Class frmBaocaochitietNgay
     Private Sub bntExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bntPrint.Click
         ' Printing does nothing until a load has produced a DataSet.
         If dsData Is Nothing Then Exit Sub
+        Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         Try
             Dim clsReport As New ClsReport
-            Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = clsReport.InitReport(Application.StartupPath & "\Reports\rptChitietNgay.rpt", True)
+            rpt = clsReport.InitReport(Application.StartupPath & "\Reports\rptChitietNgay.rpt", True)
             If rpt Is Nothing Then Exit Sub
             ' The report is bound to the whole DataSet, so it sees the same five tables as the
             ' grids.
             rpt.SetDataSource(dsData)
             clsReport.SetParameter(rpt, dtFrom.Value, dtTo.Value)
-            Dim frm As New FrmReport
-            frm.rpt.ReportSource = rpt
-            frm.ShowDialog()
+            Using frm As New FrmReport
+                frm.rpt.ReportSource = rpt
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
+            ShowMsg(ex.Message, "Thông báo")
+        Finally
+            If rpt IsNot Nothing Then
+                rpt.Close()
+                rpt.Dispose()
+            End If
         End Try
     End Sub
     Private Sub LoadList()
@@ -104,6 +112,7 @@ Partial Public Class frmBaocaochitietNgay
                 GridQuitien.DataSource = dsData.Tables(4)
             End If
         Catch ex As Exception
+            ShowMsg(ex.Message, "Thông báo")
         End Try
     End Sub
     Private Sub bntRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bntRefresh.Click
