@@ -105,6 +105,7 @@ Public Class frmBieudokhach
             f.PositionFromRadius = 100
             f.HorizontalAlign = StringAlignment.Center
             f.VerticalAlign = StringAlignment.Near
+            chart.ColumnChart.ChartText.Clear()
             chart.ColumnChart.ChartText.Add(f)
         End If
     End Sub
