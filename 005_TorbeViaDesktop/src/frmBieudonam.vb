@@ -46,7 +46,7 @@ Public Class frmBieudonam
                 End If
             End If
             If Ch3.Checked Then
-                If dtYear3.Value.Year = dtYear.Value.Year Or dtYear3.Value.Year = dtYear2.Value.Year Then
+                If dtYear3.Value.Year = dtYear.Value.Year Or (Ch2.Checked AndAlso dtYear3.Value.Year = dtYear2.Value.Year) Then
                     ShowMsg("Chọn năm không hợp lệ", m_MsgCaption)
                     dtYear3.Focus()
                     Exit Sub
@@ -93,6 +93,7 @@ Public Class frmBieudonam
                     Next
                     ' Adds this year's row to the first year's table, so the grid shows one row
                     ' per year in picker order.
+                    If dtGrid Is Nothing Then dtGrid = dtGrid2.Clone()
                     dtGrid.ImportRow(rowselect)
                 End If
             End If
@@ -105,6 +106,7 @@ Public Class frmBieudonam
                         colname = "T" & i.ToString
                         dtchar.Rows(i - 1)(coldate) = rowselect(colname)
                     Next
+                    If dtGrid Is Nothing Then dtGrid = dtGrid3.Clone()
                     dtGrid.ImportRow(rowselect)
                 End If
             End If
