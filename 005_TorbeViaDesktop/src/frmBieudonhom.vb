@@ -10,6 +10,7 @@ Imports TorbeVia.Ulti
 Public Class frmBieudonhom
     Dim WithEvents cls As New BLL.B_ReportOfOrder
     Dim clsu As New ClsUti
+    Dim valueText As ChartTextAppearance
     Private Sub cls__errorRaise(ByVal messege As String) Handles cls._errorRaise
         ShowMsg(messege, m_MsgCaption)
     End Sub
@@ -102,7 +103,9 @@ Public Class frmBieudonhom
             chart.PieChart.OthersCategoryPercent = 0
 
             chart.PieChart.Labels.FormatString = "<ITEM_LABEL>(<PERCENT_VALUE:#0.00>%)"
-            Dim Apr As ChartTextAppearance = New ChartTextAppearance
+            Dim Apr As ChartTextAppearance = valueText
+            If Apr Is Nothing Then
+            Apr = New ChartTextAppearance
             Apr.ChartTextFont = New Font("Arial", 10)
             Apr.ItemFormatString = "<DATA_VALUE:#,##0.##>"
             Apr.FontColor = Color.Black
@@ -113,6 +116,8 @@ Public Class frmBieudonhom
             Apr.HorizontalAlign = StringAlignment.Center
             Apr.VerticalAlign = StringAlignment.Near
             chart.PieChart.ChartText.Add(Apr)
+            valueText = Apr
+            End If
 
             chart.Refresh()
             ' The grid gets the full ungrouped list, so it shows every group and not only the top
