@@ -307,8 +307,9 @@ Public Class frmChonPhanCap
     Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridNganh.KeyDown, GridNhom.KeyDown, GridProduct.KeyDown
         ' Ctrl+Z opens the grid formatting dialog for the grid that has focus.
         If e.Control AndAlso e.KeyCode = Keys.Z Then
-            Dim frm As New FrmFormatUltraGrid(Me.Name, DirectCast(sender, Infragistics.Win.UltraWinGrid.UltraGrid), m_Lang)
-            frm.ShowDialog()
+            Using frm As New FrmFormatUltraGrid(Me.Name, DirectCast(sender, Infragistics.Win.UltraWinGrid.UltraGrid), m_Lang)
+                frm.ShowDialog()
+            End Using
         End If
     End Sub
 #End Region
