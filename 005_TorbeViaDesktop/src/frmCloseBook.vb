@@ -47,7 +47,7 @@ Public Class frmCloseBook
         Grid.DataSource = lst
         Security()
         ' Assigning Checked raises CheckedChanged when the loaded value is True, so loading the
-        ' form also calls UpdateAutoCloseBook.
+        ' form also runs chkAuto_CheckedChanged.
         chkAuto.Checked = b.GetValidAutoCloseBook
         ' Language 1 keeps the names as loaded, so no translation is done.
         If m_Lang = 1 Then Exit Sub
@@ -186,6 +186,7 @@ Public Class frmCloseBook
 
     Private Sub chkAuto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAuto.CheckedChanged
         ' Each toggle is saved at once and does not wait for the Save button.
+        If fAdd = False Then Exit Sub
         If b.UpdateAutoCloseBook(False, chkAuto.Checked, ngayserver) = False Then ShowMsgInfoMultiLang("Quá trình lưu dữ liệu có lỗi. Kiểm tra và thực hiện lại !", 310) : Exit Sub
 
     End Sub
