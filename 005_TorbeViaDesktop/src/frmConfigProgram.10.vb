@@ -6,7 +6,7 @@ Partial Class frmConfigProgram
     ''' on.
     ''' </summary>
     Private Sub ChAuto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChAutoProduct.CheckedChanged
-        If Me.chkSortProduct.Checked = True Then
+        If Me.ChAutoProduct.Checked = True AndAlso Me.chkSortProduct.Checked = True Then
             Me.chkSortProduct.Checked = False
         End If
         Me.Label1.Visible = Me.ChAutoProduct.Checked
@@ -290,7 +290,7 @@ Partial Class frmConfigProgram
     ''' </summary>
     Private Sub chkSortProduct_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSortProduct.CheckedChanged
         Me.PSortProduct.Visible = Me.chkSortProduct.Checked
-        If Me.ChAutoProduct.Checked = True Then
+        If Me.chkSortProduct.Checked = True AndAlso Me.ChAutoProduct.Checked = True Then
             Me.ChAutoProduct.Checked = False
         End If
     End Sub
@@ -470,7 +470,7 @@ Partial Class frmConfigProgram
                 row.Update()
             Next
         Else
-            If CBool(Grid1.ActiveRow.Cells("isDefault").Value) = True Then Grid1.ActiveRow.ParentRow.Cells("isDefault").Value = True
+            If CBool(Grid1.ActiveRow.Cells("isDefault").Value) = True AndAlso Grid1.ActiveRow.ParentRow IsNot Nothing Then Grid1.ActiveRow.ParentRow.Cells("isDefault").Value = True
         End If
     End Sub
 
@@ -513,7 +513,7 @@ Partial Class frmConfigProgram
                     rowi.Update()
                 Next
             Else
-                If CBool(Grid1.ActiveRow.Cells("isDefault").Value) = True Then Grid1.ActiveRow.ParentRow.Cells("isDefault").Value = True
+                If CBool(Grid1.ActiveRow.Cells("isDefault").Value) = True AndAlso Grid1.ActiveRow.ParentRow IsNot Nothing Then Grid1.ActiveRow.ParentRow.Cells("isDefault").Value = True
             End If
         End If
     End Sub
