@@ -329,7 +329,7 @@ Partial Public Class frmConfigProgram
     Private Sub radURL_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles radURL.Click
         If radURL.Checked Then
             pic.Visible = False
-            cboList.ReadOnly = False
+            cboList.ReadOnly = True
             txtURL.ReadOnly = False
             ' Assigning Nothing to a Color gives Color.Empty, which restores the default back
             ' colour. Transparent marks the input for the modes that are not in use.
@@ -338,7 +338,7 @@ Partial Public Class frmConfigProgram
         ElseIf radListDisplay.Checked Then
             pic.Visible = False
             cboList.ReadOnly = False
-            txtURL.ReadOnly = False
+            txtURL.ReadOnly = True
             cboList.Appearance.BackColor = Nothing
             txtURL.Appearance.BackColor = Color.Transparent
             ' The first list row is activated only if the list has rows, because Rows(0) on an
@@ -346,8 +346,8 @@ Partial Public Class frmConfigProgram
             If cboList.Rows.Count > 0 Then cboList.Rows(0).Activate()
         ElseIf radBackgroundDisplay.Checked Then
             pic.Visible = True
-            cboList.ReadOnly = False
-            txtURL.ReadOnly = False
+            cboList.ReadOnly = True
+            txtURL.ReadOnly = True
             cboList.Appearance.BackColor = Color.Transparent
             txtURL.Appearance.BackColor = Color.Transparent
         End If
@@ -355,21 +355,21 @@ Partial Public Class frmConfigProgram
     Private Sub radListDisplay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles radListDisplay.Click
         If radURL.Checked Then
             pic.Visible = False
-            cboList.ReadOnly = False
+            cboList.ReadOnly = True
             txtURL.ReadOnly = False
             cboList.Appearance.BackColor = Color.Transparent
             txtURL.Appearance.BackColor = Nothing
         ElseIf radListDisplay.Checked Then
             pic.Visible = False
             cboList.ReadOnly = False
-            txtURL.ReadOnly = False
+            txtURL.ReadOnly = True
             cboList.Appearance.BackColor = Nothing
             txtURL.Appearance.BackColor = Color.Transparent
             If cboList.Rows.Count > 0 Then cboList.Rows(0).Activate()
         ElseIf radBackgroundDisplay.Checked Then
             pic.Visible = True
-            cboList.ReadOnly = False
-            txtURL.ReadOnly = False
+            cboList.ReadOnly = True
+            txtURL.ReadOnly = True
             cboList.Appearance.BackColor = Color.Transparent
             txtURL.Appearance.BackColor = Color.Transparent
         End If
@@ -377,21 +377,21 @@ Partial Public Class frmConfigProgram
     Private Sub radBackgroundDisplay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles radBackgroundDisplay.Click
         If radURL.Checked Then
             pic.Visible = False
-            cboList.ReadOnly = False
+            cboList.ReadOnly = True
             txtURL.ReadOnly = False
             cboList.Appearance.BackColor = Color.Transparent
             txtURL.Appearance.BackColor = Nothing
         ElseIf radListDisplay.Checked Then
             pic.Visible = False
             cboList.ReadOnly = False
-            txtURL.ReadOnly = False
+            txtURL.ReadOnly = True
             cboList.Appearance.BackColor = Nothing
             txtURL.Appearance.BackColor = Color.Transparent
             If cboList.Rows.Count > 0 Then cboList.Rows(0).Activate()
         ElseIf radBackgroundDisplay.Checked Then
             pic.Visible = True
-            cboList.ReadOnly = False
-            txtURL.ReadOnly = False
+            cboList.ReadOnly = True
+            txtURL.ReadOnly = True
             cboList.Appearance.BackColor = Color.Transparent
             txtURL.Appearance.BackColor = Color.Transparent
         End If
