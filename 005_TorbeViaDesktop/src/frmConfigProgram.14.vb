@@ -46,7 +46,7 @@ Partial Public Class frmConfigProgram
     ''' flip the read-only and picture states twice per switch. Whichever handler runs last decides
     ''' the result.
     ''' </summary>
-    Private Sub radTTURL_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radURL.CheckedChanged
+    Private Sub radTTURL_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radTTURL.CheckedChanged
         txtTTURL.ReadOnly = Not radTTURL.Checked
         picTT.Visible = Not radTTURL.Checked
         cboTTList.ReadOnly = radTTURL.Checked
@@ -406,6 +406,7 @@ Partial Public Class frmConfigProgram
         If e.Control And e.KeyCode = Keys.Z Then
             Dim frm As New FrmFormatUltraGrid(Me.Name, Me.GridColBar, m_Lang)
             frm.ShowDialog()
+            frm.Dispose()
         End If
     End Sub
 
@@ -440,6 +441,7 @@ Partial Public Class frmConfigProgram
         If e.Control And e.KeyCode = Keys.Z Then
             Dim frm As New FrmFormatUltraGrid(Me.Name, Me.GridPrintBar, m_Lang)
             frm.ShowDialog()
+            frm.Dispose()
         End If
     End Sub
 
