@@ -97,8 +97,8 @@ Partial Public Class frmConfigProgram
         ' An empty string from the dialog means nothing was picked, so the combo is left
         ' unchanged.
         If cod <> "" Then
-            Dim dt As DataTable = cboObjDefault.DataSource
             cboObjDefault.DataSource = bCfg.getListObject
+            Dim dt As DataTable = cboObjDefault.DataSource
             ' Quotes in the code are doubled so an apostrophe cannot break the filter expression.
             Dim a() As DataRow = dt.Select("s_ID='" & cod.Trim.Replace("'", "''") & "'")
             If a.Length > 0 Then
@@ -393,7 +393,7 @@ Partial Public Class frmConfigProgram
                 ShowMsg("Không kết nối được dữ liệu", "Thông báo")
             End If
         Catch ex As Exception
-
+            ShowMsg("Không kết nối được dữ liệu", "Thông báo")
         End Try
 
     End Sub
