@@ -25,7 +25,7 @@ Partial Public Class frmConfigProgram
     End Sub
     ''' <summary>
     ''' Cancel keeps the form open and No closes it without saving. If Yes is chosen and saving
-    ''' fails, the error is shown but closing still goes ahead, because e.Cancel is left unset.
+    ''' fails, the error is shown and the form stays open.
     ''' </summary>
     Private Sub frmConfigProgram_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
@@ -40,6 +40,7 @@ Partial Public Class frmConfigProgram
                     LoadVariablesGlobally()
                 Else
                     ShowMsg(m_SaveDataError, m_MsgCaption)
+                    e.Cancel = True
                 End If
             ElseIf s = DialogResult.Cancel Then
                 e.Cancel = True
