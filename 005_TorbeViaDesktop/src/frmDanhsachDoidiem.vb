@@ -122,8 +122,9 @@ Public Class frmDanhsachDoidiem
     ''' </summary>
     Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown, GridDetail.KeyDown
         If e.Control AndAlso e.KeyCode = Keys.Z Then
-            Dim fr As New FrmFormatUltraGrid(Me.Name, sender, 1)
-            fr.ShowDialog()
+            Using fr As New FrmFormatUltraGrid(Me.Name, sender, 1)
+                fr.ShowDialog()
+            End Using
         ElseIf e.Control AndAlso e.KeyCode = Keys.E Then
             ExportExcel(sender, "")
         End If
