@@ -19,7 +19,7 @@ Public Class frmDanhsachPhieuchuaduyet
     ''' <summary>
     ''' One handler shows the error messages raised by the business objects listed here.
     ''' </summary>
-    Private Sub bPL__errorRaise(ByVal messege As String) Handles bPL._errorRaise, bImpOther._errorRaise, bOrdOther._errorRaise, bImpReturn._errorRaise, bOrd._errorRaise, bImport._errorRaise, bInc._errorRaise, bOutc._errorRaise
+    Private Sub bPL__errorRaise(ByVal messege As String) Handles bPL._errorRaise, bImpOther._errorRaise, bOrdOther._errorRaise, bImpReturn._errorRaise, bOrd._errorRaise, bImport._errorRaise, bInc._errorRaise, bOutc._errorRaise, bOrdReturn._errorRaise
         ShowMsgInfo(messege, m_MsgCaption)
     End Sub
     ''' <summary>
