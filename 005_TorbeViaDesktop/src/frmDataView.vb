@@ -116,6 +116,7 @@ Public Class frmDataView
         Dim tbData As DataTable = CType(Grid.DataSource, DataTable)
         If cmbColumn.SelectedValue = "" Then
             tbData.DefaultView.RowFilter = Nothing
+            tbData.DefaultView.Sort = ""
             Exit Sub
         End If
         ' The key goes in brackets so column names with spaces still parse as a DataView sort
@@ -144,6 +145,7 @@ Public Class frmDataView
     Private Sub btnformat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnformat.Click
         Dim fm As New TorbeVia.Ulti.FrmFormatUltraGrid(Me.Name, Grid, m_Lang)
         fm.ShowDialog()
+        fm.Dispose()
         ' The dialog may hide or show columns, so the sort list is rebuilt after it closes.
         getColumnList()
     End Sub
