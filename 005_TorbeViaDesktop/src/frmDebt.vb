@@ -46,6 +46,7 @@ Public Class frmDebt
     Private Sub FormatLang()
         Dim UTB(0) As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
         Dim strmnu(0) As ContextMenuStrip
+        strmnu(0) = ctMenu
         Dim a As New FrmFormatLangForm(strmnu, Nothing, Nothing, Nothing, Nothing, Nothing, Me, Nothing)
         a.Show()
 
