@@ -105,7 +105,7 @@ Public Class frmDoidiem
             tb.Columns.Add("Diemhientai", GetType(Double))
         End If
         ' With Card_ID as the key, a card can appear only once among the chosen cards.
-        tb.PrimaryKey = New DataColumn() {tb.Columns("Card_ID")}
+        If Not tb Is Nothing Then tb.PrimaryKey = New DataColumn() {tb.Columns("Card_ID")}
         Grid.DataSource = tb
 
         LoadThe()
@@ -248,6 +248,7 @@ Public Class frmDoidiem
         If e.Control AndAlso e.KeyCode = Keys.Z Then
             Dim frm As New FrmFormatUltraGrid(Me.Name, CType(sender, UltraWinGrid.UltraGrid), 1)
             frm.ShowDialog()
+            frm.Dispose()
         ElseIf e.Control AndAlso e.KeyCode = Keys.E Then
             ExportExcel(CType(sender, UltraWinGrid.UltraGrid), "")
         End If
@@ -273,7 +274,7 @@ ByVal e As Infragistics.Win.UltraWinGrid.RowSelectedEventArgs) Handles cboQuatan
         Dim ApplRank As Double = e.Row.Cells("KH").Value
         Dim NVRank As Double = e.Row.Cells("NV").Value
         R.Cells("Diem").Value = ApplRank
-        R.Cells("Doiqua").Value = Not NVRank
+        R.Cells("Doiqua").Value = (NVRank = 0)
         Dim cardCode As String = R.Cells("Card_ID").Value.ToString
         ' Points come from the snapshot because this card has already been removed from the
         ' available table.
@@ -295,6 +296,7 @@ ByVal e As Infragistics.Win.UltraWinGrid.RowSelectedEventArgs) Handles cboQuatan
                     ' Integer division: 230 points at 50 per gift give 4 gifts, for 200 points in
                     ' total.
                     tcn = points \ ApplRank
+                    If tcn * ApplRank > points Then tcn = tcn - 1
                 End If
                 R.Cells("Slg").Value = tcn
                 R.Cells("Tiencantru").Value = DBNull.Value
@@ -339,7 +341,7 @@ ByVal e As Infragistics.Win.UltraWinGrid.RowSelectedEventArgs) Handles cboQuatan
         ' The point filter is applied only when the text is numeric, so an empty or partial entry
         ' shows every card.
         If txtPoint.Text <> "" AndAlso IsNumeric(txtPoint.Text) Then
-            flt = flt + " AND Diem>=" + txtPoint.Text
+            flt = flt + " AND Diem>=" + CDbl(txtPoint.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
         End If
         tbThe.DefaultView.RowFilter = flt
 
@@ -395,7 +397,7 @@ ByVal e As Infragistics.Win.UltraWinGrid.RowSelectedEventArgs) Handles cboQuatan
                 dr("TenKhachHang") = drthe.Item("TenKhachHang").ToString
                 dr("DiaChi") = drthe.Item("DiaChi").ToString
                 dr("DienThoai") = drthe.Item("DienThoai").ToString
-                If quatangID = 0 Then
+                If cboQua.Value Is Nothing Then
                     quatangID = ChonQuatang(drthe.Item("ID").ToString, allQua)
                 End If
                 dr("Doiqua") = allQua
@@ -451,7 +453,7 @@ ByVal e As Infragistics.Win.UltraWinGrid.RowSelectedEventArgs) Handles cboQuatan
         Dim flt As String = "KH"
         tbQua.DefaultView.Sort = flt + " asc"
         Dim QuaID As Integer = 0
-        For Each dr As DataRow In tbQua.Rows
+        For Each dr As DataRow In tbQua.DefaultView.ToTable().Rows
             If dr(flt) <= pointNV Then
                 QuaID = dr("ID")
                 If dr("NV") = 0 Then
