@@ -125,6 +125,8 @@ Public Class frmDownloadImport
             End If
             LoadDetail(ID)
         Catch ex As System.Exception
+            GridProduct.DataSource = Nothing
+            ModMain.ShowMsg(ex.Message, "Thông báo")
         End Try
     End Sub
     Private Sub LoadDetail(ByVal ID As String)
@@ -134,7 +136,7 @@ Public Class frmDownloadImport
         Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow = Grid.ActiveRow
         If row Is Nothing OrElse row.Index = -1 Then Exit Sub
         Dim ColumnName As String = e.Cell.Column.Key.ToLower
-        If ColumnName <> "isselect" AndAlso ColumnName <> "s_store_id" Then Exit Sub
+        If ColumnName = "isselect" OrElse ColumnName = "s_store_id" OrElse ColumnName = "kyhan" Then Exit Sub
         e.Cell.CancelUpdate()
     End Sub
     Private fGrid As Boolean = False
