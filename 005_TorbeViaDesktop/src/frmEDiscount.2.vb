@@ -282,7 +282,7 @@ Partial Public Class frmEDiscount
         ' shown unformatted.
         txtCommis.Text = CDbl(mRow.Cells("f_PerDis").Value)
         txtDSMin.Text = Format(CDbl(mRow.Cells("f_MinDis").Value), sFormat)
-        txtDSMax.Text = Format(CDbl(mRow.Cells("f_MaxDis").Value), sFormat)
+        txtDSMax.Text = Format(CDbl(IsNull(mRow.Cells("f_MaxDis").Value, 0)), sFormat)
     End Sub
 
     Private Sub GridEDiscount_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles GridEDiscount.InitializeLayout
