@@ -393,7 +393,7 @@ Partial Public Class frmEDiscount
         Else
             strEvent = clsLang.getLangEvent(m_Lang, 19) & "(" & r.Cells("s_DiscountGroup_ID").Value & ")"
         End If
-        UpdateEvent(m_UIDLogin, strEvent, TypeEvents.Insert, "", "")
+        UpdateEvent(m_UIDLogin, strEvent, TypeEvents.Delete, "", "")
         r.Delete()
     End Sub
 #End Region
