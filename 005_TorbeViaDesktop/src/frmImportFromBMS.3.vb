@@ -126,6 +126,7 @@ Partial Public Class frmImportFromBMS
             ShowMsg(ex.Message(), m_MsgCaption)
         End Try
         cn.Close()
+        If ds.Tables.Count = 0 Then Return Nothing
         Dim dt As DataTable = ds.Tables(0)
         Return dt
     End Function
@@ -157,6 +158,7 @@ Partial Public Class frmImportFromBMS
             Return True
         Catch ex As Exception
             MsgBox(ex.Message)
+            cn.Close()
             Return False
         End Try
     End Function
