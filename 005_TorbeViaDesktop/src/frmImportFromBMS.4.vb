@@ -503,9 +503,9 @@ Partial Public Class frmImportFromBMS
                 If s_Product_ID <> "" And s_Store_ID <> "" Then
                     mStockProduct = New MPr_Product_Store
                     If Not dtStockList Is Nothing Then
-                        ' The filter uses the product alone. Any existing stock record for that
-                        ' product supplies the key, whatever its store.
-                        Dim rsP() As DataRow = dtStockList.Select("s_Product_ID='" & s_Product_ID.Replace("'", "''") & "'")
+                        ' The filter uses the product and the store. Only an existing stock record
+                        ' for that product in that store supplies the key.
+                        Dim rsP() As DataRow = dtStockList.Select("s_Product_ID='" & s_Product_ID.Replace("'", "''") & "' AND s_Store_ID='" & s_Store_ID.Replace("'", "''") & "'")
                         If rsP.Length > 0 Then
                             mStockProduct.s_ID = rsP(0)("s_ID").ToString
                         Else
