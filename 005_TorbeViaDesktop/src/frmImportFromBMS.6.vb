@@ -36,7 +36,7 @@ Partial Public Class frmImportFromBMS
             e.Layout.Bands(0).Columns("FullName").Format = ""
             e.Layout.Bands(0).Columns("FullName").CellAppearance.TextHAlign = HAlign.Default
             e.Layout.Bands(0).Columns("Address").Hidden = False
-            CType(e.Layout.Bands(0).Columns("Address").Header, Infragistics.Win.UltraWinGrid.HeaderBase).Caption = "Tên KH"
+            CType(e.Layout.Bands(0).Columns("Address").Header, Infragistics.Win.UltraWinGrid.HeaderBase).Caption = "Địa chỉ"
             e.Layout.Bands(0).Columns("Address").Format = ""
             e.Layout.Bands(0).Columns("Address").CellAppearance.TextHAlign = HAlign.Default
             e.Layout.Bands(0).Columns("phone").Hidden = False
@@ -74,7 +74,7 @@ Partial Public Class frmImportFromBMS
             Next
             '******** Ẩn cột ***************
             e.Layout.Bands(0).Columns("Nationality_ID").Hidden = False
-            CType(e.Layout.Bands(0).Columns("Nationality_ID").Header, Infragistics.Win.UltraWinGrid.HeaderBase).Caption = "Mã NV"
+            CType(e.Layout.Bands(0).Columns("Nationality_ID").Header, Infragistics.Win.UltraWinGrid.HeaderBase).Caption = "Mã Quốc tịch"
             e.Layout.Bands(0).Columns("Nationality_ID").Format = ""
             e.Layout.Bands(0).Columns("Nationality_ID").CellAppearance.TextHAlign = HAlign.Default
             e.Layout.Bands(0).Columns("Nationality_Name").Hidden = False
