@@ -16,6 +16,7 @@ Public Class frmInMaintenance
     Private fGrid As Boolean = False
     Private fGridProduct As Boolean = False
     Private fConfirm As Boolean = False
+    Private fDeleting As Boolean = False
 #Region "------Load forms------------------------"
 
     Private Sub b__errorRaise(ByVal messege As String) Handles b._errorRaise
@@ -44,10 +45,12 @@ Public Class frmInMaintenance
 
     End Sub
     ''' <summary>
-    ''' Runs on every activation, so the list reloads after any dialog or other window returns
-    ''' focus. Security runs after the reload and resets the toolbar and menu flags.
+    ''' Runs on every activation outside a multi-row delete, so the list reloads after any dialog
+    ''' or other window returns focus. Security runs after the reload and resets the toolbar and
+    ''' menu flags.
     ''' </summary>
     Private Sub frmInMaintenance_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        If fDeleting Then Return
         LoadList()
         Security()
     End Sub
@@ -236,6 +239,7 @@ Public Class frmInMaintenance
                 ' The count sits between the two message parts. For 3 selected rows the text is
                 ' m_PathDelFirst + "3" + m_PathDelLast.
                 Dim mdel As String = m_PathDelFirst + CStr(Me.Grid.Selected.Rows.Count) + m_PathDelLast
+                fDeleting = True
                 If ShowMsgYesNoCancel(mdel, m_MsgCaption) <> Windows.Forms.DialogResult.Yes Then Return
                 Dim i As Integer
                 For i = 0 To Me.Grid.Selected.Rows.Count - 1
@@ -284,6 +288,8 @@ tt:
             LoadList()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            fDeleting = False
         End Try
     End Sub
     Private Sub Grid_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grid.AfterRowActivate
