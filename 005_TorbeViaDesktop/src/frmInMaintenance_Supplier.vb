@@ -60,7 +60,10 @@ Public Class frmInMaintenance_Supplier
     ''' refreshed after every popup closes.
     ''' </summary>
     Private Sub frmInMaintenance_Supplier_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        LoadList()
+        Dim irow As Infragistics.Win.UltraWinGrid.UltraGridRow = Me.Grid.ActiveRow
+        Dim sID As String = ""
+        If Not irow Is Nothing AndAlso Not irow.IsGroupByRow AndAlso irow.Index <> -1 Then sID = CType(irow.Cells("s_ID").Value, Object).ToString
+        LoadList(sID)
         Security()
     End Sub
 
@@ -141,7 +144,7 @@ Public Class frmInMaintenance_Supplier
         ' When the requested s_ID is found, that row is activated and row 0 is skipped. If it is
         ' not found, the code falls through to row 0.
         If s_ID <> "" Then
-            For Each oRow As Infragistics.Win.UltraWinGrid.UltraGridRow In Me.Grid.Rows
+            For Each oRow As Infragistics.Win.UltraWinGrid.UltraGridRow In Me.Grid.Rows.GetAllNonGroupByRows()
                 If CType(oRow.Cells("s_ID").Value, Object).ToString = s_ID Then
                     oRow.Activated = True
                     Exit Sub
@@ -221,6 +224,7 @@ Public Class frmInMaintenance_Supplier
 
                     If Not b.IsDelete(s_ID) Then
                         If ShowMsgYesNo("Phiếu: " & NumberId & " có phát sinh trả hàng,không thể xóa.Tiếp tục hay dừng lại?", m_MsgCaption) = DialogResult.No Then Exit For
+                        Continue For
                     End If
 
                     ' Stops at the first failed delete. Receipts already deleted in this loop stay
@@ -263,7 +267,7 @@ Public Class frmInMaintenance_Supplier
         Dim irow As Infragistics.Win.UltraWinGrid.UltraGridRow = Me.Grid.ActiveRow
         Dim ID As String = ""
         ' A missing row or a group-by row gives an empty ID, which clears the detail grid.
-        If Not irow Is Nothing AndAlso irow.Index <> -1 Then ID = CType(irow.Cells("s_ID").Value, Object).ToString
+        If Not irow Is Nothing AndAlso Not irow.IsGroupByRow AndAlso irow.Index <> -1 Then ID = CType(irow.Cells("s_ID").Value, Object).ToString
         LoadDetail(ID)
     End Sub
     ''' <summary>

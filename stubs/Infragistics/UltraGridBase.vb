@@ -652,6 +652,10 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Function GetRowAtVisibleIndex(i As Integer) As UltraGridRow
             Return Item(i)
         End Function
+        ' The stand-in groups no rows, so every row is a data row.
+        Public Function GetAllNonGroupByRows() As UltraGridRow()
+            Return AllRows().ToArray()
+        End Function
         Public Function GetRowWithListIndex(i As Integer) As UltraGridRow
             Return AllRows().FirstOrDefault(Function(r) r.ListIndex = i)
         End Function
