@@ -58,11 +58,11 @@ Public Class FrmIncome
     End Sub
     ''' <summary>
     ''' Rights and the list are read again every time the form regains focus, so changes made in
-    ''' other windows show up here.
+    ''' other windows show up here. The list is not reloaded while a delete is in progress.
     ''' </summary>
     Private Sub FrmIncome_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Me.Security()
-        LoadList("")
+        If Not fDel Then LoadList("")
     End Sub
     Private Sub FrmIncome_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Security()
@@ -263,8 +263,8 @@ Public Class FrmIncome
     End Sub
 
     ''' <summary>
-    ''' Order of steps: the bank balance check, the deposit check, deletion at head office, the
-    ''' user's reason, the event log, the history record, and finally the database delete. Any check
+    ''' Order of steps: the bank balance check, the deposit check, the user's reason, deletion at
+    ''' head office, the event log, the history record, and finally the database delete. Any check
     ''' that fails returns False before anything is removed locally.
     ''' </summary>
     Public Function DeleteRow(ByVal r As UltraGridRow) As Boolean
@@ -287,6 +287,10 @@ Public Class FrmIncome
                 Return False
             End If
         End If
+        Dim frm As New frmLydoHuy
+        s_LyDoHuy = frm.showform
+        ' An empty reason cancels the delete.
+        If s_LyDoHuy = "" Then Return False
         '---RentarelHQ--
         If m_isSendHQ Then
             ' The upload client is created once on first use and reused by SendHQ.
@@ -297,10 +301,6 @@ Public Class FrmIncome
             End If
         End If
         '------------
-        Dim frm As New frmLydoHuy
-        s_LyDoHuy = frm.showform
-        ' An empty reason cancels the delete.
-        If s_LyDoHuy = "" Then Return False
         Dim s As String = ""
         If ModMain.UpdateEvent(m_UIDLogin, "Xóa phiếu thu số " & r.Cells("s_NumberID").Value & "(" & s_LyDoHuy & ")", ModMain.TypeEvents.Order, s, "PT") Then
             If ModMain.bEvent.WriteHisIncome(iID, s) Then
@@ -311,7 +311,7 @@ Public Class FrmIncome
                 Return True
             End If
         End If
-        Return True
+        Return False
     End Function
     Private Sub DEL()
         Dim r As Infragistics.Win.UltraWinGrid.UltraGridRow = Grid.ActiveRow
@@ -394,13 +394,16 @@ Public Class FrmIncome
                 '-------------------
                 If ShowMsgYesNo(ModMain.m_MsgAskDel, m_MsgCaption) = Windows.Forms.DialogResult.No Then Exit Sub
                 ' The row is fetched again by the index saved before the confirmation dialog.
-                r = Grid.Rows(gnavi)
+                r = r.ParentCollection(gnavi)
                 If Not DeleteRow(r) Then Exit Sub
             End If
             fDel = False
             LoadList("")
         Catch ex As Exception
-
+            ShowMsg(ex.Message, m_MsgCaption)
+            LoadList("")
+        Finally
+            fDel = False
         End Try
 
         '-----------
@@ -474,7 +477,7 @@ Public Class FrmIncome
 #Region "Context Menu"
     Private Sub Grid_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles Grid.DoubleClickRow
         view = True
-        T_View.PerformClick()
+        EDITITEM()
     End Sub
     Dim fGrid As Boolean = False
     Private Sub Grid_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles Grid.InitializeLayout
@@ -526,7 +529,7 @@ Public Class FrmIncome
         ctMenu.Show(Grid, New Point(e.X, e.Y))
     End Sub
     Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown
-        If e.KeyCode = Keys.F3 Then
+        If e.KeyCode = Keys.F3 AndAlso Not Me.KeyPreview Then
             Dim f As New FrmFind(Grid, m_Lang)
             f.ShowDialog()
         ElseIf e.KeyCode = Keys.Delete Then
