@@ -151,8 +151,8 @@ Public Class frmListTransHQ
 
             dsData = New DataSet
             Dim dt As New DataTable
-            ' These columns are untyped, so fVAT and fDiscount end up stored as text. The CType
-            ' calls throw if the cell is empty.
+            ' These columns are untyped, so fVAT and fDiscount end up stored as text. An empty
+            ' cell is stored as 0.
             dt.Columns.Add("ID")
             dt.Columns.Add("NumberID")
             dt.Columns.Add("s_Object_ID")
@@ -167,8 +167,8 @@ Public Class frmListTransHQ
             dRow("s_Object_ID") = row.Cells("s_Object_ID").Value.ToString()
             dRow("KiHanTT") = row.Cells("KiHanTT").Value.ToString()
             dRow("EmpID") = row.Cells("EmpID").Value.ToString()
-            dRow("fVAT") = CType(row.Cells("fVAT").Value, Double)
-            dRow("fDiscount") = CType(row.Cells("fDiscount").Value, Double)
+            dRow("fVAT") = If(IsDBNull(row.Cells("fVAT").Value), 0.0, CType(row.Cells("fVAT").Value, Double))
+            dRow("fDiscount") = If(IsDBNull(row.Cells("fDiscount").Value), 0.0, CType(row.Cells("fDiscount").Value, Double))
 
             dt.Rows.Add(dRow)
 
@@ -324,13 +324,19 @@ Public Class frmListTransHQ
                         Dim f As New FrmNewOtherImport
                         f.SetInfoFromHQ(dsData)
                         Dim Str As String = f.ShowDialog(False)
-                        If Str <> "" Then Me.Download()
+                        If Str <> "" Then
+                            strKQ = Str
+                            Me.Download()
+                        End If
 
                     Case Func.xuatkhac
                         Dim f As New FrmNewOtherOrder
                         f.SetInfoFromHQ(dsData)
                         Dim Str As String = f.ShowDialog(False)
-                        If Str <> "" Then Me.Download()
+                        If Str <> "" Then
+                            strKQ = Str
+                            Me.Download()
+                        End If
 
                     Case Func.xuathang
 
