@@ -20,8 +20,8 @@ Public Class frmList_HQ
     ''' </summary>
     Dim ID As String = ""
     ''' <summary>
-    ''' Holds the selected tab's Key, "001" to "007" as set in the designer. Only
-    ''' TabHQ_SelectedTabChanged writes it, and btnSend_Click acts only when it matches one of those
+    ''' Holds the selected tab's Key, "001" to "007" as set in the designer. frmList_HQ_Load and
+    ''' TabHQ_SelectedTabChanged write it, and btnSend_Click acts only when it matches one of those
     ''' keys.
     ''' </summary>
     Dim key As String = ""
@@ -41,6 +41,7 @@ Public Class frmList_HQ
         Me.BackColor = m_sysColor
         Me.Text = Formtitle
         Me.Icon = My.Resources.TorbeVia_logo
+        key = TabHQ.SelectedTab.Key
         ShowList()
     End Sub
     ''' <summary>
@@ -214,6 +215,7 @@ Public Class frmList_HQ
         If e.Control = True And e.KeyCode = Keys.Z Then
             Dim fFrm As New FrmFormatUltraGrid(Me.Name, GridObject, m_Lang)
             fFrm.ShowDialog()
+            fFrm.Dispose()
         Else
 
         End If
@@ -231,6 +233,7 @@ Public Class frmList_HQ
         If e.Control = True And e.KeyCode = Keys.Z Then
             Dim fFrm As New FrmFormatUltraGrid(Me.Name, GridImport, m_Lang)
             fFrm.ShowDialog()
+            fFrm.Dispose()
         Else
 
         End If
@@ -245,6 +248,7 @@ Public Class frmList_HQ
         If e.Control = True And e.KeyCode = Keys.Z Then
             Dim fFrm As New FrmFormatUltraGrid(Me.Name, GridImport_Other, m_Lang)
             fFrm.ShowDialog()
+            fFrm.Dispose()
         Else
 
         End If
@@ -261,6 +265,7 @@ Public Class frmList_HQ
         If e.Control = True And e.KeyCode = Keys.Z Then
             Dim fFrm As New FrmFormatUltraGrid(Me.Name, GridImport_Return, m_Lang)
             fFrm.ShowDialog()
+            fFrm.Dispose()
         Else
 
         End If
@@ -277,6 +282,7 @@ Public Class frmList_HQ
         If e.Control = True And e.KeyCode = Keys.Z Then
             Dim fFrm As New FrmFormatUltraGrid(Me.Name, GridOrder, m_Lang)
             fFrm.ShowDialog()
+            fFrm.Dispose()
         Else
 
         End If
@@ -293,6 +299,7 @@ Public Class frmList_HQ
         If e.Control = True And e.KeyCode = Keys.Z Then
             Dim fFrm As New FrmFormatUltraGrid(Me.Name, GridOrder_Other, m_Lang)
             fFrm.ShowDialog()
+            fFrm.Dispose()
         Else
 
         End If
@@ -309,6 +316,7 @@ Public Class frmList_HQ
         If e.Control = True And e.KeyCode = Keys.Z Then
             Dim fFrm As New FrmFormatUltraGrid(Me.Name, GridOrder_Return, m_Lang)
             fFrm.ShowDialog()
+            fFrm.Dispose()
         Else
 
         End If
@@ -316,8 +324,7 @@ Public Class frmList_HQ
 
 
     ''' <summary>
-    ''' Only a tab change updates key, so the tab shown at load leaves it empty until another tab is
-    ''' picked.
+    ''' Keeps key in step with the selected tab after the value set at load.
     ''' </summary>
     Private Sub TabHQ_SelectedTabChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTabControl.SelectedTabChangedEventArgs) Handles TabHQ.SelectedTabChanged
         key = TabHQ.SelectedTab.Key
