@@ -40,8 +40,8 @@ Partial Public Class frmMain
                     s_object_id = r("s_ID").ToString
                     If Not UltraDesktopAlert1.IsOpen(s_object_id) Then
                         Dim s_Name As String = r("s_Name").ToString
-                        ' A DBNull DOB or Tuoi throws here, and the outer Try then skips every
-                        ' remaining row.
+                        ' A row with a DBNull DOB or Tuoi is skipped so the remaining rows still show.
+                        If IsDBNull(r("DOB")) OrElse IsDBNull(r("Tuoi")) Then Continue For
                         Dim DOB As Date = r("DOB")
                         Dim Tuoi As Integer = r("Tuoi")
 
@@ -59,6 +59,7 @@ Partial Public Class frmMain
                 Next
             End If
         Catch ex As Exception
+            ShowMsg(ex.Message, "Thông báo")
         End Try
     End Sub
 
