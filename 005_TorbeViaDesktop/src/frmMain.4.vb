@@ -93,6 +93,12 @@ Partial Public Class frmMain
 
                 End Try
             End If
+        ElseIf Not Client Is Nothing Then
+            ' The key client failed in Load after the main client had started.
+            Try
+                Client.Stop()
+            Catch ex As Exception
+            End Try
         End If
 
         'Hủy kết nối đến sever chat
@@ -138,8 +144,8 @@ Partial Public Class frmMain
                 ClientKey.Start()
 
             End If
-            ' Reached only if both clients start. Any failure skips this line, and the form loads
-            ' without messaging.
+            ' Reached only if both clients start. Any failure skips this line; a main client that
+            ' started before the failure keeps running and is stopped at closing.
             fOpen = True
         Catch ex As Exception
 
@@ -270,15 +276,29 @@ Partial Public Class frmMain
             Exit Sub
         End If
         ShowProgress(TextMultiLang(m_Lang, "Đang thực hiện sao lưu dữ liệu.", 50))
-        ' BackupDB runs on this thread and blocks it, so a second thread keeps the progress form
-        ' repainting every 200 ms until it is stopped below.
-        thread = New Thread(AddressOf ProgressRefresh)
-        thread.Start()
         ' The name is stamped with the server time down to the second, so backups taken in
         ' different seconds get different file names.
         Dim sFullName As String = mbc.BackupName & "\Backup_" & Format(ngayserver, "dd_MM_yyyy_HHmmss") & ".bak"
         Dim bBK As New B_BK_Restore_DB
-        If Not bBK.BackupDB(m_DB, sFullName) Then
+        Dim fBackupOK As Boolean = False
+        Dim exBackup As Exception = Nothing
+        ' BackupDB runs on a second thread while this thread keeps the progress form
+        ' repainting every 200 ms until the backup ends.
+        thread = New Thread(Sub()
+                                Try
+                                    fBackupOK = bBK.BackupDB(m_DB, sFullName)
+                                Catch ex As Exception
+                                    exBackup = ex
+                                End Try
+                            End Sub)
+        thread.Start()
+        While Not thread.Join(200)
+            If Not frmPro Is Nothing Then frmPro.Refresh()
+        End While
+        If Not exBackup Is Nothing Then
+            Throw exBackup
+        End If
+        If Not fBackupOK Then
             ShowMsgMultiLang("Lỗi sao lưu dữ liệu.", 53)
         End If
         If Not frmPro Is Nothing Then
