@@ -260,8 +260,9 @@ Partial Public Class frmMain
             formChild.Show()
             formChild.Dock = DockStyle.Fill
         Catch ex As Exception
-            ' If showing fails, the new form is disposed and the error is not reported.
+            ' If showing fails, the new form is disposed and the error is shown to the user.
             formChild.Dispose()
+            ShowMsg(ex.Message, "Thông báo")
         End Try
 
     End Sub
@@ -307,7 +308,7 @@ Partial Public Class frmMain
     Private Sub SetStatusFirst_Last(ByVal NameformChild As String, ByVal formMain As Form)
         Dim lenChild As Integer = Me.getLenChild(formMain)
         ' The count skips children that are disposing, so a closing window does not keep the
-        ' buttons enabled. The loop index still counts every child.
+        ' buttons enabled. The loop index skips them too.
         If lenChild < 2 Then
             btnPre.Enabled = False
             btnNext.Enabled = False
@@ -315,6 +316,7 @@ Partial Public Class frmMain
         End If
         Dim i As Integer = 0
         For Each f As Form In formMain.MdiChildren()
+            If f.Disposing Then Continue For
             If NameformChild.Trim.ToLower = f.Name.Trim.ToLower Then
 
                 If i = lenChild - 1 Then
