@@ -135,9 +135,13 @@ Partial Public Class frmMain
                 frmReg.ShowDialog()
             Case "btnLogin"
                 ' Every MDI child is closed before the login dialog, so no screen opened under the
-                ' previous session remains. The loop ends only when no active child is left.
+                ' previous session remains. If a child refuses to close, the login is not shown.
                 While Not ActiveMdiChild Is Nothing
-                    ActiveMdiChild.Close()
+                    Dim closingChild As Form = ActiveMdiChild
+                    closingChild.Close()
+                    If ActiveMdiChild Is closingChild Then
+                        Exit Sub
+                    End If
                 End While
                 Dim frmLoginDialog As New FrmLogin
                 frmLoginDialog.ShowDialog()
