@@ -37,6 +37,7 @@ Partial Public Class frmMain
                     If ShowMsgYesNo(sMsg, m_MsgCaption) = Windows.Forms.DialogResult.No Then Exit Select
                     Dim ofrm As New FrmOrderDownHQ
                     ofrm.ShowDialog()
+                    ofrm.Dispose()
 
 
                 Case 1
@@ -49,6 +50,7 @@ Partial Public Class frmMain
                     If ShowMsgYesNo(sMsg, m_MsgCaption) = Windows.Forms.DialogResult.No Then Exit Select
                     Dim ofrm As New FrmOrderDownHQ
                     ofrm.ShowDialog()
+                    ofrm.Dispose()
 
                 Case 2
                     If m_Lang = 1 Then
@@ -60,6 +62,7 @@ Partial Public Class frmMain
                     If ShowMsgYesNo(sMsg, m_MsgCaption) = Windows.Forms.DialogResult.No Then Exit Select
                     Dim ofrm As New FrmOrderDownHQ
                     ofrm.ShowDialog()
+                    ofrm.Dispose()
 
 
                 Case 3
@@ -72,6 +75,7 @@ Partial Public Class frmMain
                     If ShowMsgYesNo(sMsg, m_MsgCaption) = Windows.Forms.DialogResult.No Then Exit Select
                     Dim ofrm As New FrmOrderDownHQ
                     ofrm.ShowDialog()
+                    ofrm.Dispose()
 
                 Case 4
                     If m_Lang = 1 Then
@@ -83,6 +87,7 @@ Partial Public Class frmMain
                     If ShowMsgYesNo(sMsg, m_MsgCaption) = Windows.Forms.DialogResult.No Then Exit Select
                     Dim ofrm As New FrmOrderDownHQ
                     ofrm.ShowDialog()
+                    ofrm.Dispose()
 
                 Case 5
                     If m_Lang = 1 Then
@@ -94,6 +99,7 @@ Partial Public Class frmMain
                     If ShowMsgYesNo(sMsg, m_MsgCaption) = Windows.Forms.DialogResult.No Then Exit Select
                     Dim ofrm As New FrmOrderDownHQ
                     ofrm.ShowDialog()
+                    ofrm.Dispose()
 
                 Case 6
                     If m_Lang = 1 Then
@@ -105,6 +111,7 @@ Partial Public Class frmMain
                     If ShowMsgYesNo(sMsg, m_MsgCaption) = Windows.Forms.DialogResult.No Then Exit Select
                     Dim ofrm As New FrmOrderDownHQ
                     ofrm.ShowDialog()
+                    ofrm.Dispose()
                 Case 7
                     If m_Lang = 1 Then
                         sMsg = "Có " & sCount.ToString & " phiếu xuất trả chưa DowLoad. Có DowLoad không?"
@@ -115,6 +122,7 @@ Partial Public Class frmMain
                     If ShowMsgYesNo(sMsg, m_MsgCaption) = Windows.Forms.DialogResult.No Then Exit Select
                     Dim ofrm As New FrmOrderDownHQ
                     ofrm.ShowDialog()
+                    ofrm.Dispose()
             End Select
 
         End If
