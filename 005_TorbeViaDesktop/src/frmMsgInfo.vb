@@ -25,11 +25,13 @@ Public Class frmMsgInfo
     End Sub
 
     ''' <summary>
-    ''' Every close only hides, so the same instance can be shown again.
+    ''' A user close only hides, so the same instance can be shown again.
     ''' </summary>
     Private Sub frmMsgInfo_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub frmMsgInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
