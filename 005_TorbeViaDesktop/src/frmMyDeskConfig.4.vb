@@ -271,12 +271,12 @@ Partial Public Class frmMyDeskConfig
         Me.txtURL.ReadOnly = radListDisplay.Checked
     End Sub
     Private Sub radDMListDisplay_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radDMList.CheckedChanged
-        Me.cboDMList.ReadOnly = radDMList.Checked
+        Me.cboDMList.ReadOnly = Not radDMList.Checked
         Me.picDM.Visible = Not radDMList.Checked
         Me.txtDMURL.ReadOnly = radDMList.Checked
     End Sub
     Private Sub radKHList_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radKHList.CheckedChanged
-        Me.cboKHList.ReadOnly = radKHList.Checked
+        Me.cboKHList.ReadOnly = Not radKHList.Checked
         Me.picKH.Visible = Not radKHList.Checked
         Me.txtKHURL.ReadOnly = radKHList.Checked
     End Sub
