@@ -92,7 +92,7 @@ Partial Public Class frmMyDeskConfig
     ''' CheckedChanged handler to run decides these values until a Click handler overwrites them.
     ''' </summary>
     Private Sub radMHList_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radMHList.CheckedChanged
-        cboMHList.ReadOnly = IIf(radMHList.Checked = True, True, False)
+        cboMHList.ReadOnly = IIf(radMHList.Checked = True, False, True)
         picMH.Visible = IIf(radMHList.Checked = True, False, True)
         txtMHURL.ReadOnly = IIf(radMHList.Checked = True, True, False)
     End Sub
@@ -203,7 +203,7 @@ Partial Public Class frmMyDeskConfig
     ''' a BH Click handler runs.
     ''' </summary>
     Private Sub radBHListDisplay_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radBHList.CheckedChanged
-        cboBHList.ReadOnly = IIf(radBHList.Checked = True, True, False)
+        cboBHList.ReadOnly = IIf(radBHList.Checked = True, False, True)
         picBH.Visible = IIf(radBHList.Checked = True, False, True)
         txtBHURL.ReadOnly = IIf(radBHList.Checked = True, True, False)
     End Sub
@@ -310,7 +310,7 @@ Partial Public Class frmMyDeskConfig
     ''' what it sets.
     ''' </summary>
     Private Sub radNVList_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radNVList.CheckedChanged
-        cboNVList.ReadOnly = IIf(radNVList.Checked = True, True, False)
+        cboNVList.ReadOnly = IIf(radNVList.Checked = True, False, True)
         picNV.Visible = IIf(radNVList.Checked = True, False, True)
         txtNVURL.ReadOnly = IIf(radNVList.Checked = True, True, False)
     End Sub
@@ -402,7 +402,7 @@ Partial Public Class frmMyDeskConfig
     End Sub
 #End Region
 #Region "DISPLAY TT"
-    Private Sub radTTURL_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radURL.CheckedChanged
+    Private Sub radTTURL_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radTTURL.CheckedChanged
         txtTTURL.ReadOnly = IIf(radTTURL.Checked = False, True, False)
         picTT.Visible = IIf(radTTURL.Checked = False, True, False)
         cboTTList.ReadOnly = IIf(radTTURL.Checked = True, True, False)
@@ -413,7 +413,7 @@ Partial Public Class frmMyDeskConfig
     ''' set the final state after it.
     ''' </summary>
     Private Sub radTTList_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radTTList.CheckedChanged
-        cboTTList.ReadOnly = IIf(radTTList.Checked = True, True, False)
+        cboTTList.ReadOnly = IIf(radTTList.Checked = True, False, True)
         picTT.Visible = IIf(radTTList.Checked = True, False, True)
         txtTTURL.ReadOnly = IIf(radTTList.Checked = True, True, False)
     End Sub
@@ -509,14 +509,14 @@ Partial Public Class frmMyDeskConfig
     End Sub
 #End Region
 #Region "DISPLAY BC"
-    Private Sub radBCURL_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radURL.CheckedChanged
+    Private Sub radBCURL_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radBCURL.CheckedChanged
         txtBCURL.ReadOnly = IIf(radBCURL.Checked = False, True, False)
         picBC.Visible = IIf(radBCURL.Checked = False, True, False)
         cboBCList.ReadOnly = IIf(radBCURL.Checked = True, True, False)
 
     End Sub
-    Private Sub radBCListDisplay_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radListDisplay.CheckedChanged
-        cboBCList.ReadOnly = IIf(radBCList.Checked = True, True, False)
+    Private Sub radBCListDisplay_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radBCList.CheckedChanged
+        cboBCList.ReadOnly = IIf(radBCList.Checked = True, False, True)
         picBC.Visible = IIf(radBCList.Checked = True, False, True)
         txtBCURL.ReadOnly = IIf(radBCList.Checked = True, True, False)
     End Sub
