@@ -9,7 +9,7 @@ Partial Public Class frmMyDeskConfig
     ''' Shows the picture and locks both inputs only while radBCBackground is checked. Unchecking it
     ''' unlocks both until one of the Click handlers sets the final state.
     ''' </summary>
-    Private Sub radBCBackgroundDisplay_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radBackgroundDisplay.CheckedChanged
+    Private Sub radBCBackgroundDisplay_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radBCBackground.CheckedChanged
         picBC.Visible = radBCBackground.Checked
         txtBCURL.ReadOnly = radBCBackground.Checked
         cboBCList.ReadOnly = radBCBackground.Checked
@@ -120,7 +120,7 @@ Partial Public Class frmMyDeskConfig
     End Sub
 
     Private Sub radHTList_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radHTList.CheckedChanged
-        cboHTList.ReadOnly = radHTList.Checked
+        cboHTList.ReadOnly = Not radHTList.Checked
         picHT.Visible = Not radHTList.Checked
         txtHTURL.ReadOnly = radHTList.Checked
     End Sub
