@@ -25,6 +25,7 @@ Public Class frmNangcapthe
 
         ' Changed cards are listed first.
         tb.DefaultView.Sort = "IsChange desc,ID asc"
+        fGrid = False
         Grid.DataSource = tb
     End Sub
     Private Sub Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -64,8 +65,8 @@ Public Class frmNangcapthe
         End If
     End Function
     Private Sub Grid_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles Grid.InitializeLayout
-        ' InitializeLayout fires again when the grid is rebound after saving. The flag is never
-        ' reset, so formatting and hidden columns are applied once only.
+        ' InitializeLayout fires again when the grid is rebound after saving. The flag is reset
+        ' on each reload, so formatting and hidden columns are applied once per binding.
         If fGrid Then Exit Sub
         fGrid = True
         Grid.DisplayLayout.Override.RowAlternateAppearance.BackColor = m_sysColor
