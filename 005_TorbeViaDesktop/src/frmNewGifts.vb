@@ -41,6 +41,8 @@ Public Class frmNewGifts
                 If txtSID.Text <> "" Then
                     ClearInfo()
                     Close()
+                Else
+                    ClearInfo()
                 End If
             End If
         End If
@@ -243,6 +245,8 @@ Public Class frmNewGifts
             If txtSID.Text <> "" Then
                 ClearInfo()
                 Close()
+            Else
+                ClearInfo()
             End If
         End If
     End Sub
