@@ -21,13 +21,13 @@ Public Class frmNewHoachtoan
 
 #Region "DISPLAY"
     ''' <summary>
-    ''' Returns the flag that was passed in, converted to "True" or "False". The saved ID is kept in
-    ''' sSelect, not returned.
+    ''' Returns the ID of the saved voucher, kept in sSelect, or an empty string if nothing was
+    ''' saved.
     ''' </summary>
     Public Overloads Function ShowDialog(ByVal fEdit As Boolean) As String
         fSelect = fEdit
         Me.ShowDialog()
-        Return fSelect
+        Return sSelect
     End Function
 #End Region
 
