@@ -7,6 +7,8 @@ Imports Infragistics.Win.UltraWinGrid
 Partial Public Class frmNewImportReturns
     Inherits System.Windows.Forms.Form
 
+    Private m_RateCur As String = ""
+
 #Region "Event"
     Private Sub cboOrder_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboOrder.Validated
 
@@ -164,14 +166,14 @@ Partial Public Class frmNewImportReturns
     End Sub
     Private Sub txtExchangeVND_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtExchangeVND.Leave
         ' Rate must be numeric and above 0. Otherwise the box is reset from
-        ' getExchangeCurr(m_KeySysCur) and no rate is updated.
+        ' getExchangeCurr(m_RateCur) and no rate is updated.
         If IsNumeric(txtExchangeVND.Text) AndAlso CDbl(txtExchangeVND.Text) > 0 Then
         Else
-            txtExchangeVND.Text = Format(getExchangeCurr(m_KeySysCur), "#,##0.##")
+            txtExchangeVND.Text = Format(getExchangeCurr(m_RateCur), "#,##0.##")
             Exit Sub
         End If
         ' Update chênh lệch tiền
-        UpdateExchangeCurr(m_KeySysCur, txtExchangeVND.Text)
+        UpdateExchangeCurr(m_RateCur, txtExchangeVND.Text)
     End Sub
     Private Sub txtExchangeVND_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtExchangeVND.ValueChanged
         clsu.UltraTextBox_Change(FormatTotal, sender)
@@ -341,6 +343,7 @@ Partial Public Class frmNewImportReturns
             txtExchangeVND.Enabled = False
         Else
             txtThanhtoan.ReadOnly = False
+            m_RateCur = CStr(cboCurrTM.SelectedValue)
             Dim ConLaiTemp As Double = 0
             If IsNumeric(txtTienmat.Text) Then
                 ConLaiTemp = txtTienmat.Text
@@ -413,6 +416,7 @@ Partial Public Class frmNewImportReturns
             txtExchangeVND.Enabled = False
         Else
             Dim Currency As String = CStr(cboCurrCK.SelectedValue)
+            m_RateCur = Currency
             If tblModule1 IsNot Nothing Then
                 tblModule1.DefaultView.RowFilter = "i_Currency='" & Currency.Replace("'", "''") & "'"
             End If
