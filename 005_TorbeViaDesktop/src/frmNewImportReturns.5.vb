@@ -39,7 +39,7 @@ Partial Public Class frmNewImportReturns
             ShowMsg("Phiếu trả hàng theo chứng từ", m_MsgCaption)
             Return
         End If
-        If Not b.CheckProductReturn(m_sMess, txtSID.Text, Pro.s_ID, txtQuantity.Text, cboObject.Value, dtImportDate.Value, cboStore.Value, m_b_isCheckBeforeTurnOut) Then
+        If Not b.CheckProductReturn(m_sMess, txtSID.Text, Pro.s_ID, Qty, cboObject.Value, dtImportDate.Value, cboStore.Value, m_b_isCheckBeforeTurnOut) Then
             If m_Lang = 1 Then ShowMsg(m_sMess, m_MsgCaption) Else ShowMsg(clsLang.getLang(m_Lang, 1534), m_MsgCaption)
             Exit Sub
         End If
