@@ -262,7 +262,7 @@ Partial Public Class frmNewImportReturns
         ' The debt check runs only when chkIsDebt is unchecked. The bank balance check runs only
         ' when both chkIsDebt and chChuyenkhoan are checked.
         If chkIsDebt.Checked = False Then
-            If Not b.CheckDebtReturn(txtSID.Text, m_IDOrder, CStr(cboObject.Value), CDbl(txtEndTotal.Text), _tiencoc) Then
+            If Not b.CheckDebtReturn(txtSID.Text, m_IDOrder, CStr(cboObject.Value), If(txtEndTotal.Text = "", 0R, CDbl(txtEndTotal.Text)), _tiencoc) Then
                 Dim msg = "Tiền hàng trả lại lớn hơn tiền công nợ hiện tại" & vbCrLf & "Chuyển số tiền: " & Format(_tiencoc, "#,##0.##") & " vào đặc cọc?"
                 If ShowMsgYesNo(msg, "Thông báo") <> Windows.Forms.DialogResult.Yes Then
                     Return False
