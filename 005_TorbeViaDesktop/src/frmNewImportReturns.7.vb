@@ -219,11 +219,10 @@ Partial Public Class frmNewImportReturns
 
     Private Sub ChiTraTien(ByVal m As MLS_ImportReturns)
         Dim daChi As Boolean = False
-        ' Both sides of And are evaluated, so the cash box must hold a number even when the cash
-        ' option is unchecked.
-        If chTienmat.Checked And CDbl(txtTienmat.Text) > 0 Then 'chi tra tien mat
+        ' The cash box is read only when the cash option is checked.
+        If chTienmat.Checked AndAlso CDbl(txtTienmat.Text) > 0 Then 'chi tra tien mat
             Dim cash As Double = CDbl(txtTienmat.Text)
-            Dim cashPay As Double = CDbl(txtThanhtoan.Text)
+            Dim cashPay As Double = If(IsNumeric(txtThanhtoan.Text), CDbl(txtThanhtoan.Text), 0)
             Dim bllOutcome As New BLL.BOutcome
             Dim o As New MLS_Outcome
             Dim arrNumberOut As New List(Of MPR_NumberOutcome)
@@ -278,9 +277,8 @@ Partial Public Class frmNewImportReturns
                 UpdateEvent(m_UIDLogin, "Chi tiền mặt từ phiếu nhập hàng số " & m.s_Import_ID, TypeEvents.Contract, "", "")
             End If
         End If
-        ' Both sides of And are evaluated, so the transfer box must hold a number even when the
-        ' transfer option is unchecked.
-        If chChuyenkhoan.Checked And CDbl(txtchuyenkhoan.Text) > 0 Then  'chi chuyen khoan
+        ' The transfer box is read only when the transfer option is checked.
+        If chChuyenkhoan.Checked AndAlso CDbl(txtchuyenkhoan.Text) > 0 Then  'chi chuyen khoan
             Dim ckTotal As Double = CDbl(txtchuyenkhoan.Text)
             Dim cashPay As Double = CDbl(txtTienTTCK.Text)
             Dim bllOutcome As New BLL.BOutcome
