@@ -94,7 +94,7 @@ Partial Class FrmNewImports
             Case 1
                 lso = b.getPurchaseInfo(SID, isCopyfromPurchase)
                 ' The first copied line takes the store currently chosen on the form.
-                If lso.ArrProduct.Count > 0 Then lso.ArrProduct(0).s_Store_ID = cboStore.Value
+                If lso IsNot Nothing AndAlso lso.ArrProduct.Count > 0 Then lso.ArrProduct(0).s_Store_ID = cboStore.Value
         End Select
         If lso Is Nothing Then Exit Sub
         ''lay chi tiet tra truoc
