@@ -128,6 +128,7 @@ Partial Public Class frmNewInMaintenance
             Next
             grid.Rows(0).Selected = True
         End If
+        SubTotal()
     End Sub
 
     Private Sub grid_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles grid.BeforeRowsDeleted
@@ -265,6 +266,7 @@ Partial Public Class frmNewInMaintenance
             If (e.Control AndAlso e.KeyCode = Keys.Z) Then
                 Dim form As New FrmFormatUltraGrid(Me.Name, DirectCast(sender, UltraGrid), m_Lang)
                 form.ShowDialog()
+                form.Dispose()
                 Exit Sub
             End If
 
@@ -285,7 +287,7 @@ Partial Public Class frmNewInMaintenance
 
             Select Case e.KeyCode
                 Case Keys.Enter
-                    If context <> "" Then
+                    If context <> "" AndAlso i_Column = "nhanviensua" Then
                         'In case of "" click enter skip next row
                         Dim UgridRow As UltraGridRow = GridEmp.ActiveRow
                         ' When no dropdown row is active, the first row of the list is taken.
