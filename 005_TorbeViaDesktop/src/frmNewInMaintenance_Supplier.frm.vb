@@ -105,6 +105,7 @@ Partial Public Class frmNewInMaintenance_Supplier
             Next
             GRID.Rows(0).Selected = True
         End If
+        SubTotal()
     End Sub
 
     Private Sub grid_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles grid.BeforeRowsDeleted
