@@ -115,7 +115,7 @@ Partial Public Class FrmNewIncome
         e.Layout.Bands(0).Columns("dayMonth").Header.Appearance.TextHAlign = HAlign.Center
         e.Layout.Bands(0).Columns("dayMonth").Header.Caption = "Ngày xuất"
         e.Layout.Bands(0).Columns("dayMonth").Format = "dd/MM/yyyy"
-        e.Layout.Bands(0).Columns("dayMonth").Style = ColumnStyle.CheckBox
+        e.Layout.Bands(0).Columns("dayMonth").Style = ColumnStyle.Date
         e.Layout.Bands(0).Columns("dayMonth").CellClickAction = CellClickAction.EditAndSelectText
         e.Layout.Bands(0).Columns("dayMonth").Width = 70
 
@@ -285,7 +285,7 @@ Partial Public Class FrmNewIncome
         e.Layout.Bands(0).Columns("dayMonth").Header.Appearance.TextHAlign = HAlign.Center
         e.Layout.Bands(0).Columns("dayMonth").Header.Caption = TextMultiLang(m_Lang, "Ngày xuất", 1575)
         e.Layout.Bands(0).Columns("dayMonth").Format = "dd/MM/yyyy"
-        e.Layout.Bands(0).Columns("dayMonth").Style = ColumnStyle.CheckBox
+        e.Layout.Bands(0).Columns("dayMonth").Style = ColumnStyle.Date
         e.Layout.Bands(0).Columns("dayMonth").CellClickAction = CellClickAction.EditAndSelectText
         e.Layout.Bands(0).Columns("dayMonth").Width = 70
 
