@@ -154,7 +154,7 @@ Partial Public Class FrmNewIncome
         txt = Frm.ShowDialog(False)
         ' The income-type list is reloaded whether or not the dialog returned a value.
         cboMethodParent.DataSource = b.getListOtherIncome("", ModMain.m_s_TransCurrInc, 1, True)
-        If Not cboObject.IsItemInList Then cboObject.Value = ""
+        If Not cboMethodParent.IsItemInList Then cboMethodParent.Value = ""
         If Not txt = "" Then cboMethodParent.Value = txt
     End Sub
 
