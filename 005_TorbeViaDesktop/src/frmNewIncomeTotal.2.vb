@@ -143,7 +143,7 @@ Partial Public Class frmNewIncomeTotal
         e.Layout.Bands(0).Columns("CK").CellClickAction = CellClickAction.Edit
         e.Layout.Bands(0).Columns("Bank_ID").ValueList = cboBank
         e.Layout.Bands(0).Columns("Bank_ID").Style = Infragistics.Win.UltraWinGrid.ColumnStyle.DropDownList
-        e.Layout.Bands(0).Columns("Bank_ID").CellClickAction = CellClickAction.RowSelect
+        e.Layout.Bands(0).Columns("Bank_ID").CellClickAction = CellClickAction.Edit
         ' Sizes the bank drop-down to match its column.
         cboBank.Width = e.Layout.Bands(0).Columns("Bank_ID").Width
         clsuf.FormatGridFromDB(Me.Name, GridR, m_Lang)
