@@ -108,10 +108,10 @@ Partial Public Class frmNewIncomeTotal
             Dim bExist As Boolean = False
             Dim objDT As MLS_Income = Nothing
             For Each obj As MLS_Income In objdetail.arrDetailIncome
-                ' One income receipt per customer, payment kind and bank account. For example, two
+                ' One income receipt per customer, payment kind and, for transfers, bank account. For example, two
                 ' cash invoices for one customer of 100 and 50 become a single receipt of 150 with
                 ' two number lines.
-                If obj.s_Object_ID = row.Object_ID AndAlso obj.b_isCash = (Not row.CK) AndAlso obj.s_Bank_ID = row.Bank_ID Then
+                If obj.s_Object_ID = row.Object_ID AndAlso obj.b_isCash = (Not row.CK) AndAlso (Not row.CK OrElse obj.s_Bank_ID = row.Bank_ID) Then
                     bExist = True
                     objDT = obj
                     Exit For
