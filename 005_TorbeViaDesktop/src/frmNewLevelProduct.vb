@@ -152,8 +152,8 @@ Public Class frmNewLevelProduct
     End Function
 
     ''' <summary>
-    ''' Only lv = 0 copies the selected group. For lv 1 or 2 only i_Level is set, and any other lv
-    ''' leaves both at their model defaults.
+    ''' lv = 0 and lv = -1 copy the selected group, and lv = 0 also sets i_Level to 0. For lv 1 or 2
+    ''' only i_Level is set, and any other lv leaves both at their model defaults.
     ''' </summary>
     Private Function setInfo() As Model.M_LevelProduct
         Dim resultM As New Model.M_LevelProduct
@@ -164,6 +164,8 @@ Public Class frmNewLevelProduct
         If lv = 0 Then
             resultM.s_Group_ID = cboGroupPro.Value
             resultM.i_Level = 0
+        ElseIf lv = -1 Then
+            resultM.s_Group_ID = cboGroupPro.Value
         ElseIf lv = 1 Then
             resultM.i_Level = 1
         ElseIf lv = 2 Then
