@@ -123,7 +123,7 @@ Partial Public Class FrmNewOrder
 
         If cboStore.Value Is Nothing Then
             ShowMsgMultiLang("Chưa chọn kho hàng !", 427)
-            cboObject.Focus()
+            cboStore.Focus()
             Return False
         End If
         ' "-1" is the placeholder entry and counts as no selection.
