@@ -272,6 +272,11 @@ Partial Public Class frmNewOrderPOS
 
         DetailProduct.s_Unit_ID = s_Unit_ID
 
+        DetailProduct.f_Discount = mProduct.f_Discount
+        If Not mObj Is Nothing AndAlso mObj.s_ID <> "" AndAlso mObj.f_DiscountProduct <> 0 Then
+            DetailProduct.f_Discount = mObj.f_DiscountProduct
+        End If
+
         'Check Update List 
         If mbc.isSumQty Then
             Dim flag As Boolean = False
@@ -369,10 +374,12 @@ Partial Public Class frmNewOrderPOS
 
         Dim dtUnit As DataTable = GridUnit.DataSource
         Dim fp As Boolean = False
+        Dim s_Unit_ID As String = ""
 
         If Not dtUnit Is Nothing Then
             Dim dvU() As DataRow = dtUnit.Select("s_Product_ID='" & mProduct.s_ID.ToString.Replace("'", "''") & "'")
             If dvU.Length > 0 Then
+                s_Unit_ID = dvU(0).Item("s_ID").ToString
                 DetailProduct.s_Unit = IsNull(dvU(0).Item("s_Unit"), "")
                 DetailProduct.f_Convert = IsNull(dvU(0).Item("f_ConvertedQuantity"), 0)
 
@@ -386,7 +393,8 @@ Partial Public Class frmNewOrderPOS
                 fp = True
             End If
         End If
-        DetailProduct.s_Unit_ID = DetailProduct.s_Unit
+        If s_Unit_ID = "" Then s_Unit_ID = DetailProduct.s_Unit
+        DetailProduct.s_Unit_ID = s_Unit_ID
 
         For Each gridrow As UltraGridRow In GridService.Rows
             If gridrow.Cells("s_Product_ID").Value.ToString = mProduct.s_ID AndAlso gridrow.Cells("s_Unit").Value.ToString = DetailProduct.s_Unit Then
