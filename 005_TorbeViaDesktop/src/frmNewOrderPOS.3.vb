@@ -51,7 +51,12 @@ Partial Public Class frmNewOrderPOS
 				' still on hand.
 				Dim sl_tk As Double = sum_sl_xuat + ModMain.SlgHangTonKho(mDetail.s_Store_ID, mDetail.s_Product_ID, idOrder, ngayXuat)
 				Dim slg_tk_in As Double = sl_tk
-				If mDetail.f_Quantity > sl_tk Then
+				' Rows with the same store and product are checked against stock together.
+				Dim f_SumQty As Double = 0
+				For Each mRow As MPR_OrderDetail In arrDetail
+					If mRow.s_Store_ID = mDetail.s_Store_ID AndAlso mRow.s_Product_ID = mDetail.s_Product_ID Then f_SumQty += mRow.f_Quantity
+				Next
+				If f_SumQty > sl_tk Then
 					If m_CheckInstock = True Then
 						strIn = "Hàng: [" & mPro.s_Name & "] có mã là: [" & mPro.s_Product_ID & "] hiện có số lượng tồn là: " & sl_tk & " nên không đủ số lượng xuất"
 					Else
@@ -350,6 +355,7 @@ Partial Public Class frmNewOrderPOS
 			Return False
 		End If
 		Dim m As MLS_Order = setInfo()
+		If m Is Nothing Then Return False
 		' The draft gets a new retail number dated from mTemp, replacing the one setInfo copied.
 		Dim NumberID() As String = clsp.getNumberID(BPublic.TypeNumber.BanLe, mTemp.dt_OrderDate)
 		m.s_Order_ID = NumberID(0) & "-" & NumberID(1)
