@@ -190,7 +190,7 @@ Partial Public Class frmNewOrderPOS
                n.f_Discount = m.f_Discount And _
                n.m_Discount = m.m_Discount And _
                n.m_Price = m.m_Price And _
-               n.s_Unit_ID = m.s_Unit And _
+               n.s_Unit_ID = m.s_Unit_ID And _
                n.s_Note = m.s_Note Then
                 Return True
             End If
