@@ -89,7 +89,7 @@ Partial Public Class frmNewOrderPOS
         If b.checkDelete2(mTemp.s_ID) Then
             smsg = "Phiếu xuất hàng: [" & mTemp.s_Order_ID & "] đã phát sinh phiếu chi tiền hoa hồng." & vbNewLine & " Không được hiệu chỉnh !"
 
-            If m_Lang <> 1 Then smsg = clsLang.getLang(m_Lang, 489) & ": [" & mTemp.s_Order_ID & "] " & clsLang.getLang(m_Lang, 1341) & ": [" & sRecID3 & "]." & clsLang.getLang(m_Lang, 289)
+            If m_Lang <> 1 Then smsg = clsLang.getLang(m_Lang, 489) & ": [" & mTemp.s_Order_ID & "] " & clsLang.getLang(m_Lang, 1341) & "." & clsLang.getLang(m_Lang, 289)
 
             ShowMsg(smsg, m_MsgCaption)
             Return False
@@ -291,21 +291,20 @@ Partial Public Class frmNewOrderPOS
                     SubTotalVAT_Dis(True)
                 End If
 
-                ' Gift items by order total and the promotion count label are only refreshed when
-                ' getDiscount_PX returns a row.
+                ' Gift items by order total are only added when getDiscount_PX returns a row.
                 Dim t2 As DataTable = b.getDiscountProduct(Total, dtOrderDate.Value)
                 For Each row As DataRow In t2.Rows
                     Dim EncloseQty As Double = row("f_Quantity")
                     Addservice(arrM, row("s_Product_ID"), EncloseQty)
                 Next
-
-                GridService.Rows.Refresh(RefreshRow.RefreshDisplay)
-                If GridService.Rows.Count = 0 Then
-                    GroupBottom2.Text = ""
-                Else
-                    GroupBottom2.Text = "Có : " & CStr(GridService.Rows.Count) & " mặt hàng khuyến mãi."
-                End If
                 f_KeyDiscount = True
+            End If
+
+            GridService.Rows.Refresh(RefreshRow.RefreshDisplay)
+            If GridService.Rows.Count = 0 Then
+                GroupBottom2.Text = ""
+            Else
+                GroupBottom2.Text = "Có : " & CStr(GridService.Rows.Count) & " mặt hàng khuyến mãi."
             End If
             'Load giá bán sản phẩm Product_ID
             Dim Cus_RankID As String = ""
