@@ -152,7 +152,8 @@ Partial Public Class frmNewOrderPOS
     ''' single active row ends with the default False.
     ''' </summary>
     Private Function AddFromList() As Boolean
-        Dim quan As Double = CDbl(txtQuantity.Text)
+        Dim quan As Double = 1
+        If IsNumeric(txtQuantity.Text) Then quan = CDbl(txtQuantity.Text)
         If GridProduct.Selected.Rows.Count > 0 Then
             For Each mRow As UltraWinGrid.UltraGridRow In GridProduct.Selected.Rows
                 Dim s_ID As String = mRow.Cells("s_ID").Value
