@@ -137,15 +137,14 @@ Partial Public Class frmNewOrderPOS
         My.Settings.Save()
     End Sub
     ''' <summary>
-    ''' Returns False only when the user picks Cancel. An empty grid returns True without asking.
+    ''' Returns False when the user picks Cancel or the temporary save fails. An empty grid returns True without asking.
     ''' </summary>
     Public Function checkBeforeExit() As Boolean
         If grid.Rows.Count > 0 Then
             Dim ms As DialogResult = ShowMsgYesNoCancel(m_MsgAskSaveBeforeExit, m_MsgCaption)
             Select Case ms
                 Case Windows.Forms.DialogResult.Yes
-                    SAVEtmp()
-                    Return True
+                    Return SAVEtmp()
                 Case Windows.Forms.DialogResult.No
                     ClearInfo()
                     Return True
