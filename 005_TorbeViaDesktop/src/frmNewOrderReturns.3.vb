@@ -263,10 +263,12 @@ Partial Public Class frmNewOrderReturns
                 End If
                 cbotaikhoan.SelectedValue = o.Bank_ID
                 txtchuyenkhoan.Text = Format(o.Transfer, "#,##0.##")
-                ' A transfer in another currency is shown converted as Transfer * rate; for
-                ' example, 100 at a rate of 25 shows 2,500.
+                ' A transfer in another currency is converted as cboCurrCK_SelectedValueChanged
+                ' does; for example, 2,500,000 at a rate of 25,000 shows 100.
                 If cboCurrCK.SelectedValue <> m_KeySysCur Then
-                    Dim curr As Double = o.Transfer * getExchangeCurr(m_KeySysCur)
+                    Dim curr As Double = 0
+                    Dim rateCK As Double = getExchangeCurr(cboCurrCK.SelectedValue)
+                    If rateCK <> 0 Then curr = o.Transfer * getExchangeCurr(m_KeySysCur) / rateCK
                     txttienTTCK.Text = Format(curr, "#,##0.##")
                 Else
                     txttienTTCK.Text = txtchuyenkhoan.Text
@@ -347,7 +349,10 @@ Partial Public Class frmNewOrderReturns
         ' A failed stock check only shows its message. The row is still accepted, since the
         ' function returns True.
         If m_CheckInstock Then
-            If Not b.CheckProductReturn(mess, txtSID.Text, r.Cells("s_ID").Value, CDbl(txtQuantity.Text), cboObject.Value, dtOrderDate.Value, cboStore.Value, m_b_isCheckBeforeTurnOut) Then
+            ' A quantity box that does not hold a number counts as 1, as in AddMultiProduct.
+            Dim dQuantity As Double = 1
+            If IsNumeric(txtQuantity.Text) Then dQuantity = CDbl(txtQuantity.Text)
+            If Not b.CheckProductReturn(mess, txtSID.Text, r.Cells("s_ID").Value, dQuantity, cboObject.Value, dtOrderDate.Value, cboStore.Value, m_b_isCheckBeforeTurnOut) Then
                 ShowMsg(mess, m_MsgCaption)
             End If
         End If
