@@ -49,13 +49,13 @@ Partial Public Class frmNewOrderReturns
             Else
                 ' This overload checks the quantity against the chosen purchase receipt. The one
                 ' below checks it against the supplier, order date and store.
-                If b.CheckProductReturn(ErrMessage, CStr(cboImport.Value), p.s_ID, txtSID.Text, txtQuantity.Text, CStr(cboStore.Value)) = False Then
+                If b.CheckProductReturn(ErrMessage, CStr(cboImport.Value), p.s_ID, txtSID.Text, Qty, CStr(cboStore.Value)) = False Then
                     ShowMsg(ErrMessage, m_MsgCaption)
                     Exit Sub
                 End If
             End If
         Else
-            If b.CheckProductReturn(ErrMessage, txtSID.Text, p.s_ID, txtQuantity.Text, CStr(cboObject.Value), dtOrderDate.Value, CStr(cboStore.Value), m_b_isCheckBeforeTurnOut) = False Then
+            If b.CheckProductReturn(ErrMessage, txtSID.Text, p.s_ID, Qty, CStr(cboObject.Value), dtOrderDate.Value, CStr(cboStore.Value), m_b_isCheckBeforeTurnOut) = False Then
                 ShowMsg(ErrMessage, m_MsgCaption)
                 Exit Sub
             End If
