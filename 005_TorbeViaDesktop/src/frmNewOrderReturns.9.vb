@@ -307,9 +307,9 @@ Partial Public Class frmNewOrderReturns
     Private Sub txtNumID_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtNumID.KeyPress
         Dim iAscii As Short = Asc(e.KeyChar)
         Select Case iAscii
-            ' These key codes are always rejected. Every other key except Enter goes through the
+            ' These character codes are always rejected. Every other key except Enter goes through the
             ' shared text-box filter.
-            Case Keys.Decimal, 44
+            Case 46, 44
                 Dim IsChar As Integer = 1
                 If IsChar = 1 Then
                     e.Handled = True
