@@ -291,7 +291,7 @@ Public Class frmNewOrderTotal
             GridChoose.Rows.Refresh(RefreshRow.FireInitializeRow)
             SubTotal()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub RemoveProduct()
@@ -310,7 +310,7 @@ Public Class frmNewOrderTotal
             GridChoose.Rows.Refresh(RefreshRow.FireInitializeRow)
             SubTotal()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     ''' <summary>
