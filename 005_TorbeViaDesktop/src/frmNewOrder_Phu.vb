@@ -143,12 +143,12 @@ Partial Public Class FrmNewOrder
             Dim tbNV As DataTable = cboEmployee.DataSource
             Dim arrNV() As DataRow = tbNV.Select("s_ID='" & m.s_EmployeeID.Replace("'", "''") & "'")
             ' isCopy must be set before this call. When copying, an employee whose dt_Holidays is
-            ' filled is not carried over, and the second row is selected instead. That needs at
-            ' least two rows.
+            ' filled is not carried over, and the second row is selected instead when the combo
+            ' has one.
             If isCopy = True And arrNV.Length > 0 Then
                 If IsDBNull(arrNV(0).Item("dt_Holidays")) Then
                     cboEmployee.Value = m.s_EmployeeID
-                Else
+                ElseIf cboEmployee.Rows.Count > 1 Then
                     cboEmployee.Rows(1).Selected = True
                 End If
             Else
@@ -233,10 +233,12 @@ Partial Public Class FrmNewOrder
                 If m.CurrTransfer <> "" Then cboCurrCK.SelectedValue = m.CurrTransfer
                 cbotaikhoan.SelectedValue = m.Bank_ID
                 txtchuyenkhoan.Text = Format(m.Transfer, "#,##0.##")
-                ' A transfer in another currency is multiplied by getExchangeCurr(m_KeySysCur).
-                ' For example, 100 at a rate of 25 shows 2,500.
+                ' A transfer in another currency is converted as cboCurrCK_SelectedValueChanged
+                ' does. For example, 2,500,000 at a rate of 25,000 shows 100.
                 If cboCurrCK.SelectedValue <> m_KeySysCur Then
-                    Dim dTotal As Double = m.Transfer * getExchangeCurr(m_KeySysCur)
+                    Dim dTotal As Double = 0
+                    Dim CurrCurr As Double = getExchangeCurr(CStr(cboCurrCK.SelectedValue))
+                    If CurrCurr <> 0 Then dTotal = m.Transfer * getExchangeCurr(m_KeySysCur) / CurrCurr
                     txttienTTCK.Text = Format(dTotal, "#,##0.##")
                 Else
                     txttienTTCK.Text = txtchuyenkhoan.Text
