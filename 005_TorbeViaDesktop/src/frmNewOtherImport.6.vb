@@ -79,7 +79,7 @@ Partial Public Class FrmNewOtherImport
     End Sub
 
     Private Sub cboModeImport_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboModeImport.ValueChanged
-        If cboModeImport.Value Is Nothing = False Then 'nếu value ko null
+        If cboModeImport.Value Is Nothing = False AndAlso cboModeImport.ActiveRow IsNot Nothing Then 'nếu value ko null
             ' The receipt type and its b_supplier flag are passed to FilterObject.
             FilterObject(cboModeImport.Value, cboModeImport.ActiveRow.Cells("b_supplier").Value)
         End If
@@ -318,6 +318,7 @@ Partial Public Class FrmNewOtherImport
         If e.KeyCode = Keys.Enter Then
             ' On a row with Index -1, Enter moves to visible index 1, the first row after it. A
             ' count of 1 or less means there is nothing to pick.
+            If GridProduct.ActiveRow Is Nothing Then Exit Sub
             If GridProduct.ActiveRow.Index = -1 Then
                 If GridProduct.Rows.VisibleRowCount <= 1 Then Exit Sub
                 Dim _rowSelect As UltraGridRow = GridProduct.Rows.GetRowAtVisibleIndex(1)
