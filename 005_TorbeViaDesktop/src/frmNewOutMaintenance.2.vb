@@ -418,6 +418,7 @@ Partial Public Class frmNewOutMaintenance
     ''' </summary>
     Public Sub LoadFromInMaintenance(ByVal ObjectId As String, ByVal InMaintenanceId As String)
 
+        dtDaymonth.Value = ngayserver()
         getNumberID()
         LoadCombo()
 
