@@ -53,7 +53,7 @@ Partial Public Class frmNewOutMaintenance
             .Machinhanh = m_Machinhanh
             .IsCash = Me.ChTM.Checked
             .s_ID = Me.txtSID.Text
-            .NumberId = Me.txtNumID.Text & "-" & Me.txtDateID.Text
+            .NumberId = Me.txtNumID.Text.Trim & "-" & Me.txtDateID.Text
             .InMaintenanceId = Me.cboChungTu.Value
             .ObjectId = Me.cboObject.Value
             .DayMonth = Me.dtDaymonth.Value
@@ -201,12 +201,15 @@ Partial Public Class frmNewOutMaintenance
     Private Sub ShowReport(ByVal Id As String)
         Try
             Dim cls As New ClsReport
-            Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+            Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument
             rpt = cls.InitReport(Application.StartupPath & "\Reports\NghiepVu\BHBT\rptOutMaintenance.rpt", True)
             cls.SetParameter(rpt, Id, mbc.s_SysCur.ToUpper, mbc.i_FormatCur, mbc.i_FormatNum)
             Dim frm As New FrmReport
             frm.rpt.ReportSource = rpt
             frm.ShowDialog()
+            frm.Dispose()
+            rpt.Close()
+            rpt.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message)
