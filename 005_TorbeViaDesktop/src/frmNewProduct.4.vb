@@ -219,7 +219,7 @@ Partial Public Class FrmNewProduct
             If m1.m_UnitPurchase <> 0 Then Return True 'tien
             If m1.f_MaxInstock <> 0 Then Return True 'double
             If m1.f_taxImport <> 0 Then Return True 'double
-            If m1.f_taxImport <> 0 Then Return True 'double
+            If m1.f_taxExcise <> 0 Then Return True 'double
             If m1.s_NoteImport <> "" Then Return True
             If m1.m_UnitPrice <> 0 Then Return True 'tien
             If m1.f_MinInstock <> 0 Then Return True 'double
