@@ -21,8 +21,8 @@ Public Class frmNewTransCurr
     Public Overloads Function ShowDialog(ByVal fEdit As Boolean) As String
         fSelect = fEdit
         ShowDialog()
-        ' The flag is returned as text once the dialog closes.
-        Return fSelect
+        ' The saved ID is returned once the dialog closes.
+        Return sSelect
     End Function
     Private Sub frmNewTransCurr_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim m1 As M_TransCurr = setInfo()
@@ -91,7 +91,7 @@ Public Class frmNewTransCurr
                 ModMain.ShowMsg(m_MsgSaveSuccess, m_MsgCaption)
                 ' Clearing the total and note first lets the closing check see no pending change
                 ' on a new record.
-                Call ClearInfo()
+                If txtSID.Text = "" Then Call ClearInfo()
                 Me.Close()
             End If
         End If
@@ -223,6 +223,7 @@ Public Class frmNewTransCurr
         cboEmpDes.Value = m.s_EmpDes
 
         txtTotal.Text = Format(m.m_Total, m_strFormatCur)
+        txtExchange.Text = Format(m.f_Exchange, m_strFormatNum)
         txtNote.Text = m.s_Note
         ' The stored total is kept for the balance check in CheckOK.
         m_TotalEdit = m.m_Total
@@ -357,11 +358,14 @@ Public Class frmNewTransCurr
 
         'kiem tra tien co du de gui
         If Not cboBankSource.Value Is Nothing And Not radCashToBank.Checked Then
-            ' The limit is the current balance plus the total loaded for this record. Example: a
+            ' The limit is the current balance plus the total loaded for this record when it was
+            ' sent from the same account. Example: a
             ' balance of 1,000,000 and a stored total of 5,000,000 allow up to 6,000,000. A new
             ' record adds 0.
             Dim totalTmp As Double = bo.getMoneyBank(txtSID.Text, CStr(cboBankSource.Value))
-            If CDbl(txtTotal.Text) > totalTmp + m_TotalEdit Then
+            Dim totalOld As Double = m_TotalEdit
+            If txtSID.Text <> "" AndAlso b.getInfo(txtSID.Text).s_BankSource <> CStr(cboBankSource.Value) Then totalOld = 0
+            If CDbl(txtTotal.Text) > totalTmp + totalOld Then
                 If m_Lang = 1 Then
                     ModMain.ShowMsg("Tiền trong tài khoản: (" + cboBankSource.Text + ") hiện tại là: " + CStr(totalTmp) + " " + lblUnit.Text + " không đủ để luân chuyển.", m_MsgCaption)
                 Else
@@ -468,10 +472,10 @@ Public Class frmNewTransCurr
                 ModMain.ShowMsgMultiLang("Không thể gửi phiếu luân chuyển tiền lên HQ.Vui lòng gửi lại phiếu này sau.", 1444)
             End If
 
-            ' If the payment or receipt voucher fails, the transfer record just stored is removed
+            ' If the payment or receipt voucher fails, a new transfer record just stored is removed
             ' and Save reports failure.
             If UpdateOutInc(m) = False Then
-                b.DeleteDB(m.s_ID)
+                If txtSID.Text = "" Then b.DeleteDB(m.s_ID)
                 Return False
             End If
 
@@ -1073,7 +1077,7 @@ Public Class frmNewTransCurr
     End Sub
 
     Private Sub ViewReport()
-        Dim report As New ReportDocument
+        Dim report As ReportDocument = Nothing
         Dim bComRpt As New ClsReport
         Dim cAcc As MConfigProgram = bCfg.getInfo
 
@@ -1095,6 +1099,8 @@ Public Class frmNewTransCurr
 
         Catch exp As Exception
             MsgBox(exp.Message)
+        Finally
+            If report IsNot Nothing Then report.Close() : report.Dispose()
         End Try
     End Sub
 
