@@ -24,8 +24,8 @@ Public Class frmNewWorkers
     Private f_SecA As Boolean = False, f_SecD As Boolean = False, f_SecL As Boolean = False
     Private s_FileReport As String = ""
     ''' <summary>
-    ''' Set by the first Grid_InitializeLayout so the column setup runs only once for this form
-    ''' instance.
+    ''' Set by Grid_InitializeLayout so the column setup runs only once per binding. It is cleared
+    ''' before each rebind.
     ''' </summary>
     Private fGrid As Boolean = False
     Private Sub cls__errorRaise(ByVal messege As String) Handles cls._errorRaise
@@ -54,7 +54,7 @@ Public Class frmNewWorkers
                 ShowMsgMultiLang("Quá trình tính lương phát sinh lỗi lỗi! . Kiểm tra và thức hiện lại", 328)
             End If
         End If
-        If e.KeyCode = Keys.Delete And tbmanager.Tools("btnDel").SharedProps.Enabled Then
+        If e.KeyCode = Keys.Delete And tbmanager.Tools("btnDel").SharedProps.Enabled And Not cmbEmp.ContainsFocus And Not txtNote.ContainsFocus Then
             Call Del()
         End If
         If e.Control = True Then
@@ -165,8 +165,10 @@ Public Class frmNewWorkers
         End If
     End Sub
     Private Sub LoadInfo()
+        fGrid = False
         Grid.DataSource = cls.getInfoWorkers(dtMonth.Value)
         RefillColor()
+        HideCol()
     End Sub
     Private Sub HideCol()
         ' Empty day lists or a reversed range leave column visibility unchanged. The same happens
@@ -487,8 +489,8 @@ Public Class frmNewWorkers
     End Sub
 
     Private Sub Grid_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles Grid.InitializeLayout
-        ' The flag is set before the data-source check, so a first call with no data source still
-        ' uses up the single run.
+        ' The flag is set before the data-source check, so a call with no data source still uses
+        ' up the run for that binding.
         If fGrid Then Exit Sub
         fGrid = True
         If Grid.DataSource Is Nothing Then Exit Sub
@@ -733,6 +735,7 @@ Public Class frmNewWorkers
         clsu.CreateKeyInRegister("clCN.R", Label6.BackColor.R)
 
         Dim dt As DataTable = Grid.DataSource
+        fGrid = False
         Grid.DataSource = dt
         RefillColor()
     End Sub
