@@ -185,8 +185,9 @@ Public Class frmOptionSelectProduct
     Private Sub GridObject_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridObject.KeyDown
         ' Ctrl+Z opens the grid layout settings for this form's product grid.
         If e.Control = True And e.KeyCode = Keys.Z Then
-            Dim frm As New FrmFormatUltraGrid(Me.Name, GridObject, m_Lang)
-            frm.ShowDialog()
+            Using frm As New FrmFormatUltraGrid(Me.Name, GridObject, m_Lang)
+                frm.ShowDialog()
+            End Using
 
         End If
     End Sub
