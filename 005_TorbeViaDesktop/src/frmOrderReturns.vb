@@ -206,6 +206,7 @@ Public Class frmOrderReturns
                 LoadList(str)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EDITITEM()
@@ -310,7 +311,6 @@ Public Class frmOrderReturns
                 Dim rw As UltraGridRow = Grid.ActiveRow
                 If rw Is Nothing Then Exit Sub
                 If rw.Index = -1 Then Exit Sub
-                Dim n As Integer = rw.Index
                 sID = CStr(rw.Cells("s_ID").Value)
                 sOrderID = CStr(rw.Cells("s_Order_ID").Value)
                 DayMonth = CDate(rw.Cells("dt_OrderDate").Value)
@@ -328,12 +328,10 @@ Public Class frmOrderReturns
                 If Not b.checkDelete_Edit(sID, strMsg) Then ShowMsg("Đã phát sinh phiếu thu tiền(" & strMsg & ")", "Thông báo") : Exit Sub
 
 
-                If ShowMsgYesNo(m_MsgAskDel, m_MsgCaption) <> Windows.Forms.DialogResult.Yes Then Exit Sub
-
-                ' The row is fetched again by its saved index after the confirmation dialog. This
-                ' way the head office ID is read from the same position that was checked.
-                rw = Grid.Rows(n)
+                ' The head office ID is read from the checked row before the confirmation dialog,
+                ' because activating the form again reloads the grid.
                 Dim s_HQID As String = CStr(rw.Cells("s_IDFromHQ").Value)
+                If ShowMsgYesNo(m_MsgAskDel, m_MsgCaption) <> Windows.Forms.DialogResult.Yes Then Exit Sub
                 ' Xóa dữ liệu trên HQ
                 If Not DELHQ(sID) Then
                     If m_Lang = 1 Then
