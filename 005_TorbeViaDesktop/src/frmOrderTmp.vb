@@ -54,6 +54,9 @@ Public Class frmOrderTmp
     ''' re-queried and the active row resets to row 0 each time.
     ''' </summary>
     Private Sub frmOrderTmp_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        If fDel Then
+            Exit Sub
+        End If
         loadList()
     End Sub
 
@@ -187,6 +190,9 @@ Public Class frmOrderTmp
                     End If
                 End If
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Finally
+                fDel = False
             End Try
             fDel = False
             loadList()
@@ -231,6 +237,8 @@ Public Class frmOrderTmp
             End If
             GridProduct.DataSource = b.getListOrderDetailTmp(Id)
         Catch ex As Exception
+            GridProduct.DataSource = Nothing
+            LabelStatus.Text = ex.Message
         End Try
 
 
