@@ -17,6 +17,7 @@ Public Class frmOutMaintenance
     Dim fGrid As Boolean = False
     Dim fGridProduct As Boolean = False
     Dim fGridProductRep As Boolean = False
+    Dim fDeleting As Boolean = False
 
 #End Region
 
@@ -49,10 +50,10 @@ Public Class frmOutMaintenance
 #Region "Load Form"
     ''' <summary>
     ''' Runs each time the form regains focus, including after the add, edit and note dialogs close.
-    ''' The list and permissions are therefore refreshed every time.
+    ''' The list and permissions are therefore refreshed every time, except that the list is kept while a delete runs.
     ''' </summary>
     Private Sub frmOutMaintenance_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        LoadList()
+        If Not fDeleting Then LoadList()
         Security()
     End Sub
 
@@ -175,6 +176,7 @@ Public Class frmOutMaintenance
         Dim s_ComputerName As String = ""
         Dim linNumber As String = ""
         Try
+            fDeleting = True
 
             ' Multi-row path confirms once, then checks each slip as it goes. It stops at the
             ' first paid slip or failed delete, and slips already deleted in this loop stay
@@ -235,6 +237,8 @@ Public Class frmOutMaintenance
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            fDeleting = False
         End Try
     End Sub
 
@@ -243,7 +247,7 @@ Public Class frmOutMaintenance
 #Region "Grid event"
     Private Sub Grid_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grid.AfterRowActivate
         Dim row As UltraGridRow = Grid.ActiveRow, ID As String = ""
-        If Not row Is Nothing AndAlso row.Index <> -1 Then
+        If Not row Is Nothing AndAlso row.IsDataRow AndAlso row.Index <> -1 Then
             ID = row.Cells("s_ID").Value.ToString
         End If
         LoadDetail(ID)
@@ -435,7 +439,7 @@ Public Class frmOutMaintenance
     End Sub
 
     Private Sub Grid_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles Grid.DoubleClickRow
-        Edit()
+        If f_SecE Then Edit()
     End Sub
 
     ''' <summary>
