@@ -242,7 +242,7 @@ Public Class frmProInstock_Level
         Try
             ' With several rows selected, one confirmation covers the whole batch. The loop stops
             ' at the first row that has related data or fails to delete. Rows already deleted stay
-            ' deleted, and the list is reloaded only when every row succeeds.
+            ' deleted, and the list is then reloaded.
             If Grid.Selected.Rows.Count > 1 Then
                 s_msg = m_PathDelFirst & Grid.Selected.Rows.Count & m_PathDelLast
                 If ShowMsgYesNoCancel(s_msg, m_MsgCaption) <> DialogResult.Yes Then Exit Sub
@@ -258,7 +258,7 @@ Public Class frmProInstock_Level
                             ShowMsg(clsLang.getLang(m_Lang, 1064) & "(" & productname & ")", m_MsgCaption)
 
                         End If
-                        Exit Sub
+                        Exit For
                     End If
                     If Not cls.DELETEDB(s_ID) Then
                         If m_Lang = 1 Then
@@ -268,7 +268,7 @@ Public Class frmProInstock_Level
                             ShowMsg(clsLang.getLang(m_Lang, 858) & "(" & productname & ")", m_MsgCaption)
 
                         End If
-                        Exit Sub
+                        Exit For
 
                     Else
                         If m_Lang = 1 Then
@@ -430,8 +430,9 @@ Public Class frmProInstock_Level
 
         Dim tb As DataTable = b.LoadListInstock_Level(s_StoreID, s_Group, iLevel)
         If tb Is Nothing Then Exit Sub
-        ' The new table carries no state filter. cboState's RowFilter is applied only when its
-        ' value changes, so a reload shows every row until the state is picked again.
+        ' The state picked in cboState is applied to the new table before it is bound.
+        If Me.cboState.SelectedIndex = 0 Then tb.DefaultView.RowFilter = "f_QOrigin > f_MaxInstock"
+        If Me.cboState.SelectedIndex = 1 Then tb.DefaultView.RowFilter = "f_QOrigin < f_MinInstock"
         Grid.DataSource = tb
 
     End Sub
@@ -521,7 +522,7 @@ Public Class frmProInstock_Level
         ' A zero or null conversion factor is skipped to avoid dividing by zero. Otherwise stock
         ' is shown in the chosen unit: 24 in base units with a factor of 12 gives 2.
         If IsNull(e.Row.Cells("f_ConvertedQuantity").Value, 0) <> 0 Then
-            activeRows.Cells("f_CurInstock").Value = activeRows.Cells("f_QOrigin").Value / e.Row.Cells("f_ConvertedQuantity").Value
+            activeRows.Cells("f_CurInstock").Value = IsNull(activeRows.Cells("f_QOrigin").Value, 0) / e.Row.Cells("f_ConvertedQuantity").Value
         End If
     End Sub
 
