@@ -158,6 +158,7 @@ Public Class frmProductInstockSerial
         If e.Control And e.KeyCode = Keys.Z Then
             Dim frm As FrmFormatUltraGrid = New FrmFormatUltraGrid(Me.Name, Me.Grid, ModMain.m_Lang)
             frm.ShowDialog()
+            frm.Dispose()
         End If
     End Sub
     Private Sub frmProductInstockSerial_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.TextChanged
