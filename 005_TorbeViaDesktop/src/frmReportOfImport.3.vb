@@ -21,7 +21,7 @@ Partial Public Class frmReportOfImport
         Dim rptName As String = ""
         If (lstFunc.SelectedValue Is Nothing) Then Exit Sub
         Try
-            Dim report As New ReportDocument
+            Dim report As ReportDocument = Nothing
             Dim clsRpt As New ClsReport
             Dim Pathreport As String = ""
             ' The list's data source holds one row per report, and its PathFile column names the
@@ -306,6 +306,7 @@ Partial Public Class frmReportOfImport
                         frm.Show()
                     Else
                         report = clsRpt.InitReport(Application.StartupPath & Pathreport, True)
+                        If report Is Nothing Then Exit Sub
                         clsRpt.SetParameter(report, m_CompanyName.ToUpper, m_CompanyAddress, Format(dtTo.Value, "yyyy-MM-dd"), m_CPUID, mbc.i_FormatCur, Format(dtFrom.Value, "yyyy-MM-dd"))
                     End If
                 Case 2040
