@@ -340,7 +340,7 @@ Partial Public Class frmReportOfImport
         fs.Close()
         Dim ms As MemoryStream
         ms = New MemoryStream(btImg)
-        pic1.Appearance.ImageBackground = Image.FromStream(ms)
+        pic.Appearance.ImageBackground = Image.FromStream(ms)
     End Sub
 
     ''' <summary>
@@ -573,7 +573,7 @@ Partial Public Class frmReportOfImport
             End If
 
             infile = New System.IO.FileStream(sFile, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
-            Dim data(infile.Length) As Byte ' mang chua noi dung anh!
+            Dim data(infile.Length - 1) As Byte ' mang chua noi dung anh!
             infile.Read(data, 0, infile.Length)
 
 
