@@ -175,6 +175,14 @@ Partial Public Class frmReportOfImport
     Private Sub btnFinNCC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFinNCC.Click
         Dim Dbobj As New BObject
 
+        If CmbObject.DataSource Is Nothing Then
+            If cboObjectGroup.Value IsNot Nothing Then
+                LoadObject(CStr(cboObjectGroup.Value), True)
+            Else
+                LoadObject("", True)
+            End If
+        End If
+
         Dim dtSupplier As DataTable = CmbObject.DataSource
 
         Dim grID As String = ""
@@ -277,6 +285,7 @@ Partial Public Class frmReportOfImport
 
             Else
                 LoadProduct()
+                cmbProduct.Value = s
 
 
             End If
