@@ -802,7 +802,7 @@ End Sub
             If Not System.IO.File.Exists(sFile) Then Exit Sub
 
             Dim fs As New System.IO.FileStream(sFile, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
-            Dim bytes(fs.Length) As Byte
+            Dim bytes(fs.Length - 1) As Byte
             fs.Read(bytes, 0, CInt(fs.Length))
             fs.Close()
 
