@@ -164,6 +164,7 @@ Partial Public Class frmReportOfOrder
         ' The branch selector appears only when there are multiple branches, and several reports
         ' hide it again below.
         Me.cboCN.Visible = m_MultiBranch
+        Me.cboCN.Enabled = True
         Me.lbCN.Visible = m_MultiBranch
         Me.dtFrom.Enabled = True
         Me.dtFrom.CustomFormat = "dd/MM/yyyy"
