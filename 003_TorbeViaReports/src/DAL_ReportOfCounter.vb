@@ -159,8 +159,8 @@ Public Class DAL_ReportOfCounter
         ds.Relations.Add("Ref", ds.Tables(0).Columns("dt_OrderDate"), ds.Tables(1).Columns("dt_OrderDate"))
         Return ds
     End Function
-    Public Function getCounterTable(ByVal Str As String) As DataTable
-        Return getTableSQL(Str)
+    Public Function getCounterTable(ByVal Str As String, ByVal ParamArray listParameter() As SqlParameter) As DataTable
+        Return getTableSQL(Str, listParameter)
     End Function
 #End Region 
 End Class

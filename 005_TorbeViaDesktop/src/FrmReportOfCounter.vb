@@ -97,19 +97,22 @@ Public Class FrmReportOfCounter
         ' ends when that thread is aborted after the report is built.
         thread = New Threading.Thread(New Threading.ThreadStart(AddressOf ProgressRefresh))
         thread.Start()
-        If isView Then
-            ViewReport()
-        Else
-            ViewCrystalReport()
-        End If
-        ' Each run closes the progress form and drops it, so ShowProgress builds a new one next
-        ' time.
-        If Not frm Is Nothing Then frm.Close()
-        frm = Nothing
-        If Not thread Is Nothing Then
-            thread.Abort()
-            thread = Nothing
-        End If
+        Try
+            If isView Then
+                ViewReport()
+            Else
+                ViewCrystalReport()
+            End If
+        Finally
+            ' Each run closes the progress form and drops it, so ShowProgress builds a new one next
+            ' time.
+            If Not frm Is Nothing Then frm.Close()
+            frm = Nothing
+            If Not thread Is Nothing Then
+                thread.Abort()
+                thread = Nothing
+            End If
+        End Try
     End Sub
 
     Private Sub ViewCrystalReport()
@@ -179,6 +182,7 @@ Public Class FrmReportOfCounter
             frmReport.rpt.ReportSource = rptDoc
             frmReport.Show()
         Catch ex As Exception
+            ShowMsg(ex.Message, m_MsgCaption)
         End Try
     End Sub
 
@@ -229,11 +233,11 @@ Public Class FrmReportOfCounter
                 frm.UltraLabel1.Text &= " : " & lstFunc.Text
                 frm.Show()
             Case 2019
-                ' This query takes no date or counter filter, so the grid shows every row of the
-                ' table.
+                ' This query filters on the date range only, with no counter filter.
                 str2 = "SELECT s_Order_ID,dt_OrderDate, ObjectName, m_Ordertotal, s_Note FROM dbo.LS_CheckOrders" ' Send the query
+                str2 += " WHERE Datediff(day,dt_OrderDate,@fromDate)<=0 and Datediff(day,dt_OrderDate,@toDate)>=0"
 
-                Dim tb As DataTable = cls.CounterTable(str2)
+                Dim tb As DataTable = cls.CounterTable(str2, New SqlClient.SqlParameter("@fromDate", dtFrom.Value), New SqlClient.SqlParameter("@toDate", dtTo.Value))
                 str = "BÁO CÁO TỔNG HỢP HÀNG KIỂM SOÁT"
                 tbview = New frmDataView(tb, "rptTotalCheckCounter", str)
                 tbview.UltraLabel1.Text &= " : " & lstFunc.Text
@@ -246,7 +250,8 @@ Public Class FrmReportOfCounter
                 str2 += " dbo.LS_CheckOrders ON dbo.PR_CheckOrderDetails.s_OrderID = dbo.LS_CheckOrders.s_ID INNER JOIN"
                 str2 += " dbo.LS_ProductGroups INNER JOIN dbo.LS_Products ON dbo.LS_ProductGroups.s_ID = dbo.LS_Products.s_ProductGroupID ON "
                 str2 += " dbo.PR_CheckOrderDetails.s_Product_ID = dbo.LS_Products.s_ID"  ' Send the query
-                Dim tb As DataTable = cls.CounterTable(str2)
+                str2 += " WHERE Datediff(day,dbo.LS_CheckOrders.dt_OrderDate,@fromDate)<=0 and Datediff(day,dbo.LS_CheckOrders.dt_OrderDate,@toDate)>=0"
+                Dim tb As DataTable = cls.CounterTable(str2, New SqlClient.SqlParameter("@fromDate", dtFrom.Value), New SqlClient.SqlParameter("@toDate", dtTo.Value))
                 str = "BÁO CÁO CHI TIẾT HÀNG KIỂM SOÁT "
                 tbview = New frmDataView(tb, "rptDetailCheckCounter", str)
                 tbview.UltraLabel1.Text &= " : " & lstFunc.Text
@@ -380,10 +385,10 @@ Public Class FrmReportOfCounter
             If Not File.Exists(strFile) Then
                 Exit Sub
             End If
-            ' VB sizes an array by its upper bound, so this holds Length + 1 bytes. A 1000-byte
-            ' file gives 1001 bytes, the last one stays zero, and it is saved with the rest.
+            ' VB sizes an array by its upper bound, so the bound is Length - 1 to hold exactly
+            ' Length bytes.
             Dim fInfo As New FileStream(strFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-            Dim binary(CInt(fInfo.Length)) As Byte
+            Dim binary(CInt(fInfo.Length) - 1) As Byte
             fInfo.Read(binary, 0, CInt(fInfo.Length))
             'Close FileStream object
             fInfo.Close()

@@ -179,8 +179,8 @@ Public Class B_Report
     Public Function rptCompareCheck_SALE(ByVal CPUID As String, ByVal fromDate As Date, ByVal toDate As Date, ByVal CounterID As String) As DataTable
         Return clsCounter.rptCompareCheck_SALE(CPUID, fromDate, toDate, CounterID)
     End Function
-    Public Function CounterTable(ByVal Str As String) As DataTable
-        Return clsCounter.getCounterTable(Str)
+    Public Function CounterTable(ByVal Str As String, ByVal ParamArray listParameter() As SqlClient.SqlParameter) As DataTable
+        Return clsCounter.getCounterTable(Str, listParameter)
     End Function
 #End Region
 End Class
