@@ -57,7 +57,7 @@ Partial Public Class FrmNewInstall
                     ' Material quantity is the template quantity scaled to the assembled count.
                     ' For example, a template with f_TemplNum 2 uses 4 of a material, so
                     ' assembling 5 needs 4 * 5 / 2 = 10.
-                    Dim TemplNum As Double = CDbl(dr3("f_TemplNum"))
+                    Dim TemplNum As Double = CDbl(IsNull(dr3("f_TemplNum"), 1))
                     If TemplNum = 0 Then TemplNum = 1
                     r2("Qty") = CDbl(dr3("f_Qty")) * CDbl(txtQty.Text) / TemplNum
                     r2("InitQty") = CDbl(dr3("InitQty"))
