@@ -62,7 +62,7 @@ ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles cmbP
             'Doc file nhi phan
             Dim fs As System.IO.FileStream
             fs = New System.IO.FileStream(PH, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
-            Dim b(fs.Length) As Byte
+            Dim b(fs.Length - 1) As Byte
             fs.Read(b, 0, CInt(fs.Length))
             fs.Close()
             'Update du ieu
