@@ -831,7 +831,7 @@ Public Class frmReportOfTax
             If System.IO.File.Exists(filename) = False Then Exit Sub
 
             Dim fs As New System.IO.FileStream(filename, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
-            Dim byData(fs.Length) As Byte
+            Dim byData(fs.Length - 1) As Byte
             fs.Read(byData, 0, fs.Length)
             fs.Close()
 
