@@ -72,7 +72,7 @@ Partial Public Class frmReportOfTotal
             If Not System.IO.File.Exists(strFilefullpath) Then Exit Sub
 
             Dim fs As New IO.FileStream(strFilefullpath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
-            ReDim bImage(CInt(fs.Length))
+            ReDim bImage(CInt(fs.Length) - 1)
             fs.Read(bImage, 0, CInt(fs.Length))
             fs.Close()
 
