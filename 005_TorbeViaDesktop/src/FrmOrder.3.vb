@@ -141,6 +141,12 @@ Partial Public Class FrmOrder
                     ' The HQ id is read before the delete so that its download flag can be reset
                     ' once the local slip is gone.
                     sidHQ = CStr(IsNull(Grid.Selected.Rows(i).Cells.Item("s_IDFromHQ").Value, ""))
+                    ' A reason is asked for each row, before the HQ delete. An empty reason ends
+                    ' the batch, and earlier rows stay deleted.
+                    Dim f_Delete As New frmLydoHuy()
+
+                    Dim sLydo As String = f_Delete.showform()
+                    If sLydo = "" Then Exit Sub
                     'xóa phan hq
                     If Not DELHQ(mv_sID) Then
                         If m_Lang = 1 Then
@@ -154,12 +160,6 @@ Partial Public Class FrmOrder
                         End If
                     End If
 
-                    ' A reason is asked for each row. An empty reason ends the batch, and earlier
-                    ' rows stay deleted.
-                    Dim f_Delete As New frmLydoHuy()
-
-                    Dim sLydo As String = f_Delete.showform()
-                    If sLydo = "" Then Exit Sub
                     Dim SIdE As String = ""
                     ' The event and then the history are written before DELETEDB. If either write
                     ' fails, this slip is not deleted and the run stops.
@@ -261,6 +261,9 @@ Partial Public Class FrmOrder
                 If mv_sIndex = "" Then Exit Sub
                 Dim sidHQ As String
                 sidHQ = CStr(IsNull(mv_OActive.Cells.Item("s_IDFromHQ").Value, ""))
+                Dim f_DeleteIn As New frmLydoHuy()
+                Dim sLydo As String = f_DeleteIn.showform()
+                If sLydo = "" Then Exit Sub
                 'xóa hq
                 If Not DELHQ(mv_sID) Then
                     If m_Lang = 1 Then
@@ -274,9 +277,6 @@ Partial Public Class FrmOrder
                     End If
                 End If
 
-                Dim f_DeleteIn As New frmLydoHuy()
-                Dim sLydo As String = f_DeleteIn.showform()
-                If sLydo = "" Then Exit Sub
                 Dim s_IDEvent As String = ""
                 If UpdateEvent(m_UIDLogin, "Xóa phiếu xuất hàng số: '" & mv_sOrder_ID & "' (" & sLydo & ")", TypeEvents.Order, s_IDEvent, "XH") Then
                     If bEvent.WriteHisOrder(mv_sID, s_IDEvent) Then
