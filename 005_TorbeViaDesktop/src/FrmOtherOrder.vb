@@ -373,6 +373,10 @@ Public Class FrmOtherOrder
             ' continues.
             If KiemTraChotHangton(s_Order_ID, DayMonth) Then Continue For
             Dim NumberDownload As String = Grid.Selected.Rows(i).Cells("s_NumberDownLoad").Value.ToString()
+            Dim Frm As New frmLydoHuy
+            ' An empty reason stops the whole batch, including rows not yet reached.
+            Dim sl As String = Frm.showform()
+            If sl = "" Then Exit Sub
             ' Deletion on HQ is tried before the local delete. When it fails, the user chooses
             ' whether to delete locally anyway; answering No skips only this row.
             If Not DELHQ(s_ID) Then
@@ -385,11 +389,6 @@ Public Class FrmOtherOrder
               End If
               If ShowMsgYesNo(msg, m_MsgCaption) = Windows.Forms.DialogResult.No Then Continue For
             End If
-
-            Dim Frm As New frmLydoHuy
-            ' An empty reason stops the whole batch, including rows not yet reached.
-            Dim sl As String = Frm.showform()
-            If sl = "" Then Exit Sub
 
             Dim s_Content As String = ""
             ' The order is fixed: log the event, write the history, delete the record, then clear
@@ -435,6 +434,9 @@ Public Class FrmOtherOrder
         If ShowMsgYesNo(TextMultiLang(m_Lang, "Có thật sự xóa phiếu xuất hàng số:", 294) & " '" & s_Order_ID & "' ?", m_MsgCaption) = Windows.Forms.DialogResult.No Then Exit Sub
 
         Dim NumberDownload As String = row.Cells("s_NumberDownLoad").Value.ToString()
+        Dim Frm As New frmLydoHuy
+        Dim sl As String = Frm.showform()
+        If sl = "" Then Exit Sub
         If Not DELHQ(s_ID) Then
           If m_Lang = 1 Then
             msg = "Không thể xóa phiếu '" & s_Order_ID & "' trên HQ !" & vbCrLf & _
@@ -445,10 +447,6 @@ Public Class FrmOtherOrder
           End If
           If ShowMsgYesNo(msg, m_MsgCaption) = Windows.Forms.DialogResult.No Then Exit Sub
         End If
-
-        Dim Frm As New frmLydoHuy
-        Dim sl As String = Frm.showform()
-        If sl = "" Then Exit Sub
 
         Dim s_Content As String = ""
         If UpdateEvent(m_UIDLogin, "Xóa phiếu xuất khác số: '" & s_Order_ID & "'" & "(" & sl & ")", TypeEvents.Store, s_Content, "XK") Then
