@@ -531,6 +531,12 @@ Public Class FrmPurchaseImport
                     If Grid.Selected.Rows(i).Cells("s_ID").Value <> IDParent Then
                         Dim sIDHQ As String = CStr(IsNull(Grid.Selected.Rows(i).Cells("s_IDFromHQ").Value, ""))
 
+                        Dim frm As New frmLydoHuy
+                        Dim Lydo As String = frm.showform()
+
+                        ' An empty reason from frmLydoHuy cancels the deletion, and in the
+                        ' multi-row path it also ends the loop.
+                        If Lydo = "" Then Exit Sub
 
                         ' The copy on HQ is deleted first. If that fails, the user decides whether
                         ' the local order is still deleted.
@@ -545,14 +551,6 @@ Public Class FrmPurchaseImport
                                 End If
                             End If
                         End If
-
-
-                        Dim frm As New frmLydoHuy
-                        Dim Lydo As String = frm.showform()
-
-                        ' An empty reason from frmLydoHuy cancels the deletion, and in the
-                        ' multi-row path it also ends the loop.
-                        If Lydo = "" Then Exit Sub
 
                         Dim IDHis As String = ""
                         ' The history event and the purchase history link are written before
@@ -615,6 +613,10 @@ Public Class FrmPurchaseImport
 
                 Dim sIDHQ As String = CStr(IsNull(r.Cells("s_IDFromHQ").Value, ""))
 
+                Dim frm As New frmLydoHuy
+                Dim Lydo As String = frm.showform()
+
+                If Lydo = "" Then Exit Sub
 
                 If Not DELHQ(CType(r.Cells("s_ID").Value, String)) Then
                     If m_Lang = 1 Then
@@ -627,11 +629,6 @@ Public Class FrmPurchaseImport
                         End If
                     End If
                 End If
-
-                Dim frm As New frmLydoHuy
-                Dim Lydo As String = frm.showform()
-
-                If Lydo = "" Then Exit Sub
 
                 Dim IDHis As String = ""
                 If Not UpdateEvent(m_UIDLogin, "Xóa đơn đặt hàng :" & MDH & "(" & Lydo & ")", TypeEvents.Import, IDHis, "DHN") Then Exit Sub
