@@ -413,14 +413,14 @@ Public Class FrmQuote
                         If ShowMsgMultiLangYesNo("Báo giá: [" & Grid.Selected.Rows(i).Cells("s_Order_ID").Value & "] đã được đặt hàng hoặc đã xuất hàng ! Không được xóa " & vbCrLf & "Tiếp tục xóa những dòng khác hay dừng lại ? ", 559) = Windows.Forms.DialogResult.No Then Exit Sub
                     Else
                         s_IDHQ = Grid.Selected.Rows(i).Cells("s_IDFromHQ").Value
-                        If Not DELHQ(ID) Then
-                            If ShowMsgMultiLangYesNo("Không thể xóa phiếu: [" & Grid.Selected.Rows(i).Cells("s_Order_ID").Value & "] trên HQ !" & vbCrLf & " Có chấp nhận xóa phiếu này không ?", 1197) = Windows.Forms.DialogResult.No Then Continue For
-                        End If
                         ' A reason is asked for each row, and a blank reason aborts the remaining
                         ' rows.
                         Dim f As New frmLydoHuy
                         Dim ly As String = f.showform()
                         If ly = "" Then Exit Sub
+                        If Not DELHQ(ID) Then
+                            If ShowMsgMultiLangYesNo("Không thể xóa phiếu: [" & Grid.Selected.Rows(i).Cells("s_Order_ID").Value & "] trên HQ !" & vbCrLf & " Có chấp nhận xóa phiếu này không ?", 1197) = Windows.Forms.DialogResult.No Then Continue For
+                        End If
                         Dim sContent As String = ""
                         ' Each quote goes through these steps in order: log the event, write the
                         ' quote history, delete from the database, then clear the head-office
@@ -461,13 +461,13 @@ Public Class FrmQuote
                 If Not CheckQuote(r) Then Exit Sub
                 If ShowMsgYesNo(m_MsgAskDel, m_MsgCaption) <> Windows.Forms.DialogResult.Yes Then Exit Sub
                 Dim s_IDHQ As String = r.Cells("s_IDFromHQ").Value
+                Dim f As New frmLydoHuy
+                Dim ly As String = f.showform()
+                If ly = "" Then Exit Sub
                 If Not DELHQ(r.Cells("s_ID").Value) Then
                     If ShowMsgMultiLangYesNo("Không thể xóa phiếu: [" & r.Cells("s_Order_ID").Value & "] trên HQ !" & vbCrLf & " Có chấp nhận xóa phiếu này không ?", 1197) = Windows.Forms.DialogResult.No Then Exit Sub
                 End If
 
-                Dim f As New frmLydoHuy
-                Dim ly As String = f.showform()
-                If ly = "" Then Exit Sub
                 Dim sContent As String = ""
                 If UpdateEvent(m_UIDLogin, "Xóa báo giá số: '" & sOrderIDOld & "'(" & ly & ")", TypeEvents.Order, sContent, "BG") Then
                     If bEvent.WriteHisQuote(ID, sContent) Then
