@@ -311,7 +311,7 @@ Public Class frmImportReturns
     ''' <summary>
     ''' Deletes the active receipt, or every selected receipt when more than one is selected. For
     ''' each receipt the checks run in this order: closed period, KiemTraChotHangton, payment
-    ''' already made, removal from HQ, reason for cancelling, then event log, history and the local
+    ''' already made, reason for cancelling, removal from HQ, then event log, history and the local
     ''' delete.
     ''' </summary>
     Private Sub DEL()
@@ -348,17 +348,17 @@ Public Class frmImportReturns
                             If Not m_Lang = 1 Then strMsg = "[" & strNumber & "]: " & clsLang.getLang(m_Lang, 1268) & clsLang.getLang(m_Lang, 1109)
                             If ShowMsgYesNo(strMsg) = Windows.Forms.DialogResult.No Then Exit Sub
                         Else
+                            ' The reason is asked for each receipt. An empty reason stops the
+                            ' whole run, including receipts not reached yet.
+                            Dim f As New frmLydoHuy
+                            Dim strReason As String = f.showform()
+                            If strReason = "" Then Exit Sub
                             If Not DELHQ(s_ID) Then
                                 ' Answering No skips only this receipt; the other selected
                                 ' receipts still go ahead.
                                 If ShowMsgMultiLangYesNo("Không thể xóa phiếu: [" & strNumber & "] trên HQ !" & Chr(13) & " Có chấp nhận xóa phiếu này không ?", 1197) = Windows.Forms.DialogResult.No Then Continue For
                             End If
 
-                            ' The reason is asked for each receipt. An empty reason stops the
-                            ' whole run, including receipts not reached yet.
-                            Dim f As New frmLydoHuy
-                            Dim strReason As String = f.showform()
-                            If strReason = "" Then Exit Sub
                             Dim Information As String = ""
                             ' The event and the history must both be written before DELETEDB runs.
                             ' If either fails, the receipt stays and the run stops.
@@ -394,17 +394,15 @@ Public Class frmImportReturns
                         ShowMsg(strMsg, m_MsgCaption)
                         Exit Sub
                     Else
-                        ' DELHQ runs before the confirmation and the reason prompt below.
-                        ' Declining there does not undo what DELHQ did.
-                        If Not DELHQ(s_ID) Then
-                            If ShowMsgMultiLangYesNo("Không thể xóa phiếu: [" & strNumber & "] trên HQ !" & Chr(13) & " Có chấp nhận xóa phiếu này không ?", 1197) = Windows.Forms.DialogResult.No Then Exit Sub
-                        End If
                         ' For a single receipt the confirmation comes only after every blocking
                         ' check has passed.
                         If Not ShowMsgYesNo(m_MsgAskDel) = Windows.Forms.DialogResult.Yes Then Exit Sub
                         Dim f As New frmLydoHuy
                         Dim strReason As String = f.showform()
                         If strReason = "" Then Exit Sub
+                        If Not DELHQ(s_ID) Then
+                            If ShowMsgMultiLangYesNo("Không thể xóa phiếu: [" & strNumber & "] trên HQ !" & Chr(13) & " Có chấp nhận xóa phiếu này không ?", 1197) = Windows.Forms.DialogResult.No Then Exit Sub
+                        End If
                         Dim Information As String = ""
                         If UpdateEvent(m_UIDLogin, "Xóa phiếu nhập trả hàng số '" & strNumber & "'" & "(" & strReason & ")", ModMain.TypeEvents.Order, Information, "NHT") Then
                             If bEvent.WriteHisImportReturn(s_ID, Information) Then
