@@ -779,7 +779,7 @@ Public Class FrmImports
                 f.ShowDialog()
             End If
         End If
-        If e.Control AndAlso e.KeyCode = Keys.E Then
+        If e.Control AndAlso e.KeyCode = Keys.E AndAlso QuyenExportExcel Then
             ExportExcel(sender, "")
         End If
     End Sub
@@ -1001,7 +1001,7 @@ Public Class FrmImports
                 f.ShowDialog()
             End If
         End If
-        If e.Control AndAlso e.KeyCode = Keys.E Then
+        If e.Control AndAlso e.KeyCode = Keys.E AndAlso QuyenExportExcel Then
             ExportExcel(sender, "")
         End If
     End Sub
