@@ -108,6 +108,36 @@ Public Class ReportJobsTests
         Assert.Equal(80000.0, CDbl(ds.Tables(1).Rows.Cast(Of DataRow).Single()("Total")))
     End Sub
 
+    ' Counter report 2019 on screen: the checked sales of the chosen dates only.
+    <Fact>
+    Public Sub ReportOfCounter_CheckedSalesViewKeepsToTheChosenDates()
+        Dim shown = OnUiThread(Function()
+                                   Data_()
+                                   Scalar("Delete from LS_CheckOrders where s_Order_ID like 'RJ-KS%'")
+                                   For Each kv In {"RJ-KS-IN=" & Day, "RJ-KS-OUT=" & ToDay.AddMonths(2)}
+                                       Scalar("Insert into LS_CheckOrders(s_ID,dt_OrderDate,m_Ordertotal,s_Order_ID) values(@id,@d,1000,@no)",
+                                              New SqlParameter("@id", Guid.NewGuid.ToString), New SqlParameter("@d", CDate(kv.Split("="c)(1))), New SqlParameter("@no", kv.Split("="c)(0)))
+                                   Next
+                                   Login()
+                                   Dim f As New FrmReportOfCounter
+                                   f.Show() : Application.DoEvents()
+                                   DirectCast(f.Controls.Find("lstFunc", True)(0), ListBox).SelectedValue = "2019"
+                                   DirectCast(f.Controls.Find("dtFrom", True)(0), DateTimePicker).Value = FromDay
+                                   DirectCast(f.Controls.Find("dtTo", True)(0), DateTimePicker).Value = ToDay
+                                   Application.DoEvents()
+                                   Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+                                   DirectCast(f.Controls.Find("bntRefresh", True)(0), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                   Application.DoEvents()
+                                   Dim view = Application.OpenForms.Cast(Of Form)().Except(before).OfType(Of frmDataView)().Single()
+                                   Dim grid = view.GetType().GetProperty("Grid", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(view)
+                                   Dim tb = DirectCast(grid.GetType().GetProperty("DataSource").GetValue(grid), DataTable)
+                                   Dim nos = tb.Rows.Cast(Of DataRow).Select(Function(r) r("s_Order_ID").ToString()).Where(Function(x) x.StartsWith("RJ-KS")).ToArray()
+                                   view.Close() : f.Close()
+                                   Return nos
+                               End Function)
+        Assert.Equal({"RJ-KS-IN"}, shown)
+    End Sub
+
     <Fact>
     Public Sub ReportOfTax_ListsAndRunsItsReports()
         Dim res = OnUiThread(Function() RunScreen(New frmReportOfTax))
