@@ -294,11 +294,14 @@ Public Class frmScheduleEmail
                 Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument
                 rpt = clsrpt.InitReport(sReport, True)
                 If rpt Is Nothing Then Exit Sub
-                clsrpt.SetParameter(rpt, m_CompanyName.ToUpper(), m_CompanyAddress, Format(dNow, "yyyy-MM-dd"), m_CPUID, mbc.i_FormatNum, mbc.i_FormatCur, Format(dNow, "yyyy-MM-dd"))
                 Dim sFileAttach As String = Application.StartupPath & "\AttachFile\Baocaobanhang_" & Format(dNow, "yyyy-MM-dd").Replace("-", String.Empty) & ".pdf"
-                rpt.ExportToDisk(CrystalDecisions.[Shared].ExportFormatType.PortableDocFormat, sFileAttach)
-                rpt.Close()
-                rpt.Dispose()
+                Try
+                    clsrpt.SetParameter(rpt, m_CompanyName.ToUpper(), m_CompanyAddress, Format(dNow, "yyyy-MM-dd"), m_CPUID, mbc.i_FormatNum, mbc.i_FormatCur, Format(dNow, "yyyy-MM-dd"))
+                    rpt.ExportToDisk(CrystalDecisions.[Shared].ExportFormatType.PortableDocFormat, sFileAttach)
+                Finally
+                    rpt.Close()
+                    rpt.Dispose()
+                End Try
                 Dim arrAttach(0) As String
                 arrAttach(0) = sFileAttach
                 Dim sSubject As String = "Báo cáo bán hàng ngày: " & Format(dNow, "dd/MM/yyyy")
@@ -330,11 +333,14 @@ Public Class frmScheduleEmail
                 Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument
                 rpt = clsrpt.InitReport(sReport, True)
                 If rpt Is Nothing Then Exit Sub
-                clsrpt.SetParameter(rpt, m_CompanyName.ToUpper(), m_CompanyAddress, Format(dNow, "yyyy-MM-dd"), m_CPUID, mbc.i_FormatCur, Format(dNow, "yyyy-MM-dd"), mbc.s_SysCur)
                 Dim sFileAttach As String = Application.StartupPath & "\AttachFile\BaocaoQuytien_" & Format(dNow, "yyyy-MM-dd").Replace("-", String.Empty) & ".pdf"
-                rpt.ExportToDisk(CrystalDecisions.[Shared].ExportFormatType.PortableDocFormat, sFileAttach)
-                rpt.Close()
-                rpt.Dispose()
+                Try
+                    clsrpt.SetParameter(rpt, m_CompanyName.ToUpper(), m_CompanyAddress, Format(dNow, "yyyy-MM-dd"), m_CPUID, mbc.i_FormatCur, Format(dNow, "yyyy-MM-dd"), mbc.s_SysCur)
+                    rpt.ExportToDisk(CrystalDecisions.[Shared].ExportFormatType.PortableDocFormat, sFileAttach)
+                Finally
+                    rpt.Close()
+                    rpt.Dispose()
+                End Try
                 Dim arrAttach(0) As String
                 arrAttach(0) = sFileAttach
                 Dim sSubject As String = "Báo cáo quỹ tiền ngày: " & Format(dNow, "dd/MM/yyyy")
