@@ -915,9 +915,7 @@ lb:
     End Sub
     Private Sub DownloadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Download.Click
         Try
-            ' The folder is created relative to the current directory, while the PDF below is
-            ' written under Application.StartupPath.
-            If Not System.IO.Directory.Exists("FileHoadon") Then IO.Directory.CreateDirectory("FileHoadon")
+            If Not System.IO.Directory.Exists(Application.StartupPath & "\FileHoadon") Then IO.Directory.CreateDirectory(Application.StartupPath & "\FileHoadon")
 
             Dim row As UltraGridRow = Grid.ActiveRow
             If row IsNot Nothing AndAlso row.Index <> -1 Then row.Selected = True
