@@ -329,8 +329,8 @@ Partial Public Class frmServicesPS
                         ShowMsg("Chưa có thông tin", "Thông báo")
                         Exit Sub
                     End If
-                    If (Not System.IO.Directory.Exists("FileHoadon")) Then
-                        System.IO.Directory.CreateDirectory("FileHoadon")
+                    If (Not System.IO.Directory.Exists(Application.StartupPath & "\FileHoadon")) Then
+                        System.IO.Directory.CreateDirectory(Application.StartupPath & "\FileHoadon")
                     End If
                     ' A PDF can only be fetched for an invoice already marked as uploaded.
                     If b.CheckIsUpload(SIDOLD) = False Then
