@@ -128,7 +128,7 @@ Partial Public Class FrmOrder
             ' Delete goes through the menu item, so the keyboard takes the same path as T_DEL.
             T_DEL.PerformClick()
         End If
-        If e.Control AndAlso e.KeyCode = Keys.E Then
+        If e.Control AndAlso e.KeyCode = Keys.E AndAlso QuyenExportExcel Then
             ExportExcel(CType(sender, UltraGrid), "")
 
         End If
@@ -297,7 +297,7 @@ Partial Public Class FrmOrder
             Dim f As New FrmFormatUltraGrid(Me.Name, GridProduct, m_Lang)
             f.ShowDialog()
         End If
-        If e.Control AndAlso e.KeyCode = Keys.E Then ExportExcel(CType(sender, UltraGrid), "")
+        If e.Control AndAlso e.KeyCode = Keys.E AndAlso QuyenExportExcel Then ExportExcel(CType(sender, UltraGrid), "")
     End Sub
     Private Sub Filter()
         Dim tbl As DataTable = CType(Grid.DataSource, DataTable)
