@@ -126,6 +126,7 @@ Public Class frmBieudonam
                 textApp.PositionFromRadius = 100
                 textApp.HorizontalAlign = StringAlignment.Center
                 textApp.VerticalAlign = StringAlignment.Near
+                chart.ColumnChart.ChartText.Clear()
                 chart.ColumnChart.ChartText.Add(textApp)
 
                 Grid.DataSource = dtGrid

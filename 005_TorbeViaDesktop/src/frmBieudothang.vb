@@ -63,6 +63,7 @@ Public Class frmBieudothang
             cta.VerticalAlign = StringAlignment.Near
             ' Row and Column of -2 apply this label to every row and column of the data, so each
             ' monthly point gets a value label.
+            chart.LineChart.ChartText.Clear()
             chart.LineChart.ChartText.Add(cta)
             chart.Axis.Y.Labels.ItemFormatString = "<DATA_VALUE:#,##0.##>"
             chart.Refresh()
