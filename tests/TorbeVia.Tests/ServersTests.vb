@@ -192,6 +192,19 @@ Public Class ServersTests
     End Sub
 
     <Fact>
+    Public Sub EInvoice_DrameviaHeaderDiscountOpensTheEightPercentGroupNegative()
+        ' A 10% line and a header discount of 10,800 (8% VAT included): the discount line alone makes the 8% group.
+        Dim iv = NewInvoice("C26MTG")
+        Scalar("Update LS_DanhsachHD set m_Discount=10800 where s_ID=@id", New SqlParameter("@id", iv.s_ID))
+        Dim b As New B_VAT
+        Dim fill = GetType(TorbeVia.Desktop.HoaDonDramevia).GetMethod("FillInvoice", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim data = CType(fill.Invoke(New TorbeVia.Desktop.HoaDonDramevia(), {b.getUploadDramevia(iv.s_ID).Rows(0), b.getDetailDramevia(iv.s_ID)}), TorbeVia.Desktop.wwwHDDTDramevia.OriginalInvoiceData)
+        Dim g = data.TaxRateInfo.Single(Function(t) t.VATRateName = "8%")
+        Assert.Equal(-10000D, g.AmountWithoutVATOC.Value)
+        Assert.Equal(-800D, g.VATAmountOC.Value)
+    End Sub
+
+    <Fact>
     Public Sub EInvoice_ViettelInvoicePublishedGetsItsNumber()
         Dim iv = NewInvoice("K26TVT")
         ' The series' template as frmConfigProgram stores it.
