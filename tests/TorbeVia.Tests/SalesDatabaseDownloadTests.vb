@@ -90,6 +90,28 @@ Public Class SalesDatabaseDownloadTests
     End Sub
 
     <Fact>
+    Public Sub Download_AProductLineOfTheSalesDatabaseWithoutANoteIsCopied()
+        ' A product line (ngành hàng) of the sales database whose note was never filled in, copied as the receipt's Download copies a missing one.
+        Dim salesCs = Fx.AddDatabase("SalesBR")
+        Using cn As New SqlConnection(salesCs)
+            cn.Open()
+            Call New SqlCommand("Insert into LS_BranchProduct(s_ID,s_BranchProduct_ID,s_Name) values('BR-NONOTE','NG-NONOTE',N'Ngành chưa ghi chú')", cn).ExecuteNonQuery()
+        End Using
+        Dim mbc = TorbeVia.Desktop.ModMain.mbc
+        Dim was = {mbc.ipsrvkb, mbc.dbloginbk, mbc.uloginbk, mbc.ploginbk}
+        Dim sb As New SqlConnectionStringBuilder(salesCs)
+        mbc.ipsrvkb = sb.DataSource : mbc.dbloginbk = sb.InitialCatalog : mbc.uloginbk = sb.UserID : mbc.ploginbk = sb.Password
+        Try
+            Dim down = GetType(clsSyncData).GetMethod("DownloadBranch", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim id = CStr(down.Invoke(New clsSyncData(), {"BR-NONOTE"}))
+            Assert.NotEqual("", id)
+            Assert.Equal("NG-NONOTE", CStr(Scalar("Select s_BranchProduct_ID from LS_BranchProduct where s_ID=@id", New SqlParameter("@id", id))))
+        Finally
+            mbc.ipsrvkb = was(0) : mbc.dbloginbk = was(1) : mbc.uloginbk = was(2) : mbc.ploginbk = was(3)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub BirthdayAlert_LinkOpensTheCustomerWhoseGreetingReachesTheSmsService()
         ' Two customers whose birthday is today: each gets an alert.
         Assert.True(New BObject().UPDATEDB(New MLS_Objects With {.s_ID = "", .s_Object_ID = "DL-SN0", .s_Name = "Khách DL-SN0", .b_Customer = True, .DOB = Today.AddYears(-30)}, False), LastError())
