@@ -22,7 +22,7 @@ Partial Public Class frmConfigProgram
     ''' stay in place.
     ''' </summary>
     Private Function SaveDefaultMode() As Boolean
-        If Grid1.DataSource Is Nothing Then
+        If Not Grid1.DataSource Is Nothing AndAlso Not Grid1.ActiveRow Is Nothing Then
             CType(Grid1.ActiveRow, Infragistics.Win.UltraWinGrid.UltraGridRow).Update()
         End If
         ' Deleting first means the loop below rewrites the full set rather than merging into old
@@ -51,14 +51,16 @@ Partial Public Class frmConfigProgram
                 End If
             Next
 
-            ' One object is reused for all nine modules. UID, background and URL are reset at the
-            ' top of each pass so one module's image or address does not carry into the next.
+            ' One object is reused for all nine modules. UID, background, URL and list are reset at
+            ' the top of each pass so one module's image, address or list does not carry into the
+            ' next.
             Dim ml As New MPR_ConfigMyDeskDetail
             'Home
             For Num As Integer = 1 To 9
                 ml.UID = m_UIDLogin
                 ml.im_Background = Nothing
                 ml.s_URL = ""
+                ml.MyDeskID = 0
 
                 If Num = 1 Then
                     ml.s_ModuleID = "Home"
@@ -68,7 +70,7 @@ Partial Public Class frmConfigProgram
                         ml.i_Type = 1
                     ElseIf Me.radListDisplay.Checked = True Then
                         'HomeList
-                        If Not Me.cboList.Value Is Nothing OrElse Me.cboList.Value <> -1 Then
+                        If Not Me.cboList.Value Is Nothing AndAlso Me.cboList.Value <> -1 Then
                             ml.MyDeskID = Me.cboList.Value
                         End If
                         ml.i_Type = 2
@@ -88,7 +90,7 @@ Partial Public Class frmConfigProgram
                         ml.i_Type = 1
                     ElseIf Me.radDMList.Checked = True Then
                         'HomeList
-                        If Not Me.cboDMList.Value Is Nothing OrElse Me.cboDMList.Value <> -1 Then
+                        If Not Me.cboDMList.Value Is Nothing AndAlso Me.cboDMList.Value <> -1 Then
                             ml.MyDeskID = Me.cboDMList.Value
                         End If
                         ml.i_Type = 2
@@ -107,7 +109,7 @@ Partial Public Class frmConfigProgram
                         ml.i_Type = 1
                     ElseIf Me.radKHList.Checked = True Then
                         'HomeList
-                        If Not Me.cboKHList.Value Is Nothing OrElse Me.cboKHList.Value <> -1 Then
+                        If Not Me.cboKHList.Value Is Nothing AndAlso Me.cboKHList.Value <> -1 Then
                             ml.MyDeskID = Me.cboKHList.Value
                         End If
                         ml.i_Type = 2
@@ -126,7 +128,7 @@ Partial Public Class frmConfigProgram
                         ml.i_Type = 1
                     ElseIf Me.radMHList.Checked = True Then
                         'HomeList
-                        If Not Me.cboMHList.Value Is Nothing OrElse Me.cboMHList.Value <> -1 Then
+                        If Not Me.cboMHList.Value Is Nothing AndAlso Me.cboMHList.Value <> -1 Then
                             ml.MyDeskID = Me.cboMHList.Value
                         End If
                         ml.i_Type = 2
@@ -145,7 +147,7 @@ Partial Public Class frmConfigProgram
                         ml.i_Type = 1
                     ElseIf Me.radBHList.Checked = True Then
                         'HomeList
-                        If Not Me.cboBHList.Value Is Nothing OrElse Me.cboBHList.Value <> -1 Then
+                        If Not Me.cboBHList.Value Is Nothing AndAlso Me.cboBHList.Value <> -1 Then
                             ml.MyDeskID = Me.cboBHList.Value
                         End If
                         ml.i_Type = 2
@@ -164,7 +166,7 @@ Partial Public Class frmConfigProgram
                         ml.i_Type = 1
                     ElseIf Me.radNVList.Checked = True Then
                         'HomeList
-                        If Not Me.cboNVList.Value Is Nothing OrElse Me.cboNVList.Value <> -1 Then
+                        If Not Me.cboNVList.Value Is Nothing AndAlso Me.cboNVList.Value <> -1 Then
                             ml.MyDeskID = Me.cboNVList.Value
                         End If
                         ml.i_Type = 2
@@ -183,7 +185,7 @@ Partial Public Class frmConfigProgram
                         ml.i_Type = 1
                     ElseIf Me.radTTList.Checked = True Then
                         'HomeList
-                        If Not Me.cboTTList.Value Is Nothing OrElse Me.cboTTList.Value <> -1 Then
+                        If Not Me.cboTTList.Value Is Nothing AndAlso Me.cboTTList.Value <> -1 Then
                             ml.MyDeskID = Me.cboTTList.Value
                         End If
                         ml.i_Type = 2
@@ -202,7 +204,7 @@ Partial Public Class frmConfigProgram
                         ml.i_Type = 1
                     ElseIf Me.radBCList.Checked = True Then
                         'HomeList
-                        If Not Me.cboBCList.Value Is Nothing OrElse Me.cboBCList.Value <> -1 Then
+                        If Not Me.cboBCList.Value Is Nothing AndAlso Me.cboBCList.Value <> -1 Then
                             ml.MyDeskID = Me.cboBCList.Value
                         End If
                         ml.i_Type = 2
@@ -221,7 +223,7 @@ Partial Public Class frmConfigProgram
                         ml.i_Type = 1
                     ElseIf Me.radHTList.Checked = True Then
                         'HomeList
-                        If Not Me.cboHTList.Value Is Nothing OrElse Me.cboHTList.Value <> -1 Then
+                        If Not Me.cboHTList.Value Is Nothing AndAlso Me.cboHTList.Value <> -1 Then
                             ml.MyDeskID = Me.cboHTList.Value
                         End If
                         ml.i_Type = 2
@@ -263,9 +265,12 @@ Partial Public Class frmConfigProgram
             If Not System.IO.File.Exists(filesource) Then Exit Sub
             Dim arrB() As Byte
             Dim F As New System.IO.FileStream(filesource, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
-            ReDim arrB(0 To F.Length)
-            F.Read(arrB, 0, F.Length)
-            F.Close()
+            Try
+                ReDim arrB(0 To F.Length)
+                F.Read(arrB, 0, F.Length)
+            Finally
+                F.Close()
+            End Try
             ' ms is not closed, because the picture box image still reads from it. Setting it to
             ' Nothing only drops the local reference.
             Dim ms As New MemoryStream(arrB)
@@ -291,12 +296,14 @@ Partial Public Class frmConfigProgram
     ''' <summary>
     ''' Each side is capped on its own, at 400 wide and 300 high, with no aspect ratio kept. For
     ''' example, 800x200 becomes 400x200 and 300x900 becomes 300x300. The width and height arguments
-    ''' are always overwritten. If the source file is missing it returns an empty string.
+    ''' are always overwritten. If the source file is missing or a step fails it returns an empty
+    ''' string.
     ''' </summary>
     Public Function ImageResize(ByVal strImageSrcPath As String, ByVal strImageDesPath As String, Optional ByVal intWidth As Integer = 0, Optional ByVal intHeight As Integer = 0) As String
+        Dim objImage As Image = Nothing
         Try
             If Not File.Exists(strImageSrcPath) Then Return ""
-            Dim objImage As Image = Image.FromFile(strImageSrcPath)
+            objImage = Image.FromFile(strImageSrcPath)
             If objImage.Width > 400 Then
                 intWidth = 400
             Else
@@ -321,7 +328,8 @@ Partial Public Class frmConfigProgram
             objBitmap.Dispose()
             Return strImageDesPath
         Catch ex As Exception
-            Return strImageDesPath
+            If Not objImage Is Nothing Then objImage.Dispose()
+            Return ""
         End Try
 
     End Function
@@ -372,7 +380,7 @@ Partial Public Class frmConfigProgram
         End If
 
         If Me.txtSoCot.Text.Trim <> "" Then
-            If CDbl(Me.txtSoCot.Text) < 2 Or CDbl(Me.txtSoCot.Text) > 5 Then
+            If Not IsNumeric(Me.txtSoCot.Text) OrElse CDbl(Me.txtSoCot.Text) < 2 Or CDbl(Me.txtSoCot.Text) > 5 Then
                 ShowMsgMultiLang("Số cột tối thiểu cho công thức qui đổi là 2 và tối đa là 5 !", 1026)
                 Me.txtSoCot.Focus()
                 Return False
@@ -533,10 +541,11 @@ Partial Public Class frmConfigProgram
 
         Select Case CmbtypeOb.SelectedIndex
             Case 0
-                s0 = "1"
+                s = "1"
                 For i As Integer = 1 To CInt(Me.TxtLenOb.Text) - 1
                     s = "0" & s
                 Next
+                s0 = s
             Case 1
                 s = "1"
                 For i As Integer = 1 To CInt(Me.TxtLenOb.Text) - 1
@@ -588,10 +597,11 @@ Partial Public Class frmConfigProgram
         ' gives "NV001".
         Select Case CmbTypeEm.SelectedIndex
             Case 0
-                s0 = "1"
+                s = "1"
                 For i As Integer = 1 To CInt(Me.TxtLenEm.Text) - 1
                     s = "0" & s
                 Next
+                s0 = s
             Case 1
                 s = "1"
                 For i As Integer = 1 To CInt(Me.TxtLenEm.Text) - 1
