@@ -68,7 +68,7 @@ Partial Public Class frmConfigProgram
         If txtSoCot.Text.Trim <> "" Then
             ' The accepted range is 2 to 5 inclusive. For example, 6 shows the message and returns
             ' focus to the box, but the text is left as typed.
-            If CDbl(txtSoCot.Text) < 2 Or CDbl(txtSoCot.Text) > 5 Then
+            If Not IsNumeric(txtSoCot.Text) OrElse CDbl(txtSoCot.Text) < 2 Or CDbl(txtSoCot.Text) > 5 Then
                 ShowMsgMultiLang("Số cột tối thiểu cho công thức qui đổi là 2 và tối đa là 5 !", 1026)
                 txtSoCot.Focus()
             End If
