@@ -144,18 +144,18 @@ Partial Public Class frmConfigProgram
     ''' <summary>
     ''' CheckedChanged pair for the BC group; the same flip-on-uncheck rule applies.
     ''' </summary>
-    Private Sub radBCURL_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radURL.CheckedChanged
+    Private Sub radBCURL_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radBCURL.CheckedChanged
         txtBCURL.ReadOnly = Not radBCURL.Checked
         picBC.Visible = Not radBCURL.Checked
         cboBCList.ReadOnly = radBCURL.Checked
     End Sub
-    Private Sub radBCListDisplay_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radListDisplay.CheckedChanged
+    Private Sub radBCListDisplay_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radBCList.CheckedChanged
         cboBCList.ReadOnly = radBCList.Checked
         picBC.Visible = Not radBCList.Checked
         txtBCURL.ReadOnly = radBCList.Checked
     End Sub
 
-    Private Sub radBCBackgroundDisplay_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radBackgroundDisplay.CheckedChanged
+    Private Sub radBCBackgroundDisplay_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radBCBackground.CheckedChanged
         picBC.Visible = radBCBackground.Checked
         txtBCURL.ReadOnly = radBCBackground.Checked
         cboBCList.ReadOnly = radBCBackground.Checked
