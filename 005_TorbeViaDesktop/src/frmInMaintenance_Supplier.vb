@@ -29,6 +29,7 @@ Public Class frmInMaintenance_Supplier
     Private fGrid As Boolean = False
     Private fGridProduct As Boolean = False
     Private fConfirm As Boolean = False
+    Private fDeleting As Boolean = False
 
     ''' <summary>
     ''' Add, edit and delete rights come from one function id. The receive-back action depends only
@@ -57,9 +58,10 @@ Public Class frmInMaintenance_Supplier
 
     ''' <summary>
     ''' Activated also fires when focus returns from any dialog, so the list and the rights are
-    ''' refreshed after every popup closes.
+    ''' refreshed after every popup closes, except during a multi-row delete.
     ''' </summary>
     Private Sub frmInMaintenance_Supplier_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        If fDeleting Then Return
         Dim irow As Infragistics.Win.UltraWinGrid.UltraGridRow = Me.Grid.ActiveRow
         Dim sID As String = ""
         If Not irow Is Nothing AndAlso Not irow.IsGroupByRow AndAlso irow.Index <> -1 Then sID = CType(irow.Cells("s_ID").Value, Object).ToString
@@ -217,6 +219,7 @@ Public Class frmInMaintenance_Supplier
                 ' The confirmation text is m_PathDelFirst, then the selected count, then
                 ' m_PathDelLast. For example, 3 selected rows put "3" between the two messages.
                 str = m_PathDelFirst & CType(Grid.Selected.Rows.Count, String) & m_PathDelLast
+                fDeleting = True
                 If ShowMsgYesNoCancel(str, m_MsgCaption) <> DialogResult.Yes Then Exit Sub
                 For i As Integer = 0 To Grid.Selected.Rows.Count - 1
                     s_ID = CType(Grid.Selected.Rows(i).Cells("s_ID").Value, String)
@@ -260,6 +263,8 @@ Public Class frmInMaintenance_Supplier
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            fDeleting = False
         End Try
     End Sub
 
