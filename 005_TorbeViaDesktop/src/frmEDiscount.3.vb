@@ -364,7 +364,7 @@ Partial Public Class frmEDiscount
         If tb IsNot Nothing Then
             ' Only the tier whose Max matches the first or last row of tb may be deleted. Removing
             ' a tier strictly between them would leave a gap in the ranges.
-            If CDbl(r.Cells("f_MaxDis").Value) > CDbl(tb.Rows(tb.Rows.Count() - 1)("f_MaxDis")) AndAlso CDbl(r.Cells("f_MaxDis").Value) < CDbl(tb.Rows(0)("f_MaxDis")) Then
+            If CDbl(IsNull(r.Cells("f_MaxDis").Value, 0)) > CDbl(IsNull(tb.Rows(tb.Rows.Count() - 1)("f_MaxDis"), 0)) AndAlso CDbl(IsNull(r.Cells("f_MaxDis").Value, 0)) < CDbl(IsNull(tb.Rows(0)("f_MaxDis"), 0)) Then
                 If m_Lang = 1 Then
                     ShowMsg("Đây là Định mức nằm ở khoảng giữa, bạn không được phép xóa." & vbCrLf & "Nếu muốn thay đổi chỉ có thể xóa Định mức Đầu hoặc Định mức Cuối", m_MsgCaption)
                 Else
