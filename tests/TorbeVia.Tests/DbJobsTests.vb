@@ -284,6 +284,46 @@ Public Class DbJobsTests
         Assert.True(r, String.Join(" | ", messages.Where(Function(m) Not m.Contains("HETHONG"))))
     End Sub
 
+    ' Sorting products by letters and digits, ticked while automatic product codes are on, stays ticked and turns the codes off.
+    <Fact>
+    Public Sub Config_SortingTickedOverAutoCodesStaysTicked()
+        Dim r = OnScreen(Function()
+                             Dim f As New frmConfigProgram
+                             f.Show() : Application.DoEvents()
+                             Dim auto As Boolean = Member(f, "ChAutoProduct").Checked, sort As Boolean = Member(f, "chkSortProduct").Checked
+                             Member(f, "ChAutoProduct").Checked = True
+                             Member(f, "chkSortProduct").Checked = True
+                             Dim ticks = {CBool(Member(f, "chkSortProduct").Checked), CBool(Member(f, "ChAutoProduct").Checked)}
+                             ' Put back as loaded, so closing asks nothing and saves nothing.
+                             Member(f, "chkSortProduct").Checked = sort
+                             Member(f, "ChAutoProduct").Checked = auto
+                             f.Close()
+                             Return ticks
+                         End Function)
+        Assert.Equal({True, False}, r)
+    End Sub
+
+    ' The customer code preview of plain numbers (type 0) with length 3 shows 001.
+    <Fact>
+    Public Sub Config_CustomerCodePreviewPadsToTheLength()
+        OnScreen(Function()
+                     Dim f As New frmConfigProgram
+                     f.Show() : Application.DoEvents()
+                     Dim auto As Boolean = Member(f, "ChAutoOb").Checked, type As Integer = Member(f, "CmbtypeOb").SelectedIndex, len As String = Member(f, "TxtLenOb").Text
+                     Member(f, "ChAutoOb").Checked = True
+                     Member(f, "CmbtypeOb").SelectedIndex = 0
+                     Member(f, "TxtLenOb").Text = "3"
+                     Invoke(f, "btnTestOb_Click", f, EventArgs.Empty)
+                     ' Put back as loaded, so closing asks nothing and saves nothing.
+                     Member(f, "TxtLenOb").Text = len
+                     Member(f, "CmbtypeOb").SelectedIndex = type
+                     Member(f, "ChAutoOb").Checked = auto
+                     f.Close()
+                     Return True
+                 End Function)
+        Assert.Contains("001", messages)
+    End Sub
+
     ' The my-desk config screen and the web layout screen offer their entries.
     <Fact>
     Public Sub MyDeskAndWebLayout_ScreensOfferTheirEntries()
