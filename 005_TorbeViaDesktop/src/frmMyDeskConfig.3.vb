@@ -219,10 +219,10 @@ Partial Public Class frmMyDeskConfig
       End If
       ' The file is read into memory and closed before the image is built, so the picture does not
       ' keep the file locked.
-      Dim m As FileStream = New FileStream(PATH, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-      ReDim bytes(m.Length)
-      m.Read(bytes, 0, m.Length)
-      m.Close()
+      Using m As FileStream = New FileStream(PATH, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+         ReDim bytes(m.Length)
+         m.Read(bytes, 0, m.Length)
+      End Using
       Dim r As System.IO.MemoryStream = New System.IO.MemoryStream(bytes)
 
       PIM.Image = System.Drawing.Image.FromStream(r)
@@ -249,7 +249,7 @@ Partial Public Class frmMyDeskConfig
    ''' m_UIDLogin.
    ''' </summary>
    Private Function SAVE() As Boolean
-      If Grid1.DataSource Is Nothing Then
+      If Grid1.DataSource IsNot Nothing AndAlso Grid1.ActiveRow IsNot Nothing Then
          Grid1.ActiveRow.Update()
       End If
       ' Deleting first means a child that is now unchecked is gone after the save, because
@@ -278,6 +278,7 @@ Partial Public Class frmMyDeskConfig
          ' The values 1 to 9 map in turn to Home, DM, KH, MH, BH, NV, TT, BC and HT. These are the
          ' same IDs LoadInfo matches, so a module added here needs a branch there too.
          While i <= 9
+            Model = New MPR_ConfigMyDeskDetail
             With Model
                .UID = m_UIDLogin
                ' URL and background are cleared on each pass, so a module in list mode stores an
@@ -290,8 +291,8 @@ Partial Public Class frmMyDeskConfig
                      .s_URL = txtURL.Text
                      .i_Type = 1
                   ElseIf radListDisplay.Checked Then
-                     ' When the combo is empty, MyDeskID is not assigned and keeps whatever the
-                     ' shared model already holds.
+                     ' When the combo is empty, MyDeskID is not assigned and keeps the default of
+                     ' the model made for this pass.
                      If Not cboList.Value Is Nothing Then
                         .MyDeskID = cboList.Value
                      End If
