@@ -113,11 +113,6 @@ Public Class frmNewDistrict
     End Sub
 
     Private Sub FrmNewDistrict_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' This runs before the combos are bound below, so for a new record LoadLang finds no
-        ' DataSource and leaves the '-1' rows unrenamed.
-        If m_Lang <> 1 Then
-            Call LoadLang(m_Lang)
-        End If
         Me.BackColor = m_sysColor
         Me.Text = Formtitle
         Me.Icon = My.Resources.TorbeVia_logo
@@ -136,6 +131,10 @@ Public Class frmNewDistrict
                 Me.btnSaveClose.Visible = False
             End If
             GetMaxOrderNo()
+        End If
+        ' This runs after the combos are bound, so LoadLang can rename the '-1' rows.
+        If m_Lang <> 1 Then
+            Call LoadLang(m_Lang)
         End If
         Security()
     End Sub
@@ -271,7 +270,7 @@ Public Class frmNewDistrict
             ShowMsgMultiLang("Nhập mã Quận - Huyện !", 37)
             txtDistrict_ID.Focus()
             Return False
-        ElseIf b.CheckDulicate(txtDistrict_ID.Text, txtSID.Text) Then
+        ElseIf b.CheckDulicate(txtDistrict_ID.Text.Trim(), txtSID.Text) Then
             ShowMsgMultiLang("Mã Quận - Huyện đã tồn tại !", 38)
             txtDistrict_ID.Focus()
             Return False
@@ -626,6 +625,8 @@ Public Class frmNewDistrict
             Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow = Me.cboProvince.ActiveRow
             If row Is Nothing Then Exit Sub
             Me.cboNation.Value = row.Cells("s_Nation_ID").Value
+            ' Set again because cboNation_ValueChanged refilters and may move or clear the value.
+            Me.cboProvince.Value = id
         End If
     End Sub
 
