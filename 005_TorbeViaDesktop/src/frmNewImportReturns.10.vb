@@ -108,7 +108,7 @@ Partial Public Class frmNewImportReturns
                 If dtS IsNot Nothing AndAlso dr.Item(iNVien).ToString <> "" Then
                     ' The employee is matched by part of its name, and the first match wins. With
                     ' no match, the voucher is saved without an employee.
-                    Dim drsS() As DataRow = dtS.Select("s_Name like '%" & dr.Item(iNVien) & "%'")
+                    Dim drsS() As DataRow = dtS.Select("s_Name like '%" & dr.Item(iNVien).ToString.Replace("'", "''") & "%'")
                     If drsS.Length <> 0 Then
                         sIDSale = ModMain.IsNull(drsS(0).Item("s_ID"), "")
                     End If
@@ -119,7 +119,7 @@ Partial Public Class frmNewImportReturns
                     If dtSto IsNot Nothing Then
                         ' The store is matched the same way. A blank store name rejects the row,
                         ' but an unmatched name leaves the store ID empty.
-                        Dim drsSto() As DataRow = dtSto.Select("s_Name like '%" & dr.Item(iKhohang) & "%'")
+                        Dim drsSto() As DataRow = dtSto.Select("s_Name like '%" & dr.Item(iKhohang).ToString.Replace("'", "''") & "%'")
                         If drsSto.Length <> 0 Then
                             sIDStore = ModMain.IsNull(drsSto(0).Item("s_ID"), "")
                         End If
