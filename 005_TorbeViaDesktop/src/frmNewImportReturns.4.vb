@@ -129,7 +129,7 @@ Partial Public Class frmNewImportReturns
                 Else
                     If cboGroup.Rows.Count > 1 Then
                         cboGroup.Rows(1).Selected = True
-                    Else
+                    ElseIf cboGroup.Rows.Count > 0 Then
                         cboGroup.Rows(0).Selected = True
                     End If
                 End If
@@ -319,7 +319,9 @@ Partial Public Class frmNewImportReturns
             txtchuyenkhoan.Text = Format(obj.Transfer, "#,##0.##")
             If cboCurrCK.SelectedValue <> m_KeySysCur Then
                 Dim tiencknotam As Double
-                tiencknotam = (obj.Transfer * ModMain.getExchangeCurr(m_KeySysCur))
+                ' Converted as cboCurrCK_SelectedValueChanged does, with the transfer currency's rate.
+                Dim rateCK As Double = ModMain.getExchangeCurr(CStr(cboCurrCK.SelectedValue))
+                If rateCK <> 0 Then tiencknotam = (obj.Transfer * ModMain.getExchangeCurr(m_KeySysCur) / rateCK)
                 txttienTTCK.Text = Format(tiencknotam, "#,##0.##")
             Else
                 txttienTTCK.Text = txtchuyenkhoan.Text
