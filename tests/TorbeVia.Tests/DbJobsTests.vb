@@ -341,6 +341,27 @@ Public Class DbJobsTests
         Assert.True(counts.All(Function(c) c > 0), String.Join(",", counts))
     End Sub
 
+    ' My desk saved with Home in list mode on its first entry and the DM list left empty: DM keeps no list
+    ' of its own, not Home's.
+    <Fact>
+    Public Sub MyDesk_EmptyListOfOneModuleDoesNotTakeTheListOfTheModuleBefore()
+        Dim homeList = OnScreen(Function()
+                                    Dim f As New frmMyDeskConfig
+                                    f.Show() : Application.DoEvents()
+                                    Member(f, "radListDisplay").Checked = True
+                                    Dim home = Member(f, "cboList")
+                                    home.Value = home.Rows(0).Cells("s_ID").Value
+                                    Member(f, "radDMList").Checked = True
+                                    Member(f, "cboDMList").Value = Nothing
+                                    Assert.True(CBool(Invoke(f, "SAVE")), LastError())
+                                    f.Close()
+                                    Return CInt(home.Value)
+                                End Function)
+        Assert.NotEqual(0, homeList)
+        Assert.Equal(homeList, CInt(Col("Select i_List from PR_ConfigMyDeskMode where UID='admin' and s_ModuleID=@id", "Home")))
+        Assert.Equal(0, CInt(Col("Select i_List from PR_ConfigMyDeskMode where UID='admin' and s_ModuleID=@id", "DM")))
+    End Sub
+
     ''' <summary>A product with its purchase price, the price a receipt line starts from.</summary>
     Private Function Bought(ByVal code As String, ByVal price As Decimal) As String
         Dim p As New MProduct With {.s_ID = "", .s_Product_ID = code, .s_Name = "Hàng " & code, .s_Unit = "Cái", .m_UnitPurchase = price, .m_UnitPrice = price}
