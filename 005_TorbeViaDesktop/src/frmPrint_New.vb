@@ -156,8 +156,8 @@ Public Class frmPrint_New
         Return True
     End Function
     ''' <summary>
-    ''' The report is built synchronously on the UI thread. The helper thread only repaints the
-    ''' progress form until it is aborted.
+    ''' The report is built synchronously on the UI thread. The helper thread only queues repaints
+    ''' of the progress form on the UI thread until it is aborted.
     ''' </summary>
     Private Sub ShowReport()
         ShowProgress(TextMultiLang(m_Lang, "Đang đọc dữ liệu...", 174))
@@ -181,10 +181,10 @@ Public Class frmPrint_New
     ''' InitReport or an unlisted ID. Exceptions are shown here and not rethrown.
     ''' </summary>
     Private Sub ViewReport()
+        Dim objReport As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         Try
             If cboName.Value Is Nothing Then Exit Sub
             Dim sp As DataTable = Nothing, P As DataTable = Nothing, PaymentNearest As Double = 0, DatePaymentNearest As DateTime = Now, NoRaSoat As Double = 0, NoCu2 As Double = 0, GoiDau As Double = 0
-            Dim objReport As New CrystalDecisions.CrystalReports.Engine.ReportDocument()
             Dim ReportClass As New ClsReport()
             Dim mbCfg As TorbeVia.Model.MConfigProgram = mbc
             Dim s_Path As String = ""
@@ -280,7 +280,7 @@ Public Class frmPrint_New
                         ' The payment lookup is keyed on object_ID, which the caller must set; it
                         ' is not derived from the slip number.
                         P = BI.getPaymentNearest(object_ID)
-                        If (Not P Is Nothing) And P.Rows.Count > 0 Then
+                        If (Not P Is Nothing) AndAlso P.Rows.Count > 0 Then
                             ' A null amount becomes 0 and a null date becomes 1900-1-1. With no
                             ' row, the amount stays 0 and the date stays Now.
                             PaymentNearest = IsNull(P.Rows(0)(0), 0)
@@ -324,7 +324,7 @@ Public Class frmPrint_New
                     GoiDau = clsO.GoidauConlai(txtSID.Text)
                     If IO.File.Exists("ShowPaymentNearest_NewOrder.txt") Then
                         P = BI.getPaymentNearest(object_ID)
-                        If (Not P Is Nothing) And P.Rows.Count > 0 Then
+                        If (Not P Is Nothing) AndAlso P.Rows.Count > 0 Then
                             PaymentNearest = IsNull(P.Rows(0)(0), 0)
                             DatePaymentNearest = IsNull(P.Rows(0)(1), CDate("1900-1-1"))
                         End If
@@ -471,6 +471,8 @@ Public Class frmPrint_New
                 End Select
                 frm.rpt.ReportSource = objReport
                 frm.Show()
+                ' The preview keeps the report, so it is not closed below.
+                objReport = Nothing
             Else
                 ' Countprint is set only for the ChungTuBanHang form, which then prints
                 ' mbCfg.i_Countprint copies. Every other form prints Counter copies. Each call
@@ -486,6 +488,7 @@ Public Class frmPrint_New
                 End If
                 objReport.Close()
                 objReport.Dispose()
+                objReport = Nothing
                 ' For sales-slip types, UpdatePrintNumber runs only after direct printing. Preview
                 ' instead hands the slip number to FrmReport as "PBH".
                 Select Case Me.cboName.Value
@@ -496,6 +499,11 @@ Public Class frmPrint_New
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "TorbeVia")
+        Finally
+            If Not (objReport Is Nothing) Then
+                objReport.Close()
+                objReport.Dispose()
+            End If
         End Try
     End Sub
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
