@@ -184,15 +184,18 @@ Public Class frmReportOfEmployee
         ShowProgress(TextMultiLang(m_Lang, "Đang đọc dữ liệu...", 174))
         progressThread = New Thread(New ThreadStart(AddressOf ProgressRefresh))
         progressThread.Start()
-        ViewReport11(isView)
-        If Not frm Is Nothing Then
-            frm.Close()
-        End If
-        frm = Nothing
-        If Not progressThread Is Nothing Then
-            progressThread.Abort()
-            progressThread = Nothing
-        End If
+        Try
+            ViewReport11(isView)
+        Finally
+            If Not frm Is Nothing Then
+                frm.Close()
+            End If
+            frm = Nothing
+            If Not progressThread Is Nothing Then
+                progressThread.Abort()
+                progressThread = Nothing
+            End If
+        End Try
     End Sub
 
     Private Sub ViewReport11(ByVal isView As Boolean)
@@ -204,7 +207,7 @@ Public Class frmReportOfEmployee
 
         Dim name As String = ""
         If Me.lstFunc.SelectedValue Is Nothing Then Exit Sub
-        Dim cRpt, cRpt_Doanhso As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim cRpt, cRpt_Doanhso As CrystalDecisions.CrystalReports.Engine.ReportDocument
         Dim clsR As New ClsReport
         Dim strPathFile As String = ""
         Dim dtTable As DataTable = CType(lstFunc.DataSource, DataTable)
@@ -699,10 +702,11 @@ Public Class frmReportOfEmployee
             If sFile = "" Then Exit Sub
 
             If Not System.IO.File.Exists(sFile) Then Exit Sub
-            Dim fs As FileStream = New FileStream(sFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-            Dim bReportBlank() As Byte = New Byte(fs.Length) {}
-            fs.Read(bReportBlank, 0, fs.Length)
-            fs.Close()
+            Dim bReportBlank() As Byte
+            Using fs As FileStream = New FileStream(sFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+                bReportBlank = New Byte(fs.Length - 1) {}
+                fs.Read(bReportBlank, 0, fs.Length)
+            End Using
             If Not cls.UpdateImageReport(Me.lstFunc.SelectedValue, bReportBlank) Then
                 ShowMsgMultiLang("Cập nhật hình bị lỗi !", 189)
                 Exit Sub
