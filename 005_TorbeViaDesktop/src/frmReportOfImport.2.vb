@@ -56,9 +56,12 @@ Partial Public Class frmReportOfImport
         End If
         Me.Text = UltraLabel1.Text
         m_isLoad = True
-        dtTo.Value = Now
-        ' Start of the current month: on the 17th, AddDays(1 - 17) moves back 16 days to the 1st.
-        dtFrom.Value = dtTo.Value.AddDays(1 - Now.Day)
+        ' Security has already pinned both pickers to the server date for same-day viewers.
+        If Not f_XemTrongNgay Then
+            dtTo.Value = Now
+            ' Start of the current month: on the 17th, AddDays(1 - 17) moves back 16 days to the 1st.
+            dtFrom.Value = dtTo.Value.AddDays(1 - Now.Day)
+        End If
     End Sub
     Private Sub Security()
         ' Rights for function 56. U enables the two file links, and R enables print and refresh.
@@ -105,8 +108,8 @@ Partial Public Class frmReportOfImport
         frm.Refresh()
     End Sub
     ''' <summary>
-    ''' Runs on its own thread and repaints the progress window every 200 ms while that thread is
-    ''' Running. Any exception ends the loop silently.
+    ''' Runs on its own thread and asks the UI thread to repaint the progress window every 200 ms
+    ''' while that thread is Running. Any exception ends the loop silently.
     ''' </summary>
     Private Sub ProgressRefresh()
         Try
