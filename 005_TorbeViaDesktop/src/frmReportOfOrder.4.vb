@@ -80,7 +80,7 @@ Partial Public Class frmReportOfOrder
 
             Dim fsImage As New FileStream(FileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
 
-            Dim MyData(0 To CType(fsImage.Length, Integer)) As Byte  ' setting byte into picture
+            Dim MyData(0 To CType(fsImage.Length, Integer) - 1) As Byte  ' setting byte into picture
             fsImage.Read(MyData, 0, CType(fsImage.Length, Integer))
             fsImage.Close()
 
