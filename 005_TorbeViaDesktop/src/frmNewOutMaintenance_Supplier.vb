@@ -354,6 +354,7 @@ Public Class frmNewOutMaintenance_Supplier
     End Sub
     Public Sub LoadFromInMaintenance_Supplier(ByVal ObjectId As String, ByVal InMaintenance_SupplierId As String)
 
+        dtDaymonth.Value = ngayserver()
         getNumberID()
         LoadCombo()
         
