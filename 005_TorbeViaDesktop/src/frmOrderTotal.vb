@@ -8,6 +8,7 @@ Public Class frmOrderTotal
     Private WithEvents b As New BOrderTotal
     Dim cboTime As ComboBoxTool
     Dim fFinish As Boolean = False
+    Dim fDeleting As Boolean = False
     Dim fGrid As Boolean = False
     Private fGridProduct As Boolean = False
 
@@ -24,7 +25,7 @@ Public Class frmOrderTotal
     ''' </summary>
     Private Sub frm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Security()
-        Loadlist("")
+        If Not fDeleting Then Loadlist("")
 
     End Sub
 
@@ -308,32 +309,38 @@ Public Class frmOrderTotal
         Dim j As Integer
         j = row.Index
 
-        ' With several rows selected, one confirmation covers all of them. Each successful delete
-        ' is logged with its voucher number, and the list reloads once at the end.
-        If Grid.Selected.Rows.Count > 1 Then
-            If ShowMsgYesNo(m_MsgAskDel, m_MsgCaption) = Windows.Forms.DialogResult.No Then Exit Sub
-            For i As Integer = 0 To Grid.Selected.Rows.Count - 1
-                If b.DELETEDB(Grid.Selected.Rows(i).Cells("s_ID").Value) Then
-                    ' Language 1 uses the built-in text, as in Load, while other languages take
-                    ' event text 100 from clsLang.
+        ' The Activated reload is held off while the confirmation is open, so the selection is kept.
+        fDeleting = True
+        Try
+            ' With several rows selected, one confirmation covers all of them. Each successful delete
+            ' is logged with its voucher number, and the list reloads once at the end.
+            If Grid.Selected.Rows.Count > 1 Then
+                If ShowMsgYesNo(m_MsgAskDel, m_MsgCaption) = Windows.Forms.DialogResult.No Then Exit Sub
+                For i As Integer = 0 To Grid.Selected.Rows.Count - 1
+                    If b.DELETEDB(Grid.Selected.Rows(i).Cells("s_ID").Value) Then
+                        ' Language 1 uses the built-in text, as in Load, while other languages take
+                        ' event text 100 from clsLang.
+                        If m_Lang = 1 Then
+                            UpdateEvent(m_UIDLogin, "Xóa phiếu xuất tổng hợp số: [" & Grid.Selected.Rows(i).Cells("s_OrderTotal_ID").Value & "] .", TypeEvents.Delete)
+                        Else
+                            UpdateEvent(m_UIDLogin, clsLang.getLangEvent(m_Lang, 100) & "(" & Grid.Selected.Rows(i).Cells("s_OrderTotal_ID").Value & ")", TypeEvents.Delete)
+                        End If
+                    End If
+                Next
+            Else
+
+                If ShowMsgYesNo(m_MsgAskDel, m_MsgCaption) = Windows.Forms.DialogResult.No Then Exit Sub
+                If b.DELETEDB(row.Cells("s_ID").Value) Then
                     If m_Lang = 1 Then
-                        UpdateEvent(m_UIDLogin, "Xóa phiếu xuất tổng hợp số: [" & Grid.Selected.Rows(i).Cells("s_OrderTotal_ID").Value & "] .", TypeEvents.Delete)
+                        UpdateEvent(m_UIDLogin, "Xóa phiếu xuất tổng hợp số: [" & row.Cells("s_OrderTotal_ID").Value & "] .", TypeEvents.Delete)
                     Else
-                        UpdateEvent(m_UIDLogin, clsLang.getLangEvent(m_Lang, 100) & "(" & Grid.Selected.Rows(i).Cells("s_OrderTotal_ID").Value & ")", TypeEvents.Delete)
+                        UpdateEvent(m_UIDLogin, clsLang.getLangEvent(m_Lang, 100) & "(" & row.Cells("s_OrderTotal_ID").Value & ")", TypeEvents.Delete)
                     End If
                 End If
-            Next
-        Else
-
-            If ShowMsgYesNo(m_MsgAskDel, m_MsgCaption) = Windows.Forms.DialogResult.No Then Exit Sub
-            If b.DELETEDB(row.Cells("s_ID").Value) Then
-                If m_Lang = 1 Then
-                    UpdateEvent(m_UIDLogin, "Xóa phiếu xuất tổng hợp số: [" & row.Cells("s_OrderTotal_ID").Value & "] .", TypeEvents.Delete)
-                Else
-                    UpdateEvent(m_UIDLogin, clsLang.getLangEvent(m_Lang, 100) & "(" & row.Cells("s_OrderTotal_ID").Value & ")", TypeEvents.Delete)
-                End If
             End If
-        End If
+        Finally
+            fDeleting = False
+        End Try
         Loadlist("")
     End Sub
     Private Sub ViewReport()
