@@ -18,6 +18,7 @@ Public Class frmOrderReturns
     Dim s_NumerID As String = ""
     Dim cboTime As ComboBoxTool
     Dim fPageLoad As Boolean = False
+    Dim fDeleting As Boolean = False
     Dim f_SecE As Boolean = False
     Dim f_SecA As Boolean = False
     Dim f_SecD As Boolean = False
@@ -29,11 +30,11 @@ Public Class frmOrderReturns
         MsgBox(messege, MsgBoxStyle.Critical)
     End Sub
     ''' <summary>
-    ''' Runs on every activation, so changes made in other windows show up. A user who has lost read
-    ''' rights gets the form closed.
+    ''' Runs on every activation, so changes made in other windows show up, except while a delete
+    ''' runs. A user who has lost read rights gets the form closed.
     ''' </summary>
     Private Sub frmOrderReturns_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        LoadList()
+        If Not fDeleting Then LoadList()
         Security()
     End Sub
     Private Sub Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -243,6 +244,7 @@ Public Class frmOrderReturns
     Private Sub DEL()
         Dim sID As String = "", sOrderID As String = "", DayMonth As Date = Now
         Try
+            fDeleting = True
             If Grid.Selected.Rows.Count > 1 Then
                 Dim str As String = m_PathDelFirst & CStr(Grid.Selected.Rows.Count) & m_PathDelLast
                 ' Anything other than Yes, including Cancel, aborts the whole batch.
@@ -354,6 +356,8 @@ Public Class frmOrderReturns
             LoadList()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            fDeleting = False
         End Try
     End Sub
     Private Sub COPYITEM()
