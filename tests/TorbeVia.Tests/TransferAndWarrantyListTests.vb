@@ -51,6 +51,33 @@ Public Class TransferAndWarrantyListTests
         Assert.Equal(1, CInt(Scalar("Select count(*) from Ls_TransCurr where s_Note='TW-LCT'")))
     End Sub
 
+    ' Job: a stored transfer from an account in another currency, opened for editing in frmNewTransCurr, shows the
+    ' rate it was stored with, not the currency's current rate.
+    <Fact>
+    Public Sub TransCurr_EditShowsTheStoredExchangeRate()
+        Scalar("Insert into LS_Currency(i_ID,IDKH_s,s_Name,m_Exchange,b_IsSys) values(@i,@i,@i,23000,0)", New SqlParameter("@i", "TW-USD"))
+        Dim bank = Function(code As String, cur As String)
+                       Dim k As New MBank With {.s_ID = "", .s_Bank_ID = code, .s_Name = code, .i_Currency = cur, .s_Note = ""}
+                       Assert.True(New BBank().UPDATEDB(k), LastError())
+                       Return k.s_ID
+                   End Function
+        Dim src = bank("TW-NHUSD", "TW-USD"), des = bank("TW-NHUSD2", "TW-USD")
+        Dim day = Today
+        Dim b As New B_TransCurr
+        Dim m As New M_TransCurr With {.s_ID = "", .s_NumberID = "TW-TG-" & Format(day, "ddMMyy"), .dt_DayMonth = day, .i_Type = 0, .s_BankSource = src, .s_BankDes = des, .m_Total = 100D, .f_Exchange = 24000, .s_Note = "TW-TG", .s_Creator = "admin"}
+        Assert.True(b.UpdateDB(m), LastError())
+        Dim shown = InMain(Nothing, Function(main)
+                               Using f As New frmNewTransCurr
+                                   f.LoadInfo(m.s_ID)
+                                   f.Show() : Application.DoEvents()
+                                   Dim rate = CDbl(Field(Of Control)(f, "txtExchange").Text)
+                                   f.Close() : Application.DoEvents()
+                                   Return rate
+                               End Using
+                           End Function)
+        Assert.True(shown = 24000, shown & " | " & String.Join(" | ", dialogs))
+    End Sub
+
     ' Job: a voucher saved through frmNewOutMaintenance_Supplier is listed by the explorer item bntListnhanlaibaohanh;
     ' deleted there, its lines go with it (db/: ON DELETE CASCADE), so the goods sent are offered again.
     <Fact>
