@@ -234,6 +234,7 @@ Partial Public Class frmNewInMaintenance
         If e.Control And e.KeyCode = Keys.Z Then
             Dim frm As New TorbeVia.Ulti.FrmFormatUltraGrid(Me.Name, Me.GridProduct, m_Lang)
             frm.ShowDialog()
+            frm.Dispose()
         End If
     End Sub
 
