@@ -112,6 +112,36 @@ Public Class DesktopJobs2Tests
         Assert.Equal(1, n)
     End Sub
 
+    ' The POS stock check counts one product's lines together: two lines of 1 of a product with 1 in
+    ' stock are refused, though each line alone is within stock.
+    <Fact>
+    Public Sub PosStockCheck_TwoLinesOfOneProductOverStockAreRefused()
+        Dim store = NewStore("D2-KPS"), prod = NewProduct("D2-SPPS", "Cái")
+        Dim imp As New MLs_Imports With {.s_Import_ID = "1-NKPS", .s_Object_ID = NewObject("D2-NCCPS"), .m_ImportTotal = 10000D, .dt_ImportDate = Now.AddDays(-1)}
+        imp.ArrProduct.Add(New MPR_ImportDetail With {.s_Product_ID = prod, .s_Store_ID = store, .f_Quantity = 1, .s_Unit = "Cái", .f_Convert = 1, .m_Price = 10000D})
+        Assert.True(New BImports().UPDATEDB(imp), LastError())
+        Dim r = OnUiThread(Function()
+                               Dim f As New frmNewOrderPOS
+                               f.Show()
+                               DirectCast(f.Controls.Find("cboStore", True)(0), Infragistics.Win.UltraWinGrid.UltraCombo).Value = store
+                               Dim bar = f.Controls.Find("txtBarcode", True)(0)
+                               For i = 1 To 2
+                                   bar.Text = "D2-SPPS"
+                                   GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, {New KeyEventArgs(Keys.Enter)})
+                               Next
+                               Dim lines = DirectCast(f.Controls.Find("grid", True)(0), Infragistics.Win.UltraWinGrid.UltraGrid).Rows.Count
+                               Dim check = TorbeVia.Desktop.ModMain.m_CheckInstock
+                               TorbeVia.Desktop.ModMain.m_CheckInstock = True
+                               Try
+                                   Return {lines, If(CBool(GetType(frmNewOrderPOS).GetMethod("CheckOK", BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)), 1, 0)}
+                               Finally
+                                   TorbeVia.Desktop.ModMain.m_CheckInstock = check
+                                   f.Close()
+                               End Try
+                           End Function)
+        Assert.True(r(0) = 2 AndAlso r(1) = 0, String.Join(" | ", dialogs))
+    End Sub
+
     Private Shared Sub Fill(ByVal f As Control, ByVal name As String, ByVal text As String)
         f.Controls.Find(name, True)(0).Text = text
     End Sub
