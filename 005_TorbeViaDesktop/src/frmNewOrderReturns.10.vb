@@ -180,6 +180,7 @@ Partial Public Class frmNewOrderReturns
             End With
         Else
             Me.txtThanhtoan.ReadOnly = False
+            m_RateCur = CStr(cboCurrTM.SelectedValue)
             ' So tien 
             Dim nMoney As Double = 0
             If IsNumeric(Me.txtTienmat.Text) Then nMoney = CDbl(Me.txtTienmat.Text)
@@ -251,6 +252,7 @@ Partial Public Class frmNewOrderReturns
             End With
         Else
             Dim strCur As String = CStr(cboCurrCK.SelectedValue)
+            m_RateCur = strCur
             ' Tai khoan 
             If Not myData Is Nothing Then myData.DefaultView.RowFilter = "i_Currency='" & strCur.Replace("'", "''") & "'"
 

@@ -14,6 +14,8 @@ Imports Infragistics.Win.UltraWinGrid.ExcelExport
 Partial Public Class frmNewOrderReturns
     Inherits Form
 
+    Private m_RateCur As String = ""
+
     Private Sub cboStore_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles cboStore.InitializeLayout
         ' Layout events can fire before data is bound. Returning here avoids looking up the s_Name
         ' column on an empty band.
@@ -560,11 +562,11 @@ Partial Public Class frmNewOrderReturns
 
     Private Sub txtExchangeVND_Leave(sender As Object, e As EventArgs) Handles txtExchangeVND.Leave
         ' A rate that is missing, not a number, or zero or below is replaced by the stored rate
-        ' for the system currency. A valid rate is written back as soon as focus leaves the box.
+        ' of the currency chosen last. A valid rate is written back as soon as focus leaves the box.
         If Not IsNumeric(txtExchangeVND.Text) OrElse CDbl(txtExchangeVND.Text) <= 0 Then
-            txtExchangeVND.Text = Format(getExchangeCurr(m_KeySysCur), "#,##0.##")
+            txtExchangeVND.Text = Format(getExchangeCurr(m_RateCur), "#,##0.##")
         Else
-            UpdateExchangeCurr(m_KeySysCur, CDbl(txtExchangeVND.Text))
+            UpdateExchangeCurr(m_RateCur, CDbl(txtExchangeVND.Text))
         End If
     End Sub
 
