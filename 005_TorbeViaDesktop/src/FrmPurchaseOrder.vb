@@ -701,7 +701,7 @@ Public Class FrmPurchaseOrder
         If e.KeyCode = Keys.Delete Then
             T_DEL.PerformClick()
         End If
-        If e.Control AndAlso e.KeyCode = Keys.E Then ExportExcel(sender, "")
+        If e.Control AndAlso e.KeyCode = Keys.E AndAlso QuyenExportExcel Then ExportExcel(sender, "")
     End Sub
     Private Sub GridProduct_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles GridProduct.InitializeLayout
         ' Runs once per form. The format columns must exist in the detail table.
@@ -994,7 +994,7 @@ Public Class FrmPurchaseOrder
             Dim Frm As New FrmFormatUltraGrid(MyBase.Name, sender, m_Lang)
             Frm.ShowDialog()
         End If
-        If e.Control AndAlso e.KeyCode = Keys.E Then ExportExcel(sender, "")
+        If e.Control AndAlso e.KeyCode = Keys.E AndAlso QuyenExportExcel Then ExportExcel(sender, "")
     End Sub
 
     Private Sub T_copyxuatkhac_Click(sender As Object, e As EventArgs) Handles T_copyxuatkhac.Click
