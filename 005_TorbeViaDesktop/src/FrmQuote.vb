@@ -709,7 +709,7 @@ Public Class FrmQuote
     ''' </summary>
     Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown
         If e.KeyCode = Keys.Delete Then tMnuDel.PerformClick()
-        If e.Control AndAlso e.KeyCode = Keys.E Then ExportExcel(sender, "")
+        If e.Control AndAlso e.KeyCode = Keys.E AndAlso QuyenExportExcel Then ExportExcel(sender, "")
         ' Alt+E exports only the active quote through the "maubaogia" template and opens the file.
         ' A Nothing data set stops it without a message.
         If e.Alt AndAlso e.KeyCode = Keys.E Then
@@ -864,7 +864,7 @@ Public Class FrmQuote
         If e.Control And e.KeyCode = Keys.Z Then
             Dim f As New FrmFormatUltraGrid(Me.Name, sender, m_Lang)
             f.ShowDialog()
-        ElseIf e.Control AndAlso e.KeyCode = Keys.E Then
+        ElseIf e.Control AndAlso e.KeyCode = Keys.E AndAlso QuyenExportExcel Then
             ExportExcel(sender, "")
         End If
     End Sub
