@@ -144,7 +144,7 @@ Public Class FrmOtherOrder
 
   Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown
     If e.KeyCode = Keys.Delete Then T_DEL.PerformClick()
-    If e.Control AndAlso e.KeyCode = Keys.E Then ExportExcel(CType(sender, UltraGrid), "")
+    If e.Control AndAlso e.KeyCode = Keys.E AndAlso QuyenExportExcel Then ExportExcel(CType(sender, UltraGrid), "")
   End Sub
 
   Private Sub GridProduct_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles GridProduct.InitializeLayout
@@ -159,7 +159,7 @@ Public Class FrmOtherOrder
       Dim Frm As New FrmFormatUltraGrid(Me.Name, GridProduct, m_Lang)
       Frm.ShowDialog()
     End If
-    If e.Control AndAlso e.KeyCode = Keys.E Then ExportExcel(CType(sender, UltraGrid), "")
+    If e.Control AndAlso e.KeyCode = Keys.E AndAlso QuyenExportExcel Then ExportExcel(CType(sender, UltraGrid), "")
   End Sub
 
   Private Sub Security()
