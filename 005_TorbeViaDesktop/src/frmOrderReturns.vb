@@ -279,6 +279,11 @@ Public Class frmOrderReturns
                         ' Read the head office ID before deleting, because the row's data is gone
                         ' after DELETEDB.
                         Dim sHQID As String = CStr(Grid.Selected.Rows(i).Cells("s_IDFromHQ").Value)
+                        Dim frm As New frmLydoHuy
+                        Dim sReason As String = frm.showform
+                        ' A reason is asked for every voucher. An empty reason stops the rest of
+                        ' the batch.
+                        If sReason = "" Then Exit Sub ' thoat
                         '' xóa dữ liệu trên HQ
                         If Not DELHQ(sID) Then
                             If m_Lang = 1 Then
@@ -291,11 +296,6 @@ Public Class frmOrderReturns
                                 Exit Sub
                             End If
                         End If
-                        Dim frm As New frmLydoHuy
-                        Dim sReason As String = frm.showform
-                        ' A reason is asked for every voucher. An empty reason stops the rest of
-                        ' the batch.
-                        If sReason = "" Then Exit Sub ' thoat
                         Dim ID As String = ""
                         ' The order is fixed: the event log is written first, then the history,
                         ' then the delete. If either record fails, the voucher is not deleted.
@@ -334,6 +334,9 @@ Public Class frmOrderReturns
                 ' because activating the form again reloads the grid.
                 Dim s_HQID As String = CStr(rw.Cells("s_IDFromHQ").Value)
                 If ShowMsgYesNo(m_MsgAskDel, m_MsgCaption) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+                Dim frm As New frmLydoHuy
+                Dim str As String = frm.showform
+                If str = "" Then Exit Sub ' thoat
                 ' Xóa dữ liệu trên HQ
                 If Not DELHQ(sID) Then
                     If m_Lang = 1 Then
@@ -343,9 +346,6 @@ Public Class frmOrderReturns
                         Exit Sub
                     End If
                 End If
-                Dim frm As New frmLydoHuy
-                Dim str As String = frm.showform
-                If str = "" Then Exit Sub ' thoat
                 Dim ID As String = ""
                 If Not UpdateEvent(m_UIDLogin, "Xóa phiếu xuất trả hàng số '" & sOrderID & "'(" & str & ")", TypeEvents.Import, ID, "XTH") Then Exit Sub
                 If Not bEvent.WriteHisOrderReturn(sID, ID) Then Exit Sub
