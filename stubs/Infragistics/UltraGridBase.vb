@@ -930,8 +930,18 @@ Namespace Infragistics.Win.UltraWinGrid
             If drv IsNot Nothing Then
                 drv.Delete()
             ElseIf VRow IsNot Nothing AndAlso VRow.Index >= 0 AndAlso Not VRow.IsNewRow Then
-                Grid.KeepSelectedBut(VRow.Index)
+                Dim i = VRow.Index, lst = TryCast(Grid.BoundList, IList)
+                Grid.KeepSelectedBut(i)
                 Grid.View.Rows.Remove(VRow)
+                ' The real grid removes the item from a bound list too. A list without change events tells its manager
+                ' nothing, so the manager is first put on the view's current row (which stays in the list), and an
+                ' emptied list is read again.
+                If lst Is Nothing OrElse TypeOf lst Is IBindingList OrElse lst.IsFixedSize OrElse i >= lst.Count Then Return
+                Dim cm As CurrencyManager = Nothing, p = If(Grid.View.CurrentRow Is Nothing, -1, Grid.View.CurrentRow.Index)
+                Try : cm = TryCast(Grid.View.BindingContext(Grid.View.DataSource, Grid.View.DataMember), CurrencyManager) : Catch ex As ArgumentException : End Try
+                If cm IsNot Nothing AndAlso p >= 0 AndAlso p < lst.Count - 1 AndAlso p <> cm.Position Then cm.Position = p
+                lst.RemoveAt(i)
+                If lst.Count = 0 Then cm?.Refresh()
             End If
         End Sub
     End Class

@@ -78,6 +78,43 @@ Public Class StandInJobsTests
         Assert.True(2 = CInt(Scalar("Select count(distinct d.ProductId) from Pr_InMaintenance_Supplier_Detail d join LS_Products p on p.s_ID=d.ProductId where p.s_Product_ID like 'SI-SPB%'")), String.Join(" | ", shown))
     End Sub
 
+    ' Jobs: a line deleted from a warranty receipt or a repair dispatch (detail grids bound to a list of lines) leaves
+    ' the total and is not saved.
+    <Fact>
+    Public Sub Maintenance_DeletedLineLeavesTheTotalAndIsNotSaved()
+        Dim cus = NewObject("SI-KHXBH"), sup = NewSupplier("SI-NCCXBH"), emp = NewEmployee("SI-NVXBH")
+        NewProduct("SI-XBH1", "Cái") : NewProduct("SI-XBH2", "Cái")
+        Dim totals As New List(Of String)
+        ' Both lines charged 1000, then the first deleted as the grid's Delete key does.
+        Dim deleteFirst = Sub(f As Form)
+                              Dim grid = Field(Of UltraGrid)(f, "grid")
+                              For Each line In CType(grid.DataSource, IList)
+                                  CallByName(line, "tinhphi", CallType.Let, True) : CallByName(line, "Price", CallType.Let, 1000)
+                              Next
+                              grid.Selected.Rows.Clear() : grid.Rows(0).Selected = True
+                              grid.PerformAction(UltraGridAction.DeleteRows)
+                              Application.DoEvents()
+                              totals.Add(grid.Rows.Count & ":" & Double.Parse(Field(Of Control)(f, "txtTotal").Text))
+                          End Sub
+        OnScreen(Of frmNewInMaintenance)(Sub(f)
+                                             Field(Of UltraCombo)(f, "cboObject").Value = cus
+                                             Field(Of UltraCombo)(f, "cboEmpReceice").Value = emp
+                                             Scan(f, "SI-XBH1") : Scan(f, "SI-XBH2")
+                                             deleteFirst(f)
+                                             Tool(f, "btnSave")
+                                         End Sub)
+        Assert.True("SI-XBH2" = CStr(Scalar("Select max(p.s_Product_ID) from Pr_InMaintenance_Detail d join LS_Products p on p.s_ID=d.ProductId where p.s_Product_ID like 'SI-XBH%' having count(*)=1")), String.Join(" | ", shown))
+        OnScreen(Of frmNewInMaintenance_Supplier)(Sub(f)
+                                                      Field(Of UltraCombo)(f, "cboObject").Value = sup
+                                                      Field(Of UltraCombo)(f, "cboEmpReceice").Value = emp
+                                                      Scan(f, "SI-XBH1") : Scan(f, "SI-XBH2")
+                                                      deleteFirst(f)
+                                                      Tool(f, "btnSave")
+                                                  End Sub)
+        Assert.True("SI-XBH2" = CStr(Scalar("Select max(p.s_Product_ID) from Pr_InMaintenance_Supplier_Detail d join LS_Products p on p.s_ID=d.ProductId where p.s_Product_ID like 'SI-XBH%' having count(*)=1")), String.Join(" | ", shown))
+        Assert.Equal({"1:1000", "1:1000"}, totals)
+    End Sub
+
     ' Jobs: opening stock and opening debts save the values typed into their grids (each typed cell marks its row).
     <Fact>
     Public Sub BeginProductAndDebt_SaveTypedValues()
