@@ -258,18 +258,6 @@ Partial Public Class frmMain
         frmPro.Refresh()
     End Sub
 
-    Private Sub ProgressRefresh()
-        Try
-            While Not thread Is Nothing AndAlso thread.ThreadState = Threading.ThreadState.Running
-                If Not frmPro Is Nothing Then
-                    frmPro.BeginInvoke(New MethodInvoker(AddressOf frmPro.Refresh))
-                    Threading.Thread.Sleep(200)
-                End If
-            End While
-        Catch ex As Exception
-        End Try
-    End Sub
-
     'Process backup db
     Private Sub SaoLuu()
         If ShowMsgYesNo("Có muốn thực hiện dự phòng dữ liệu trước khi thoát?", "Thông báo") = DialogResult.No Then
@@ -306,10 +294,7 @@ Partial Public Class frmMain
         End If
         ' Cleared so the next ShowProgress builds a new form instead of reusing a closed one.
         frmPro = Nothing
-        If Not thread Is Nothing Then
-            thread.Abort()
-            thread = Nothing
-        End If
+        thread = Nothing
     End Sub
 
     Private Sub SetVersion()
