@@ -225,7 +225,7 @@ Partial Public Class frmReportOfOrder
         cboEmp.DisplayMember = "s_Name"
         cboEmp.ValueMember = "s_ID"
         cboEmp.DataSource = dt
-        cboEmp.Rows(0).Activate()
+        If cboEmp.Rows.Count > 0 Then cboEmp.Rows(0).Activate()
     End Sub
     Private Sub LoadObject(ByVal GroupID As String)
 
@@ -299,7 +299,7 @@ Partial Public Class frmReportOfOrder
         fs.Read(bitImage, 0, fs.Length)
         fs.Close()
         Dim a As New IO.MemoryStream(bitImage)
-        pic1.Appearance.ImageBackground = Drawing.Image.FromStream(a)
+        pic.Appearance.ImageBackground = Drawing.Image.FromStream(a)
     End Sub
     Private Sub cmbProduct_AfterCloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbProduct.AfterCloseUp
         FilterOwnerCombo_CloseUp(cmbProduct, getFilterGroupProduct)
