@@ -135,8 +135,10 @@ Partial Public Class frmReportOfStore
                     Me.cmbkykiem.Visible = True
                     Me.cmbUnit.SelectedIndex = 2
                     Me.cmbUnit.Enabled = True
-                    Me.dtFrom.Enabled = False
-                    Me.Label2.Text = "Kỳ kiểm "
+                    If Not f_XemTrongNgay Then
+                        Me.dtFrom.Enabled = False
+                        Me.Label2.Text = "Kỳ kiểm "
+                    End If
                     ' Report 1004 limits stores to rows with a non-empty s_ID, turns off
                     ' multi-store and selects the first row. FilterKiemKho runs only after that
                     ' selection is made.
