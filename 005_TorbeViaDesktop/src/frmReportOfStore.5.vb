@@ -132,6 +132,12 @@ Partial Public Class frmReportOfStore
                 If chGroupStore.Visible AndAlso Not chGroupStore.Checked Then isGroup = False
                 Dim dtb As DataTable = cls.rptInstock_NEW(m_CPUID, cmbStore.Value, s_Group, dtTo.Value, _
                                                     cmbUnit.SelectedIndex, isGroup, chShowZero.Checked, patner_code, sqlcode, s_Product)
+                If dtb Is Nothing Then
+                    Return
+                ElseIf dtb.Rows.Count = 0 Then
+                    ShowMsgMultiLang("Không có thông tin !", 327)
+                    Return
+                End If
 
                 ' The instock report uses only the end date, as a stock position on that day, and
                 ' ignores dtFrom.
@@ -357,6 +363,10 @@ Partial Public Class frmReportOfStore
                 Dim PayMentTerm As String = ""
                 If Not cmbPaymentImport.Value Is Nothing Then PayMentTerm = CStr(cmbPaymentImport.Value)
                 Dim dtb As DataSet = cls.rptTotalImportOther(m_CPUID, cmbStore.Value, s_Group, dtFrom.Value, dtTo.Value, cmbUnit.SelectedIndex, PayMentTerm, sqlcode, s_Product)
+                If dtb.Tables(0).Rows.Count = 0 Then
+                    ShowMsgMultiLang("Không có thông tin !", 327)
+                    Return
+                End If
                 Title = "Tổng hợp hàng nhập khác kho hàng : " & cmbStore.Text
                 Dim frm As New frmDataView(dtb.Tables(0), "TotalImportOther", Title)
                 frm.UltraLabel1.Text &= " : " & lstFunc.Text
