@@ -267,9 +267,9 @@ Partial Public Class frmReportOfTotal
                     End If
 
                     If isView Then
-                        ' The grid layout key follows CboTypeReport: 0 gives the detail key, any
-                        ' other index gives the total key.
-                        Dim frm As New frmDataView(dtExcel, IIf(Me.CboTypeReport.SelectedIndex = 0, "DetailIncomeOutcome", "rptTotalIncomeOutcome"), sFunctionName)
+                        ' The grid layout key follows CboTypeReport: 1 gives the total key, any
+                        ' other index gives the detail key.
+                        Dim frm As New frmDataView(dtExcel, IIf(Me.CboTypeReport.SelectedIndex = 1, "rptTotalIncomeOutcome", "DetailIncomeOutcome"), sFunctionName)
                         With frm.UltraLabel1 : .Text &= " : " & lstFunc.Text : End With
                         frm.Show()
                     Else : rpt = clsRpt.InitReport(Application.StartupPath & PathPrintFile, True)
