@@ -66,7 +66,7 @@ Partial Public Class frmSMS
         ' The history range starts as the last 24 hours.
         dtFrom.Value = Now.AddDays(-1)
         dtTo.Value = Now
-        tbsend = b.getListSMSSend(ChAll.Checked, dtTo.Value, dtTo.Value)
+        tbsend = b.getListSMSSend(ChAll.Checked, dtFrom.Value, dtTo.Value)
         GridSendSMS.DataSource = tbsend
         GridFormSMS.DataSource = b.getListFormSMS
         AddHandler GridFormSMS.KeyDown, AddressOf GridKeyDown2
@@ -101,7 +101,7 @@ Partial Public Class frmSMS
         cboGroupObj.ValueMember = "s_ID"
         cboGroupObj.DataSource = Tbl
         If cboGroupObj.DataSource IsNot Nothing AndAlso cboGroupObj.Items.Count > 1 Then
-            cboGroupObj.SelectedItem = 1
+            cboGroupObj.SelectedIndex = 1
         End If
     End Sub
     ''' <summary>
