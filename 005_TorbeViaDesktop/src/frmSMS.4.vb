@@ -64,7 +64,7 @@ Partial Public Class frmSMS
     Private Sub bntCheckAccount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bntCheckAccount.Click
         If txtUID.Text.Trim = "" Then
             ShowMsgMultiLang("Nhập mã tài khoản !", 156)
-            txtSMSName.Focus()
+            txtUID.Focus()
             Exit Sub
         End If
         Try
@@ -346,11 +346,14 @@ Partial Public Class frmSMS
                 mCfSMS.PIN = txtPIN.Text
                 mCfSMS.UID = txtUID.Text
                 mCfSMS.SMSName = txtSMSName.Text
-                If cboType.SelectedIndex = 0 Then
-                    mCfSMS.TypeCode = 1
-                Else
-                    mCfSMS.TypeCode = 94
-                End If
+                Select Case cboType.SelectedIndex
+                    Case 0
+                        mCfSMS.TypeCode = 1
+                    Case 1
+                        mCfSMS.TypeCode = 94
+                    Case Else
+                        mCfSMS.TypeCode = 2784
+                End Select
                 If b.UpdateConfig(mCfSMS) Then
                     InitWebService()
                 Else
