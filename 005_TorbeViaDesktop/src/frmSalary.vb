@@ -22,7 +22,10 @@ Public Class frmSalary
 
     Private Sub frmSalary_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Runs every time the form gains focus, including when a report viewer or dialog is
-        ' closed, so salaries are recalculated for the selected month each time.
+        ' closed, so salaries are recalculated for the selected month each time unless the grid
+        ' holds unsaved edits.
+        Dim dtCur As DataTable = Grid.DataSource
+        If Not dtCur Is Nothing AndAlso (Not dtCur.GetChanges() Is Nothing OrElse (Not Grid.ActiveRow Is Nothing AndAlso Grid.ActiveRow.DataChanged)) Then Return
         If cls.UPDATESALARY(dtMonth.Value) Then
             LoadInfo()
         End If
@@ -51,7 +54,9 @@ Public Class frmSalary
                     ShowMsgMultiLang("Không thực hiện tính lương được !", 340)
                 End If
             End If
-            If e.KeyCode = Keys.Delete And tbmanager.Tools("btnDel").SharedProps.Enabled Then
+            ' The Delete key starts deletion only when no grid cell is active and the employee
+            ' combo does not have focus, so Delete pressed while editing does not remove the sheet.
+            If e.KeyCode = Keys.Delete And tbmanager.Tools("btnDel").SharedProps.Enabled AndAlso Grid.ActiveCell Is Nothing AndAlso Not cmbEmp.ContainsFocus Then
                 Del()
             End If
 
@@ -125,6 +130,7 @@ Public Class frmSalary
     Private Sub LoadInfo()
 
         Grid.DataSource = cls.getInfoSalary(dtMonth.Value)
+        FilterEmp()
     End Sub
     Private Sub FilterEmp()
         Dim dt As DataTable = Grid.DataSource
@@ -186,10 +192,6 @@ Public Class frmSalary
         End If
     End Sub
     Private Sub Del()
-        Dim oCell As UltraGridCell = Grid.ActiveCell
-        ' Deletion proceeds only when no grid cell is active, so the Delete key pressed while
-        ' working in a cell does not remove the sheet.
-        If Not oCell Is Nothing Then Return
         Dim dt As DataTable = Grid.DataSource
         If dt Is Nothing Then Exit Sub
         If dt.Rows.Count = 0 Then Exit Sub
@@ -232,9 +234,9 @@ Public Class frmSalary
         If sPath.Length = 0 Then Return
 
         Dim d As Date
-        Dim rpt = New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument
 
-        Dim rpt2 = New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim rpt2 As CrystalDecisions.CrystalReports.Engine.ReportDocument
         Dim strEmp As String = ""
         Dim dt As DataTable
         If cmbEmp.Value <> "" Then
@@ -260,14 +262,29 @@ Public Class frmSalary
             Dim f As New FrmReport
             f.rpt.ReportSource = rpt
             f.WindowState = FormWindowState.Normal
+            AddHandler f.FormClosed, AddressOf ReportViewer_FormClosed
             f.Show()
+        Else
+            rpt.Close()
+            rpt.Dispose()
         End If
         If ShowMsgMultiLangYesNoCancel("Bạn muốn in bảng lương theo doanh số ?", 188) = Windows.Forms.DialogResult.Yes Then
             Dim f As New FrmReport
             f.rpt.ReportSource = rpt2
             f.WindowState = FormWindowState.Normal
+            AddHandler f.FormClosed, AddressOf ReportViewer_FormClosed
             f.Show()
+        Else
+            rpt2.Close()
+            rpt2.Dispose()
         End If
+    End Sub
+
+    Private Sub ReportViewer_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+        Dim doc As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(DirectCast(sender, FrmReport).rpt.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        If doc Is Nothing Then Return
+        doc.Close()
+        doc.Dispose()
     End Sub
 
 #End Region

@@ -909,6 +909,13 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Sub Refresh(action As RefreshRow)
             Refresh()
         End Sub
+        ' True while the row holds an edit not yet committed to its data source.
+        Public ReadOnly Property DataChanged As Boolean
+            Get
+                Dim drv = TryCast(ListObject, DataRowView)
+                Return (drv IsNot Nothing AndAlso (drv.IsEdit OrElse drv.IsNew)) OrElse (VRow IsNot Nothing AndAlso VRow Is Grid.View.CurrentRow AndAlso Grid.View.IsCurrentCellDirty)
+            End Get
+        End Property
         ' Commits the row's pending edit to the data source.
         Public Function Update() As Boolean
             If VRow IsNot Nothing AndAlso VRow Is Grid.View.CurrentRow Then Grid.UpdateData() : Return True
