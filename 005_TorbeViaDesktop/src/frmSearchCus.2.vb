@@ -126,7 +126,11 @@ Partial Public Class frmSearchCus
         '! Check String
         If cboCol.SelectedRow.Cells("s_Type").Value.ToString.ToLower = "s".ToLower Then
             If cboOperator.SelectedItem.Tag.ToString.ToLower = "Like".ToLower Then
-                strValue = "'%" & cboVar2.Value.ToString.Replace("'", "''") & "%'"
+                If Not (cboVar2.Value Is Nothing) AndAlso (cboVar2.Visible) Then
+                    strValue = "N'%" & cboVar2.Value.ToString.Replace("'", "''") & "%'"
+                Else
+                    strValue = "N'%" & cboVar2_Normal.Text.ToString.Replace("'", "''") & "%'"
+                End If
             Else
 
                 If Not (cboVar2.Value Is Nothing) AndAlso (cboVar2.Visible) Then
@@ -142,7 +146,7 @@ Partial Public Class frmSearchCus
         Else
             '! Check Date
             If cboCol.SelectedRow.Cells("s_Type").Value.ToString.ToLower = "t".ToLower Then
-                Dim s() As String = New String() {"Datediff(day,dt_CreateDate,'", Format(dtFrom.Value, "yyyy-MM-dd"), "')<=0 and Datediff(day,dt_CreateDate,'", Format(dtTo.Value, "yyyy-MM-dd"), "')>=0"}
+                Dim s() As String = New String() {"Datediff(day," & cboCol.Value & ",'", Format(dtFrom.Value, "yyyy-MM-dd"), "')<=0 and Datediff(day," & cboCol.Value & ",'", Format(dtTo.Value, "yyyy-MM-dd"), "')>=0"}
 
                 strValue = String.Concat(s)
                 strSQL = strSQL & sh & strAndOr & strValue
@@ -152,10 +156,14 @@ Partial Public Class frmSearchCus
             Else
                 '! Check Number
                 If cboCol.SelectedRow.Cells("s_Type").Value.ToString.ToLower = "m".ToLower OrElse cboCol.SelectedRow.Cells("s_Type").Value.ToString.ToLower = "f".ToLower Then
-                    strValue = cboCol.Value & cboOperator.SelectedItem.Tag.ToString & CDbl(txtMoney.Text)
+                    Dim dMoney As Double
+                    If Not Double.TryParse(txtMoney.Text, dMoney) Then
+                        Exit Sub
+                    End If
+                    strValue = cboCol.Value & cboOperator.SelectedItem.Tag.ToString & dMoney.ToString(System.Globalization.CultureInfo.InvariantCulture)
                     strSQL = strSQL & sh & strAndOr & strValue
 
-                    strValueu = strChk & " Khách hàng là '" & cboCus.Text & "'" & strChk & cboCol.SelectedRow.Cells("ColName").Value & cboOperator.SelectedItem.Tag.ToString & CDbl(txtMoney.Text)
+                    strValueu = strChk & " Khách hàng là '" & cboCus.Text & "'" & strChk & cboCol.SelectedRow.Cells("ColName").Value & cboOperator.SelectedItem.Tag.ToString & dMoney
                 End If
             End If
         End If
@@ -259,7 +267,7 @@ Partial Public Class frmSearchCus
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
