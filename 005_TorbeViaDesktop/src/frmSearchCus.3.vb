@@ -33,7 +33,7 @@ Partial Public Class frmSearchCus
             Return False
         End If
 
-        If cboVar2.SelectedRow Is Nothing AndAlso cboOperator.SelectedItem.Tag.ToString() = "Is Null" Then
+        If cboVar2.Visible AndAlso cboVar2.SelectedRow Is Nothing AndAlso cboOperator.SelectedItem.Tag.ToString() <> "Is Null" Then
             ShowMsgMultiLang("Chưa chọn dữ liệu so sánh!", 945)
             cboVar2.Focus()
             Return False
@@ -48,7 +48,7 @@ Partial Public Class frmSearchCus
                     Return False
                 End If
             ElseIf cboCol.SelectedRow.Cells("s_Type").Value.ToString.ToLower = "t".ToLower Then
-                If cboOperator.SelectedItem.Tag.ToString <> "Like" Or cboOperator.SelectedItem.Tag.ToString <> "Is Null" Then
+                If cboOperator.SelectedItem.Tag.ToString <> "Like" And cboOperator.SelectedItem.Tag.ToString <> "Is Null" Then
                 Else
                     ShowMsgMultiLang("Toán tử không phù hợp!", 946)
                     cboOperator.Focus()
@@ -313,8 +313,8 @@ Partial Public Class frmSearchCus
         If cboTable.Value.ToString().ToLower() = "TH".ToLower Then Filter = " isNhapTraHang=1"
         If cboTable.Value.ToString().ToLower() = "TT".ToLower Then Filter = " isThuTien=1"
         If cboTable.Value.ToString().ToLower() = "-1".ToLower Then Filter = Nothing
-        tb.DefaultView.RowFilter = Filter
         If Not tb Is Nothing Then
+            tb.DefaultView.RowFilter = Filter
             cboCol.DisplayMember = "ColName"
             cboCol.ValueMember = "ColID"
             cboCol.DataSource = tb
