@@ -112,8 +112,9 @@ Partial Public Class frmSearchCus
 
     Private Sub T_Layout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Layout.Click
 
-        Dim Frm As New Ulti.FrmFormatUltraGrid(Me.Name, Grid, m_Lang)
-        Frm.ShowDialog()
+        Using Frm As New Ulti.FrmFormatUltraGrid(Me.Name, Grid, m_Lang)
+            Frm.ShowDialog()
+        End Using
 
     End Sub
 
