@@ -32,7 +32,7 @@ Public Class frmSearchOption
         If e.KeyCode = Keys.Delete Then btnDel.PerformClick()
         If e.KeyCode = Keys.F5 Then btnRefresh.PerformClick()
         If e.KeyCode = Keys.F7 Then btnOldResult.PerformClick()
-        If e.KeyCode = Keys.Alt Then
+        If e.Alt = True Then
             If e.KeyCode = Keys.E Then btnExcel.PerformClick()
         End If
         If e.Control = True Then
@@ -132,10 +132,10 @@ Public Class frmSearchOption
         strName = InputBox(TextMultiLang(m_Lang, "Nhập vào ô này tên điều kiện:", 1155), Formtitle)
 
         'Neu ton tai thi nhap lai
-        If b.IsExistCondition(strName) = True Then
+        Do While b.IsExistCondition(strName) = True
             Call ShowMsgMultiLang("Tên này đã tồn tại.Vui lòng nhập tên khác.", 1157)
             strName = InputBox(TextMultiLang(m_Lang, "Nhập vào ô này tên điều kiện:", 1155), Formtitle)
-        End If
+        Loop
 
         If strName = "" Then Exit Function
 
