@@ -82,7 +82,13 @@ Partial Public Class frmSearchPro
 
         If cboCol.SelectedRow.Cells("s_Type").Value.ToString.ToLower = "s".ToLower Then ' control text
             If cboOperator.SelectedItem.Tag.ToString.ToLower = "Like".ToLower Then
-                sVar2 = "'%" + cboVar2.Value.ToString().Replace("'", "''") + "%'"
+                If cboVar2.Value Is Nothing = False AndAlso cboVar2.Visible = True Then
+                    sVar2 = "N'%" + cboVar2.Value.ToString().Replace("'", "''") + "%'"
+                ElseIf txtMoney.Visible = True Then
+                    sVar2 = "N'%" + txtMoney.Text.Replace("'", "''") + "%'"
+                Else
+                    sVar2 = "N'%" + cboVar2_Normal.Text.ToString().Replace("'", "''") + "%'"
+                End If
             Else
                 If cboVar2.Value Is Nothing = False AndAlso cboVar2.Visible = True Then
                     sVar2 = "N'" + cboVar2.Value.ToString().Replace("'", "''") + "'"
@@ -211,7 +217,7 @@ Partial Public Class frmSearchPro
                 clsuf.FormatGridFromDB(Me.Name, Grid, m_Lang)
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -274,7 +280,7 @@ Partial Public Class frmSearchPro
             btnOldResult.PerformClick()
         End If
 
-        If e.KeyCode = Keys.Alt Then
+        If e.Alt Then
             If e.KeyCode = Keys.E Then
                 btnExcel.PerformClick()
             End If
