@@ -161,7 +161,7 @@ Partial Public Class frmSearchPro
             Return False
         End If
         'Check Var2
-        If cboVar2.SelectedRow Is Nothing AndAlso cboOperator.SelectedItem.Tag.ToString = "Is Null" Then
+        If cboVar2.Visible AndAlso cboVar2.SelectedRow Is Nothing AndAlso cboOperator.SelectedItem.Tag.ToString <> "Is Null" Then
             ShowMsgMultiLang("Chưa chọn dữ liệu so sánh!", 945) 'Chua chon du lieu so sanh
             cboVar2.Focus()
             Return False
@@ -248,10 +248,10 @@ Partial Public Class frmSearchPro
 
         Dim slast As String = ""
         slast = InputBox(TextMultiLang(m_Lang, "Nhập vào ô này tên điều kiện:", 1155), "TorbeVia.trade")
-        If b.IsExistCondition(slast) Then
+        While b.IsExistCondition(slast)
             ShowMsgMultiLang("Tên này đã tồn tại.Vui lòng nhập tên khác.", 1157)
             slast = InputBox(TextMultiLang(m_Lang, "Nhập vào ô này tên điều kiện:", 1155), "TorbeVia.trade")
-        End If
+        End While
         ' An empty name stops the save silently. InputBox also returns "" when cancelled.
         If slast = "" Then Exit Function
 
