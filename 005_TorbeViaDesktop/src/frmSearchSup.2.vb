@@ -103,7 +103,11 @@ Partial Public Class frmSearchSup
         End If
         If cboCol.SelectedRow.Cells("s_Type").Value.ToString.ToLower = "s".ToLower Then
             If cboOperator.SelectedItem.Tag.ToString.ToLower = "Like".ToLower Then
-                var2 = "'%" & cboVar2.Value.ToString.Replace("'", "''") & "%'"
+                If Not cboVar2.Value Is Nothing AndAlso cboVar2.Visible Then
+                    var2 = "N'%" & cboVar2.Value.ToString.Replace("'", "''") & "%'"
+                Else
+                    var2 = "N'%" & cboVar2_Normal.Text.ToString.Replace("'", "''") & "%'"
+                End If
             Else
                 If Not cboVar2.Value Is Nothing AndAlso cboVar2.Visible Then
                     var2 = "N'" & cboVar2.Value.ToString.Replace("'", "''") & "'"
@@ -118,7 +122,12 @@ Partial Public Class frmSearchSup
             strSQL += strCus & and_or & var2
             strquery = and_or2 & " Nhà cung cấp là '" & cboCus.Text & "'" & and_or2 & cboCol.SelectedRow.Cells("ColName").Value & " từ " & Format(dtFrom.Value, "dd-MM-yyyy") & " đến " & Format(dtTo.Value, "dd-MM-yyyy")
         ElseIf cboCol.SelectedRow.Cells("s_Type").Value.ToString.ToLower = "m".ToLower OrElse cboCol.SelectedRow.Cells("s_Type").Value.ToString.ToLower = "f".ToLower Then
-            var2 = cboCol.Value & cboOperator.SelectedItem.Tag.ToString & CDbl(txtMoney.Text)
+            Dim dMoney As Double
+            If Not Double.TryParse(txtMoney.Text, dMoney) Then
+                txtMoney.Focus()
+                Exit Sub
+            End If
+            var2 = cboCol.Value & cboOperator.SelectedItem.Tag.ToString & dMoney.ToString(System.Globalization.CultureInfo.InvariantCulture)
             strSQL += strCus & and_or & var2
             strquery = and_or2 & " Nhà cung cấp là '" & cboCus.Text & "'" & and_or2 & cboCol.SelectedRow.Cells("ColName").Value & cboOperator.SelectedItem.Tag.ToString & CDbl(txtMoney.Text)
         End If
@@ -208,6 +217,7 @@ Partial Public Class frmSearchSup
         lstQuery.Items.Clear()
         lstQuery2.Items.Clear()
         lstTable.Items.Clear()
+        iTag = -1
         Me.sID = CStr(cboCondition.Value)
         sCode = CStr(IsNull(cboCondition.SelectedRow.Cells("sCode").Value, ""))
         sDisplay = CStr(IsNull(cboCondition.SelectedRow.Cells("sDisplay").Value, ""))
