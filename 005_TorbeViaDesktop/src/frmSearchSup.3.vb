@@ -41,7 +41,7 @@ Partial Public Class frmSearchSup
                 Return False
             End If
         ElseIf cboCol.SelectedRow.Cells("s_Type").Value.ToString.ToLower = "t".ToLower Then
-            If cboOperator.SelectedItem.Tag.ToString = "Like" AndAlso cboOperator.SelectedItem.Tag.ToString = "Is Null" Then
+            If cboOperator.SelectedItem.Tag.ToString = "Like" OrElse cboOperator.SelectedItem.Tag.ToString = "Is Null" Then
                 ShowMsgMultiLang("Toán tử không phù hợp!", 946)
                 cboOperator.Focus()
                 Return False
@@ -269,9 +269,8 @@ Partial Public Class frmSearchSup
             strRowFilter = Nothing
         End If
 
-        tb.DefaultView.RowFilter = strRowFilter
-
         If Not tb Is Nothing Then
+            tb.DefaultView.RowFilter = strRowFilter
             cboCol.DisplayMember = "ColName"
             cboCol.ValueMember = "ColID"
             cboCol.DataSource = tb
