@@ -69,8 +69,9 @@ Public Class frmSelectAddress
 
     Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown
         If e.Control AndAlso e.KeyCode = Keys.Z Then
-            Dim frm As New FrmFormatUltraGrid(Me.Name, sender, 1)
-            frm.ShowDialog()
+            Using frm As New FrmFormatUltraGrid(Me.Name, sender, 1)
+                frm.ShowDialog()
+            End Using
         End If
     End Sub
 
