@@ -21,7 +21,11 @@ Public Class frmSelectMoney
 
     Private Sub frmSelectMoney_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
-            val = txtCash.Text
+            ' Empty text counts as zero.
+            val = 0
+            If txtCash.Text <> "" Then
+                val = txtCash.Text
+            End If
             Me.Close()
         ElseIf e.KeyCode = Keys.Escape Then
             Me.Close()
