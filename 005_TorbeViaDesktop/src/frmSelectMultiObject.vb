@@ -21,6 +21,7 @@ Public Class frmSelectMultiObject
     ''' </summary>
     Public Function ShowForm(FuncID As ObjType, ByRef name As String) As String
         skq = ""
+        sName = ""
         Fun = FuncID
         Select Case FuncID
             Case ObjType.NV
