@@ -48,6 +48,7 @@ Public Class frmSelectObject
             ' Uses the same Me.Name key that FormatGridFromDB reads, so edited layouts apply here.
             Dim frm As New FrmFormatUltraGrid(Me.Name, sender, 1)
             frm.ShowDialog()
+            frm.Dispose()
         End If
     End Sub
 End Class
