@@ -56,7 +56,7 @@ Public Class frmSelectObjectSendEmail
         ' Index -1 and non-data rows have no stored contact to save.
         If e.Cell.Row Is Nothing OrElse e.Cell.Row.Index = -1 OrElse Not e.Cell.Row.IsDataRow Then Exit Sub
         Dim sID As String = CStr(e.Cell.Row.Cells("s_ID").Value)
-        Dim Email As String = CStr(e.Cell.Row.Cells("Email").Value)
+        Dim Email As String = Convert.ToString(e.Cell.Row.Cells("Email").Value)
         Dim nType As Integer = CInt(e.Cell.Row.Cells("nType").Value)
         b.UpdateEmail(sID, Email, nType)
     End Sub
