@@ -162,6 +162,8 @@ Public Class frmSelectProMetarial
         ' showForm returns.
         If Not cboGroup.Value Is Nothing AndAlso Not cboGroup.Value = "-1" AndAlso Not cboGroup.Value = "0" AndAlso Not cboGroup.Value = "" Then
             dt.DefaultView.RowFilter = (("s_ProductGroupID='" & cboGroup.Value) & "'")
+        Else
+            dt.DefaultView.RowFilter = ""
         End If
 
     End Sub
