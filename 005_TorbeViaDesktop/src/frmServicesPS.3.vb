@@ -356,13 +356,13 @@ Partial Public Class frmServicesPS
 
 
         If iLock = 1 Then
-            ' With iLock = 1 the percent drives the amount, divided by 10000. For example, Total
-            ' 1,000,000 with Percent 5 gives 500. Otherwise the typed amount drives the percent,
+            ' With iLock = 1 the percent drives the amount, divided by 100. For example, Total
+            ' 1,000,000 with Percent 5 gives 50,000. Otherwise the typed amount drives the percent,
             ' and a zero Total blanks the percent.
-            txtMPercent.Text = Format(Total * Percent / 10000, FormatTotal)
+            txtMPercent.Text = Format(Total * Percent / 100, FormatTotal)
             m_Percent = CDbl(txtMPercent.Text)
         Else
-            If Total <> 0 Then txtPercent.Text = Format(m_Percent * 10000 / Total, "#,##0.##") Else txtPercent.Text = ""
+            If Total <> 0 Then txtPercent.Text = Format(m_Percent * 100 / Total, "#,##0.##") Else txtPercent.Text = ""
         End If
 
         Total = Total - m_Percent
