@@ -40,9 +40,9 @@ Partial Public Class frmServicesPS
             If Not mbc.IsPriceVAT Then
                 ' Single quotes are doubled because the values sit inside quoted literals of a
                 ' DataTable filter expression.
-                rowS = dt.Select("Product_ID='" & Product_ID.Replace("'", "''") & "' AND Unit='" & Unit.Replace("'", "''") & "' AND Price=" & Price.ToString)
+                rowS = dt.Select("Product_ID='" & Product_ID.Replace("'", "''") & "' AND Unit='" & Unit.Replace("'", "''") & "' AND Price=" & Price.ToString(System.Globalization.CultureInfo.InvariantCulture))
             Else
-                rowS = dt.Select("Product_ID='" & Product_ID.Replace("'", "''") & "' AND Unit='" & Unit.Replace("'", "''") & "' AND PriceTax=" & Price.ToString)
+                rowS = dt.Select("Product_ID='" & Product_ID.Replace("'", "''") & "' AND Unit='" & Unit.Replace("'", "''") & "' AND PriceTax=" & Price.ToString(System.Globalization.CultureInfo.InvariantCulture))
             End If
             If rowS.Length > 0 Then
                 ' A null quantity counts as 0, and the merged total is recomputed from Price, not
@@ -204,7 +204,7 @@ Partial Public Class frmServicesPS
                     product_id = row("s_Name").ToString
                 End If
 
-                AddRow(product_id, row("s_Name").ToString, row("s_Unit").ToString, CDbl(row("Qty")), dongia, "", row("GroupName").ToString)
+                AddRow(product_id, row("s_Name").ToString, row("s_Unit").ToString, soluong, dongia, "", row("GroupName").ToString)
             Next
         End If
         SubTotal()
