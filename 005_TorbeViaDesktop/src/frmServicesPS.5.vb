@@ -66,8 +66,8 @@ Partial Public Class frmServicesPS
             _val1 = 0#
             If c1 <> -1 Then
                 If IsDBNull(row(c1)) Then
-                    ' A null in any mapped column skips the whole row and records its number as
-                    ' "n-".
+                    ' A null in any required mapped column skips the whole row and records its
+                    ' number as "n-".
                     _str += _rInk.ToString + "-" : _rInk += 1
                     Continue For
                 Else
@@ -95,7 +95,8 @@ Partial Public Class frmServicesPS
                     _str += _rInk.ToString + "-" : _rInk += 1
                     Continue For
                 ElseIf Not IsNumeric(row(c4)) Then
-                    _str += _rInk.ToString + "-"
+                    _str += _rInk.ToString + "-" : _rInk += 1
+                    Continue For
                 Else
                     SL = ModMain.IsNull(row(c4), 1)
                 End If
@@ -105,15 +106,15 @@ Partial Public Class frmServicesPS
                     _str += _rInk.ToString + "-" : _rInk += 1
                     Continue For
                 ElseIf Not IsNumeric(row(c5)) Then
-                    _str += _rInk.ToString + "-"
+                    _str += _rInk.ToString + "-" : _rInk += 1
+                    Continue For
                 Else
                     _val1 = ModMain.IsNull(row(c5), 0)
                 End If
             End If
             If c7 <> -1 Then
                 If IsDBNull(row(c7)) Then
-                    _str += _rInk.ToString + "-" : _rInk += 1
-                    Continue For
+                    _prdx = ""
                 Else
                     _prdx = ModMain.IsNull(row(c7), "")
                 End If
