@@ -134,7 +134,7 @@ Partial Public Class frmServicesPS
     Private Sub grid_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grid.KeyDown
 
         If e.Control AndAlso e.KeyCode = Keys.Z Then
-            Dim fFormat As New TorbeVia.Ulti.FrmFormatUltraGrid(Me.Name, sender, 1)
+            Dim fFormat As New TorbeVia.Ulti.FrmFormatUltraGrid(Me.Name, sender, m_Lang)
             fFormat.ShowDialog()
         Else
             If e.KeyCode = Keys.Left Then Me.grid.PerformAction(UltraGridAction.PrevCell)
