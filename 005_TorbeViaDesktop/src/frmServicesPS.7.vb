@@ -53,8 +53,8 @@ Partial Public Class frmServicesPS
     End Sub
 
     Private Sub txtMPercent_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMPercent.ValueChanged
-        clsu.UltraTextBox_Change(m_strFormatCur, txtPercent)
-        If iLock = 1 Then SubTotal_Dis()
+        clsu.UltraTextBox_Change(m_strFormatCur, txtMPercent)
+        If iLock = 2 Then SubTotal_Dis()
     End Sub
 
 End Class
