@@ -47,6 +47,7 @@ Public Class frmSet_Object_Employee_Router
                 ' Ctrl+Z opens the layout editor for this grid.
                 Dim frm As New FrmFormatUltraGrid(Me.Name, gridObject, m_Lang)
                 frm.ShowDialog()
+                frm.Dispose()
             End If
         End If
     End Sub
@@ -56,6 +57,7 @@ Public Class frmSet_Object_Employee_Router
             If e.KeyCode = Keys.Z Then
                 Dim frm As New FrmFormatUltraGrid(Me.Name, GridSelect, m_Lang)
                 frm.ShowDialog()
+                frm.Dispose()
             End If
         End If
     End Sub
