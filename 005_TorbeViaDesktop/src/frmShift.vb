@@ -151,9 +151,8 @@ Public Class frmShift
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        ' Saving needs the add right. A user with only the update right still sees Save enabled
-        ' but is stopped here.
-        If Not f_SecA Then
+        ' Saving needs the add or the update right, matching the state of the Save button.
+        If Not f_SecA AndAlso Not f_SecE Then
             ShowMsgMultiLang("Bạn không được cấp quyền chạy chức năng này !", 43)
             Exit Sub
         End If
