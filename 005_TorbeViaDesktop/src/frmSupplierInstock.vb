@@ -46,7 +46,7 @@ Public Class frmSupplierInstock
         newrow.Item("b_Supplier") = True
         tblObjAcc.Rows.InsertAt(newrow, 0)
         CmbObject.DataSource = tblObjAcc
-        CmbObject.Rows(0).Selected = True
+        CmbObject.Rows(0).Activated = True
 
         'load hàng hóa
         cmbProduct.ValueMember = "s_ID"
@@ -120,7 +120,7 @@ Public Class frmSupplierInstock
         End If
 
         ' If the group filter leaves no products, Value becomes "" rather than Nothing. The view
-        ' check below then lets it through and an empty product ID is sent.
+        ' check below rejects it as well.
         If cmbProduct.Rows.Count > 0 Then cmbProduct.Rows(0).Activated = True Else cmbProduct.Value = ""
     End Sub
     Private Sub chAll_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chAll.CheckedChanged
@@ -129,8 +129,8 @@ Public Class frmSupplierInstock
 
 
     Private Sub Grid_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles Grid.InitializeLayout
-        ' Layout formatting runs only on the first InitializeLayout. Later data sources, including
-        ' a switch to the other grouping, keep the layout applied then.
+        ' Layout formatting runs only on the first InitializeLayout of each grouping. Later data
+        ' sources of the same grouping keep the layout applied then.
         If fGrid Then Exit Sub
         fGrid = True
         clsuf.FormatGridFromDB(Me.Name, Grid, m_Lang)
@@ -173,8 +173,8 @@ Public Class frmSupplierInstock
     Private Sub btnview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnview.Click
         Dim sProduct_ID As String = ""
         If Not chAll.Checked Then
-            ' Only Nothing is rejected here; an empty product value passes.
-            If cmbProduct.Value Is Nothing Then
+            ' Nothing and an empty product value are both rejected here.
+            If cmbProduct.Value Is Nothing OrElse cmbProduct.Value.ToString = "" Then
                 ShowMsgMultiLang("Không có thông tin hàng hóa !", 1038)
                 Exit Sub
             End If
@@ -196,6 +196,7 @@ Public Class frmSupplierInstock
         If tblObj Is Nothing Then Exit Sub 'du lieu rong
         ' The grid is renamed per grouping so each of the two result layouts is known by its own
         ' name, "Grid_1" or "Grid_2".
+        If Grid.Name <> "Grid_" & nCase Then fGrid = False
         Grid.Name = "Grid_" & nCase
         ' Only the first table of the returned set is shown.
         Grid.DataSource = tblObj.Tables(0)
