@@ -56,6 +56,10 @@ Public Class frmThe
         If e.Cell.Column.Key.ToLower() = "ischange" Then Exit Sub
         Dim objectid As String = e.Cell.Row.Cells("Object_ID").Value.ToString()
         Dim oldid As String = e.Cell.Row.Cells("OLDID").Value.ToString()
+        If f_SecE = False And oldid <> "" Then
+            e.Cell.CancelUpdate()
+            Exit Sub
+        End If
         Select Case ocol
             Case "id"
                 ' The card code cannot be changed once the row has been loaded from the database
@@ -76,6 +80,7 @@ Public Class frmThe
         'dinh nghia row hien hanh
         rowact = Grid.ActiveRow
         If rowact Is Nothing OrElse rowact.Index = -1 Then Exit Sub
+        If f_SecE = False AndAlso rowact.Cells("OLDID").Value.ToString() <> "" Then Exit Sub
 
         Dim ocolname As String = e.Cell.Column.Key.ToLower()
         Dim oselected As DataRow
@@ -227,7 +232,11 @@ Public Class frmThe
         Dim objectRow As UltraGridRow
         ' With more than one row selected, the selection is used; otherwise only the active row.
         If Grid.Selected.Rows.Count > 1 Then
+            Dim selRows As New System.Collections.Generic.List(Of UltraGridRow)
             For Each objectRow In Grid.Selected.Rows
+                selRows.Add(objectRow)
+            Next
+            For Each objectRow In selRows
                 mid = objectRow.Cells("ID").Value.ToString()
                 oldid = objectRow.Cells("OLDID").Value.ToString() 'ID cu
 
@@ -242,6 +251,7 @@ Public Class frmThe
                     kq = cls.CheckDeleteThe(oldid)
                     If kq = False Then
                         ShowMsg(m_DataRelation & "(" & oldid & ")", m_MsgCaption)
+                        LoadList()
                         Exit Sub
                     End If
                     'Xoa
