@@ -180,8 +180,8 @@ Public Class frmTotal
     ''' the form opens. Disabling the timer here makes that load happen only once.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        loadList()
         Timer1.Enabled = False
+        loadList()
     End Sub
 
 End Class
