@@ -147,7 +147,7 @@ Public Class frmUpdatePrice
             For Each r As DataRow In tbSelect.Rows
                 Dim strID As String = r("s_ID").ToString
                 Dim strPrefix As String = "f_" + r("s_ID").ToString
-                Dim strCaptionHeader As String = Grid.DisplayLayout.Bands(0).Columns(strID).Header.Caption
+                Dim strCaptionHeader As String = Grid.DisplayLayout.Bands(0).Columns(strID).Header.Caption.Replace(vbNewLine, "_")
                 ' Headers are matched in the form the import returns them: line breaks become "_",
                 ' as T_Export writes them, and "." becomes "#".
                 strCaptionHeader = strCaptionHeader.Replace(".", "#")
@@ -676,6 +676,7 @@ Public Class frmUpdatePrice
                     r.Appearance.ForeColor = Color.Red
                 Else
                     r.Appearance.BackColor = Color.Empty
+                    r.Appearance.ForeColor = Color.Empty
                     r.Appearance.FontData.Bold = DefaultableBoolean.False
                 End If
 
