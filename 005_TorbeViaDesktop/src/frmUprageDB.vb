@@ -59,8 +59,9 @@ Public Class frmUprageDB
             ' Only typed or file scripts ask for the system password. The built-in script skips
             ' this prompt.
             If Not m_LoginSystem Then
-                Dim Frm As New FrmPWDSystem()
-                Frm.ShowDialog()
+                Using Frm As New FrmPWDSystem()
+                    Frm.ShowDialog()
+                End Using
             End If
 
             ' This is checked again because the dialog may close without a successful login.
