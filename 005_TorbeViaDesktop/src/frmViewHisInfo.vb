@@ -235,6 +235,7 @@ Public Class frmViewHisInfo
         If e.Control AndAlso e.KeyCode = Keys.Z Then
             Dim frm As New FrmFormatUltraGrid(Me.Name, sender, 1)
             frm.ShowDialog()
+            frm.Dispose()
         ElseIf e.Control AndAlso e.KeyCode = Keys.E Then
             ExportExcel(sender, "")
         Else
