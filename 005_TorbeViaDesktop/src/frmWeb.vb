@@ -37,7 +37,7 @@ Public Class frmWeb
         ' unreadable file cannot block that first page.
         If sAddress <> "" Then EnterWeb()
         Try
-            ds.ReadXml(Application.StartupPath + "\AddressList.cfg")
+            If File.Exists(Application.StartupPath + "\AddressList.cfg") Then ds.ReadXml(Application.StartupPath + "\AddressList.cfg")
             If ds IsNot Nothing Then
                 cboAddress.DataSource = ds
                 ' Runs only when ReadXml did not throw.
