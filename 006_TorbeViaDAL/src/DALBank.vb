@@ -238,7 +238,7 @@ Public Class DALBank
         Dim Tb As DataTable = getTableSQL(Sql, arrSql)
         If Tb Is Nothing Then Return False
         For Each dr As DataRow In Tb.Rows
-            If Tb.Rows(0)("c") > 0 Then Return False
+            If dr("c") > 0 Then Return False
         Next
         Return True
     End Function
