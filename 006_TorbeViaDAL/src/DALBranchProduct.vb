@@ -106,14 +106,14 @@ Public Class DALBranchProduct
         Dim arrSql(0) As SqlClient.SqlParameter
         arrSql(0) = New SqlClient.SqlParameter("@CodeID", CodeID)
         Dim Tb As DataTable = getTableSQL(Sql, arrSql)
-        If Tb.Rows.Count > 0 Then
+        If Not Tb Is Nothing AndAlso Tb.Rows.Count > 0 Then
             Return Tb.Rows(0)("s_ID").ToString()
         End If
         Return ""
     End Function
     ''' <summary>
-    ''' Returns an empty MBranchProduct when no row is found. Columns are assigned without null
-    ''' defaults, unlike SetInfo.
+    ''' Returns an empty MBranchProduct when no row is found. A null note or ordinal column leaves
+    ''' the model's default.
     ''' </summary>
     Public Function getInfo(ByVal ID As String) As MBranchProduct
         Dim k As New MBranchProduct
@@ -126,8 +126,8 @@ Public Class DALBranchProduct
                 k.s_ID = Tb.Rows(0)("s_ID")
                 k.s_BranchProduct_ID = Tb.Rows(0)("s_BranchProduct_ID")
                 k.s_Name = Tb.Rows(0)("s_Name")
-                k.s_Note = Tb.Rows(0)("s_Note")
-                k.i_Ordinal = Tb.Rows(0)("i_Ordinal")
+                If Not IsDBNull(Tb.Rows(0)("s_Note")) Then k.s_Note = Tb.Rows(0)("s_Note")
+                If Not IsDBNull(Tb.Rows(0)("i_Ordinal")) Then k.i_Ordinal = Tb.Rows(0)("i_Ordinal")
             End If
         End If
         Return k
