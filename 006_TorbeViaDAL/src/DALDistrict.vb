@@ -233,7 +233,7 @@ Public Class DALDistrict
     ''' province has none or the query fails.
     ''' </summary>
     Function GetID(ByVal s_Province_ID As String) As String
-        Dim sql As String = "Select s_ID from LS_Districts where "
+        Dim sql As String = "Select s_ID from LS_Districts where s_Province_ID=@s_Province_ID and "
         sql += " i_Ordinal=(Select min(i_Ordinal) from LS_Districts where s_Province_ID=@s_Province_ID)"
         Dim param(0) As SqlParameter
         param(0) = New SqlParameter("@s_Province_ID", s_Province_ID)
