@@ -74,6 +74,7 @@ Public Class DALLS_CheckStore
                     ' Old lines are deleted before the reinsert so an edit does not duplicate
                     ' them.
                     If Not Me.DEL_Detail(m.s_ID, cnMF) Then
+                        cnMF.Rollback()
                         Return False
                     End If
                 End If
@@ -89,6 +90,8 @@ Public Class DALLS_CheckStore
                 ' The commit happens only after every line has been inserted.
                 cnMF.Commit()
                 Return True
+            Else
+                cnMF.Rollback()
             End If
         Catch ex As Exception
             If cnMF IsNot Nothing Then
@@ -205,7 +208,7 @@ Public Class DALLS_CheckStore
         ' f_Qty 24 with f_ConvertedQuantity 12 becomes 2.
         Dim dr() As DataRow = tbProduct.Select("u<>'-1'")
         For Each r2 As DataRow In dr
-            strSQL = "s_Product_ID='" & r2("s_ID").ToString.Replace("'", "''") & "' and s_ID='" & r2("s_Unit").ToString.Replace("'", "''") & "'"
+            strSQL = "s_Product_ID='" & r2("s_Product_ID").ToString.Replace("'", "''") & "' and s_ID='" & r2("s_Unit").ToString.Replace("'", "''") & "'"
             Dim dr1() As DataRow = tbNewProduct.Select(strSQL)
             If dr1.Length > 0 Then
                 ' A zero conversion factor leaves the row in base units and avoids division by
@@ -215,7 +218,7 @@ Public Class DALLS_CheckStore
                     r2("s_unit") = dr1(0)("s_Unit")
                     ' The difference is recomputed from the converted quantity so it matches the
                     ' displayed unit.
-                    r2("f_LessThan") = Format(r2("f_QtyRecords") - r2("f_Qty"), m_strFormatNum)
+                    r2("f_LessThan") = Format(r2("f_QtyRecords") / dr1(0)("f_ConvertedQuantity") - r2("f_Qty"), m_strFormatNum)
                 End If
             End If
         Next
