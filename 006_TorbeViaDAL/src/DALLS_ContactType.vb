@@ -12,7 +12,7 @@ Public Class DALLS_ContactType
         If CheckDulicate(m.s_Name, m.i_ID) = True Then Return False
 
         If m.i_ID = 0 Then
-            strsql = "Insert into [LS_ContactType]( [s_Name], [s_Note]) values( @s_Name, @s_Note)"
+            strsql = "Insert into [LS_ContactType]( [s_Name], [s_Note]) values( @s_Name, @s_Note); Select SCOPE_IDENTITY() as i_ID"
         Else
             strsql = "Update [LS_ContactType] set [s_Name]=@s_Name, [s_Note]=@s_Note where [i_ID]=@i_ID"
         End If
@@ -22,18 +22,17 @@ Public Class DALLS_ContactType
         args(1) = New SqlParameter("@s_Name", m.s_Name)
         args(2) = New SqlParameter("@s_Note", m.s_Note)
 
-        If execSQL(strsql, args) Then
-            If m.i_ID = 0 Then
-                ' After an insert, the new ID is read back as the largest i_ID in the table and
-                ' stored in m.i_ID.
-                strsql = "Select MAX(ISNULL(i_ID,0)) as i_ID from LS_ContactType"
-                Dim dt As DataTable = getTableSQL(strsql, New SqlParameter() {})
-                If Not dt Is Nothing Then
-                    If dt.Rows.Count > 0 Then
-                        m.i_ID = IsNull(dt.Rows(0).Item("i_ID"), 0)
-                    End If
-                End If
+        If m.i_ID = 0 Then
+            ' After an insert, the new ID is read back in the same batch and
+            ' stored in m.i_ID.
+            Dim dt As DataTable = getTableSQL(strsql, args)
+            If dt Is Nothing Then Return False
+            If dt.Rows.Count > 0 Then
+                m.i_ID = IsNull(dt.Rows(0).Item("i_ID"), 0)
             End If
+            Return True
+        End If
+        If execSQL(strsql, args) Then
             Return True
         Else
             Return False
