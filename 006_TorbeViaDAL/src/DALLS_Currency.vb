@@ -24,7 +24,7 @@ Public Class DALLS_Currency
             strSQL = "Update [Ls_Currency] set [IDKH_s]=@IDKH_s, [m_Exchange]=@m_Exchange, [OrderNo_i]=@OrderNo_i,[s_Name]=@s_Name,[s_Note]=@s_Note "
 
             If isCheckCode = True Then
-                strSQL &= ",i_ID=@i_ID"
+                If m.i_ID <> "" Then strSQL &= ",i_ID=@i_ID"
                 strSQL &= " where [IDKH_s]=@IDKH_s "
             Else
                 strSQL &= "  where [i_ID]=@i_ID "
