@@ -19,15 +19,17 @@ Public Class DALLS_Department
         p(0) = New SqlParameter("@i_ID", (m.i_ID))
         p(1) = New SqlParameter("@s_Name", (m.s_Name))
         p(2) = New SqlParameter("@s_Note", (m.s_Note))
-        If execSQL(strSQL, p) = True Then
+        If m.i_ID = 0 OrElse execSQL(strSQL, p) = True Then
             If m.i_ID = 0 Then
-                strSQL = "Select MAX(ISNULL(i_ID,0)) as i_ID from LS_Department"
-                Dim p1(-1) As SqlParameter
+                strSQL &= "; Select SCOPE_IDENTITY() as i_ID"
+                Dim p1() As SqlParameter = p
                 Dim dtb As DataTable = getTableSQL(strSQL, p1)
                 If dtb Is Nothing = False Then
                     If dtb.Rows.Count > 0 Then
                         m.i_ID = IsNull(dtb.Rows(0)("i_ID"), 0)
                     End If
+                Else
+                    Return False
                 End If
 
             End If
