@@ -14,6 +14,7 @@ Public Class DALLS_Discount
         Dim Result As Boolean = True
         Dim dalDetail As DALPR_DiscountDetail
         Dim mDetail As MPR_DiscountDetail
+        Dim isNew As Boolean = (m.s_ID = "")
 
         ' The overlap check runs before anything is written, so a rejected scheme leaves the
         ' database untouched. The caller gets the same False as for a database failure.
@@ -44,7 +45,7 @@ Public Class DALLS_Discount
             ' Detail levels are replaced, not merged: all existing levels for this ID are deleted
             ' before the current list is written.
             If dalDetail.DELETEDB(m.s_ID, Result) = False Then
-                DELETEDB(m.s_ID)
+                If isNew Then DELETEDB(m.s_ID)
                 Return False
             End If
             If Not m.arrDiscount Is Nothing Then
@@ -54,15 +55,15 @@ Public Class DALLS_Discount
                     mDetail.s_Discount_ID = m.s_ID
                 Next
                 If dalDetail.UPDATEDB(m.arrDiscount, Result) = False Then
-                    ' On any failure after the header write, the scheme is deleted by ID so no
-                    ' header stays without its detail levels.
-                    DELETEDB(m.s_ID)
+                    ' On any failure after the header write, a new scheme is deleted by ID so no
+                    ' new header stays without its detail levels.
+                    If isNew Then DELETEDB(m.s_ID)
                     Return False
                 End If
             End If
             Return True
         Else
-            DELETEDB(m.s_ID)
+            If isNew Then DELETEDB(m.s_ID)
             Return False
         End If
     End Function
