@@ -19,6 +19,7 @@ Public Class DALLS_DiscountSub
         End If
         ' An empty s_ID means a new program; the generated ID is written back to m so the caller
         ' and the detail rows both see it.
+        Dim isNew As Boolean = (m.s_ID = "")
         If m.s_ID = "" Then
             m.s_ID = getNewID()
             sql = "Insert into [LS_DiscountSub]([s_ID], [s_Name], [s_ObjectID], [d_FromDate], [d_ToDate], [s_Note],[b_Valid]) "
@@ -41,10 +42,10 @@ Public Class DALLS_DiscountSub
         ' and the current list is written.
         If execSQL(sql, p) Then
             Dim daloperator As New DALPR_DiscountDetail
-            ' Any failure in the detail step deletes the header by s_ID, whether it was just
-            ' inserted or already existed.
+            ' Any failure in the detail step deletes the header by s_ID only when it was just
+            ' inserted; an existing header is kept.
             If daloperator.DELETEDB(m.s_ID, isBranch) = False Then
-                DELETEDB(m.s_ID)
+                If isNew Then DELETEDB(m.s_ID)
                 Return False
             End If
             ' When arrDiscount is Nothing the old tiers are still deleted, so the program is left
@@ -56,15 +57,15 @@ Public Class DALLS_DiscountSub
                     oPR.s_Discount_ID = m.s_ID
                 Next
                 If daloperator.UPDATEDB(m.arrDiscount, isBranch) = False Then
-                    DELETEDB(m.s_ID)
+                    If isNew Then DELETEDB(m.s_ID)
                     Return False
                 End If
             End If
             Return True
         Else
-            ' A failed header save also runs the delete by s_ID, which for an update removes the
-            ' existing row.
-            DELETEDB(m.s_ID)
+            ' A failed header save runs the delete by s_ID only for a new program, so an existing
+            ' row is kept.
+            If isNew Then DELETEDB(m.s_ID)
             Return False
         End If
     End Function
