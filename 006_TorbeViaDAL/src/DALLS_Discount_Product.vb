@@ -106,6 +106,8 @@ NEXTROW:
             ' True is returned once the loop ends, even when some details were skipped above.
             Return True
         Catch ex As Exception
+            WriteLog(ex.Message)
+            Return False
         End Try
 
     End Function
@@ -202,11 +204,14 @@ NEXTROW:
             ' True is returned once the loop ends, even when some details were skipped above.
             Return True
         Catch ex As Exception
+            WriteLog(ex.Message)
+            Return False
         End Try
 
     End Function
     Public Function UPDATEDB(ByVal m As MLS_Discount_Product) As Boolean
         Dim sql As String = "", paras() As SqlClient.SqlParameter
+        Dim isNew As Boolean = (m.s_ID = "")
         ' On a clash nothing is written. checkDulicate has already set b_Dul on each clashing
         ' product so the caller can show which ones.
         If checkDulicate(m) Then Return False
@@ -236,9 +241,9 @@ NEXTROW:
             ' isCus is never reassigned in this class, so this call and the ones below and in
             ' setInfo always pass True.
             If Not objDetail.DELETEDB(m.s_ID, isCus) Then
-                ' Any failure after the header write calls DELETEDB for this ID, for new and
-                ' edited campaigns alike.
-                DELETEDB(m.s_ID)
+                ' Any failure after the header write calls DELETEDB for this ID only when the
+                ' campaign is new; an edited campaign keeps its saved data.
+                If isNew Then DELETEDB(m.s_ID)
                 Return False
             End If
             If m.arrProduct IsNot Nothing Then
@@ -248,14 +253,14 @@ NEXTROW:
                     odj.s_Discount_ID = m.s_ID
                 Next
                 If Not objDetail.UPDATEDB(m.arrProduct, isCus) Then
-                    DELETEDB(m.s_ID)
+                    If isNew Then DELETEDB(m.s_ID)
                     Return False
                 End If
             End If
 
             Return True
         Else
-            DELETEDB(m.s_ID)
+            If isNew Then DELETEDB(m.s_ID)
             Return False
         End If
     End Function
@@ -501,7 +506,7 @@ NEXTROW:
             paras(2) = New SqlClient.SqlParameter("@dt_Date", dt_Date)
             paras(3) = New SqlClient.SqlParameter("@IsSale", isSale)
             tb = Me.getTableSQL(sql, paras)
-            If tb.Rows.Count > 0 Then
+            If tb IsNot Nothing AndAlso tb.Rows.Count > 0 Then
                 fExists = True
             End If
         End If
