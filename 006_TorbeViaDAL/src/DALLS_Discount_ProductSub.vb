@@ -15,6 +15,7 @@ Public Class DALLS_Discount_ProductSub
             Return False
         End If
         Dim sql As String
+        Dim isNew As Boolean = (m.s_ID = "")
         ' An empty s_ID means a new record. The generated ID is written back onto m so the caller
         ' can see it.
         If m.s_ID = "" Then
@@ -39,7 +40,7 @@ Public Class DALLS_Discount_ProductSub
             ' Detail rows are replaced as a whole. Existing rows for this ID are deleted first,
             ' then arrProduct is written again.
             If dalProduct.DELETEDB(m.s_ID, isCus) = False Then
-                DELETEDB(m.s_ID)
+                If isNew Then DELETEDB(m.s_ID)
                 Return False
             End If
             
@@ -51,13 +52,13 @@ Public Class DALLS_Discount_ProductSub
                     bm.s_Discount_ID = m.s_ID
                 Next
                 If dalProduct.UPDATEDB(m.arrProduct, isCus) = False Then
-                    DELETEDB(m.s_ID)
+                    If isNew Then DELETEDB(m.s_ID)
                     Return False
                 End If
             End If
             Return True
         End If
-        DELETEDB(m.s_ID)
+        If isNew Then DELETEDB(m.s_ID)
         Return False
     End Function
     Public Function DELETEDB(ByVal ID As String) As Boolean
