@@ -244,6 +244,7 @@ Public Class DALLS_ImportReturns
                     If IsNhaphangxuatam Then
                         For Each Pr As MPR_ImportDetailReturn In minfoImportOld.arrDetail
                             If Me.Kiemtratonkho(cn, Pr.s_Product_ID, Pr.s_Store_ID) = False Then
+                                cn.Rollback()
                                 Return False
                             End If
                         Next
@@ -259,7 +260,7 @@ Public Class DALLS_ImportReturns
                     ' the document is not found, Total stays 0 and any positive pay is rejected.
                     If Not m.OrderID = "" Then
                         Dim dt As DataTable = Me.getTableSQL(cn, "Select TOP 1 TotalNEW from V_NumberIncomeNew  where NumberID=@OrderID", New SqlClient.SqlParameter() {New SqlClient.SqlParameter("@OrderID", m.OrderID)})
-                        If dt Is Nothing Then Return False
+                        If dt Is Nothing Then cn.Rollback() : Return False
                         Dim Total As Double = 0
                         If dt.Rows.Count > 0 Then Total = IsNull(dt.Rows(0)("TotalNew"), 0)
                         If Total < pay Then
@@ -281,7 +282,7 @@ Public Class DALLS_ImportReturns
                         ' then 400 records 300 and 200. When pay is zero or less, no offset row is
                         ' written.
                         Dim dtPhaithu As DataTable = Me.getListPhaiThu(cn, m.s_Object_ID)
-                        If dtPhaithu Is Nothing Then Return False
+                        If dtPhaithu Is Nothing Then cn.Rollback() : Return False
                         For Each rowThu As DataRow In dtPhaithu.Rows
                             If pay > 0 Then
                                 ' Each document gets the smaller of the remaining pay and its
@@ -500,7 +501,10 @@ Public Class DALLS_ImportReturns
             ' The return is read before anything is deleted, because its details and card code are
             ' needed afterwards.
             Dim minfoImport As MLS_ImportReturns = Me.getInfo(s_ID, True)
-            If minfoImport Is Nothing OrElse minfoImport.s_ID = "" Then Return False
+            If minfoImport Is Nothing OrElse minfoImport.s_ID = "" Then
+                If xIsTrans AndAlso cn IsNot Nothing Then cn.Rollback()
+                Return False
+            End If
 
             'update ton truoc khi xoa
             Dim sql As String = ""
@@ -533,6 +537,7 @@ Public Class DALLS_ImportReturns
                     If IsNhaphangxuatam Then
                         For Each Pr As MPR_ImportDetailReturn In minfoImport.arrDetail
                             If Me.Kiemtratonkho(cn, Pr.s_Product_ID, Pr.s_Store_ID) = False Then
+                                cn.Rollback()
                                 Return False
                             End If
                         Next
