@@ -141,6 +141,8 @@ Public Class DALLS_Income
                     tbldsd.ImportRow(dr)
                 End If
             Next
+            tbldsd.DefaultView.Sort = "dt_DayMonth"
+            tbldsd = tbldsd.DefaultView.ToTable()
 
             Dim B_import As New DALLS_ImportReturns
             Dim listIm As New List(Of MLS_ImportReturns)
@@ -692,6 +694,7 @@ Public Class DALLS_Income
             bTran = True
         End If
         Dim sql As String = ""
+        Try
         ' getInfo returns Nothing only when the query itself fails. An unknown ID yields a blank
         ' MLS_Income instead.
         Dim minc As MLS_Income = getInfo(ID, False, cn)
@@ -732,6 +735,11 @@ Public Class DALLS_Income
         Else
 
         End If
+        Finally
+            If bTran AndAlso Not cn.m_Transaction Is Nothing Then
+                cn.Rollback()
+            End If
+        End Try
         Return result
     End Function
 
