@@ -72,9 +72,9 @@ Public Class DALLS_ObjectGroups
             End If
         Else
             strSQL = "Update [LS_ObjectGroups] set [s_ObjectGroup_ID]=@s_ObjectGroup_ID, [s_Name]=@s_Name, [s_Note]=@s_Note,[s_PriceLevel]=@s_PriceLevel "
-            ' When keyed by code, the matched row's s_ID is overwritten with the model's s_ID.
+            ' When keyed by code, the matched row's s_ID is overwritten with the model's s_ID when it is not empty.
             If isCheckCode = True Then
-                strSQL &= ",s_ID=@s_ID"
+                If m.s_ID <> "" Then strSQL &= ",s_ID=@s_ID"
                 strSQL &= " where [s_ObjectGroup_ID]=@s_ObjectGroup_ID "
             Else
                 strSQL &= "  where [s_ID]=@s_ID "
@@ -178,7 +178,7 @@ Public Class DALLS_ObjectGroups
     Public Function getList(ByVal ID As String) As DataTable
         Dim s As String = ""
         s &= " Select o.* ,p.s_ID as IDPrice , p.s_Name as NamePrice"
-        s &= " from LS_ObjectGroups o left join Ls_PriceLevel p on o.s_PriceLevel=p.s_ID AND o.s_ID=@s_ID"
+        s &= " from LS_ObjectGroups o left join Ls_PriceLevel p on o.s_PriceLevel=p.s_ID where o.s_ID=@s_ID"
         s &= " Order by o.s_Name asc"
         Return getTableSQL(s, New SqlParameter() {New SqlParameter("@s_ID", ID)})
     End Function
