@@ -308,6 +308,14 @@ Public Class DALLS_Objects
                 sSQL += " values(@Object_ID,@Address,@STT,@Name,@Phone,@Note)"
                 sSQL += " Else "
                 sSQL += " Update PR_ObjectAddress set Note=@Note where Object_ID=@Object_ID AND Address=@Address AND Name=@Name AND Phone=@Phone"
+                If execSQL(sSQL, New SqlParameter() {New SqlParameter("@Note", s_Note), _
+                                                     New SqlParameter("@Phone", s_Phone), _
+                                                     New SqlParameter("@Name", s_Name), _
+                                                     New SqlParameter("@Address", s_Address), _
+                                                     New SqlParameter("@STT", i), _
+                                                     New SqlParameter("@Object_ID", s_Object_ID)}) = False Then
+                    Return False
+                End If
 
                 sSQL = "Update LS_Objects set s_Address=@Address,s_Address1=@Name,s_Phone1=@Phone,s_Note=@Note"
                 If EmpKey <> "" Then
@@ -371,6 +379,7 @@ Public Class DALLS_Objects
             'Check Verify
             If CheckDulicate(cn, m.s_Object_ID, m.s_ID) Then
                 WriteLog("Trùng mã KH(NCC): " & m.s_Object_ID & "(" & m.s_ID & ")")
+                cn.Rollback()
                 Return False
             End If
             Dim s_value As String = ""
@@ -497,9 +506,12 @@ Public Class DALLS_Objects
                 Else
                     s_SQL += ",[s_PriceLevel_ID]=null"
                 End If
-                Dim dtU = getTableSQL(cn, "Select m_CurIncome,Instock_Deposit_Income,m_CurOutcome ,Instock_Deposit_Outcome from Ls_Objects where s_ID=@ID", _
-                                      New SqlParameter() {New SqlParameter("@ID", m.s_ID)})
-                If dtU Is Nothing Then Return False
+                Dim dtU = getTableSQL(cn, "Select m_CurIncome,Instock_Deposit_Income,m_CurOutcome ,Instock_Deposit_Outcome from Ls_Objects where " & If(isCheckCode, "s_Object_ID=@Code", "s_ID=@ID"), _
+                                      New SqlParameter() {New SqlParameter("@ID", m.s_ID), New SqlParameter("@Code", m.s_Object_ID)})
+                If dtU Is Nothing Then
+                    cn.Rollback()
+                    Return False
+                End If
                 m_FirstIncome = (m.m_CurIncome - IsNull(dtU.Rows(0)("m_CurIncome"), 0) + IsNull(dtU.Rows(0)("Instock_Deposit_Income"), 0))
                 m_FirstOutcome = (m.m_CurOutcome - IsNull(dtU.Rows(0)("m_CurOutcome"), 0) + IsNull(dtU.Rows(0)("Instock_Deposit_Outcome"), 0))
                 s_SQL += ",Instock_Deposit_Income=@Instock_Deposit_Income,Instock_Deposit_Outcome=@Instock_Deposit_Outcome"
@@ -557,6 +569,7 @@ Public Class DALLS_Objects
                                                              New SqlParameter("@CCCD", m.CCCD), _
                                                              New SqlParameter("@Company", m.Company)
                                }) = False Then
+                cn.Rollback()
                 Return False
             End If
             '1.3 Photo
@@ -697,7 +710,7 @@ Public Class DALLS_Objects
         code = getTableSQL(s_SQL, Parameter)
 
 
-        If code Is Nothing Then
+        If code Is Nothing OrElse code.Rows.Count = 0 Then
             Return -1
         Else
             If code.Rows(0)("b_Customer") = True And code.Rows(0)("b_supplier") = True Then
@@ -707,6 +720,7 @@ Public Class DALLS_Objects
             ElseIf code.Rows(0)("b_supplier") = True Then
                 Return 1
             End If
+            Return 3
         End If
     End Function
     Public Function CheckDelete(ByVal s_ID As String) As Boolean
@@ -768,8 +782,8 @@ Public Class DALLS_Objects
         End If
 
         If isSinhNhat = True Then
-            s_SQL += " and datediff(day,getdate(),cast(str(year(getdate()))+'-'+str(month(DOB))+'-'+str(day(DOB))as smalldatetime))<=7"
-            s_SQL += " and datediff(day,getdate(),cast(str(year(getdate()))+'-'+str(month(DOB))+'-'+str(day(DOB))as smalldatetime))>=0"
+            s_SQL += " and datediff(day,getdate(),dateadd(year,datediff(year,DOB,getdate()),DOB))<=7"
+            s_SQL += " and datediff(day,getdate(),dateadd(year,datediff(year,DOB,getdate()),DOB))>=0"
         End If
         s_SQL += " Order by s_Name asc, s_Object_ID asc"
         Return getTableSQL(s_SQL, New SqlParameter() {New SqlParameter("@s_ID", s_ID), New SqlParameter("@Group_ID", Group_ID)})
@@ -828,8 +842,8 @@ Public Class DALLS_Objects
             s_SQL += " and s_ObjectGroup_ID in " & DanhsachPhanquyenNhomKH(uid)
         End If
         If isSinhNhat = True Then
-            s_SQL += " and datediff(day,getdate(),cast(str(year(getdate()))+'-'+str(month(DOB))+'-'+str(day(DOB))as smalldatetime))<=7"
-            s_SQL += " and datediff(day,getdate(),cast(str(year(getdate()))+'-'+str(month(DOB))+'-'+str(day(DOB))as smalldatetime))>=0"
+            s_SQL += " and datediff(day,getdate(),dateadd(year,datediff(year,DOB,getdate()),DOB))<=7"
+            s_SQL += " and datediff(day,getdate(),dateadd(year,datediff(year,DOB,getdate()),DOB))>=0"
         End If
         s_SQL += "  Order by s_Name asc "
         Dim Tb = getTableSQL(s_SQL, New SqlParameter() {New SqlParameter("@Group_ID", Group_ID)})
@@ -1285,13 +1299,15 @@ Public Class DALLS_Objects
         Else
             sSQL1 = ""
             s_SQL = ""
-            If isAll = True Then
-                For i As Integer = 0 To strSQL.Length - 1
-                    sSQL1 += strSQL(i)
-                Next
-                s_SQL = "Select * from " & ArrayTable(0) & " Where 1=1 " & sSQL1
-            Else
-                s_SQL = "Select * from " & ArrayTable(0) & " Where 1=1 " & strSQL(0)
+            If Not ArrayTable Is Nothing AndAlso ArrayTable.Length > 0 Then
+                If isAll = True Then
+                    For i As Integer = 0 To strSQL.Length - 1
+                        sSQL1 += strSQL(i)
+                    Next
+                    s_SQL = "Select * from " & ArrayTable(0) & " Where 1=1 " & sSQL1
+                Else
+                    s_SQL = "Select * from " & ArrayTable(0) & " Where 1=1 " & strSQL(0)
+                End If
             End If
             If Not ArrayTable Is Nothing AndAlso ArrayTable.Length > 0 Then
                 If ArrayTable(0) = "" Then
@@ -1616,15 +1632,15 @@ Public Class DALLS_Objects
     End Function
     Function getListDOB(ByVal iAlertDOB As Integer) As DataTable
         Dim ssql = "select s_ID,s_Object_ID,s_Name,DOB,s_Phone1,datediff(year,DOB,getdate()) as Tuoi from Ls_Objects"
-        ssql += " where isnull(isAlertDOB,0)=0 and datediff(day,getdate(),cast(str(year(getdate()))+'-'+str(month(DOB))+'-'+str(day(DOB))as smalldatetime))<=@iAlertDOB"
-        ssql += " and datediff(day,getdate(),cast(str(year(getdate()))+'-'+str(month(DOB))+'-'+str(day(DOB))as smalldatetime))>=0"
+        ssql += " where isnull(isAlertDOB,0)=0 and datediff(day,getdate(),dateadd(year,datediff(year,DOB,getdate()),DOB))<=@iAlertDOB"
+        ssql += " and datediff(day,getdate(),dateadd(year,datediff(year,DOB,getdate()),DOB))>=0"
         Dim tb = getTableSQL(ssql, New SqlParameter() {New SqlParameter("@iAlertDOB", iAlertDOB)})
         Return tb
     End Function
     Function UpdateIsAlertDOB(ByVal iAlertDOB As Integer, ByVal ObjectId As String, ByVal isAlertDOB As Boolean) As Boolean
         Dim ssql = "Update Ls_Objects set isAlertDOB=@isAlertDOB"
-        ssql += " where datediff(day,getdate(),cast(str(year(getdate()))+'-'+str(month(DOB))+'-'+str(day(DOB))as smalldatetime))<=@iAlertDOB"
-        ssql += " and datediff(day,getdate(),cast(str(year(getdate()))+'-'+str(month(DOB))+'-'+str(day(DOB))as smalldatetime))>=0"
+        ssql += " where datediff(day,getdate(),dateadd(year,datediff(year,DOB,getdate()),DOB))<=@iAlertDOB"
+        ssql += " and datediff(day,getdate(),dateadd(year,datediff(year,DOB,getdate()),DOB))>=0"
         If ObjectId <> "" Then ssql += " and s_ID=@ObjectId"
         Return execSQL(ssql, New SqlParameter() {New SqlParameter("@ObjectId", ObjectId), _
                                                                                    New SqlParameter("@isAlertDOB", isAlertDOB), _
