@@ -115,7 +115,7 @@ Partial Public Class DALLS_Order
                 End If
             End If
             ' Applies to inserts and updates alike. For updates it pairs with the reversal above.
-            sqlkey &= " Update Ls_Objects set m_PrepayCus=m_PrepayCus+@m_Ordertotal where s_ID=@s_ObjectID"
+            sqlkey &= " Update Ls_Objects set m_PrepayCus=m_PrepayCus+@m_Ordertotal where s_ID=(select top 1 s_ObjectID from [" & s_Table & "] where s_ID=@s_ID)"
             If m.MaThe <> "" Then sqlkey &= " Update Ls_The set Diem=Diem+@Diem,Doanhso=Doanhso+@m_Ordertotal where ID=@MaThe"
             If m.s_Quote_ID <> "" Then
                 ' Saving an order from a quote marks that quote as successful.
@@ -338,7 +338,7 @@ Partial Public Class DALLS_Order
     Public Function checkPrepay(ByVal SID As String, ByRef s_Number As String) As Boolean
         Dim dt As DataTable = getTableSQL("Select TOP 1 s_NumberID from ls_Income where s_Order_ID=@SID and i_PaymentDebt=2", _
             New SqlParameter("@SID", SID))
-        If dt IsNot Nothing AndAlso dt.Rows.Count = 0 Then
+        If dt Is Nothing OrElse dt.Rows.Count = 0 Then
             Return False
         Else
             s_Number = dt.Rows(0)("s_NumberID").ToString
