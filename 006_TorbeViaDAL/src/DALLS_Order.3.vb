@@ -213,7 +213,7 @@ Partial Public Class DALLS_Order
             ' The query is retried once when the first attempt returns Nothing.
             dt = Me.getTableSQL("select dt_OrderDate from v_fullorder where s_ID=@s_ID", New System.Data.SqlClient.SqlParameter("@s_ID", ID))
         End If
-        If dt.Rows.Count > 0 Then
+        If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
             Return dt.Rows(0)("dt_OrderDate")
         Else
             ' With no matching row, Nothing converts to the default Date value.
