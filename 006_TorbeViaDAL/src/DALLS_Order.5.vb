@@ -6,10 +6,10 @@ Partial Public Class DALLS_Order
     Inherits DALSQL
     Public Function getList(ByVal cseTime As Integer, ByVal fromDate As Date, ByVal toDate As Date, ByVal uid As String, ByVal sFilter As String, ByVal ObjectGroup_ID As String, ByVal Object_ID As String) As DataTable
         Dim tbl As DataTable = Nothing
+        '//Biến chứ tablename
+        Dim isOpen As Boolean = False
+        Dim viewName As String = "V_fullOrder"
         Try
-            '//Biến chứ tablename
-            Dim isOpen As Boolean = False
-            Dim viewName As String = "V_fullOrder"
             ' Only an unfiltered call swaps in the view from getTableData, and only that path
             ' can set isOpen. A non-empty sFilter always reads V_fullOrder and never drops
             ' anything.
@@ -165,15 +165,16 @@ Partial Public Class DALLS_Order
                     End If
                 End If
             End If
+        Catch ex As Exception
+            ' Any exception is logged and swallowed. tbl is then returned with whatever marks
+            ' were applied so far.
+            WriteLog(ex.Message)
+        Finally
             ' The temporary view is dropped only after the receipt query, which joins viewName
             ' when a date range applies. Moving the drop earlier would break that join.
             If isOpen = True Then
                 DropViewOrderTmp(viewName)
             End If
-        Catch ex As Exception
-            ' Any exception is logged and swallowed. tbl is then returned with whatever marks
-            ' were applied so far, and the drop above is skipped.
-            WriteLog(ex.Message)
         End Try
         Return tbl
     End Function
