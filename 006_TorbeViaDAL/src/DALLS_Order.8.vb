@@ -8,10 +8,10 @@ Partial Public Class DALLS_Order
         Dim sSql As String = ""
         sSql += " SELECT pro.s_Product_ID AS Product_IDchar, pro.s_Name AS Product_Name, dt.s_ID, dt.s_OrderID, dt.s_Product_ID, dt.f_Quantity,"
         ' Amount discount is per unit and comes off before quantity, then the percentage applies:
-        ' price 100, m_Discount 10, qty 2, f_Discount 5 gives (90*2)*0.95 = 171. Any NULL term
-        ' makes the total NULL.
-        sSql += " dt.m_Price, dt.f_Discount, dt.m_Discount, dt.f_VAT, ((dt.m_Price - dt.m_Discount) * dt.f_Quantity) * (1 - dt.f_Discount / 100) AS m_Total, dt.s_Store_ID,"
-        sSql += " ISNULL(u.s_Unit, dt.s_Unit) AS s_Unit, dt.f_Convert, dt.s_Note, dt.i_Ordinal, dt.b_isPromotion, "
+        ' price 100, m_Discount 10, qty 2, f_Discount 5 gives (90*2)*0.95 = 171. A NULL term
+        ' counts as 0 for a discount and makes the total NULL otherwise.
+        sSql += " dt.m_Price, dt.f_Discount, dt.m_Discount, dt.f_VAT, ((dt.m_Price - ISNULL(dt.m_Discount, 0)) * dt.f_Quantity) * (1 - ISNULL(dt.f_Discount, 0) / 100) AS m_Total, dt.s_Store_ID,"
+        sSql += " ISNULL(u.s_Unit, dt.s_Unit) AS s_Unit, dt.s_Unit AS s_Unit_ID, dt.f_Convert, dt.s_Note, dt.i_Ordinal, dt.b_isPromotion, "
         sSql += " s.s_Name as StoreName,pro.f_taxVAT,pro.b_IsMaterial as IsNVL"
         sSql += " FROM dbo.PR_OrderDetails dt"
         ' Inner join: lines whose product is missing from LS_Products are not returned.
@@ -45,12 +45,12 @@ Partial Public Class DALLS_Order
                 objOrderDetail.f_Discount = IsNull(dt.Rows(i)("f_Discount"), 0)
                 objOrderDetail.m_Discount = CDbl(IsNull(dt.Rows(i)("m_Discount"), 0))
                 objOrderDetail.f_VAT = IsNull(dt.Rows(i)("f_VAT"), 0)
-                ' A NULL total from the query, for example from a NULL f_Discount, ends up as 0
+                ' A NULL total from the query, for example from a NULL f_Quantity, ends up as 0
                 ' here.
                 objOrderDetail.m_Total = CDbl(IsNull(dt.Rows(i)("m_Total"), 0))
                 objOrderDetail.s_Store_ID = IsNull(dt.Rows(i)("s_Store_ID"), "")
                 objOrderDetail.s_Unit = IsNull(dt.Rows(i)("s_Unit"), "")
-                objOrderDetail.s_Unit_ID = objOrderDetail.s_Unit
+                objOrderDetail.s_Unit_ID = IsNull(dt.Rows(i)("s_Unit_ID"), "")
                 objOrderDetail.s_Note = IsNull(dt.Rows(i)("s_Note"), "")
                 ' Renumbered 1..n in query order, so gaps in stored ordinals close.
                 objOrderDetail.i_Ordinal = i + 1
