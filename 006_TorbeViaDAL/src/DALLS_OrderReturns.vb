@@ -141,13 +141,13 @@ Public Class DALLS_OrderReturns
                         obj.s_ID = getNewID()
                         obj.s_Order_ID = m.s_ID
                         If Not UPDATE_Detail(obj, cn) Then
-                            Return False
+                            cn.Rollback() : Return False
                         End If
                         If IsCheckStock Then
                             ' Checked after the line's insert, so the stock read already includes
                             ' this line's reduction.
                             If Not Kiemtratonkho(cn, obj.s_Product_ID, obj.s_Store_ID) Then
-                                Return False
+                                cn.Rollback() : Return False
                             End If
                         End If
                     Next
@@ -208,6 +208,8 @@ Public Class DALLS_OrderReturns
 
                 End If
                 cn.Commit() : Return True
+            Else
+                cn.Rollback()
             End If
         Catch ex As Exception
             If Not cn Is Nothing Then cn.Rollback()
@@ -386,6 +388,7 @@ Public Class DALLS_OrderReturns
 
             Return True
         Else
+            If bFlat Then cn.Rollback()
         End If
     End Function
 #Region "get"
