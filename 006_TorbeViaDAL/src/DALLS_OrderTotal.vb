@@ -102,6 +102,7 @@ Public Class DALLS_OrderTotal
                     ' Details are replaced as a whole. Old rows are deleted and the current list
                     ' is inserted in the same transaction.
                     If Not dalDetail.DELETEDB(m.s_ID, tran) Then
+                        tran.Rollback()
                         Return False
                     End If
                 End If
@@ -112,6 +113,7 @@ Public Class DALLS_OrderTotal
                         mDetail.s_OrderTotal_ID = m.s_ID
                     Next
                     If Not dalDetail.UPDATEDB(m.arrDetail, tran) Then
+                        tran.Rollback()
                         Return False
                     End If
                 End If
@@ -119,6 +121,8 @@ Public Class DALLS_OrderTotal
                 tran.Commit()
                 Return True
             End If
+            tran.Rollback()
+            Return False
         Catch ex As Exception
             If Not tran Is Nothing Then
                 tran.Rollback()
