@@ -393,7 +393,12 @@ Public Class DALLS_OtherImport
                 cn.Rollback()
             End If
             WriteLog(ex.Message)
+        Finally
+            If cn.m_Transaction IsNot Nothing Then
+                cn.Rollback()
+            End If
         End Try
+        Return False
     End Function
     ''' <summary>
     ''' Returns Now both when the receipt is missing and when the query fails.
