@@ -30,7 +30,7 @@ Public Class DALLS_OtherIncome
         If IsCheckCode = True Then
             Exist = Me.CheckExist(m.s_IDKH, IsCheckCode)
         Else
-            Exist = Me.CheckExist(m.s_ID, IsCheckCode)
+            Exist = Me.CheckExist(m.i_ID, IsCheckCode)
         End If
 
         If Exist = False Then
