@@ -405,19 +405,19 @@ Public Class DALLS_OtherOrder
     Public Function GetIDmin() As String
         Dim strSQL As String = "select i_iD as ID from Ls_PaymentOrder where OrderNo_i =(select min(OrderNo_i) from Ls_PaymentOrder)"
         Dim dt As DataTable = getTableSQL(strSQL)
-        If dt Is Nothing Then
-            Return False
+        If dt Is Nothing OrElse dt.Rows.Count = 0 Then
+            Return ""
         Else
             Return dt.Rows(0)("ID")
         End If
     End Function
     Public Function GetIDObject(ByVal s_OrderID As String) As String
-        Dim strSQL As String = "Select s_ObjectID  as ID From Ls_Order_Other Where s_ObjectID=@s_ObjectID"
+        Dim strSQL As String = "Select s_ObjectID  as ID From Ls_Order_Other Where s_ID=@s_ObjectID"
         Dim param(0) As SqlParameter
         param(0) = New SqlParameter("@s_ObjectID", s_OrderID)
         Dim dt As DataTable = getTableSQL(strSQL, param)
-        If dt Is Nothing Then
-            Return False
+        If dt Is Nothing OrElse dt.Rows.Count = 0 Then
+            Return ""
         Else
             Return dt.Rows(0)("ID")
         End If
@@ -480,6 +480,7 @@ Public Class DALLS_OtherOrder
         param(0) = New SqlParameter("@s_Order_ID", s_Order_ID)
         Dim dt As DataTable = getTableSQL(strSQL, param)
         Dim dsDT As IList(Of MPR_OrderDetail) = New List(Of MPR_OrderDetail)
+        If dt Is Nothing Then Return dsDT
         For i As Integer = 0 To dt.Rows.Count - 1
             If Not dt Is Nothing Then
                 If dt.Rows.Count > 0 Then
