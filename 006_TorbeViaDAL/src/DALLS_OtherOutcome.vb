@@ -82,8 +82,7 @@ Public Class DALLS_OtherOutcome
         prams(4) = New SqlParameter("@s_ID", m.s_ID)
         prams(5) = New SqlParameter("@s_Uplevel", m.s_Uplevel)
         prams(6) = New SqlParameter("@b_HideInReport", m.b_HideInReport)
-        execSQL(sql, prams)
-        Return True
+        Return execSQL(sql, prams)
     End Function
     Public Function CheckDulicate(ByVal s_IDKH As String, ByVal s_ID As String) As Boolean
         Dim sql As String = "Exec sp_CheckDulicate_OtherOutcome @s_IDKH,@s_ID"
