@@ -495,7 +495,10 @@ Public Class DALLS_Outcome
         Dim Oj As MLS_Outcome = getInfo(ID, , cnn)
         ' getInfo returns Nothing only when the query itself fails. A missing ID yields a
         ' blank object instead.
-        If Oj Is Nothing Then Return False
+        If Oj Is Nothing Then
+            If blnNewCnn AndAlso cnn.m_Transaction IsNot Nothing Then cnn.Rollback()
+            Return False
+        End If
         Dim So_T1 As Double
         ' This must match the So_T1 formula in UPDATEDB so the reversal cancels the original
         ' booking exactly.
@@ -536,6 +539,7 @@ Public Class DALLS_Outcome
             If blnNewCnn Then cnn.Commit()
             Return True
         End If
+        If blnNewCnn AndAlso cnn.m_Transaction IsNot Nothing Then cnn.Rollback()
         Return False
     End Function
 
