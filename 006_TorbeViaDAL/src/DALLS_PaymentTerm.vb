@@ -116,8 +116,8 @@ Public Class DALLS_PaymentTerm
 
 
         ' The procedure binds arguments by their position in this text, not by the order of
-        ' params. Here i_ID comes first, then the name.
-        Dim s As String = "Exec [sp_CheckDulicate_PaymentTerm] @i_ID,@ID"
+        ' params. Here the name comes first, then i_ID.
+        Dim s As String = "Exec [sp_CheckDulicate_PaymentTerm] @ID,@i_ID"
         Dim params(1) As SqlParameter
         params(0) = New SqlParameter("@i_ID", i_ID)
 
