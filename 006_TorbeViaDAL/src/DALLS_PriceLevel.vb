@@ -296,25 +296,35 @@ Public Class DALLS_PriceLevel
         If cnn Is Nothing Then
             Return False
         End If
+        Try
+            If OnOffTrigerPriceLevel(cnn, True) = False Then
+                Return False
+            End If
 
-        If OnOffTrigerPriceLevel(cnn, True) = False Then
-            Return False
-        End If
-
-        ' References in LS_ObjectGroups and LS_Objects are cleared before the level and its
-        ' details are deleted, all in one batch.
-        Dim strsql = "Update LS_ObjectGroups set s_PriceLevel=NULL where s_PriceLevel=@ID"
-        strsql &= " Update LS_Objects set s_PriceLevel_ID=NULL where s_PriceLevel_ID=@ID"
-        strsql &= " Delete from Ls_PriceLevel where s_ID=@ID"
-        strsql &= " Delete  from PR_PriceLevel_Detail where s_PriceLevel_ID=@ID"
-        If execSQL(cnn, strsql, New SqlParameter("@ID", ID)) = False Then
-            Return False
-        End If
-        If OnOffTrigerPriceLevel(cnn, False) = False Then
-            Return False
-        End If
-        cnn.Commit()
-        Return True
+            ' References in LS_ObjectGroups and LS_Objects are cleared before the level and its
+            ' details are deleted, all in one batch.
+            Dim strsql = "Update LS_ObjectGroups set s_PriceLevel=NULL where s_PriceLevel=@ID"
+            strsql &= " Update LS_Objects set s_PriceLevel_ID=NULL where s_PriceLevel_ID=@ID"
+            strsql &= " Delete from Ls_PriceLevel where s_ID=@ID"
+            strsql &= " Delete  from PR_PriceLevel_Detail where s_PriceLevel_ID=@ID"
+            If execSQL(cnn, strsql, New SqlParameter("@ID", ID)) = False Then
+                Return False
+            End If
+            If OnOffTrigerPriceLevel(cnn, False) = False Then
+                Return False
+            End If
+            cnn.Commit()
+            Return True
+        Catch ex As Exception
+            If cnn IsNot Nothing Then
+                cnn.Rollback()
+            End If
+            WriteLog(ex.Message)
+        Finally
+            If cnn IsNot Nothing AndAlso cnn.cnn IsNot Nothing AndAlso cnn.m_Transaction IsNot Nothing Then
+                cnn.Rollback()
+            End If
+        End Try
     End Function
 
     ''' <summary>
@@ -642,7 +652,8 @@ Public Class DALLS_PriceLevel
                 ' With no stored row and a level whose b_Type is not set, the price is computed
                 ' from the base row. i_Cost 0 takes giamua, any other value takes Price, and the
                 ' result is multiplied by (1 + f_Percent/100). Example: Price 200 with f_Percent
-                ' 10 gives 220.
+                ' 10 gives 220. A decrease level is saved with a negative f_Percent (FrmNewPriceLevel),
+                ' so both b_Increase branches add it: -10 gives 180.
                 If tbds.Tables(2).Rows.Count > 0 AndAlso Not tbds.Tables(2).Rows(0)("b_Type") Then
                     Dim PercentAdd As Double = tbds.Tables(2).Rows(0)("f_Percent") / 100
                     Dim bIncrease As Boolean = tbds.Tables(2).Rows(0)("b_Increase")
@@ -1011,7 +1022,7 @@ Public Class DALLS_PriceLevel
             If tlColumn <> "" Then
                 strsql &= tlColumn
             End If
-            strsql &= " from [LS_Products] ls join "
+            strsql &= " from [LS_Products] ls Left join "
             If tlLeftJoin <> "" Then
                 strsql &= tlLeftJoin
             End If
@@ -1098,7 +1109,7 @@ Public Class DALLS_PriceLevel
                             price = drData(i)
                         End If
                         s_Field &= ",[" & Levels(Row_ID).ToString.Replace("]", "]]") & "]"
-                        s_Value &= "," & price.ToString
+                        s_Value &= "," & price.ToString(System.Globalization.CultureInfo.InvariantCulture)
                     End If
                     Row_ID += 1
                 Next
