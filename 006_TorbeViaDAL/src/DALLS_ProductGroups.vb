@@ -67,9 +67,9 @@ Public Class DALLS_ProductGroups : Inherits DALSQL
                 strSQL = "Update [LS_ProductGroups] set [s_ProductGroup_ID]=@s_ProductGroup_ID, [s_Name]=@s_Name, " & _
                                             "[s_Note]=@s_Note"
             End If
-            ' When matching by code, s_ID is overwritten with the model's value.
+            ' When matching by code, a non-empty s_ID from the model overwrites the stored one.
             If isCheckCode = True Then
-                strSQL &= ",s_ID=@s_ID"
+                If m.s_ID <> "" Then strSQL &= ",s_ID=@s_ID"
                 strSQL &= " where [s_ProductGroup_ID]=@s_ProductGroup_ID "
             Else
                 strSQL &= " where [s_ID]=@s_ID"
