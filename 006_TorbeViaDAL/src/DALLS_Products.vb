@@ -327,7 +327,7 @@ Public Class DALLS_Products : Inherits DALSQL
 
             Return True
         Catch ex As Exception
-
+            WriteLog(ex.Message)
         End Try
     End Function
 
@@ -573,6 +573,7 @@ Public Class DALLS_Products : Inherits DALSQL
         Dim tb As DataTable = GetOnlyListUnit()
         Dim par() As SqlClient.SqlParameter = New SqlClient.SqlParameter(3) {}
         For Each rwSource As DataRow In tb.Rows
+            If IsDBNull(rwSource("s_Unit")) Then Continue For
             If Not CheckDupUnit("", rwSource("s_Unit")) Then
                 Dim sql As String = "Insert into ls_Units(s_ID,s_Name,Ordinal,Note) values(@ID,@Name,@Ordinal,@Note)"
                 Dim ID As String = Guid.NewGuid.ToString
@@ -641,9 +642,9 @@ Public Class DALLS_Products : Inherits DALSQL
                 sql += " Select * from LS_LevelProduct"
                 sql += " Select * from Ls_PriceLevel where 1=0  "
                 sql += " Select * from PR_PriceLevel_Detail  where 1=0 "
-                sql += " Select pr.* from PR_MakeProduct  pr,ls_Products ls where pr.s_Product_ID=ls.s_ID and ls.s_ID=@ID"
+                sql += " Select pr.* from PR_MakeProduct  pr,ls_Products ls where pr.s_Product_ID=ls.s_ID and isnull(ls.b_IsSend,0)=0"
                 sql += " Select pr.* from LS_Color pr"
-                sql += " Select pr.* from PR_Product_Color  pr,ls_Products ls where pr.Product_ID=ls.s_ID and ls.s_ID=@ID"
+                sql += " Select pr.* from PR_Product_Color  pr,ls_Products ls where pr.Product_ID=ls.s_ID and isnull(ls.b_IsSend,0)=0"
             Case 2
                 sql = " Select ls.* from ls_Products ls where ls.s_ID=@ID"
                 sql += " Select * from LS_ProductGroups where s_ID in (Select s_ProductGroupID from ls_Products ls where ls.s_ID=@ID)"
@@ -701,7 +702,7 @@ Public Class DALLS_Products : Inherits DALSQL
                 sql += " Select pr.* from PR_Product_UnitPrices pr,ls_Products ls where pr.s_Product_ID=ls.s_ID and ls.s_ID=@ID"
                 sql += " Select * from LS_LevelProduct"
                 sql += " Select * from Ls_PriceLevel "
-                sql += " Select * from PR_PriceLevel_Detail "
+                sql += " Select * from PR_PriceLevel_Detail where s_Product_ID=@ID "
         End Select
         Dim par() As SqlClient.SqlParameter = New SqlClient.SqlParameter() {New SqlClient.SqlParameter("ID", ID)}
         Dim ds As DataSet = getDatasetSQL(sql, par)
@@ -1358,13 +1359,13 @@ Public Class DALLS_Products : Inherits DALSQL
         End If
         Dim sql As String = ""
         If s_ID <> "" Then
-            sql = "Select * from LS_Products where s_Product_ID=@ItemCode or ItemCode=@ItemCode and s_ID<>@s_ID  "
+            sql = "Select * from LS_Products where (s_Product_ID=@ItemCode or ItemCode=@ItemCode) and s_ID<>@s_ID  "
         Else
             sql = "Select * from LS_Products where s_Product_ID=@ItemCode or ItemCode=@ItemCode"
         End If
         Dim tb As DataTable = getTableSQL(sql, New SqlClient.SqlParameter() {New SqlClient.SqlParameter("@ItemCode", ItemCode),
                                                                              New SqlClient.SqlParameter("@s_ID", s_ID)})
-        If tb.Rows.Count > 0 Then
+        If tb IsNot Nothing AndAlso tb.Rows.Count > 0 Then
             Return True
         End If
         Return False
@@ -2003,7 +2004,7 @@ Public Class DALLS_Products : Inherits DALSQL
     Public Function UpdateProMake(ByVal ID As String, ByVal sotp As Double) As Boolean
         Dim dalMake As New DALPR_MakeProduct
 
-        dalMake.UpdateProMake(ID, sotp)
+        Return dalMake.UpdateProMake(ID, sotp)
     End Function
     Public Function getListUnit() As DataTable
         Dim sql As String = " Select * from V_FullUnitProduct"
