@@ -228,7 +228,7 @@ Public Class DALLS_Provinces
         Return rtn
     End Function
     Public Function GetID(ByVal s_Nation_ID As String) As String
-        Dim sqlStr As String = "Select s_ID from LS_Provinces where "
+        Dim sqlStr As String = "Select s_ID from LS_Provinces where s_Nation_ID=@s_Nation_ID and "
         ' A nation with no provinces has a NULL minimum, nothing matches, and "" is returned;
         ' otherwise the first row with that ordinal is used.
         sqlStr &= " i_Ordinal=(Select min(i_Ordinal) from LS_Provinces where s_Nation_ID=@s_Nation_ID)"
