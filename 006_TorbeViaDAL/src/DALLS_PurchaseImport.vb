@@ -309,7 +309,7 @@ Public Class DALLS_PurchaseImport
         Dim args(0) As SqlClient.SqlParameter
         args(0) = New SqlClient.SqlParameter("@s_ID", s_ID)
         Dim dt As DataTable = getTableSQL(cn, strSQL, args)
-        If dt Is Nothing Then Return 0
+        If dt Is Nothing Then Return -1
         If dt.Rows.Count > 0 Then
             ' The difference is ordered minus received. If every line is zero, the result is 1. If
             ' any line is negative (over-received), the result is 2, even when other lines are
@@ -322,6 +322,7 @@ Public Class DALLS_PurchaseImport
             drs = dt.Select("f_QuantityImport>0")
             If drs.Length > 0 Then Return 0
         Else
+            Return -1
         End If
     End Function
     ''' <summary>
