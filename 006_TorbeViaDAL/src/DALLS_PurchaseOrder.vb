@@ -1184,7 +1184,7 @@ Public Class DALLS_PurchaseOrder
         End If
         Dim arr(0) As SqlParameter
         arr(0) = New SqlParameter("@s_ID", ID)
-        getTableSQL(strSQL, arr)
+        Return execSQL(strSQL, arr)
 
     End Function
     Public Function GetlistUpload(ByVal nCase As Integer, Optional ByVal ID As String = "") As DataSet
