@@ -199,6 +199,7 @@ Public Class DALLS_Quote
                             ' carried before.
                             n.s_Order_ID = m.s_ID
                             If Not UPDATE_Item(n, cn) Then
+                                cn.Rollback()
                                 Return False
                             End If
                         End If
@@ -207,6 +208,7 @@ Public Class DALLS_Quote
                 cn.Commit()
                 Return True
             End If
+            cn.Rollback()
         Catch ex As Exception
             ' Rolls back header and lines and logs only the message. The function then returns
             ' False, the Boolean default.
