@@ -240,6 +240,9 @@ Public Class DALLS_Trans
         tbOld = tb
         Dim arr As IList(Of MPR_TranDetail) = New List(Of MPR_TranDetail)
         Dim i As Integer
+        If tb Is Nothing Then
+            Return arr
+        End If
         For i = 0 To tb.Rows.Count - 1
             Dim dti As MPR_TranDetail
             If tb IsNot Nothing Then
@@ -360,6 +363,10 @@ Public Class DALLS_Trans
                     cn.Rollback()
                 End If
                 WriteLog(ex.Message)
+            Finally
+                If cn.m_Transaction IsNot Nothing Then
+                    cn.Rollback()
+                End If
             End Try
 
         End If
@@ -483,9 +490,8 @@ Public Class DALLS_Trans
                 ' example, stock 4 plus 6 moved by the document shows 10 available.
                 sql = " select pr.s_store_id, (pr.f_curinstock + isnull(t.Qty,0)) as  f_curinstock, ls.*  "
                 sql += " from ls_products ls join pr_product_store pr on ls.s_id=pr.s_product_id   "
-                ' The subquery groups only by product, so it does not depend on which stores the
-                ' lines used.
-                sql += " left join (Select s_Product_ID,sum(f_Exchange*f_Quantity) as Qty from PR_TransDetails where s_NumberID=@s_NumberID Group by s_Product_ID) as t "
+                ' The subquery counts only lines whose source is this store, grouped by product.
+                sql += " left join (Select s_Product_ID,sum(f_Exchange*f_Quantity) as Qty from PR_TransDetails where s_NumberID=@s_NumberID and s_StoreSource=@s_Store_ID Group by s_Product_ID) as t "
                 sql += " On pr.s_Product_ID=t.s_Product_ID"
                 sql += " Where pr.s_store_id=@s_Store_ID and (pr.f_curinstock + isnull(t.Qty,0))>0 and ls.b_Visible=1"
                 If GroupID <> "" Then
