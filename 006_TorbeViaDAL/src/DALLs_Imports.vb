@@ -145,7 +145,7 @@ Partial Public Class DALLs_Imports
             pas(5) = New SqlClient.SqlParameter("@f_VAT", m.f_VAT)
             pas(6) = New SqlClient.SqlParameter("@f_Discount", m.f_Discount)
             pas(7) = New SqlClient.SqlParameter("@m_ImportTotal", m.m_ImportTotal)
-            pas(8) = New SqlClient.SqlParameter("@b_is_Cash", m.b_isCash)
+            pas(8) = New SqlClient.SqlParameter("@b_is_Cash", m.b_is_Cash)
             pas(9) = New SqlClient.SqlParameter("@s_Store_ID", m.s_Store_ID)
             pas(10) = New SqlClient.SqlParameter("@s_Note", m.s_Note)
             If m.s_InfoProduct.Length() > 3000 Then
