@@ -121,7 +121,7 @@ Public Class DALLs_PaymentImport
         ' When several rows share the lowest order number, the first row returned is used.
         msql = "select i_iD as ID from LS_PaymentImport where OrderNo_i =(select min(OrderNo_i) from LS_PaymentImport)"
         Dim dtb As DataTable = getTableSQL(msql, New SqlParameter() {})
-        If dtb Is Nothing Then
+        If dtb Is Nothing OrElse dtb.Rows.Count <= 0 Then
             Return ""
         Else
             Return dtb.Rows(0).Item(("ID"))
