@@ -370,13 +370,16 @@ Partial Public Class DALMPr_Product_Store
                     For Each row As DataRow In rowsProduct
                         Dim AddIntoStt As Boolean = False
                         For i As Integer = 0 To tblStore.Rows.Count - 1
+                            If IsNull(row(tblStore.Rows(i)("Store_ID").ToString & "_Q"), 0) > 0 Then AddIntoStt = True
+                        Next
+                        For i As Integer = 0 To tblStore.Rows.Count - 1
+                            If Not AddIntoStt Then Exit For
                             Dim col1 As String = tblStore.Rows(i)("Store_ID").ToString & "_Q"
                             Dim col2 As String = tblStore.Rows(i)("Store_ID").ToString & "_T"
                             ' The header row accumulates per-store quantity and value sums over
-                            ' its group's products.
+                            ' its group's listed products.
                             r(col1) = IsNull(r(col1), 0) + IsNull(row(col1), 0)
                             r(col2) = IsNull(r(col2), 0) + IsNull(row(col2), 0)
-                            If r(col1) > 0 Then AddIntoStt = True
                         Next
                         If AddIntoStt Then
                             ' STT numbers listed products consecutively across all groups. Header
@@ -813,10 +816,10 @@ Partial Public Class DALMPr_Product_Store
                     arrPro(0)("Quidoi") = QuyDoi
                     arrPro(0)("UnitEx") = rProUnit("s_Unit")
                     If QuyDoi >= 1 Then
-                        ' Both values are converted to Long before the integer division, so packs
+                        ' The quotient is truncated toward zero, so packs
                         ' are whole packs. Example: 27 on hand with a factor of 12 gives 2 packs
                         ' and 3 loose. Negative stock truncates toward zero: -27 gives -2 and -3.
-                        SlgThung = CLng(f_CurInstock) \ CLng(QuyDoi)
+                        SlgThung = Fix(f_CurInstock / QuyDoi)
                         SlgLe = f_CurInstock - SlgThung * QuyDoi
                         If SlgThung <> 0 Then
                             If SlgLe <> 0 Then
@@ -831,7 +834,7 @@ Partial Public Class DALMPr_Product_Store
                         End If
                         arrPro(0)("chitietTon") = ChitietTon     'Bổ xung dạng 1 thùng/ 8 lon
 
-                        SlgThung = CLng(f_CurInstock) \ CLng(QuyDoi)
+                        SlgThung = Fix(f_CurInstock / QuyDoi)
                         SlgLe = f_CurInstock - SlgThung * QuyDoi
 
                         ' SlgThung and SlgLe stay DBNull when their value is zero. Readers must
@@ -844,11 +847,11 @@ Partial Public Class DALMPr_Product_Store
                             arrPro(0)("SlgLe") = SlgLe
                         End If
                     Else
-                        ' When the factor is below 1, subtracting 0.5 before formatting to a whole
-                        ' number keeps only the whole part. The rest is then expressed in the
+                        ' When the factor is below 1, Int keeps only the whole part of the
+                        ' number. The rest is then expressed in the
                         ' other unit. Example: 3.7 with a factor of 0.25 gives 3 and 0.7 / 0.25 =
                         ' 2.8.
-                        SlgThung = CDbl(Format(f_CurInstock - 0.5, "#,##0"))    'Bổ xung số thùng lớn hơn 0.5 lon
+                        SlgThung = Int(f_CurInstock)    'Bổ xung số thùng lớn hơn 0.5 lon
                         SlgLe = (f_CurInstock - SlgThung) / QuyDoi
                         If SlgThung <> 0 Then
                             If SlgLe <> 0 Then
@@ -862,7 +865,7 @@ Partial Public Class DALMPr_Product_Store
                             End If
                         End If
                         arrPro(0)("chitietTon") = ChitietTon 'Bổ xung số lon lẻ
-                        SlgThung = CDbl(Format(f_CurInstock - 0.5, "#,##0"))    'Bổ xung số thùng lớn hơn 0.5 lon
+                        SlgThung = Int(f_CurInstock)    'Bổ xung số thùng lớn hơn 0.5 lon
                         SlgLe = (f_CurInstock - SlgThung) / QuyDoi
                         If SlgThung <> 0 Then
                             arrPro(0)("SlgThung") = SlgThung
