@@ -94,6 +94,8 @@ Public Class DALPR_Employee_Discount
                     Return False
                 End If
             End If
+        Else
+            Return False
         End If
 
         Return True
