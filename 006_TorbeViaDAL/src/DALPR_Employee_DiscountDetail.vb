@@ -22,6 +22,9 @@ Public Class DALPR_Employee_DiscountDetail
         Else
             If flagEdit = False Then
                 sSQL = "Insert into [PR_Employee_DiscountDetail]([s_ID], [s_Discount_ID], [s_Product_ID], [f_Quantity], [f_Percentage], [s_Note]) values(@s_ID, @s_Discount_ID, @s_Product_ID, @f_Quantity, @f_Percentage, @s_Note)"
+            Else
+                sSQL = "If Exists(Select 1 From [PR_Employee_DiscountDetail] Where [s_ID]=@s_ID) Update [PR_Employee_DiscountDetail] Set [s_Discount_ID]=@s_Discount_ID, [s_Product_ID]=@s_Product_ID, [f_Quantity]=@f_Quantity, [f_Percentage]=@f_Percentage, [s_Note]=@s_Note Where [s_ID]=@s_ID " & _
+                       "Else Insert into [PR_Employee_DiscountDetail]([s_ID], [s_Discount_ID], [s_Product_ID], [f_Quantity], [f_Percentage], [s_Note]) values(@s_ID, @s_Discount_ID, @s_Product_ID, @f_Quantity, @f_Percentage, @s_Note)"
             End If
         End If
         Dim Params() As SqlParameter
