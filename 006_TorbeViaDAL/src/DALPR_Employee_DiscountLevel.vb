@@ -22,6 +22,9 @@ Public Class DALPR_Employee_DiscountLevel
         Else
             If flagEdit = False Then
                 sSQL = "Insert into [PR_Employee_DiscountLevel]([s_ID], [s_Discount_ID], [m_MinRevenue], [f_Percentage], [s_Note]) values(@s_ID, @s_Discount_ID, @m_MinRevenue, @f_Percentage, @s_Note)"
+            Else
+                sSQL = "If Exists(Select 1 From [PR_Employee_DiscountLevel] Where [s_ID]=@s_ID) Update [PR_Employee_DiscountLevel] set [s_Discount_ID] = @s_Discount_ID, [m_MinRevenue] = @m_MinRevenue, [f_Percentage] = @f_Percentage, [s_Note] = @s_Note where [s_ID] = @s_ID " & _
+                       "Else Insert into [PR_Employee_DiscountLevel]([s_ID], [s_Discount_ID], [m_MinRevenue], [f_Percentage], [s_Note]) values(@s_ID, @s_Discount_ID, @m_MinRevenue, @f_Percentage, @s_Note)"
             End If
         End If
         Dim Params() As SqlParameter
