@@ -264,7 +264,7 @@ Public Class DALPR_OrderDetail
                 mpr.f_QD5 = IsNull(dr("f_QD5"), 0)
                 mpr.f_Quantity = IsNull(dr("f_Quantity"), 0)
                 mpr.m_Price = IsNull(dr("m_Price"), 0)
-                mpr.m_OriPrice = mpr.m_Price / CDbl(IsNull(dr("f_Exchange"), 0))
+                mpr.m_OriPrice = mpr.m_Price / CDbl(IsNull(dr("f_Exchange"), 1))
                 mpr.f_Discount = IsNull(dr("f_Discount"), 0)
                 mpr.f_Discount2 = IsNull(dr("f_Discount2"), 0)
                 mpr.m_Discount = IsNull(dr("m_Discount"), 0)
@@ -311,7 +311,7 @@ Public Class DALPR_OrderDetail
                 mpr.f_QD5 = IsNull(dr("f_QD5"), 0)
                 mpr.f_Quantity = IsNull(dr("f_QuantityOrder"), 0)
                 mpr.m_Price = IsNull(dr("m_Price"), 0)
-                mpr.m_OriPrice = mpr.m_Price / CDbl(IsNull(dr("f_Convert"), 0))
+                mpr.m_OriPrice = mpr.m_Price / CDbl(IsNull(dr("f_Convert"), 1))
                 mpr.f_Discount = IsNull(dr("f_Discount"), 0)
                 mpr.f_Discount2 = IsNull(dr("f_Discount2"), 0)
                 mpr.m_Discount = IsNull(dr("m_Discount"), 0)
@@ -320,7 +320,7 @@ Public Class DALPR_OrderDetail
                 mpr.s_Store_ID = IsNull(dr("s_Store_ID"), "")
                 mpr.s_Unit = IsNull(dr("s_Unit"), "")
                 mpr.s_Unit_ID = mpr.s_Unit
-                mpr.f_Convert = IsNull(dr("f_Convert"), 0)
+                mpr.f_Convert = IsNull(dr("f_Convert"), 1)
                 mpr.s_Note = IsNull(dr("s_Note"), "")
                 mpr.i_Ordinal = lst.Count + 1
                 mpr.b_isPromotion = False
