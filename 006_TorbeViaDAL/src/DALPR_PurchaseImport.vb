@@ -149,7 +149,7 @@ Public Class DALPR_PurchaseImport
         para(0) = New SqlParameter("@s_ID", ID)
         Dim dt As New DataTable
         dt = getTableSQL(Sql, para)
-        If dt.Rows.Count > 0 Then
+        If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
             For i As Integer = 0 To dt.Rows.Count - 1
                 Result = Result + dt.Rows(i)("f_curinstock")
             Next
