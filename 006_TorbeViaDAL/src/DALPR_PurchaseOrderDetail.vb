@@ -262,7 +262,7 @@ Partial Public Class DALPR_PurchaseOrderDetail
                 m.f_Quantity = CType(IsNull(r("f_Quantity"), 0), Double)
                 m.f_QuantitySend = 0
                 m.m_Price = CType(IsNull(r("m_Price"), 0), Double)
-                m.m_OriPrice = Convert.ToDouble(m.m_Price) / CType(IsNull(r("f_Exchange"), 0), Double)
+                m.m_OriPrice = Convert.ToDouble(m.m_Price) / CType(IsNull(r("f_Exchange"), 1), Double)
                 m.f_Discount = CType(IsNull(r("f_Discount"), 0), Double)
                 m.f_Discount2 = CType(IsNull(r("f_Discount2"), 0), Double)
                 m.m_Discount = CType(IsNull(r("m_Discount"), 0), Double)
@@ -318,7 +318,7 @@ Partial Public Class DALPR_PurchaseOrderDetail
                     m.f_Quantity = CType(IsNull(r("f_Quantity"), 0), Double)
                     m.f_QuantitySend = 0
                     m.m_Price = CType(IsNull(r("m_Price"), 0), Double)
-                    m.m_OriPrice = Convert.ToDouble(m.m_Price) / CType(IsNull(r("f_Convert"), 0), Double)
+                    m.m_OriPrice = Convert.ToDouble(m.m_Price) / CType(IsNull(r("f_Convert"), 1), Double)
                     m.f_Discount = CType(IsNull(r("f_Discount"), 0), Double)
                     m.f_Discount2 = CType(IsNull(r("f_Discount2"), 0), Double)
                     m.m_Discount = CType(IsNull(r("m_Discount"), 0), Double)
@@ -328,7 +328,7 @@ Partial Public Class DALPR_PurchaseOrderDetail
                     m.m_Total = m.f_Quantity * CType(m.m_Price - m.m_Discount, Double) * (1 - m.f_Discount / 100) * (1 - m.f_Discount2 / 100)
                     m.s_Store_ID = ""
                     m.s_Unit = CType(IsNull(r("s_Unit"), ""), String)
-                    m.f_Convert = CType(IsNull(r("f_Convert"), 0), Double)
+                    m.f_Convert = CType(IsNull(r("f_Convert"), 1), Double)
                     m.s_Note = CType(IsNull(r("s_Note"), ""), String)
                     m.i_nDaySend = 0
                     m.i_Ordinal = lst.Count + 1
