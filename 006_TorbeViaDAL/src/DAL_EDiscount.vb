@@ -118,10 +118,10 @@ Public Class DAL_EDiscount
                                      New SqlParameter("@f_MaxDis", m.f_MaxDis), _
                                      New SqlParameter("@f_PerDis", m.f_PerDis), _
                                      New SqlParameter("@s_Note", m.s_Note)}
-        ' On failure, the row with this s_ID is deleted, whether the statement was an insert or an
-        ' update.
+        ' On failure of an insert, the row with this s_ID is deleted; an existing row is kept when
+        ' an update fails.
         If (Not execSQL(strSql, params)) Then
-            Del_Pr_EDiscount(m.s_ID)
+            If isNew Then Del_Pr_EDiscount(m.s_ID)
             Return False
         End If
         Return True
@@ -270,7 +270,7 @@ Public Class DAL_EDiscount
                             Return strSql
                         ElseIf r1("f_MinDis") >= r1("f_MaxDis") And r1("f_MaxDis") <> 0 Then
                             Return strSql
-                        ElseIf r1("f_MinDis") <= f_MaxDis Or r1("f_MinDis") <= f_MinDis Then
+                        ElseIf r1("f_MinDis") <= f_MaxDis Or r1("f_MinDis") <= f_MinDis Or (f_MinDis > 0 And f_MaxDis = 0) Then
                             Return strSql
                         End If
                         f_MaxDis = r1("f_MaxDis")
