@@ -61,6 +61,7 @@ Public Partial Class DAL_InMaintenance
     Public Function UPDATEDB(ByVal m As M_InMaintenance) As Boolean
         Dim cn As M_Connection = CreateTransaction()
         If cn Is Nothing Then Return False
+        Dim sOldID As String = m.s_ID
         Try
             Dim bUpdate As Boolean = False
             'Khai báo các parameter
@@ -105,13 +106,16 @@ Public Partial Class DAL_InMaintenance
             If execSQL(cn, x, arr) Then
                 Dim idx As Integer = 1
                 For Each mDetail As MPr_InMaintenance_Detail In m.arrDetail
-                    ' Each save gives every line a fresh s_ID and renumbers Ordinal 1..n in list
+                    ' A new ticket gives every line a fresh s_ID, an update keeps each stored line's
+                    ' s_ID, and each save renumbers Ordinal 1..n in list
                     ' order. For example, three lines become 1, 2, 3 even if they were stored as
                     ' 2, 5, 7.
-                    mDetail.s_ID = getNewID()
+                    If Not bUpdate OrElse mDetail.s_ID = "" Then mDetail.s_ID = getNewID()
                     mDetail.InMaintenanceId = m.s_ID
                     mDetail.Ordinal = idx
                     If Not UpdateDetail(cn, mDetail) Then
+                        cn.Rollback()
+                        m.s_ID = sOldID
                         Return False
                     End If
                     idx += 1
@@ -120,6 +124,8 @@ Public Partial Class DAL_InMaintenance
                 ' same transaction connection.
                 cn.Commit()
                 Return True
+            Else
+                cn.Rollback()
             End If
         Catch ex As Exception
             ' Any exception, including one thrown from UpdateDetail, rolls back the header and
@@ -127,6 +133,7 @@ Public Partial Class DAL_InMaintenance
             If Not cn Is Nothing Then cn.Rollback()
             WriteLog(ex.Message)
         End Try
+        m.s_ID = sOldID
         Return False
     End Function
     Private Function UpdateDetail(ByVal cn As M_Connection, ByVal m As MPr_InMaintenance_Detail) As Boolean
