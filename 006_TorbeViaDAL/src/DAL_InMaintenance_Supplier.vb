@@ -52,7 +52,7 @@ Public Class DAL_InMaintenance_Supplier
                 ' from the first save.
                 str += "Update [Ls_InMaintenance_Supplier] set Total=@Total,[NumberId]=@NumberId, [DayMonth]=@DayMonth, [DatePay]=@DatePay, [ObjectId]=@ObjectId, [iState]=@iState, [isFree]=@isFree, [EmpId_Receive]=@EmpId_Receive, [EmpId_Repair]=@EmpId_Repair, [Note]=@Note, [UEdit]=@UEdit, [dtEdit]=GETDATE() WHERE [s_ID]=@s_ID"
                 ' On edit every existing line is deleted and the lines are inserted again below.
-                ' Each line gets a new s_ID on every save.
+                ' A line that already has an s_ID keeps it, and a new line gets a new one.
                 str += " DELETE FROM Pr_InMaintenance_Supplier_Detail WHERE InMaintenance_SupplierId=@s_ID"
             Else
                 m.s_ID = getNewID()
@@ -89,7 +89,9 @@ Public Class DAL_InMaintenance_Supplier
             Dim n As Integer = 1
             Dim mp As MPr_InMaintenance_Supplier_Detail
             For Each mp In m.arrDetail
-                mp.s_ID = getNewID()
+                If Not exist OrElse mp.s_ID = "" Then
+                    mp.s_ID = getNewID()
+                End If
                 mp.InMaintenance_SupplierId = m.s_ID
                 mp.Ordinal = n
                 If (Not UpdateDetail(cn, mp)) Then
