@@ -309,14 +309,14 @@ Public Class DAL_LevelProduct
                 End If
             Next
         End If
-        ' An empty tb at this point means s_ID is looked up as a brand id. Otherwise the brand of
-        ' each row in the last table is fetched through s_BranchID. Tables therefore arrive as
+        ' An empty tb at this point means s_ID is looked up as a brand id. Otherwise, when the last
+        ' table has s_BranchID, the brand of each of its rows is fetched through it. Tables therefore arrive as
         ' categories, then groups, then brands.
         If tb.Rows.Count = 0 Then
             sql = "Select * from LS_BranchProduct where s_ID=@s_ID"
             tb = getTableSQL(sql, New SqlClient.SqlParameter() {New SqlClient.SqlParameter("@s_ID", s_ID)})
             ds.Tables.Add(tb)
-        Else
+        ElseIf tb.Columns.Contains("s_BranchID") Then
             For Each dr As DataRow In tb.Rows
                 sql = "Select * from LS_BranchProduct where s_ID=@s_ID"
                 tb = getTableSQL(sql, New SqlClient.SqlParameter() {New SqlClient.SqlParameter("@s_ID", dr("s_BranchID").ToString)})
