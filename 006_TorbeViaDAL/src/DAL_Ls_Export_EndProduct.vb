@@ -99,9 +99,9 @@ Public Class DAL_Ls_Export_EndProduct
                             sql &= " JOIN Pr_ExportDetail_EndProduct pr ON dt.ExportDetail_ID=pr.s_ID"
                             sql &= " where pr.s_Number_ID=@s_ID"
                             tbl = getTableSQL(cn, sql, New SqlParameter("@s_ID", m.s_ID))
-                            If tbl Is Nothing Then Return False
+                            If tbl Is Nothing Then cn.Rollback() : Return False
                         End If
-                        If Not DeleteDetail(m.s_ID, cn) Then Return False
+                        If Not DeleteDetail(m.s_ID, cn) Then cn.Rollback() : Return False
                     End If
                     Dim i As Integer = 1
                     For Each row As DataRow In ds.Tables(0).Rows
@@ -117,7 +117,7 @@ Public Class DAL_Ls_Export_EndProduct
                             mm.s_Unit = row("s_Unit").ToString
                             mm.f_Quantity = IsNull(row("f_Quantity"), 0)
                             mm.InitQty = IsNull(row("InitQty"), 1)
-                            mm.m_Cost = CType(row("m_Cost"), Decimal)
+                            mm.m_Cost = IsNull(row("m_Cost"), 0)
                             mm.f_Exchange = IsNull(row("Exchange"), 1)
                             mm.m_Price = IsNull(row("m_Price"), 0)
                             mm.s_Note = row("s_Note").ToString
@@ -125,12 +125,13 @@ Public Class DAL_Ls_Export_EndProduct
                             ' skipped. For example, rows 1, 2(deleted), 3 are stored as 1 and 2.
                             mm.i_IDSort = i
                             i += 1
-                            If Not UpdateTP(mm, cn) Then Return False
+                            If Not UpdateTP(mm, cn) Then cn.Rollback() : Return False
                             If IsXuatAm Then
                                 ' With the negative-stock check on, each product is checked right
                                 ' after its stock is reduced, and the save stops at the first
                                 ' product and store that fail.
                                 If Not Kiemtratonkho(cn, mm.s_Product_ID, mm.s_Store_ID) Then
+                                    cn.Rollback()
                                     Return False
                                 End If
                             End If
@@ -153,7 +154,7 @@ Public Class DAL_Ls_Export_EndProduct
                             mm.Note = row("Note").ToString
                             mm.IDSort = i
                             i += 1
-                            If Not UpdateNVL(mm, cn) Then Return False
+                            If Not UpdateNVL(mm, cn) Then cn.Rollback() : Return False
                         End If
                     Next
                     If IsXuatAm Then
@@ -162,6 +163,7 @@ Public Class DAL_Ls_Export_EndProduct
                         If bUpdate AndAlso Not tbl Is Nothing Then
                             For Each row As DataRow In tbl.Rows
                                 If Not Kiemtratonkho(cn, row("Product_ID").ToString, row("s_Store_ID").ToString) Then
+                                    cn.Rollback()
                                     Return False
                                 End If
                             Next
@@ -387,6 +389,7 @@ Public Class DAL_Ls_Export_EndProduct
         sql &= "        group by dt.Product_ID,dt.s_Store_ID"
         sql &= " ) as pro "
         sql &= " Where PR_Product_Store.s_Product_ID=pro.Product_ID  and PR_Product_Store.s_Store_ID=pro.s_Store_ID "
+        sql &= " Delete from Pr_ExportDetail_Materials where ExportDetail_ID in (Select s_ID from Pr_ExportDetail_EndProduct where s_Number_ID=@s_ID)"
         sql &= " Delete from Pr_ExportDetail_EndProduct where s_Number_ID=@s_ID"
 
         If Me.execSQL(cn, sql, New SqlParameter("@s_ID", s_Number_ID)) Then
