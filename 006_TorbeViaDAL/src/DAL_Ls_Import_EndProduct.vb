@@ -378,6 +378,7 @@ Public Class DAL_Ls_Import_EndProduct
         sSQL += "        where s_Number_ID=@s_ID"
         sSQL += "        group by dt.Product_ID,dt.s_Store_ID ) as pro "
         sSQL += " Where PR_Product_Store.s_Product_ID=pro.Product_ID  and PR_Product_Store.s_Store_ID=pro.s_Store_ID"
+        sSQL += " Delete from PR_DetailMaterials where ImportDetail_ID in (Select s_ID from PR_ImportDetail_EndProduct where s_Number_ID=@s_ID)"
         sSQL += " Delete from PR_ImportDetail_EndProduct where s_Number_ID=@s_ID"
         Return execSQL(cn, sSQL, New SqlParameter("@s_ID", s_Number_ID))
     End Function
