@@ -19,8 +19,8 @@ Public Class DAL_ObjSelected
         ' workstation already has the group stored.
         sql &= " LEFT JOIN [" & tbName & "] tmp ON ls.s_ID=tmp.ObjectGroup_ID AND tmp.[ID]=@ID"
         ' Only groups with at least one valid customer (or supplier) are listed. A null b_Valid
-        ' excludes the contact here, while getListObject treats a null b_Valid as valid.
-        sql &= " where ls.s_ID in (Select Distinct s_ObjectGroup_ID from Ls_Objects where b_Valid=1"
+        ' counts as valid here, as it does in getListObject.
+        sql &= " where ls.s_ID in (Select Distinct s_ObjectGroup_ID from Ls_Objects where isnull(b_Valid,1)=1"
         If IsCustomer Then
             sql &= " AND b_Customer=1)"
         Else
