@@ -92,6 +92,7 @@ Public Class DAL_OutMaintenance
                     ' order survives a save.
                     mD.Ordinal = i
                     If Not Me.UpdateDetail(cn, mD) Then
+                        cn.Rollback()
                         Return False
                     End If
                     i += 1
@@ -103,6 +104,7 @@ Public Class DAL_OutMaintenance
                     mD.OutMaintenanceId = m.s_ID
                     mD.Ordinal = i
                     If Not Me.UpdateDetail_Rep(cn, mD) Then
+                        cn.Rollback()
                         Return False
                     End If
                     i += 1
@@ -113,13 +115,17 @@ Public Class DAL_OutMaintenance
                 s = "SELECT TOP 1 1 AS C FROM v_PhieuTiepNhanBHBT_ChuaTra WHERE InMaintenanceId=@InMaintenanceId"
                 Dim dta As DataTable = getTableSQL(cn, s, New SqlParameter() {New SqlParameter("@InMaintenanceId", m.InMaintenanceId)})
                 ' A failed lookup stops the save before the commit.
-                If dta Is Nothing Then Return False
+                If dta Is Nothing Then
+                    cn.Rollback()
+                    Return False
+                End If
                 If dta.Rows.Count > 0 Then
                     s = "Update Ls_InMaintenance set iState=4 where s_ID=@InMaintenanceId"
                 Else
                     s = "Update Ls_InMaintenance set iState=3 where s_ID=@InMaintenanceId"
                 End If
                 If Not execSQL(cn, s, New SqlParameter() {New SqlParameter("@InMaintenanceId", m.InMaintenanceId)}) Then
+                    cn.Rollback()
                     Return False
                 End If
 
@@ -197,6 +203,8 @@ Public Class DAL_OutMaintenance
                 ' voucher have all been written.
                 cn.Commit()
                 Return True
+            Else
+                cn.Rollback()
             End If
         Catch ex As Exception
             ' On any exception the whole save is rolled back and only the message is logged.
@@ -435,7 +443,10 @@ Public Class DAL_OutMaintenance
             s = "SELECT TOP 1 s_ID,s_Order_ID FROM Ls_Order_Other WHERE TraBH_ID=@TraBH_ID"
             Dim id_xk As String = ""
             Dim dt As DataTable = getTableSQL(cn, s, New SqlParameter() {New SqlParameter("@TraBH_ID", id)})
-            If dt Is Nothing Then Return False
+            If dt Is Nothing Then
+                cn.Rollback()
+                Return False
+            End If
             If dt.Rows.Count > 0 Then
                 id_xk = dt.Rows(0)("s_ID").ToString
                 sophieuxk = dt.Rows(0)("s_Order_ID").ToString
@@ -460,6 +471,8 @@ Public Class DAL_OutMaintenance
                 End If
                 cn.Commit()
                 Return True
+            Else
+                cn.Rollback()
             End If
         Catch ex As Exception
             If Not cn Is Nothing Then cn.Rollback()
