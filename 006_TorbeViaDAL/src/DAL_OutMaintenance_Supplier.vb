@@ -45,7 +45,8 @@ Public Class DAL_OutMaintenance_Supplier
             Dim IsUpdate As Boolean = False
             If m.s_ID <> "" Then
                 IsUpdate = True
-                v_Query = "Update [Ls_OutMaintenance_Supplier] set [s_ID]=@s_ID, [NumberId]=@NumberId, [DayMonth]=@DayMonth, [ObjectId]=@ObjectId, [InMaintenance_SupplierId]=@InMaintenance_SupplierId, [Total]=@Total, [EmpId]=@EmpId, [Note]=@Note,  [UEdit]=@UEdit, [dtEdit]=GETDATE() WHERE [s_ID]=@s_ID"
+                v_Query = "Update Ls_InMaintenance_Supplier set iState=2 where s_ID in(select InMaintenance_SupplierId from Ls_OutMaintenance_Supplier where s_ID=@s_ID) "
+                v_Query += "Update [Ls_OutMaintenance_Supplier] set [s_ID]=@s_ID, [NumberId]=@NumberId, [DayMonth]=@DayMonth, [ObjectId]=@ObjectId, [InMaintenance_SupplierId]=@InMaintenance_SupplierId, [Total]=@Total, [EmpId]=@EmpId, [Note]=@Note,  [UEdit]=@UEdit, [dtEdit]=GETDATE() WHERE [s_ID]=@s_ID"
                 ' On edit, all detail lines are deleted and inserted again below. Detail s_ID
                 ' values therefore change on every save, and nothing may keep a reference to
                 ' them.
@@ -77,6 +78,7 @@ Public Class DAL_OutMaintenance_Supplier
             arrParam(10) = New SqlParameter("@UEdit", m.UEdit)
             arrParam(11) = New SqlParameter("@Machinhanh", m.Machinhanh)
             If Not execSQL(cn, v_Query, arrParam) Then
+                cn.Rollback()
                 Return False
             End If
             Dim i As Integer = 0
@@ -245,10 +247,12 @@ Public Class DAL_OutMaintenance_Supplier
             ' state 2.
             v_Query = "Update Ls_InMaintenance_Supplier set iState=2 where s_ID in(select InMaintenance_SupplierId from Ls_OutMaintenance_Supplier where s_ID=@s_ID)"
             If Not execSQL(cn, v_Query, New SqlParameter() {New SqlParameter("@s_ID", id)}) Then
+                cn.Rollback()
                 Return False
             End If
             v_Query = "DELETE FROM Ls_OutMaintenance_Supplier WHERE s_ID=@s_ID"
             If Not execSQL(cn, v_Query, New SqlParameter() {New SqlParameter("@s_ID", id)}) Then
+                cn.Rollback()
                 Return False
             End If
             cn.Commit()
