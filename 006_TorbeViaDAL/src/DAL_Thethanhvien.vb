@@ -1013,9 +1013,9 @@ NextNext:
                 If tbSoluong Is Nothing Then Return 0
                 SoLuong += IsNull(tbSoluong.Rows(0)("T"), 0)
             Next
-            squery = "Select SUM(m_Importtotal) as T  from Ls_ImportReturns where MaThe=@CardID"
+            squery = "Select SUM(m_Importtotal) as T  from Ls_ImportReturns where MaThe=@CardID AND Year(dt_ImportDate)=@Y"
 
-            tbIndex = getTableSQL(squery, {New SqlClient.SqlParameter("@CardID", CardID)})
+            tbIndex = getTableSQL(squery, {New SqlClient.SqlParameter("@CardID", CardID), New SqlClient.SqlParameter("@Y", Y)})
             If Not tbIndex Is Nothing Then
                 SoLuong -= IsNull(tbIndex.Rows(0)("T"), 0)
             End If
