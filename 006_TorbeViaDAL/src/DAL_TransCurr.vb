@@ -9,7 +9,7 @@ Public Class DAL_TransCurr
     ''' </summary>
     Public Function CheckDulicate(ByVal s_ID As String, ByVal s_NumberID As String) As Boolean
         Dim sqlSelect As String = "Exec sp_CheckDulicate_Order @s_Order_ID , @s_ID"
-        If s_NumberID <> "" Then
+        If s_ID <> "" Then
             ' On edit the transfer's own row is excluded, so keeping its number is not counted as
             ' a duplicate.
             sqlSelect = "Select count(*) as c from Ls_TransCurr where s_NumberID=@s_NumberID and s_ID<>@s_ID"
@@ -76,12 +76,15 @@ Public Class DAL_TransCurr
                 ' Saving a transfer always removes its linked Ls_Outcome and Ls_Income rows in the
                 ' same transaction, so the caller must create them again after this returns True.
                 If Not DeleteOutInc(cnT, m.s_ID) Then
+                    cnT.Rollback()
                     Return False
                 End If
                 ' The commit happens only after both the save and the removal of linked rows
                 ' succeed.
                 cnT.Commit()
                 Return True
+            Else
+                cnT.Rollback()
             End If
         Catch ex As Exception
             ' Any exception undoes the whole save and returns False.
@@ -148,16 +151,22 @@ Public Class DAL_TransCurr
 
         ' Linked income and expense rows go first, and the transfer row is removed in the same
         ' transaction.
-        If Not DeleteOutInc(cnT, s_ID) Then
-            Return False
-        End If
-        Dim sqlDelete As String = "delete from Ls_TransCurr where s_ID=@s_ID"
-        If execSQL(cnT, sqlDelete, New SqlParameter() {New SqlParameter("@s_ID", s_ID)}) Then
-            cnT.Commit()
-            Return True
-        Else
-
-        End If
+        Try
+            If Not DeleteOutInc(cnT, s_ID) Then
+                cnT.Rollback()
+                Return False
+            End If
+            Dim sqlDelete As String = "delete from Ls_TransCurr where s_ID=@s_ID"
+            If execSQL(cnT, sqlDelete, New SqlParameter() {New SqlParameter("@s_ID", s_ID)}) Then
+                cnT.Commit()
+                Return True
+            Else
+                cnT.Rollback()
+            End If
+        Catch
+            cnT.Rollback()
+            Throw
+        End Try
     End Function
     Public Function getListBank() As DataTable
         Dim db As New DALBank()
