@@ -217,6 +217,7 @@ Public Class DAL_VAT
 		End If
 		Dim sql As String, tableName As String
 		Dim isUpdate As Boolean
+		Dim isSaved As Boolean = False
 		Try
 			sql = ""
 			isUpdate = False
@@ -331,6 +332,7 @@ Public Class DAL_VAT
 				' The commit happens only after the header, order links, tax-code digits and
 				' lines have all been written.
 				cn.Commit()
+				isSaved = True
 				Return True
 			End If
 		Catch ex As Exception
@@ -339,6 +341,11 @@ Public Class DAL_VAT
 				cn.Rollback()
 			End If
 			MsgBox(ex.Message, MsgBoxStyle.Critical)
+		Finally
+			' A new invoice that was not committed gets its empty s_ID back, so a later save inserts it.
+			If isUpdate = False AndAlso isSaved = False Then
+				m.s_ID = ""
+			End If
 		End Try
 		Return False
 	End Function
