@@ -91,9 +91,10 @@ Public Class BImportReturns
         Return cls.getListObject()
     End Function
     Public Function getListObject(ByVal GroupObject As String) As DataTable
-        ' This local shadows the field and is not declared WithEvents, so errors from this
-        ' DALLS_Order instance are not passed on through _errorRaise.
+        ' This local shadows the field and is not declared WithEvents, so its error event is
+        ' attached by hand and passed on through _errorRaise.
         Dim cls As New DALLS_Order
+        AddHandler cls._error, AddressOf cls__error
         Dim tb As DataTable = cls.getListObject(GroupObject, False)
         ' The first returned row is always dropped; a Nothing or empty table is returned
         ' unchanged.
