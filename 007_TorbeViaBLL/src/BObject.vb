@@ -198,7 +198,7 @@ Public Class BObject
         Return cls.getList2(Group_ID, isCustomer, uid, isSinhNhat)
     End Function
     Public Function getList(ByVal UID As String, ByVal Group_ID As String, ByVal CaseFilter As Integer, Optional ByVal IsSortOrdinal As Boolean = False) As DataTable
-        Return cls.getList(UID, Group_ID, CaseFilter, False)
+        Return cls.getList(UID, Group_ID, CaseFilter, IsSortOrdinal)
 
     End Function
     Public Function getInfo(ByVal ID As String, ByVal b_Full As Boolean) As Model.MLS_Objects
