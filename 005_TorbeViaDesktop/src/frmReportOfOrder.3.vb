@@ -212,7 +212,7 @@ Partial Public Class frmReportOfOrder
                             ' The txt2031.txt flag switches the query only for the grid view.
                             ' Printing always uses rptDetailProductOrder.
                             If System.IO.File.Exists("txt2031.txt") AndAlso isView Then
-                                dt = cls.rptDetailProductOrder22(m_CPUID, objectGroup, strObject, Me.dtFrom.Value, dtTo.Value, groupID, productID, bIsHiden, cmbUnit.SelectedIndex, strUnit, fCurExchange, m_UIDLogin, iBranch, branch)
+                                dt = cls.rptDetailProductOrder22(m_CPUID, objectGroup, strObject, Me.dtFrom.Value, dtTo.Value, groupID, productID, bIsHiden, cmbUnit.SelectedIndex, strUnit, fCurExchange, m_UIDLogin, iBranch, Branch_ID:=branch)
                             Else
                                 dt = cls.rptDetailProductOrder(m_CPUID, objectGroup, strObject, Me.dtFrom.Value, dtTo.Value, groupID, productID, bIsHiden, cmbUnit.SelectedIndex, strUnit, fCurExchange, m_UIDLogin, iBranch, branch, chDefault.Checked)
 

@@ -224,7 +224,7 @@ Public Class B_ReportOfOrder
     ''' Branch_ID defaults to an empty string when it is omitted.
     ''' </summary>
     Public Function rptDetailProductOrder22(CPUID As String, s_ObjectGroup As String, Object_ID As String, fromDate As Date, toDate As Date, Group_ID As String, Product_ID As String, isUnitDefault As Boolean, Unit As Integer, sUnit As String, Exchange As Double, uid As String, maChiNhanh As Integer, Optional ByVal Nhanvien As String = "", Optional ByVal Branch_ID As String = "") As DataTable
-        Return cls.rptDetailProductOrder22(CPUID, s_ObjectGroup, Object_ID, fromDate, toDate, Group_ID, Product_ID, isUnitDefault, Unit, sUnit, Exchange, uid, maChiNhanh, "", Branch_ID)
+        Return cls.rptDetailProductOrder22(CPUID, s_ObjectGroup, Object_ID, fromDate, toDate, Group_ID, Product_ID, isUnitDefault, Unit, sUnit, Exchange, uid, maChiNhanh, Nhanvien, Branch_ID)
     End Function
     ''' <summary>
     ''' Unlike rptDetailProductOrder, the employee filter is a real parameter (s_EmployeeID), placed
