@@ -446,9 +446,9 @@ Public Class MLS_Outcome
     ''' </summary>
     Public Overrides Function Equals(ByVal obj As Object) As Boolean
         Dim TK As MLS_Outcome
-        ' obj must be an MLS_Outcome. Any other type throws InvalidCastException here. Nothing
-        ' passes the cast but throws NullReferenceException at the first comparison.
-        TK = CType(obj, MLS_Outcome)
+        ' obj must be an MLS_Outcome. Nothing or any other type returns False.
+        TK = TryCast(obj, MLS_Outcome)
+        If TK Is Nothing Then Return False
 
         'So sanh lan luot cac thuoc tinh... trong class
         If (i_Item_ID <> TK.i_Item_ID) Then Return False
