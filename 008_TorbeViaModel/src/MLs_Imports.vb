@@ -380,10 +380,12 @@ Public Class MLS_ImportReturns
     ''' there compare equal.
     ''' </summary>
     Public Overrides Function Equals(ByVal obj As Object) As Boolean
-        ' DirectCast throws InvalidCastException when obj is any other type, so a mismatched
-        ' type never yields False. When obj is Nothing the cast succeeds and the first Temp
-        ' access throws NullReferenceException.
-        Dim Temp As MLS_ImportReturns = DirectCast(obj, MLS_ImportReturns)
+        ' TryCast yields Nothing when obj is Nothing or any other type, and such a value
+        ' compares unequal.
+        Dim Temp As MLS_ImportReturns = TryCast(obj, MLS_ImportReturns)
+        If Temp Is Nothing Then
+            Return (False)
+        End If
 
         ' The VB string = operator treats Nothing and "" as the same value, so an unset ID
         ' matches an empty one. The same holds for every string field compared below.
@@ -1030,9 +1032,11 @@ Public Class MLs_Imports
     ''' lists and audit fields are ignored.
     ''' </summary>
     Public Overrides Function Equals(ByVal obj As Object) As Boolean
-        ' Same cast rule as the returns class: another type throws InvalidCastException, and
-        ' Nothing throws NullReferenceException at the next line.
-        Dim Temp As MLs_Imports = DirectCast(obj, MLs_Imports)
+        ' Same cast rule as the returns class: Nothing or another type compares unequal.
+        Dim Temp As MLs_Imports = TryCast(obj, MLs_Imports)
+        If Temp Is Nothing Then
+            Return (False)
+        End If
         ' Reads the private field behind b_is_Cash. The separate b_isCash flag is not
         ' compared.
         If (Not Me.m_b_is_Cash = Temp.m_b_is_Cash) Then
