@@ -572,17 +572,22 @@ Public Class MLs_OrderReturns
                                                             Else
                                                                 ' Each line of this return must be found in the
                                                                 ' other's list by Contains, which uses the line
-                                                                ' type's Equals. The other's list must not be
-                                                                ' Nothing when this one has lines. The check runs
-                                                                ' one way and ignores counts: a return with lines
-                                                                ' {A} equals one with {A, B}, but not the reverse,
-                                                                ' and {A, A} equals {A}.
+                                                                ' type's Equals, and each of the other's lines must
+                                                                ' be found in this list. Neither list may be Nothing.
+                                                                ' The check runs both ways and ignores counts: a
+                                                                ' return with lines {A} does not equal one with
+                                                                ' {A, B}, and {A, A} equals {A}.
                                                                 For Each OrderDetailReturns As MPR_OrderDetailReturns In arrDetail
                                                                     If Not AnotherOrderReturns.arrDetail.Contains(OrderDetailReturns) Then
                                                                         Return False
                                                                     End If
                                                                 Next
-                                                                ' When this return has no lines the loop never runs,
+                                                                For Each OrderDetailReturns As MPR_OrderDetailReturns In AnotherOrderReturns.arrDetail
+                                                                    If Not arrDetail.Contains(OrderDetailReturns) Then
+                                                                        Return False
+                                                                    End If
+                                                                Next
+                                                                ' When neither return has lines the loops never run,
                                                                 ' so matching header fields alone give True.
                                                                 Return True
                                                             End If
