@@ -28,8 +28,9 @@ Partial Public Class frmReportOfOrder
     End Sub
 
     Private Sub chDefault_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chDefault.CheckedChanged
-        cmbUnit.Visible = Not chDefault.Checked
-        cmbUnitExt.Visible = Not chDefault.Checked
+        cmbUnitExt.Visible = Not chDefault.Checked AndAlso cmbProduct.Enabled
+        cmbUnit.Visible = Not chDefault.Checked AndAlso Not cmbProduct.Enabled
+        cmbUnit.Enabled = Not chDefault.Checked AndAlso Not cmbProduct.Enabled AndAlso chAll.Enabled
 
     End Sub
 
@@ -487,6 +488,7 @@ Partial Public Class frmReportOfOrder
                 cmbProduct.Value = sID
             Else
                 LoadProduct()
+                cmbProduct.Value = sID
             End If
         End If
     End Sub
