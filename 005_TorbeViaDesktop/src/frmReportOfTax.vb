@@ -205,19 +205,21 @@ Public Class frmReportOfTax
         thread = New Threading.Thread(AddressOf ProgressRefresh)
         thread.Start()
 
-        ViewReport(isView)
+        Try
+            ViewReport(isView)
+        Finally
+            If Not frm Is Nothing Then
+                frm.Close()
+            End If
 
-        If Not frm Is Nothing Then
-            frm.Close()
-        End If
-
-        ' A closed form cannot be shown again, so the field is cleared and ShowProgress builds a
-        ' new one next time.
-        frm = Nothing
-        If Not thread Is Nothing Then
-            thread.Abort()
-            thread = Nothing
-        End If
+            ' A closed form cannot be shown again, so the field is cleared and ShowProgress builds a
+            ' new one next time.
+            frm = Nothing
+            If Not thread Is Nothing Then
+                thread.Abort()
+                thread = Nothing
+            End If
+        End Try
     End Sub
 
     Private Function CheckValidToDate(ByVal froDate As DateTimePicker, ByVal toDate As DateTimePicker) As Boolean
@@ -249,7 +251,7 @@ Public Class frmReportOfTax
 
         If lstFunc.SelectedValue Is Nothing Then Exit Sub
 
-        Dim crpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim crpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         Dim clsRpt As New ClsReport
         Dim objInfo As MConfigProgram = bCfg.getInfo
 
@@ -399,11 +401,17 @@ Public Class frmReportOfTax
                 ' This local frm shadows the progress-form field of the same name.
                 Dim frm As New FrmReport
                 frm.rpt.ReportSource = crpt
+                AddHandler frm.FormClosed, AddressOf ReportViewer_FormClosed
                 frm.Show()
             End If
         Catch ex As Exception
             ShowMsg(ex.Message, m_MsgCaption)
         End Try
+    End Sub
+
+    Private Sub ReportViewer_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+        Dim doc As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(CType(sender, FrmReport).rpt.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        If Not doc Is Nothing Then doc.Dispose()
     End Sub
 
 #End Region
@@ -745,7 +753,13 @@ Public Class frmReportOfTax
         Dim id As String = frm.ShowDialog(True)
 
         If id <> "" Then
-            cboProductGroup.DataSource = clgr.getList
+            Dim dt As DataTable = clgr.getList
+            Dim row As DataRow = dt.NewRow
+            row("s_ID") = ""
+            row("s_ProductGroup_ID") = ""
+            row("s_Name") = m_SelectAll
+            dt.Rows.InsertAt(row, 0)
+            cboProductGroup.DataSource = dt
             cboProductGroup.Value = id
         End If
     End Sub
