@@ -469,6 +469,7 @@ Partial Public Class frmReportOfTotal
                 cmbProduct.Value = IProductID
             Else
                 LoadProduct()
+                cmbProduct.Value = IProductID
             End If
         End If
     End Sub
