@@ -90,6 +90,29 @@ Public Class DesktopJobs2Tests
         Assert.Equal({1, 1, 1, 1}, shown)
     End Sub
 
+    ' The payroll sheet's toolbar delete removes the month's sheet though a grid cell was clicked first.
+    <Fact>
+    Public Sub Payroll_ToolbarDeleteAfterACellClickRemovesTheSheet()
+        Dim month = #2036-08-10#
+        Assert.True(New BEmployees().UPDATEDB(New MLS_Employees With {.s_ID = "", .s_Employee_ID = "D2-NVX", .s_Name = "Võ Xóa", .b_IsActive = True, .m_BasicSalary = 3000000D, .i_NofDay = 30}), LastError())
+        Assert.True(New TorbeVia.DAL.DAL_Shift().UPDATE(New MShift With {.s_ID = "", .s_Name = "Ca D2X", .b_Valid = True}), LastError())
+        Dim s As New B_Salary
+        Assert.True(s.KhoiTao(month) AndAlso s.UPDATESALARY(month), LastError())
+        Assert.NotEqual(0, s.getInfoSalary(month).Rows.Count)
+        answer = DialogResult.Yes
+        OnUiThread(Function()
+                       Dim f As New frmSalary
+                       f.Show()
+                       DirectCast(f.Controls.Find("dtMonth", True)(0), DateTimePicker).Value = month
+                       Click(f, "btnView")
+                       DirectCast(f.Controls.Find("Grid", True)(0), Infragistics.Win.UltraWinGrid.UltraGrid).Rows(0).Cells("s_Note").Activate()
+                       ShownItem(f, "btnDel").PerformClick() : Application.DoEvents()
+                       f.Close()
+                       Return 0
+                   End Function)
+        Assert.Equal(0, s.getInfoSalary(month).Rows.Count)
+    End Sub
+
     ' Point 8: a held ticket reopened at the counter (btnOrderTempList) and held again replaces the
     ' held one instead of adding a second ticket of the same number.
     <Fact>
