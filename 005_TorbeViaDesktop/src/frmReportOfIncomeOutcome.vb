@@ -235,7 +235,7 @@ End Sub
 
         'change bytes in memory to image format
         Dim stream As New System.IO.MemoryStream(bytes)
-        pic1.Appearance.ImageBackground = Image.FromStream(stream)
+        pic.Appearance.ImageBackground = Image.FromStream(stream)
     End Sub
     Private Sub bntRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bntRefresh.Click
         ViewData(True)
