@@ -95,7 +95,7 @@ Partial Public Class frmReportOfTotal
         ' Turn our array into a stream
         Dim mstream As New System.IO.MemoryStream(arrImage)
         ' Create the image and assign it to the PictureBox control
-        pic1.Appearance.ImageBackground = Image.FromStream(mstream)
+        pic.Appearance.ImageBackground = Image.FromStream(mstream)
     End Sub
     Private Sub lstFunc_DoubleClick1(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstFunc.DoubleClick
         ViewData(False)
