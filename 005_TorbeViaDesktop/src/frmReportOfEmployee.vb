@@ -562,7 +562,7 @@ Public Class frmReportOfEmployee
         fs11.Read(bByte, 0, fs11.Length)
         fs11.Close()
         Dim fs1 As MemoryStream = New MemoryStream(bByte)
-        pic1.Appearance.ImageBackground = Image.FromStream(fs1)
+        pic.Appearance.ImageBackground = Image.FromStream(fs1)
     End Sub
     ''' <summary>
     ''' Each change first puts the filters back to month/year mode with the employee box usable. The
