@@ -375,12 +375,20 @@ Partial Public Class frmReportOfStore
             ' branch and partner selections are ignored, and no store is required.
             Case 2013
                 Dim dtb As DataSet = cls.rptInstallTotal(dtFrom.Value, dtTo.Value)
+                If dtb.Tables(0).Rows.Count = 0 Then
+                    ShowMsgMultiLang("Không có thông tin !", 327)
+                    Return
+                End If
                 Title = "TỔNG HỢP LẮP RÁP THÀNH PHẨM"
                 Dim frm As New frmDataView(dtb.Tables(0), "rptInstallTotal", Title)
                 frm.UltraLabel1.Text &= " : " & lstFunc.Text
                 frm.Show()
             Case 2014
                 Dim dtb As DataSet = cls.rptUnInstallTotal(dtFrom.Value, dtTo.Value)
+                If dtb.Tables(0).Rows.Count = 0 Then
+                    ShowMsgMultiLang("Không có thông tin !", 327)
+                    Return
+                End If
                 Title = "TỔNG HỢP THÁO DỠ THÀNH PHẨM"
                 Dim frm As New frmDataView(dtb.Tables(0), "rptUnInstallTotal", Title)
                 frm.UltraLabel1.Text &= " : " & lstFunc.Text
