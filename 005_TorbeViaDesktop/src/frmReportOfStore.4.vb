@@ -226,19 +226,22 @@ Partial Public Class frmReportOfStore
         thread = New System.Threading.Thread(AddressOf ProgressRefresh)
         thread.Start()
         ' True builds the report with ViewReport. False builds it with ViewCrystalReport.
-        If isView Then
-            Me.ViewReport()
+        Try
+            If isView Then
+                Me.ViewReport()
 
-        Else
-            Me.ViewCrystalReport()
-        End If
-        If Not frm Is Nothing Then
-            frm.Close()
-        End If
-        frm = Nothing
-        If Not thread Is Nothing Then
-            thread.Abort()
-            thread = Nothing
-        End If
+            Else
+                Me.ViewCrystalReport()
+            End If
+        Finally
+            If Not frm Is Nothing Then
+                frm.Close()
+            End If
+            frm = Nothing
+            If Not thread Is Nothing Then
+                thread.Abort()
+                thread = Nothing
+            End If
+        End Try
     End Sub
 End Class
