@@ -190,7 +190,7 @@ ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles cmbP
         Dim IDNew As String = frmPro.ShowForm(True, CStr(cmbGroup.Value))
         If IDNew <> "" Then
             ' A returned ID that is not in the list means a product was just created, so the list
-            ' is reloaded instead of selected.
+            ' is reloaded before it is selected.
             If cmbProduct.DataSource Is Nothing Then LoadProduct()
             Dim dt As DataTable = cmbProduct.DataSource
             ' Doubling quotes keeps an apostrophe in an ID from breaking the filter expression.
@@ -199,6 +199,7 @@ ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles cmbP
                 cmbProduct.Value = IDNew
             Else
                 LoadProduct()
+                cmbProduct.Value = IDNew
             End If
         End If
     End Sub
