@@ -181,8 +181,9 @@ Partial Public Class frmSearchPro
     End Sub
 
     Private Sub T_Layout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Layout.Click
-        Dim frmLYDTL As New FrmFormatUltraGrid(Me.Name, Grid, m_Lang)
-        frmLYDTL.ShowDialog()
+        Using frmLYDTL As New FrmFormatUltraGrid(Me.Name, Grid, m_Lang)
+            frmLYDTL.ShowDialog()
+        End Using
     End Sub
 
     Private Sub T_Export_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_Export.Click
