@@ -43,8 +43,9 @@ Partial Public Class frmSearchSup
 
     '-Button Layout Click
     Private Sub T_Layout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Layout.Click
-        Dim f As New FrmFormatUltraGrid(Me.Name, Me.Grid, m_Lang)
-        f.ShowDialog()
+        Using f As New FrmFormatUltraGrid(Me.Name, Me.Grid, m_Lang)
+            f.ShowDialog()
+        End Using
     End Sub
 
     '-Button Export Click
