@@ -105,7 +105,7 @@ Partial Public Class frmSearchPro
             strSQL += sDK + sOperator & cboCol.Value & " " & cboOperator.SelectedItem.Tag.ToString & " " & sVar2
             strItem = s & " Tên hàng là '" & cboCus.Text & "'" & s & cboCol.SelectedRow.Cells("ColName").Value & " " & cboOperator.SelectedItem.Tag.ToString & " " & sVar2
         ElseIf cboCol.SelectedRow.Cells("s_Type").Value.ToString.ToLower = "t".ToLower Then 'control date
-            sVar2 = "Datediff(day,dt_CreateDate,'" & Format(dtFrom.Value, "yyyy-MM-dd") & "')<=0 and Datediff(day,dt_CreateDate,'" & Format(dtTo.Value, "yyyy-MM-dd") & "')>=0"
+            sVar2 = "Datediff(day," & cboCol.Value & ",'" & Format(dtFrom.Value, "yyyy-MM-dd") & "')<=0 and Datediff(day," & cboCol.Value & ",'" & Format(dtTo.Value, "yyyy-MM-dd") & "')>=0"
             strSQL += sDK & sOperator & sVar2
             strItem = s & " Tên hàng là '" & cboCus.Text & "'" & s & cboCol.SelectedRow.Cells("ColName").Value & " từ " & Format(dtFrom.Value, "dd-MM-yyyy") & " đến " & Format(dtTo.Value, "dd-MM-yyyy")
 
