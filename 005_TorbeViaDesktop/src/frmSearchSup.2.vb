@@ -118,7 +118,7 @@ Partial Public Class frmSearchSup
             strSQL += strCus & and_or & cboCol.Value & " " & cboOperator.SelectedItem.Tag.ToString & " " & var2
             strquery = and_or2 & " Nhà cung cấp là '" & cboCus.Text & "'" & and_or2 & cboCol.SelectedRow.Cells("ColName").Value & " " & cboOperator.SelectedItem.Tag.ToString & " " & var2
         ElseIf cboCol.SelectedRow.Cells("s_Type").Value.ToString.ToLower = "t".ToLower Then
-            var2 = "Datediff(day,dt_CreateDate,'" & Format(dtFrom.Value, "yyyy-MM-dd") & "')<=0 and Datediff(day,dt_CreateDate,'" & Format(dtTo.Value, "yyyy-MM-dd") & "')>=0"
+            var2 = "Datediff(day," & cboCol.Value & ",'" & Format(dtFrom.Value, "yyyy-MM-dd") & "')<=0 and Datediff(day," & cboCol.Value & ",'" & Format(dtTo.Value, "yyyy-MM-dd") & "')>=0"
             strSQL += strCus & and_or & var2
             strquery = and_or2 & " Nhà cung cấp là '" & cboCus.Text & "'" & and_or2 & cboCol.SelectedRow.Cells("ColName").Value & " từ " & Format(dtFrom.Value, "dd-MM-yyyy") & " đến " & Format(dtTo.Value, "dd-MM-yyyy")
         ElseIf cboCol.SelectedRow.Cells("s_Type").Value.ToString.ToLower = "m".ToLower OrElse cboCol.SelectedRow.Cells("s_Type").Value.ToString.ToLower = "f".ToLower Then
