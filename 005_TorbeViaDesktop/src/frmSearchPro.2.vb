@@ -112,9 +112,13 @@ Partial Public Class frmSearchPro
         ElseIf cboCol.SelectedRow.Cells("s_Type").Value.ToString.ToLower = "m".ToLower OrElse _
         cboCol.SelectedRow.Cells("s_Type").Value.ToString.ToLower = "f".ToLower _
         Then 'control number
-            sVar2 = cboCol.Value & cboOperator.SelectedItem.Tag.ToString & CDbl(txtMoney.Text)
+            Dim dMoney As Double
+            If Not Double.TryParse(txtMoney.Text, dMoney) Then
+                Exit Sub
+            End If
+            sVar2 = cboCol.Value & cboOperator.SelectedItem.Tag.ToString & dMoney.ToString(System.Globalization.CultureInfo.InvariantCulture)
             strSQL += sDK & sOperator & sVar2
-            strItem = s & " Tên hàng là '" & cboCus.Text & "'" & s & cboCol.SelectedRow.Cells("ColName").Value & cboOperator.SelectedItem.Tag.ToString & CDbl(txtMoney.Text)
+            strItem = s & " Tên hàng là '" & cboCus.Text & "'" & s & cboCol.SelectedRow.Cells("ColName").Value & cboOperator.SelectedItem.Tag.ToString & dMoney
         End If
 
         lstQuery.Items.Add(strItem)
