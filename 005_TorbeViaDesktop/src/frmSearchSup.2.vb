@@ -210,6 +210,7 @@ Partial Public Class frmSearchSup
                 clsuf.FormatGridFromDB(Me.Name, Grid, 1)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub LoadInfo()
