@@ -276,6 +276,7 @@ Partial Public Class frmSearchCus
         lstQuery.Items.Clear()
         lstQuery2.Items.Clear()
         lstTable.Items.Clear()
+        iTag = -1
 
         sID = cboCondition.Value
         sCode = IsNull(cboCondition.SelectedRow.Cells("sCode").Value, "")
