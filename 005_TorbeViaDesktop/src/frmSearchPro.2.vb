@@ -230,6 +230,7 @@ Partial Public Class frmSearchPro
         lstQuery.Items.Clear()
         lstQuery2.Items.Clear()
         lstTable.Items.Clear()
+        iTag = -1
         sID = cboCondition.Value
         sCode = IsNull(cboCondition.SelectedRow.Cells("sCode").Value, "")
         sDisplay = IsNull(cboCondition.SelectedRow.Cells("sDisplay").Value, "")
