@@ -28,7 +28,7 @@ Partial Public Class frmSearchSup
             Return False
         End If
 
-        If cboVar2.SelectedRow Is Nothing AndAlso cboOperator.SelectedItem.Tag.ToString = "Is Null" Then
+        If cboVar2.Visible AndAlso cboVar2.SelectedRow Is Nothing AndAlso cboOperator.SelectedItem.Tag.ToString <> "Is Null" Then
             ShowMsgMultiLang("Chưa chọn dữ liệu so sánh!", 945)
             cboVar2.Focus()
             Return False
