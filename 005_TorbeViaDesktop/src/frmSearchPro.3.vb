@@ -181,8 +181,8 @@ Partial Public Class frmSearchPro
             End If
         ElseIf cboCol.SelectedRow.Cells("s_Type").Value.ToString.ToLower = "t".ToLower Then
 
-            If cboOperator.SelectedItem.Tag.ToString = "Like" _
-                          OrElse cboOperator.SelectedItem.Tag.ToString = "Is Null" _
+            If cboOperator.SelectedItem.Tag.ToString <> "Like" _
+                          AndAlso cboOperator.SelectedItem.Tag.ToString <> "Is Null" _
                           Then
 
             Else
