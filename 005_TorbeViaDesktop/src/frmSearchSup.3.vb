@@ -92,14 +92,15 @@ Partial Public Class frmSearchSup
             Dim sName As String = ""
             sName = InputBox(TextMultiLang(m_Lang, "Nhập vào ô này tên điều kiện:", 1155), "TorbeVia.trade", "")
             Dim ID As String = ""
-            If b.IsExistCondition(sName) Then
+            Do While b.IsExistCondition(sName)
                 If ShowMsgMultiLangYesNo("Tên này đã tồn tại.Bạn có muốn cập nhật không?", 949) = DialogResult.No Then
                     sName = InputBox(TextMultiLang(m_Lang, "Nhập vào ô này tên điều kiện:", 1155), "TorbeVia.trade", "")
                     ID = ""
                 Else
                     ID = sID
+                    Exit Do
                 End If
-            End If
+            Loop
             If sName = "" Then Exit Function
 
             If Not b.SaveCondition(ID, sName, "", s_SearchFile, s, sCode, sDisplay, sTable) Then
