@@ -113,7 +113,7 @@ Partial Public Class frmSearchCus
 
         Dim sName = InputBox(sNoiDung, m_MsgCaption, "")
         Dim sID As String = ""
-        If b.IsExistCondition(sName) Then
+        Do While b.IsExistCondition(sName)
             Dim msg As String = "Tên này đã tồn tại.Bạn có muốn cập nhật không?"
             If m_Lang <> 1 Then
                 msg = clsLang.getLang(m_Lang, 950)
@@ -125,8 +125,9 @@ Partial Public Class frmSearchCus
                 sID = ""
             Else
                 sID = Me.sID
+                Exit Do
             End If
-        End If
+        Loop
         ' An empty name ends the save, whether InputBox was cancelled or returned nothing.
         If sName = "" Then
             Return False
