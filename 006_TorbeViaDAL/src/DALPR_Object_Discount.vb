@@ -10,6 +10,7 @@ Public Class DALPR_Object_Discount
     ''' </summary>
     Public Function UPDATEDB(ByVal m As MPR_Object_Discount) As Boolean
         Dim sSQL As String
+        Dim isNew As Boolean = (m.s_ID = "")
         If m.s_ID = "" Then
             m.s_ID = getNewID()
             sSQL = "Insert into [PR_Object_Discount]([s_ID], [s_Object_ID], [s_Name], [dt_FromDate], [dt_ToDate], [s_Note], [b_Valid]) values(@s_ID, @s_Object_ID, @s_Name, @dt_FromDate, @dt_ToDate, @s_Note, @b_Valid)"
@@ -49,9 +50,9 @@ Public Class DALPR_Object_Discount
                 End If
             End If
         Else
-            ' The discount is also deleted when the header write fails. For a new discount this ID
-            ' was never inserted.
-            DELETEDB(m.s_ID)
+            ' A failed header write deletes by ID only for a new discount, so an existing one is
+            ' kept.
+            If isNew Then DELETEDB(m.s_ID)
             Return False
         End If
 
