@@ -53,6 +53,18 @@ Public Class MasterJobsTests
         Assert.Equal("", b.getInfo(free, False).s_ID)
     End Sub
 
+    ' FrmObject "Cập nhật địa chỉ, nhân viên": one Excel row per address, the customer found by its code.
+    <Fact>
+    Public Sub Object_ImportedAddressGoesIntoItsAddressList()
+        Dim id = NewObject("MJ-KHDC")
+        Dim t As New DataTable
+        For i = 1 To 7 : t.Columns.Add("F" & i) : Next
+        t.Columns.Add("strObjectKey") : t.Columns.Add("strEmpKey")
+        t.Rows.Add("MJ-KHDC", "Khách", "5 Hai Bà Trưng", "Kho 2", "0909000111", "Giao sáng", "", id, "")
+        Assert.True(New BObject().ImportAddress(t), LastError())
+        Assert.Equal("5 Hai Bà Trưng", CStr(New BObject().getAddress(id).Rows.Cast(Of DataRow).Single()("Address")))
+    End Sub
+
     ' Job 2: a customer group is saved, its code refused to another, and kept while a customer is in it.
     <Fact>
     Public Sub ObjectGroup_SavedAndKeptWhileACustomerIsInIt()
