@@ -98,6 +98,20 @@ Public Class StockJobsTests
     End Sub
 
     <Fact>
+    Public Sub CheckStore_ALineCountedInALargerUnitIsShownInIt()
+        Dim store = NewStore("K-KKT")
+        Dim prod = NewProduct("SP-KKT", "Cái", "Thùng", 12)
+        Dim box = CStr(Col("Select s_ID from PR_Product_Units where s_Product_ID=@id and s_Unit=N'Thùng'", prod))
+        Dim b As New BCheckStore
+        ' FrmNewCheckStore.SAVE stores 2 boxes as 24 pieces, beside a book stock of 36 pieces.
+        Dim m As New MLS_CheckStore With {.s_ID = "", .s_Store_ID = store, .dt_DayMonth = #2031-02-11#, .s_Note = "",
+            .ArrProduct = New List(Of MPR_CheckStore) From {New MPR_CheckStore With {.s_Product_ID = prod, .f_InstockCurrent = 36, .f_Qty = 24, .s_Unit = box, .s_Note = ""}}}
+        Assert.True(b.UPDATEDB(m), LastError())
+        Dim line = b.LoadInfoProduct(m.s_ID, store, "#,##0.##").Rows(0)
+        Assert.Equal({"Thùng", "2", "1"}, {CStr(line("s_Unit")), CDbl(line("f_Qty")).ToString(), CDbl(line("f_LessThan")).ToString()})
+    End Sub
+
+    <Fact>
     Public Sub OtherVouchers_ReceiptRaisesIssueLowersAndDeletesGiveBack()
         Dim store = NewStore("K-NXK")
         Dim prod = NewProduct("SP-NXK", "Cái")
