@@ -264,6 +264,14 @@ Public Class SystemJobsTests
     End Sub
 
     <Fact>
+    Public Sub Birthdays_ACustomerBornOnFebruary29DoesNotStopTheBirthdayList()
+        Dim o As New MLS_Objects With {.s_ID = "", .s_Object_ID = "KH-SN29", .s_Name = "Khách 29/2", .b_Customer = True, .DOB = #2000-02-29#}
+        Assert.True(New BObject().UPDATEDB(o, False), LastError())
+        ' FrmObject.LoadList with cboStatus at index 3, which getListAll2 takes as its birthday filter.
+        Assert.NotNull(New BObject().getListAll2("", "admin", True, ""))
+    End Sub
+
+    <Fact>
     Public Sub Dashboard_TheMonthsBestSellersAndLargestSales()
         Dim store = NewStore("K-DASH")
         Dim a = NewProduct("SP-DASH1", "Cái"), c = NewProduct("SP-DASH2", "Cái")
