@@ -185,6 +185,20 @@ Public Class MasterJobsTests
         Assert.Equal(22000.0, CDbl(r("Price")), 6)
     End Sub
 
+    ' Job 10: a decrease level is saved with a negative percent (FrmNewPriceLevel) and lowers the price.
+    <Fact>
+    Public Sub PriceLevel_ADecreaseLevelLowersTheBaseByItsPercent()
+        Dim pm As New MProduct With {.s_ID = "", .s_Product_ID = "MJ-SP11B", .s_Name = "Bánh quy", .s_Unit = "Gói", .b_Visible = True, .m_UnitPrice = 20000D}
+        Assert.True(New BProduct().UPDATEDB(pm, False), LastError())
+        Dim b As New BPriceLevel
+        Dim lvl As New MLS_PriceLevel With {.s_ID = "", .s_Name = "MJ-Giảm 10%", .isActive = True, .b_Type = False, .f_Percent = -10, .b_Increase = False, .i_Cost = 1}
+        Assert.True(b.UPDATEDB(lvl, "admin"), LastError())
+        Dim g As New MLS_ObjectGroups With {.s_ID = "", .s_ObjectGroup_ID = "MJ-G11B", .s_Name = lvl.s_Name, .s_PriceLevel = lvl.s_ID}
+        Assert.True(New BObjectGroups().UPDATEDB(g, False), LastError())
+        Dim r = b.getPrice_Case(g.s_ID, pm.s_ID, BPriceLevel.CauHinhMucGia.TheoNhomKhachHang, False).Rows.Cast(Of DataRow).First()
+        Assert.Equal(18000.0, CDbl(r("Price")), 6)
+    End Sub
+
     ' Job 12: a sales counter is saved with the next order number, its code refused to another.
     <Fact>
     Public Sub Counter_SavedInOrderAndItsCodeRefusedToAnother()
