@@ -99,6 +99,7 @@ Partial Public Class DALPR_Discount_ProductDetail
         Dim tbl As DataTable = getTableSQL(sql, params)
         Dim lst As IList(Of MPR_Discount_ProductDetail) = New List(Of MPR_Discount_ProductDetail)
 
+        If tbl Is Nothing Then Return lst
         For i As Integer = 0 To tbl.Rows.Count - 1
             If Not tbl Is Nothing Then
                 If tbl.Rows.Count > 0 Then
@@ -215,6 +216,7 @@ Partial Public Class DALPR_Discount_ProductDetail_Enclose
         Dim tbl As DataTable = getTableSQL(sql, params)
         Dim lst As IList(Of MPR_Discount_ProductDetail_Enclose) = New List(Of MPR_Discount_ProductDetail_Enclose)
 
+        If tbl Is Nothing Then Return lst
         For i As Integer = 0 To tbl.Rows.Count - 1
             If Not tbl Is Nothing Then
                 If tbl.Rows.Count > 0 Then
@@ -341,6 +343,7 @@ Partial Public Class DALPR_Discount_ProductDetail_Level
         Dim tbl As DataTable = getTableSQL(sql, params)
         Dim lst As IList(Of MPR_Discount_ProductDetail_Level) = New List(Of MPR_Discount_ProductDetail_Level)
 
+        If tbl Is Nothing Then Return lst
         For i As Integer = 0 To tbl.Rows.Count - 1
             If Not tbl Is Nothing Then
                 If tbl.Rows.Count > 0 Then
