@@ -42,6 +42,7 @@ Public Class DALPR_OrderTotalDetail
         Dim l As SqlParameter() = New SqlParameter(0) {}
         l(0) = New SqlParameter("@s_OrderTotal_ID", s_OrderTotal_ID)
         Dim tb As DataTable = Me.getTableSQL(sql, l)
+        If tb Is Nothing Then Return lst
         For i As Integer = 0 To tb.Rows.Count - 1
             If Not tb Is Nothing AndAlso tb.Rows.Count > 0 Then
                 Dim m As MPR_OrderTotalDetail = New MPR_OrderTotalDetail()
