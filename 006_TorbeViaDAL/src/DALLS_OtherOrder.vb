@@ -504,14 +504,14 @@ Public Class DALLS_OtherOrder
                     m.f_QD5 = IsNull(dt.Rows(i)("f_QD5"), 0)
                     m.f_Quantity = IsNull(dt.Rows(i)("f_Quantity"), 0)
                     m.m_Price = IsNull(dt.Rows(i)("m_Price"), 0)
-                    ' Price per base unit: m_Price 120 with f_Convert 12 gives 10. A missing or
-                    ' zero f_Convert gives Infinity or NaN, not an exception.
-                    m.m_OriPrice = m.m_Price / CDbl(IsNull(dt.Rows(i)("f_Convert"), 0))
+                    ' Price per base unit: m_Price 120 with f_Convert 12 gives 10. A missing
+                    ' f_Convert counts as 1.
+                    m.m_OriPrice = m.m_Price / CDbl(IsNull(dt.Rows(i)("f_Convert"), 1))
                     m.m_Total = CDbl(IsNull(dt.Rows(i)("m_Total"), 0))
                     m.s_Store_ID = IsNull(dt.Rows(i)("s_Store_ID"), "")
                     m.s_Unit = IsNull(dt.Rows(i)("s_Unit"), "")
                     m.s_Unit_ID = m.s_Unit
-                    m.f_Convert = IsNull(dt.Rows(i)("f_Convert"), 0)
+                    m.f_Convert = IsNull(dt.Rows(i)("f_Convert"), 1)
                     m.s_Note = IsNull(dt.Rows(i)("s_Note"), "")
                     ' i_Ordinal is 1-based, in the order the procedure returns rows.
                     m.i_Ordinal = i + 1
