@@ -82,7 +82,7 @@ Public Class DALSQL
                     s1 = Quidoile(Qty, tbU, tbCopy)
                 End If
 
-                Dim y As Integer = 0
+                Dim y As Double = 0
 
                 If datas.Length = 2 Then
                     ' Used only as a greater-than-zero test, so "0" or "00" after the point skips
@@ -93,9 +93,20 @@ Public Class DALSQL
                     ' Turns the digits back into a fraction: "0." & "5" converts implicitly to
                     ' 0.5.
                     Dim dSlg As Double = ("0." + datas(1)) * 1
-                    ' A fraction is below every factor, so it only adds Qty 0 rows and then one
-                    ' remainder row in the smallest unit.
-                    Dim s2 As String = Quidoile(dSlg, tbU, tbCopy)
+                    ' A fraction is below every factor, so it only gives Qty 0 rows and then one
+                    ' remainder row in the smallest unit. The remainder is added to the smallest
+                    ' unit's row, so each unit keeps a single slot.
+                    Dim tbFrac As DataTable = tbCopy.Clone
+                    Dim s2 As String = Quidoile(dSlg, tbU, tbFrac)
+                    If tbFrac.Rows.Count > 1 Then
+                        If tbCopy.Rows.Count = 0 Then
+                            For i As Integer = 0 To tbFrac.Rows.Count - 2
+                                tbCopy.ImportRow(tbFrac.Rows(i))
+                            Next
+                        End If
+                        Dim rEnd As DataRow = tbCopy.Rows(tbCopy.Rows.Count - 1)
+                        rEnd("Qty") = CDbl(rEnd("Qty")) + CDbl(tbFrac.Rows(tbFrac.Rows.Count - 1)("Qty"))
+                    End If
                     If s2 <> "" Then
                         If s1 <> "" Then
                             s1 &= ", " & s2
@@ -143,6 +154,10 @@ Public Class DALSQL
             Next
             Return True
         Catch ex As Exception
+            WriteLog("FillQuidoiDVT;(" & ex.Message & ")")
+            RaiseEvent _error(ex.Message)
+            RemoveQuidoiDVT(Number_ID)
+            Return False
         End Try
     End Function
     ''' <summary>
@@ -1198,7 +1213,7 @@ Public Class DALSQL
     ''' "15-AB" gives 15.
     ''' </summary>
     Public Function GetSophieu(ByVal sCol As String) As String
-        Dim sResult As String = "case when " & sCol & "<>'' AND isnumeric(left(" & sCol & ",charindex('-'," & sCol & ")-1))=1 then  cast(left(" & sCol & ",charindex('-'," & sCol & ")-1) as float) else 0 end"
+        Dim sResult As String = "case when " & sCol & "<>'' AND charindex('-'," & sCol & ")>0 then case when isnumeric(left(" & sCol & ",charindex('-'," & sCol & ")-1))=1 then  cast(left(" & sCol & ",charindex('-'," & sCol & ")-1) as float) else 0 end else 0 end"
         Return sResult
     End Function
 
@@ -1273,16 +1288,17 @@ Public Class DALSQL
     End Function
 
     ''' <summary>
-    ''' The user's own employee ID is placed first and is not repeated from the rights list.
+    ''' The user's own employee ID is placed first, also when the user has no rights rows, and is
+    ''' not repeated from the rights list.
     ''' </summary>
     Public Function DanhsachPhanquyenNhanvien(ByVal UID As String) As String
         Dim sSQL As String = "Select Distinct ls.s_ID from ls_Employees ls JOIN PR_FunRight_EXT f ON ls.s_ID=f.FuncID where f.R=1 AND f.UID=@UID"
         Dim tb As DataTable = getTableSQL(sSQL, New SqlParameter("@UID", UID))
-        If tb Is Nothing OrElse tb.Rows.Count = 0 Then Return "('-1')"
+        If tb Is Nothing Then Return "('-1')"
         Dim sResult As String = ""
         Dim tbUser As DataTable = getTableSQL("Select s_Employee_ID from LS_USER where s_UID=@UID", New SqlParameter("@UID", UID))
         Dim sEmployee As String = ""
-        If tbUser IsNot Nothing Then
+        If tbUser IsNot Nothing AndAlso tbUser.Rows.Count > 0 Then
             sEmployee = tbUser.Rows(0)("s_Employee_ID").ToString
             If sEmployee <> "" Then sResult = "(N'" & sEmployee.Replace("'", "''") & "'"
         End If
@@ -1473,6 +1489,7 @@ Public Class DALSQL
                 End If
             End If
             If Not isResize Then
+                img.Dispose()
                 ms.Close()
                 Return arr
             End If
@@ -1480,6 +1497,8 @@ Public Class DALSQL
             Dim msOut As New MemoryStream()
             bmp.Save(msOut, System.Drawing.Imaging.ImageFormat.Png)
             Dim result() As Byte = msOut.ToArray()
+            bmp.Dispose()
+            img.Dispose()
             ms.Close()
             msOut.Close()
             Return result
@@ -1751,6 +1770,8 @@ Public Class DALSQL
                 Next
             End If
         Catch ex As Exception
+            WriteLog(sSQL & ";(" & ex.Message & ")")
+            RaiseEvent _error(ex.Message)
         End Try
     End Sub
 End Class
