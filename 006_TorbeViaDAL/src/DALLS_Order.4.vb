@@ -236,9 +236,8 @@ Partial Public Class DALLS_Order
             Dim prms As New List(Of SqlParameter)
             Dim cmd As String = "Select * "
             ' Sophieu is the number before the first '-' in SoCT, so vouchers sort
-            ' numerically, with 9 before 10. If any SoCT lacks that prefix, the query fails,
-            ' the error is logged and Nothing is returned.
-            cmd = cmd & ",Sophieu=cast(left(v.SoCT, charindex('-',v.SoCT)-1) as int)"
+            ' numerically, with 9 before 10. A SoCT without that prefix gives 0.
+            cmd = cmd & ",Sophieu=" & GetSophieu("v.SoCT")
             ' An empty lstNum produces "in ()", which SQL Server rejects, so Nothing is
             ' returned.
             cmd = cmd & " from V_NoidungHoadon v where s_ID in (" & buildInList(lstNum, "id", prms) & ")"
