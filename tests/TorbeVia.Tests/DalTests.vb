@@ -170,6 +170,23 @@ Public Class DalAreaTests
     End Sub
 
     <Fact>
+    Public Sub Warranty_ResavedTicketKeepsWhatWasHandedBack()
+        Dim d As New DAL_InMaintenance
+        Dim prod = NewProduct("DT-BH2", "Cái")
+        Dim m As New M_InMaintenance With {.s_ID = "", .NumberId = "BH-0002", .Note = "", .ObjectId = NewObject("KH-BH2")}
+        m.arrDetail.Add(New MPr_InMaintenance_Detail With {.ProductId = prod, .Qty = 3})
+        Assert.True(d.UPDATEDB(m), LastError())
+        Dim o As New M_OutMaintenance With {.s_ID = "", .NumberId = "TBH-B2", .ObjectId = m.ObjectId, .InMaintenanceId = m.s_ID}
+        o.arrDetail.Add(New MPr_OutMaintenance_Detail With {.InMaintenanceId = m.arrDetail(0).s_ID, .ProductId = prod, .Qty = 2})
+        Assert.True(New DAL_OutMaintenance().UPDATEDB(o, New MLS_Order), LastError())
+        ' The ticket opened and saved again, as its screen does: 1 is still to hand back.
+        Dim back = d.getInfo(m.s_ID, False)
+        back.Note = "Sửa"
+        Assert.True(d.UPDATEDB(back), LastError())
+        Assert.Equal(1.0, d.getInfoDetail(m.s_ID, True).Single().Qty)
+    End Sub
+
+    <Fact>
     Public Sub Stock_ImportRaisesTheStockAndItsDeleteTakesItBack()
         Dim store = NewStore("K-NK")
         Dim prod = NewProduct("SP-NK", "Cái", "Hộp", 10)
