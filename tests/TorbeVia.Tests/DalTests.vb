@@ -74,6 +74,19 @@ Public Class DalTests
         Assert.True(d.DELETEDB(o.s_ID, d.getIndexTable(o.dt_OrderDate), "", "", True, Nothing), LastError())
         Assert.Equal(0.0, CDbl(Scalar("Select f_CurInstock from PR_Product_Store where s_Product_ID=@p", New SqlParameter("@p", prod))))
     End Sub
+
+    <Fact>
+    Public Sub Order_AFractionalQuantityIsSplitIntoUnits()
+        Dim store = NewStore("K-ORDF")
+        Dim prod = NewProduct("BIA-ORDF", "Lon", "Thùng", 24)
+        Dim o As New MLS_Order With {.TypeOrder = 4, .s_ObjectID = NewObject("KH-ORDF"), .Store_ID = store, .m_Ordertotal = 10000D, .dt_OrderDate = Now}
+        o.arrDetail.Add(New MPR_OrderDetail With {.s_Product_ID = prod, .f_Quantity = 25 + 1 / 3, .m_Price = 10000, .s_Store_ID = store, .s_Unit = "Lon", .f_Convert = 1})
+        Assert.True(New DALLS_Order().UPDATEDB(o), LastError())
+        Assert.True(New DALSQL().FillQuidoiDVT(o.s_ID, 1), LastError())
+        Dim q = New DALSQL().getTableSQL("Select Q1,Q2 from TmpQuidoiDVT where Number_ID=@n", New SqlParameter("@n", o.s_ID)).Rows(0)
+        ' 1 Thùng and 1 1/3 Lon, the fraction kept in the Lon slot.
+        Assert.Equal({1.0, 1.333333}, {CDbl(q("Q1")), Math.Round(CDbl(q("Q2")), 6)})
+    End Sub
 End Class
 
 ' A round trip through the program's own DAL for a table of each area (issue 6).
