@@ -167,6 +167,21 @@ Public Class StockJobsTests
     End Sub
 
     <Fact>
+    Public Sub Disassembly_SavedAgainThenDeletedTakesItsMaterialsBackOnce()
+        Dim store = NewStore("K-TD2")
+        Dim pc = NewProduct("PC-TD2", "Cái"), ram = NewProduct("RAM-TD2", "Cái")
+        Import(pc, store, 1, 100D, #2031-04-01#)
+        Dim be As New B_Ls_Export_EndProduct
+        Dim u As New MLs_Export_EndProduct With {.s_ID = "", .s_Number_ID = "1-TD0432", .dt_DayMonth = #2031-04-04#, .s_Creator = "admin", .s_Editor = "admin", .dt_Create = Now, .dt_Edit = Now}
+        Dim d = Lines(Guid.NewGuid.ToString, pc, 1, "ExportDetail_ID", ram, 2, store)
+        Assert.True(be.UpdateDB(u, d), LastError())
+        Assert.True(be.UpdateDB(u, d), LastError())
+        Assert.Equal({0.0, 2.0}, {Instock(pc, store), Instock(ram, store)})
+        Assert.True(be.DeleteDB(u.s_ID), LastError())
+        Assert.Equal({1.0, 0.0}, {Instock(pc, store), Instock(ram, store)})
+    End Sub
+
+    <Fact>
     Public Sub ChangePrice_SavesTheSelectedProductsNewPrices()
         Dim prod = NewProduct("SP-GIA", "Cái"), other = NewProduct("SP-GIA2", "Cái")
         Dim b As New B_CapNhatGia
