@@ -58,9 +58,10 @@ Public Class BLS_Quote
 		Return cls.getNewOrderID(CreateDate)
 	End Function
 	Function getListObject(ByVal GroupObject As String) As DataTable
-		' Uses a local DALLS_Order, not the DALLS_Quote field, so errors from this call are not
-		' relayed through _errorRaise. The second argument is always False.
+		' Uses a local DALLS_Order, not the DALLS_Quote field, so its error event is attached by
+		' hand and relayed through _errorRaise. The second argument is always False.
 		Dim cls As New DALLS_Order
+		AddHandler cls._error, AddressOf cls_error
 		Dim dt As DataTable
 		dt = cls.getListObject(GroupObject, False)
 		Return dt
