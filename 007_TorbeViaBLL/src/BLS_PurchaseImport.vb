@@ -80,9 +80,10 @@ Public Class BLS_PurchaseImport
 		Return cls.getListObject
 	End Function
 	Function getListObject(ByVal GroupObject As String) As DataTable
-		' This local cls is a separate DALLS_Objects that hides the field, so its errors are not
-		' relayed through _errorRaise. The second argument is always False.
+		' This local cls is a separate DALLS_Objects that hides the field, so its error event is
+		' attached by hand and relayed through _errorRaise. The second argument is always False.
 		Dim cls As New DALLS_Objects
+		AddHandler cls._error, AddressOf cls_error
 		Dim dt As DataTable
 		dt = cls.getListObject(GroupObject, False)
 		Return dt
