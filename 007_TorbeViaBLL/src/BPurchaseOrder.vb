@@ -169,8 +169,9 @@ Public Class BPurchaseOrder
     End Function
     Public Function getListObject(ByVal GroupObject As String) As DataTable
         ' This local cls hides the field and is a new DALLS_Order made on each call, not declared
-        ' WithEvents, so its errors are never relayed through _errorRaise.
+        ' WithEvents, so its error event is attached by hand and relayed through _errorRaise.
         Dim cls As New DALLS_Order
+        AddHandler cls._error, AddressOf cls__error
         ' False is always passed as the second argument.
         Return cls.getListObject(GroupObject, False)
     End Function
