@@ -56,6 +56,7 @@ Public Class BOrderReturns
     ''' </summary>
     Public Function getListObject(ByVal GroupObject As String) As DataTable
         Dim obj As New DALLS_Objects
+        AddHandler obj._error, AddressOf cls__error
         Dim tbl As DataTable = obj.getListObject(GroupObject, False)
         Return tbl
     End Function
