@@ -111,6 +111,7 @@ Public Class BImports
     ''' </summary>
     Public Function getListObject(ByVal GroupObject As String) As DataTable
         Dim clsObj As New DALLS_Objects
+        AddHandler clsObj._error, AddressOf cls__error
         Dim tbl As DataTable
         tbl = clsObj.getListObject(GroupObject, False)
         Return tbl
