@@ -103,9 +103,9 @@ Public Class MLS_PriceLevel
     ''' </summary>
     Public Overloads Overrides Function Equals(ByVal obj As Object) As Boolean
         Dim TK As MLS_PriceLevel
-        ' An argument of any other type throws InvalidCastException. Nothing throws
-        ' NullReferenceException at TK.s_ID.
-        TK = CType(obj, MLS_PriceLevel)
+        ' Nothing or an argument of any other type returns False.
+        TK = TryCast(obj, MLS_PriceLevel)
+        If TK Is Nothing Then Return False
         ' For example, with both IDs "" and equal name, type, increase flag and cost, f_Percent
         ' "5" against "10" still returns True.
         If TK.s_ID <> "" Then
