@@ -339,12 +339,11 @@ Public Class MLS_PurchaseImport
     End Property
 #End Region
         ''' <summary>
-        ''' Precondition: obj must be an MLS_PurchaseImport. CType throws InvalidCastException for
-        ''' any other type. Nothing passes the cast but then fails on the first member read below,
-        ''' so callers must not pass Nothing.
+        ''' Nothing or an object of any other type returns False.
         ''' </summary>
         Public Overrides Function Equals(ByVal obj As Object) As Boolean
-            Dim temp As MLS_PurchaseImport = CType(obj, MLS_PurchaseImport)
+            Dim temp As MLS_PurchaseImport = TryCast(obj, MLS_PurchaseImport)
+            If temp Is Nothing Then Return False
             ' Only the fields checked below take part. Receipts that differ only in s_ID,
             ' s_ContactID, f_Discount, the two commission fields, s_IDFromHQ, b_inspect, the state
             ' fields, Machinhanh or the creator and editor stamps still compare equal. VB string
