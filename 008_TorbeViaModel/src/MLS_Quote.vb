@@ -300,11 +300,12 @@ Public Class MLS_Quote
     ''' <summary>
     ''' Value equality over the header fields and the set of lines. Machinhanh, i_Status,
     ''' s_IDFromHQ, i_IDSort, s_ContactID, s_Creator, s_Editor, dt_Create and dt_Edit are not
-    ''' compared, so quotes that differ only there are equal. obj must be an MLS_Quote: any other
-    ''' type makes CType throw, and Nothing fails at the first access to q.
+    ''' compared, so quotes that differ only there are equal. Nothing or an object of any other
+    ''' type returns False.
     ''' </summary>
     Public Overrides Function Equals(ByVal obj As Object) As Boolean
-        Dim q As MLS_Quote = CType(obj, MLS_Quote)
+        Dim q As MLS_Quote = TryCast(obj, MLS_Quote)
+        If q Is Nothing Then Return False
         ' The VB String = operator treats Nothing and "" as equal, so a field set to Nothing still
         ' matches an empty one.
         If Not s_ID = q.s_ID Then
