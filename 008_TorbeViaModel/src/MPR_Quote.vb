@@ -323,11 +323,11 @@ Public Class MPR_Quote
     End Property
 
     ''' <summary>
-    ''' obj must be a non-null MPR_Quote. Another type makes CType throw InvalidCastException.
-    ''' Nothing leaves tmp as Nothing, so the first field access throws NullReferenceException.
+    ''' Nothing or an object of any other type returns False.
     ''' </summary>
     Public Overrides Function Equals(ByVal obj As Object) As Boolean
-        Dim tmp As MPR_Quote = CType(obj, MPR_Quote)
+        Dim tmp As MPR_Quote = TryCast(obj, MPR_Quote)
+        If tmp Is Nothing Then Return False
 
         ' Only these twelve fields decide equality. s_IDFromHQ, f_Discount2, the QD values, s1 to
         ' s5, specification, quantification, color, weights and QuidoiDVT are ignored, so two
