@@ -250,9 +250,9 @@ Public Class MPR_PurchaseImport
     ''' specification, quantification, colour, weights or QuidoiDVT count as equal.
     ''' </summary>
     Public Overrides Function Equals(ByVal obj As Object) As Boolean
-        ' obj is converted implicitly. Another type throws InvalidCastException here, and Nothing
-        ' gives o = Nothing, so the next line throws NullReferenceException.
-        Dim o As MPR_PurchaseImport = obj
+        ' Nothing or an object of any other type returns False.
+        Dim o As MPR_PurchaseImport = TryCast(obj, MPR_PurchaseImport)
+        If o Is Nothing Then Return False
         ' VB string <> treats Nothing and "" as equal, so an unset ID and an empty ID match.
         If Me.s_ID <> o.s_ID Then Return False
         If Me.s_OrderID <> o.s_OrderID Then Return False
