@@ -344,6 +344,28 @@ Public Class StockJobsTests
     End Sub
 
     <Fact>
+    Public Sub SupplierWarranty_ReturnMovedToAnotherTicketReopensTheFirst()
+        Dim prod = NewProduct("DT-BHNCC2", "Cái"), sup = NewObject("NCC-BH2")
+        Dim bi As New B_InMaintenance_Supplier
+        Dim ticket = Function(n As String) As M_InMaintenance_Supplier
+                         Dim t As New M_InMaintenance_Supplier With {.s_ID = "", .NumberId = n, .DayMonth = #2031-12-01#, .DatePay = #2031-12-15#, .ObjectId = sup, .Note = "", .UCreate = "admin", .UEdit = "admin",
+                             .arrDetail = New List(Of MPr_InMaintenance_Supplier_Detail) From {New MPr_InMaintenance_Supplier_Detail With {.ProductId = prod, .Qty = 1, .Exchange = 1, .Unit = "Cái", .Note = ""}}}
+                         Assert.True(bi.UPDATEDB(t), LastError())
+                         Return t
+                     End Function
+        Dim a = ticket("XBH-21"), c = ticket("XBH-22")
+        Dim bo As New B_OutMaintenance_Supplier
+        Dim o As New M_OutMaintenance_Supplier With {.s_ID = "", .NumberId = "NBH-21", .DayMonth = #2031-12-20#, .ObjectId = sup, .InMaintenance_SupplierId = a.s_ID, .Note = "", .UCreate = "admin", .UEdit = "admin"}
+        For Each t In {a, c}
+            ' frmNewOutMaintenance_Supplier: the slip first takes ticket a back, then is edited onto ticket c.
+            o.InMaintenance_SupplierId = t.s_ID
+            o.arrDetail = New List(Of MPr_OutMaintenance_Supplier_Detail) From {New MPr_OutMaintenance_Supplier_Detail With {.InMaintenance_SupplierId = bi.getInfoDetail(t.s_ID).Single().s_ID, .ProductId = prod, .Qty = 1, .Exchange = 1, .Unit = "Cái", .Note = ""}}
+            Assert.True(bo.UPDATEDB(o), LastError())
+        Next
+        Assert.Equal({2, 3}, {bi.getInfo(a.s_ID, False).iState, bi.getInfo(c.s_ID, False).iState})
+    End Sub
+
+    <Fact>
     Public Sub StockOnHand_PerStoreAndSummedOverStores()
         Dim a = NewStore("K-TON1"), c = NewStore("K-TON2")
         Dim prod = NewProduct("SP-TON", "Cái"), none = NewProduct("SP-TON0", "Cái")
