@@ -182,6 +182,21 @@ Public Class StockJobsTests
     End Sub
 
     <Fact>
+    Public Sub Assembly_SavedAgainAsLoadedKeepsItsMaterialsOnce()
+        Dim store = NewStore("K-LRS")
+        Dim pc = NewProduct("PC-LRS", "Cái"), ram = NewProduct("RAM-LRS", "Cái")
+        Import(ram, store, 10, 100D, #2031-04-01#)
+        Dim bi As New B_Ls_Import_EndProduct
+        Dim m As New MLs_Import_EndProduct With {.s_ID = "", .s_Number_ID = "1-LR0432", .dt_DayMonth = #2031-04-02#, .s_Creator = "admin", .s_Editor = "admin", .dt_Create = Now, .dt_Edit = Now}
+        Assert.True(bi.UpdateDB(m, Lines(Guid.NewGuid.ToString, pc, 2, "ImportDetail_ID", ram, 4, store)), LastError())
+        ' FrmNewInstall saves an edit with the DataSet getInfoDetail gave its grid.
+        Assert.True(bi.UpdateDB(m, bi.getInfoDetail(m.s_ID)), LastError())
+        Assert.Equal(1, bi.getInfoDetail(m.s_ID).Tables(1).Rows.Count)
+        Assert.True(bi.DeleteDB(m.s_ID), LastError())
+        Assert.Equal({0.0, 10.0}, {Instock(pc, store), Instock(ram, store)})
+    End Sub
+
+    <Fact>
     Public Sub ChangePrice_SavesTheSelectedProductsNewPrices()
         Dim prod = NewProduct("SP-GIA", "Cái"), other = NewProduct("SP-GIA2", "Cái")
         Dim b As New B_CapNhatGia
