@@ -515,9 +515,9 @@ Public Class MLs_OrderReturns
     ''' happens.
     ''' </summary>
     Public Overrides Function Equals(ByVal obj As Object) As Boolean
-        ' obj must be a non-null MLs_OrderReturns. Another type throws InvalidCastException
-        ' here, and Nothing throws NullReferenceException on the next line.
-        Dim AnotherOrderReturns As MLs_OrderReturns = CType(obj, MLs_OrderReturns)
+        ' obj must be an MLs_OrderReturns. Nothing or any other type returns False.
+        Dim AnotherOrderReturns As MLs_OrderReturns = TryCast(obj, MLs_OrderReturns)
+        If AnotherOrderReturns Is Nothing Then Return False
         ' These String comparisons use VB's operators, under which Nothing and an empty string
         ' are equal. Case handling follows the project's Option Compare setting.
         If s_ID <> AnotherOrderReturns.s_ID Then
