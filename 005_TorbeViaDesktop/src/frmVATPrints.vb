@@ -194,7 +194,7 @@ Public Class frmVATPrints
     ''' <summary>
     ''' With more than one selected row, one confirmation covers every row. The first row that fails
     ''' a check or fails to delete ends the whole method: rows already deleted stay deleted, and
-    ''' there is no success message or reload.
+    ''' there is no success message, but the list is reloaded.
     ''' </summary>
     Public Sub DEL()
         Try
@@ -215,16 +215,16 @@ Public Class frmVATPrints
                         ' The one exception is branch 3 with HDDT, where deletion goes ahead only
                         ' if CheckExistsHilo reports the key is no longer present.
                         If mbc.IsHDDT AndAlso mbc.iOptVat = 3 Then Delete = CheckExistsHilo(Key)
-                        If Delete Then ShowMsg("Hóa đơn " & SoHD & " đã upload", TorbeVia.Desktop.ModMain.m_MsgCaption) : Exit Sub
+                        If Delete Then ShowMsg("Hóa đơn " & SoHD & " đã upload", TorbeVia.Desktop.ModMain.m_MsgCaption) : LoadList() : Exit Sub
                     End If
                     ' A non-empty CheckAdjust result blocks deletion and is shown to the user as
                     ' the reason.
                     cls = b.CheckAdjust(s_ID)
                     If cls <> "" Then
-                        ShowMsg("Hóa đơn: " & SoHD & " " & cls, "Thông báo") : Exit Sub
+                        ShowMsg("Hóa đơn: " & SoHD & " " & cls, "Thông báo") : LoadList() : Exit Sub
                     End If
                     If Not b.DeleteDB(s_ID) Then
-                        TorbeVia.Desktop.ModMain.ShowMsg("Xóa bị lỗi", m_MsgCaption) : Exit Sub
+                        TorbeVia.Desktop.ModMain.ShowMsg("Xóa bị lỗi", m_MsgCaption) : LoadList() : Exit Sub
                     Else
                         TorbeVia.Desktop.ModMain.UpdateEvent(TorbeVia.Desktop.ModMain.m_UIDLogin, "Xóa hóa đơn: " & SoHD & "(" & s_ID & ")", TorbeVia.Desktop.ModMain.TypeEvents.Delete, "", "")
                     End If
