@@ -311,6 +311,32 @@ Public Class StandInJobsTests
         Assert.True({2.0, 3.0}.SequenceEqual(Quantities("PR_ChitietHoadon", "SI-SPV", "Qty", "Product_ID")), String.Join(" | ", shown))
     End Sub
 
+    ' Job: a VAT invoice of 100,000 works out 5% as 5,000, and saves a typed discount of 20,000 as 20%.
+    <Fact>
+    Public Sub ServicesPS_TypedDiscountWorksOutItsPercentOrAmount()
+        Scalar("Insert into tblSoHieuVNPT(Kyhieu,Mauso,IsMST) values('SI/26E','01GTKT0/001',0)")
+        NewProduct("SI-SPCK", "Cái")
+        Scalar("Insert into LS_ProductGroups(s_ID,s_ProductGroup_ID,s_Name) values('SI-NHCK','SI-NHCK',N'Dịch vụ SI CK')")
+        Scalar("Update LS_Products set s_ProductGroupID='SI-NHCK' where s_Product_ID='SI-SPCK'")
+        Dim amount As Double
+        OnScreen(Of frmServicesPS)(Sub(f)
+                                       Field(Of CheckBox)(f, "ChObj").Checked = False
+                                       Field(Of Control)(f, "txtGuest").Text = "Khách SI CK"
+                                       Field(Of UltraCombo)(f, "cboGroup").Value = "SI-NHCK"
+                                       Dim products = Field(Of UltraGrid)(f, "GridProduct"), grid = Field(Of UltraGrid)(f, "grid")
+                                       products.ActiveRow = products.Rows(0)
+                                       Field(Of IButtonControl)(f, "btnAdd").PerformClick()
+                                       TypeCell(grid, grid.Rows(0), "Qty", "10")
+                                       Dim pc = Field(Of Control)(f, "txtPercent"), mp = Field(Of Control)(f, "txtMPercent")
+                                       Key(pc, Keys.D5) : pc.Text = "5"
+                                       amount = CDbl(mp.Text)
+                                       Key(mp, Keys.D0) : mp.Text = "20000"
+                                       Tool(f, "btnSave", "tbmanager")
+                                   End Sub)
+        Assert.Equal(5000.0, amount)
+        Assert.Equal(20.0, CDbl(Scalar("Select f_Discount from Ls_DanhsachHD where Object_Name=N'Khách SI CK'")))
+    End Sub
+
     ' Job: an assembly voucher lists the materials of a finished product saved with template count 0, with no material store chosen.
     <Fact>
     Public Sub NewInstall_MaterialsOfAProductWithTemplateCountZeroWithoutAMaterialStore()
