@@ -397,27 +397,27 @@ Public Class FrmQuote
                 For i = 0 To Grid.Selected.Rows.Count - 1
                     ID = Grid.Selected.Rows(i).Cells("s_ID").Value
                     sOrderIDOld = Grid.Selected.Rows(i).Cells("s_Order_ID").Value
-                    If Not CheckQuote(Grid.Selected.Rows(i)) Then Exit Sub
+                    If Not CheckQuote(Grid.Selected.Rows(i)) Then Exit For
                     If i < Grid.Selected.Rows.Count - 1 Then
                         If CheckCloseBook(Grid.Selected.Rows(i).Cells("dt_CreateDate").Value) Then
-                            If ShowMsgMultiLangYesNoCancel("Không thể xóa phiếu: [" & Grid.Selected.Rows(i).Cells("s_Order_ID").Value & "]." & vbCrLf & " Vì người dùng không được cấp quyền thay đổi sau khi đã khóa sổ !" & " Tiếp tục xóa hay dừng lại ?", 1079) = Windows.Forms.DialogResult.Cancel Then Exit Sub
+                            If ShowMsgMultiLangYesNoCancel("Không thể xóa phiếu: [" & Grid.Selected.Rows(i).Cells("s_Order_ID").Value & "]." & vbCrLf & " Vì người dùng không được cấp quyền thay đổi sau khi đã khóa sổ !" & " Tiếp tục xóa hay dừng lại ?", 1079) = Windows.Forms.DialogResult.Cancel Then Exit For
                             Continue For
                         End If
                     Else
                         If CheckCloseBook(Grid.Selected.Rows(i).Cells("dt_CreateDate").Value) Then
                             ShowMsgMultiLang("Không thể xóa phiếu: [" & Grid.Selected.Rows(i).Cells("s_Order_ID").Value & "]." & vbCrLf & " Vì người dùng không được cấp quyền thay đổi sau khi đã khóa sổ", 1079)
-                            Exit Sub
+                            Exit For
                         End If
                     End If
                     If IsNull(Grid.Selected.Rows(i).Cells("i_Status").Value, 0) = 1 Then
-                        If ShowMsgMultiLangYesNo("Báo giá: [" & Grid.Selected.Rows(i).Cells("s_Order_ID").Value & "] đã được đặt hàng hoặc đã xuất hàng ! Không được xóa " & vbCrLf & "Tiếp tục xóa những dòng khác hay dừng lại ? ", 559) = Windows.Forms.DialogResult.No Then Exit Sub
+                        If ShowMsgMultiLangYesNo("Báo giá: [" & Grid.Selected.Rows(i).Cells("s_Order_ID").Value & "] đã được đặt hàng hoặc đã xuất hàng ! Không được xóa " & vbCrLf & "Tiếp tục xóa những dòng khác hay dừng lại ? ", 559) = Windows.Forms.DialogResult.No Then Exit For
                     Else
                         s_IDHQ = Grid.Selected.Rows(i).Cells("s_IDFromHQ").Value
                         ' A reason is asked for each row, and a blank reason aborts the remaining
                         ' rows.
                         Dim f As New frmLydoHuy
                         Dim ly As String = f.showform()
-                        If ly = "" Then Exit Sub
+                        If ly = "" Then Exit For
                         If Not DELHQ(ID) Then
                             If ShowMsgMultiLangYesNo("Không thể xóa phiếu: [" & Grid.Selected.Rows(i).Cells("s_Order_ID").Value & "] trên HQ !" & vbCrLf & " Có chấp nhận xóa phiếu này không ?", 1197) = Windows.Forms.DialogResult.No Then Continue For
                         End If
@@ -433,13 +433,13 @@ Public Class FrmQuote
                                         clsUploadHQ.UpdateDownloadQuote(s_IDHQ, False)
                                     End If
                                 Else
-                                    Exit Sub
+                                    Exit For
                                 End If
                             Else
-                                Exit Sub
+                                Exit For
                             End If
                         Else
-                            Exit Sub
+                            Exit For
                         End If
                     End If
                 Next
@@ -488,8 +488,8 @@ Public Class FrmQuote
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-        ' Every Exit Sub above returns before this reload. It runs only after a full pass or a
-        ' caught exception.
+        ' The single-row Exit Subs above return before this reload. A multi-row pass always ends
+        ' here, even when it stops part way, so rows it already deleted leave the list.
         LoadList()
 
     End Sub
