@@ -34,8 +34,9 @@ Partial Public Class frmMain
         End If
         If e.Control AndAlso e.Shift AndAlso e.KeyCode = Keys.R Then
             If m_LoginSystem = False Then
-                Dim frmC As New FrmPWDSystem
-                frmC.ShowDialog()
+                Using frmC As New FrmPWDSystem
+                    frmC.ShowDialog()
+                End Using
             End If
             ' This is a separate check, not an Else, so if the password form sets m_LoginSystem
             ' the report editor opens on the same keystroke.
