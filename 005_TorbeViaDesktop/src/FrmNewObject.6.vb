@@ -194,7 +194,7 @@ Partial Public Class FrmNewObject
         If e.KeyCode = Keys.RMenu Then ctMenuContact.Show()
         If e.Control Then
             If e.KeyCode = Keys.Z Then
-                Dim fx As New FrmFormatUltraGrid(Me.Name, GridContact, 1)
+                Dim fx As New FrmFormatUltraGrid(Me.Name, GridContact, m_Lang)
                 fx.ShowDialog()
             End If
         End If
