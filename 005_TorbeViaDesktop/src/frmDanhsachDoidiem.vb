@@ -122,7 +122,7 @@ Public Class frmDanhsachDoidiem
     ''' </summary>
     Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown, GridDetail.KeyDown
         If e.Control AndAlso e.KeyCode = Keys.Z Then
-            Using fr As New FrmFormatUltraGrid(Me.Name, sender, 1)
+            Using fr As New FrmFormatUltraGrid(Me.Name, sender, m_Lang)
                 fr.ShowDialog()
             End Using
         ElseIf e.Control AndAlso e.KeyCode = Keys.E Then
