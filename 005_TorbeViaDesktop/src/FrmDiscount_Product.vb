@@ -544,7 +544,7 @@ Public Class FrmDiscount_Product
     End Sub
 
     Private Sub ĐiềuChỉnhHiểnThịToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Layout.Click
-        Dim f As FrmFormatUltraGrid = New FrmFormatUltraGrid(Me.Name, Grid, 1)
+        Dim f As FrmFormatUltraGrid = New FrmFormatUltraGrid(Me.Name, Grid, m_Lang)
         f.ShowDialog()
     End Sub
     Private Sub T_AddNorms_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_AddNorms.Click
