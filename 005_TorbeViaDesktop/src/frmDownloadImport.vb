@@ -181,7 +181,7 @@ Public Class frmDownloadImport
         If e.Control AndAlso e.KeyCode = Keys.E Then
             ModMain.ExportExcel(sender, "")
         ElseIf e.Control AndAlso e.KeyCode = Keys.Z Then
-            Dim _vform As TorbeVia.Ulti.FrmFormatUltraGrid = New TorbeVia.Ulti.FrmFormatUltraGrid(Me.Name, sender, 1)
+            Dim _vform As TorbeVia.Ulti.FrmFormatUltraGrid = New TorbeVia.Ulti.FrmFormatUltraGrid(Me.Name, sender, m_Lang)
             _vform.ShowDialog()
         End If
     End Sub
