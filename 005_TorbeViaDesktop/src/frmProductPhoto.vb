@@ -97,7 +97,7 @@ Public Class frmProductPhoto
 #Region "Hàm dùng chung"
     Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown
         If e.Control = True AndAlso e.KeyCode = Windows.Forms.Keys.Z Then
-            Dim ff As New Ulti.FrmFormatUltraGrid(Me.Name, sender, 1)
+            Dim ff As New Ulti.FrmFormatUltraGrid(Me.Name, sender, m_Lang)
             ff.ShowDialog()
         End If
     End Sub
