@@ -52,7 +52,7 @@ Public Class frmFormatwebdisplay
 
     Private Sub Grid_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown
         If e.Control AndAlso e.KeyCode = Keys.Z Then
-            Dim f As New FrmFormatUltraGrid(Me.Name, sender, 1)
+            Dim f As New FrmFormatUltraGrid(Me.Name, sender, m_Lang)
             f.Show()
         End If
     End Sub
@@ -62,7 +62,7 @@ Public Class frmFormatwebdisplay
 
     Private Sub GridData_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles GridData.KeyDown
         If e.Control AndAlso e.KeyCode = Keys.Z Then
-            Dim f As New FrmFormatUltraGrid(Me.Name, sender, 1)
+            Dim f As New FrmFormatUltraGrid(Me.Name, sender, m_Lang)
             f.ShowDialog()
         End If
     End Sub
