@@ -313,7 +313,7 @@ Partial Public Class FrmNewObject
     Private Sub GridAddress_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridAddress.KeyDown
         ' Ctrl+Z opens the column format dialog for this grid.
         If e.Control = True AndAlso e.KeyCode = Keys.Z Then
-            Using frmFm As New FrmFormatUltraGrid(Me.Name, sender, 1)
+            Using frmFm As New FrmFormatUltraGrid(Me.Name, sender, m_Lang)
                 frmFm.ShowDialog()
             End Using
         End If
