@@ -328,7 +328,7 @@ Public Class FrmDiscount_Product
     End Sub
     Private Sub GridEnclose_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridEnclose.KeyDown
         If (e.Control And e.KeyCode = Keys.Z) Then
-            Dim frm As FrmFormatUltraGrid = New FrmFormatUltraGrid(Me.Name, CType(sender, Infragistics.Win.UltraWinGrid.UltraGrid), 1)
+            Dim frm As FrmFormatUltraGrid = New FrmFormatUltraGrid(Me.Name, CType(sender, Infragistics.Win.UltraWinGrid.UltraGrid), m_Lang)
             frm.ShowDialog()
         End If
     End Sub
@@ -392,7 +392,7 @@ Public Class FrmDiscount_Product
     End Sub
     Private Sub GridLevel_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridLevel.KeyDown
         If (e.Control And e.KeyCode = Keys.Z) Then
-            Dim frm As FrmFormatUltraGrid = New FrmFormatUltraGrid(Me.Name, CType(sender, Infragistics.Win.UltraWinGrid.UltraGrid), 1)
+            Dim frm As FrmFormatUltraGrid = New FrmFormatUltraGrid(Me.Name, CType(sender, Infragistics.Win.UltraWinGrid.UltraGrid), m_Lang)
             frm.ShowDialog()
         End If
         If e.Control AndAlso e.KeyCode = Keys.E AndAlso QuyenExportExcel Then

@@ -246,7 +246,7 @@ Public Class frmDoidiem
     Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown, GridThe.KeyDown
         ' Ctrl+Z opens the grid layout dialog and Ctrl+E exports the grid to Excel.
         If e.Control AndAlso e.KeyCode = Keys.Z Then
-            Dim frm As New FrmFormatUltraGrid(Me.Name, CType(sender, UltraWinGrid.UltraGrid), 1)
+            Dim frm As New FrmFormatUltraGrid(Me.Name, CType(sender, UltraWinGrid.UltraGrid), m_Lang)
             frm.ShowDialog()
             frm.Dispose()
         ElseIf e.Control AndAlso e.KeyCode = Keys.E Then

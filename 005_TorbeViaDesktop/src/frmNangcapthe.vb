@@ -78,7 +78,7 @@ Public Class frmNangcapthe
     End Sub
     Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown
         If e.Control AndAlso e.KeyCode = Keys.Z Then
-            Dim mShowLayout As New FrmFormatUltraGrid(Me.Name, CType(sender, Infragistics.Win.UltraWinGrid.UltraGrid), 1)
+            Dim mShowLayout As New FrmFormatUltraGrid(Me.Name, CType(sender, Infragistics.Win.UltraWinGrid.UltraGrid), m_Lang)
             mShowLayout.ShowDialog()
         End If
     End Sub

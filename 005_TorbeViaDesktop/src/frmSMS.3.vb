@@ -344,7 +344,7 @@ Partial Public Class frmSMS
     End Sub
     Private Sub GridSendSMS_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridSendSMS.KeyDown
         If e.Control And e.KeyCode = Keys.Z Then
-            Dim Frm As New FrmFormatUltraGrid(Me.Name, GridSendSMS, 1)
+            Dim Frm As New FrmFormatUltraGrid(Me.Name, GridSendSMS, m_Lang)
             Frm.ShowDialog()
         End If
     End Sub

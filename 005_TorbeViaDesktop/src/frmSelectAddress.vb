@@ -69,7 +69,7 @@ Public Class frmSelectAddress
 
     Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown
         If e.Control AndAlso e.KeyCode = Keys.Z Then
-            Using frm As New FrmFormatUltraGrid(Me.Name, sender, 1)
+            Using frm As New FrmFormatUltraGrid(Me.Name, sender, m_Lang)
                 frm.ShowDialog()
             End Using
         End If

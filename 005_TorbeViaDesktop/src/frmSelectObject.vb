@@ -46,7 +46,7 @@ Public Class frmSelectObject
     Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown
         If e.Control AndAlso e.KeyCode = Keys.Z Then
             ' Uses the same Me.Name key that FormatGridFromDB reads, so edited layouts apply here.
-            Dim frm As New FrmFormatUltraGrid(Me.Name, sender, 1)
+            Dim frm As New FrmFormatUltraGrid(Me.Name, sender, m_Lang)
             frm.ShowDialog()
             frm.Dispose()
         End If

@@ -278,7 +278,7 @@ Public Class frmUpdatePrice
     End Sub
     Private Sub GridLevelPrice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridLevelPrice.KeyDown
         If e.Control AndAlso e.KeyCode = Keys.Z Then
-            Dim f As New TorbeVia.Ulti.FrmFormatUltraGrid(Me.Name, DirectCast(sender, UltraGrid), 1)
+            Dim f As New TorbeVia.Ulti.FrmFormatUltraGrid(Me.Name, DirectCast(sender, UltraGrid), m_Lang)
             f.ShowDialog()
         End If
     End Sub
@@ -376,7 +376,7 @@ Public Class frmUpdatePrice
     End Sub
     Private Sub GridReport_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown
         If e.Control AndAlso e.KeyCode = Keys.Z Then
-            Dim f As New TorbeVia.Ulti.FrmFormatUltraGrid(Me.Name, DirectCast(sender, UltraGrid), 1)
+            Dim f As New TorbeVia.Ulti.FrmFormatUltraGrid(Me.Name, DirectCast(sender, UltraGrid), m_Lang)
             f.ShowDialog()
         ElseIf e.Control AndAlso e.KeyCode = Keys.A Then
             SelectAll(DirectCast(sender, UltraGrid))

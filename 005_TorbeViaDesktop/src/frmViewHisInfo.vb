@@ -233,7 +233,7 @@ Public Class frmViewHisInfo
         ' Ctrl+Z opens the layout settings for the focused grid, and Ctrl+E exports that grid to
         ' Excel. Other keys fall through to the grid.
         If e.Control AndAlso e.KeyCode = Keys.Z Then
-            Dim frm As New FrmFormatUltraGrid(Me.Name, sender, 1)
+            Dim frm As New FrmFormatUltraGrid(Me.Name, sender, m_Lang)
             frm.ShowDialog()
             frm.Dispose()
         ElseIf e.Control AndAlso e.KeyCode = Keys.E Then
