@@ -90,8 +90,9 @@ Public Class frmSearchOption
         ' Nếu có thì phải nhập mk login vào
         If checkQueryChangeData(txtQuery.Text) Then
             If Not m_LoginSystem Then
-                Dim frm As New FrmPWDSystem
-                frm.ShowDialog()
+                Using frm As New FrmPWDSystem
+                    frm.ShowDialog()
+                End Using
             End If
             If Not m_LoginSystem Then
                 Exit Function
@@ -190,8 +191,9 @@ Public Class frmSearchOption
         ' Hàm kiểm tra, nếu có khác ''
         If checkQueryChangeData(txtQuery.Text) Then
             If Not m_LoginSystem Then
-                Dim frm As New FrmPWDSystem
-                frm.ShowDialog()
+                Using frm As New FrmPWDSystem
+                    frm.ShowDialog()
+                End Using
             End If
             If Not m_LoginSystem Then
                 Exit Sub
@@ -218,8 +220,9 @@ Public Class frmSearchOption
             Dim strv As String = (cboCondition.SelectedRow.Cells("s_Content").Value)
             If checkQueryChangeData(strv) Then
                 If Not m_LoginSystem Then
-                    Dim frm As New FrmPWDSystem
-                    frm.ShowDialog()
+                    Using frm As New FrmPWDSystem
+                        frm.ShowDialog()
+                    End Using
                 End If
                 If Not m_LoginSystem Then
                     Exit Sub
