@@ -1263,4 +1263,14 @@ Public Module ModMain
     End Sub
 #End Region
 
+    ''' <summary>
+    ''' Handler for a report viewer's FormClosed: closes and disposes the report document it showed.
+    ''' </summary>
+    Public Sub ReportViewer_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+        Dim doc As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(DirectCast(sender, FrmReport).rpt.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        If doc Is Nothing Then Return
+        doc.Close()
+        doc.Dispose()
+    End Sub
+
 End Module

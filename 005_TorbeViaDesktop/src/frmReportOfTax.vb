@@ -409,11 +409,6 @@ Public Class frmReportOfTax
         End Try
     End Sub
 
-    Private Sub ReportViewer_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
-        Dim doc As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(CType(sender, FrmReport).rpt.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
-        If Not doc Is Nothing Then doc.Dispose()
-    End Sub
-
 #End Region
 
 #Region "Load - control ko"

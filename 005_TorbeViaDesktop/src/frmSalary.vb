@@ -280,13 +280,6 @@ Public Class frmSalary
         End If
     End Sub
 
-    Private Sub ReportViewer_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
-        Dim doc As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(DirectCast(sender, FrmReport).rpt.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
-        If doc Is Nothing Then Return
-        doc.Close()
-        doc.Dispose()
-    End Sub
-
 #End Region
 #Region "Employee"
     Private Sub cmbEmp_AfterCloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbEmp.AfterCloseUp
