@@ -2,8 +2,8 @@
 -- inline SQL reads, the names and the tables of db/1*.sql. Orders live in partitions Ls_Orders_<s_Ind> /
 -- PR_OrderDetails_<s_Ind> (tblIndexOrders); V_FullOrder and V_FullOrderDetails list every partition (now: 1).
 --
--- The list taken from the code (006_TorbeViaDAL, 003_TorbeViaReports, 007_TorbeViaBLL, 004_TorbeViaUlti,
--- 005_TorbeViaDesktop, 002_TorbeViaTransHQ), one caller each. Procedures are in db/30..35_procs_*.sql.
+-- The list taken from the code (TorbeViaDAL, TorbeViaReports, TorbeViaBLL, TorbeViaUlti,
+-- TorbeViaDesktop, TorbeViaTransHQ), one caller each. Procedures are in db/30..35_procs_*.sql.
 -- Not created: V_Ord_<guid> (made at run time by DALLS_Order.4.vb); V_rep, v_dt, v_Query are variable names.
 --
 -- Procedures:

@@ -1,6 +1,6 @@
 -- Stored procedures for the lists (currency, department, position, contact type, nations, provinces,
 -- districts, banks, product branches, stores, object/product groups, payment terms, other income/outcome,
--- payment methods, contacts). Written from their callers in 006_TorbeViaDAL (file named beside each).
+-- payment methods, contacts). Written from their callers in TorbeViaDAL (file named beside each).
 -- Check procedures return one column c (a count); getInfo/getList return the table's columns.
 
 -- DALLS_Currency.vb

@@ -1,6 +1,6 @@
 -- Stored procedures for purchasing: imports (goods received), customer returns (import returns),
 -- supplier purchase orders (LS_PurchaseImports), payments (outcome) and other receipts into stock.
--- Written from their callers in 006_TorbeViaDAL (file named beside each). Conventions as in 31_procs_sales.sql.
+-- Written from their callers in TorbeViaDAL (file named beside each). Conventions as in 31_procs_sales.sql.
 
 -- DALLs_Imports.vb
 CREATE PROCEDURE sp_Delete_ImportDetails @s_Import_ID nvarchar(50)

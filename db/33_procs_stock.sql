@@ -1,5 +1,5 @@
 -- Stored procedures for products, units, prices, stock per store, stock checks, transfers and
--- finished-product documents. Written from their callers in 006_TorbeViaDAL (file named beside each).
+-- finished-product documents. Written from their callers in TorbeViaDAL (file named beside each).
 -- Navigation procedures (getItemID/getIDItem): nCase 0 first, 1 previous, 2 next, 3 last, by the sort number.
 
 -- DALLS_Products.vb: rows of another product with the same code

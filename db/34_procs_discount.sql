@@ -1,5 +1,5 @@
 -- Stored procedures for discounts (by revenue, by product, per customer, per employee).
--- Written from their callers in 006_TorbeViaDAL (file named beside each).
+-- Written from their callers in TorbeViaDAL (file named beside each).
 
 -- DALLS_Discount.vb
 CREATE PROCEDURE sp_Delete_Discount @ID nvarchar(50)
