@@ -318,8 +318,8 @@
 --   V_Debt  (DAL_ReportOfOrder.4.vb)
 --   V_DebtCommission  (DAL_ReportOfOrder.10.vb)
 --   V_FullObjects  (DALLS_Objects.vb)
---   V_CustomerList  (FrmObject.3.vb)
---   V_SupplierList  (FrmObject.3.vb)
+--   V_CustomerList  (FrmObject.MenuClicks.vb)
+--   V_SupplierList  (FrmObject.MenuClicks.vb)
 --   V_ObjPhone  (DALLS_Objects.vb)
 --   V_FullContacts  (DALPR_Object_Contact.vb)
 --   V_Districts  (DALDistrict.vb)
@@ -558,11 +558,11 @@ SELECT o.*, g.s_ObjectGroup_ID AS ObjectGroupID, g.s_Name AS GRoupName,
   ISNULL((SELECT SUM(b.[131] - b.[Pay131]) FROM V_DebtBuy b WHERE b.Object_ID = o.s_ID), 0) AS OutDebt
 FROM LS_Objects o LEFT JOIN LS_ObjectGroups g ON o.s_ObjectGroup_ID = g.s_ID
 GO
--- V_CustomerList: customers (FrmObject.3.vb)
+-- V_CustomerList: customers (FrmObject.MenuClicks.vb)
 CREATE VIEW V_CustomerList AS
 SELECT v.* FROM V_FullObjects v WHERE ISNULL(v.b_Customer, 0) = 1
 GO
--- V_SupplierList: suppliers (FrmObject.3.vb)
+-- V_SupplierList: suppliers (FrmObject.MenuClicks.vb)
 CREATE VIEW V_SupplierList AS
 SELECT v.* FROM V_FullObjects v WHERE ISNULL(v.b_Supplier, 0) = 1
 GO
