@@ -4,7 +4,7 @@
 --
 -- The list taken from the code (TorbeViaDAL, TorbeViaReports, TorbeViaBLL, TorbeViaUlti,
 -- TorbeViaDesktop, TorbeViaTransHQ), one caller each. Procedures are in db/30..35_procs_*.sql.
--- Not created: V_Ord_<guid> (made at run time by DALLS_Order.4.vb); V_rep, v_dt, v_Query are variable names.
+-- Not created: V_Ord_<guid> (made at run time by DALLS_Order.ExportQueries.vb); V_rep, v_dt, v_Query are variable names.
 --
 -- Procedures:
 --   sp_ChartGroupProduct  (DAL_ReportOfOrder.vb)
@@ -74,7 +74,7 @@
 --   sp_CheckUpdate_Product_Store  (DALMPr_Product_Store.vb)
 --   sp_countMaxNumber_Import  (DALLs_Imports.vb)
 --   sp_countMaxNumber_Income  (DALLS_Income.vb)
---   sp_countMaxNumber_Order  (DALLS_Order.5.vb)
+--   sp_countMaxNumber_Order  (DALLS_Order.LoadLists.vb)
 --   sp_countMaxNumber_Outcome  (DALLS_Outcome.vb)
 --   sp_DanhSachMatHangConLaiPhaiThu  (DALLS_ImportReturns.vb)
 --   sp_DanhSachMatHangConLaiPhaiTra  (DALLS_OrderReturns.vb)
@@ -129,7 +129,7 @@
 --   sp_DetailPayMent  (DALLS_Outcome.vb)
 --   sp_FillTmpProductOrderTotal  (DALSQL.vb)
 --   sp_getDebt  (DALLS_ImportReturns.vb)
---   sp_GetDebtCurr  (DALLS_Order.6.vb)
+--   sp_GetDebtCurr  (DALLS_Order.DiscountDebtSerial.vb)
 --   sp_getDiscount_forNumber  (DALLS_Discount.vb)
 --   sp_getDiscountProduct_forNumber  (DALLS_Discount.vb)
 --   sp_GetExistBanks  (DALBank.vb)
@@ -200,14 +200,14 @@
 --   sp_getItemID_ImportReturns  (DALLS_ImportReturns.vb)
 --   sp_getItemID_Income  (DALLS_Income.vb)
 --   sp_getItemID_LS_OrderReturns  (DALLS_OrderReturns.vb)
---   sp_getItemID_Order_1  (DALLS_Order.5.vb)
+--   sp_getItemID_Order_1  (DALLS_Order.LoadLists.vb)
 --   sp_getItemID_Order_Other  (DALLS_OtherOrder.vb)
 --   sp_getItemID_Outcome  (DALLS_Outcome.vb)
 --   sp_getItemID_PurchaseImport  (DALPR_PurchaseImport.vb)
 --   sp_getItemID_PurchaseOrder  (DALLS_PurchaseOrder.vb)
 --   sp_getItemID_Quote  (DALLS_Quote.vb)
 --   sp_getItemID_Trans  (DALLS_Trans.vb)
---   sp_getLatest_Order  (DALLS_Order.5.vb)
+--   sp_getLatest_Order  (DALLS_Order.LoadLists.vb)
 --   sp_getLatest_PurchaseOrder  (DALLS_PurchaseOrder.vb)
 --   sp_getLevel_Discount  (DALLS_Discount.vb)
 --   sp_getList1_Object_Discount  (DALPR_Object_Discount.vb)
@@ -251,7 +251,7 @@
 --   sp_getList_Store  (DALLS_Stores.vb)
 --   sp_GetListBranchProduct  (DALBranchProduct.vb)
 --   sp_getListCheckStore  (DALLS_CheckStore.vb)
---   sp_getListDetail_OldOrder  (DALLS_Order.5.vb)
+--   sp_getListDetail_OldOrder  (DALLS_Order.LoadLists.vb)
 --   sp_getListDetail_Order  (DALLS_ImportReturns.vb)
 --   sp_getListDetail_Order_Other  (DALLS_OtherOrder.vb)
 --   sp_getListDetail_PurchaseImport  (DALLS_PurchaseImport.vb)
@@ -276,7 +276,7 @@
 --   sp_getListProduct_PR_OrderDetails  (DALLS_Quote.vb)
 --   sp_getListProduct_PR_PurchaseOrderDetails  (DALLS_Quote.vb)
 --   sp_getListProduct_Supplier  (DALLS_Objects.vb)
---   sp_getListQuote_PurchaseOrder  (DALLS_Order.5.vb)
+--   sp_getListQuote_PurchaseOrder  (DALLS_Order.LoadLists.vb)
 --   sp_getListUnit_Product_Store  (DALMPr_Product_Store.vb)
 --   sp_getListUnitImport_Product_Units  (DALPR_Product_Units.vb)
 --   sp_getListUnitPurchase_Product_Units  (DALPR_Product_Units.vb)
@@ -303,16 +303,16 @@
 --   V_FullOrder  (DALEvent.vb)
 --   V_FullOrderDetails  (DALEvent.vb)
 --   V_OrderDetail  (DALLS_ImportReturns.vb)
---   V_Orders  (DALLS_Order.3.vb)
---   V_FullInfoOrder  (DALLS_Order.4.vb)
+--   V_Orders  (DALLS_Order.DeleteGetInfo.vb)
+--   V_FullInfoOrder  (DALLS_Order.ExportQueries.vb)
 --   V_DailySaleDetail  (DAL_ReportOfOrder.vb)
---   V_NoidungHoadon  (DALLS_Order.4.vb)
+--   V_NoidungHoadon  (DALLS_Order.ExportQueries.vb)
 --   V_Phieuxuatkho  (DALLS_OrderTotal.vb)
 --   V_SearchOrder  (DALLS_Objects.vb)
 --   V_Order_Check  (DAL_ReportOfCounter.vb)
 --   V_Order_Dis_Group  (DAL_ReportOfEmployeeSale.vb)
 --   V_DebtSale  (DALLS_Income.vb)
---   V_DebtSale2  (DALLS_Order.7.vb)
+--   V_DebtSale2  (DALLS_Order.TempOrders.vb)
 --   V_DebtBuy  (DAL_ReportOfImport.vb)
 --   V_DebtBuy2  (DAL_ReportOfImport.vb)
 --   V_Debt  (DAL_ReportOfOrder.4.vb)
@@ -326,10 +326,10 @@
 --   v_Provinces  (DALLS_Provinces.vb)
 --   V_DepositIncome  (DALLS_Income.vb)
 --   V_DepositOutcome  (DALLS_Outcome.vb)
---   V_OrderImportReturnPay  (DALLS_Order.6.vb)
+--   V_OrderImportReturnPay  (DALLS_Order.DiscountDebtSerial.vb)
 --   V_NumberIncome  (DALLS_Income.vb)
 --   V_NumberIncomeNew  (DALLS_Income.vb)
---   V_NumberIncomeIDSort  (DALLS_Order.6.vb)
+--   V_NumberIncomeIDSort  (DALLS_Order.DiscountDebtSerial.vb)
 --   V_NumberOutcome  (DALLS_Outcome.vb)
 --   V_NumberOutcomeNew  (DALLS_Outcome.vb)
 --   V_NumberOutcome_Commission  (DALLS_Outcome.vb)
@@ -346,7 +346,7 @@
 --   V_SearchImport  (DALLS_Objects.vb)
 --   V_ImportDownload  (clsSyncData.vb)
 --   V_ImportDetailDownload  (clsSyncData.vb)
---   V_SerialNO  (DALLS_Order.6.vb)
+--   V_SerialNO  (DALLS_Order.DiscountDebtSerial.vb)
 --   V_ImportReturns  (DALLS_ImportReturns.vb)
 --   V_FullInfoImportReturn  (DALLS_ImportReturns.vb)
 --   V_ImportDetailReturn  (DALLS_ImportReturns.vb)
@@ -449,14 +449,14 @@ SELECT d.*, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name, p.s_Spec
 FROM V_FullOrderDetails d LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID LEFT JOIN PR_Package pa ON p.s_ID = pa.s_Product_ID
   LEFT JOIN LS_Stores st ON d.s_Store_ID = st.s_ID LEFT JOIN PR_Product_Units u ON d.s_Unit = u.s_ID LEFT JOIN V_FullOrder o ON d.s_OrderID = o.s_ID
 GO
--- V_Orders: orders with customer, employee, term, quote and purchase-order numbers (DALLS_Order.3.vb)
+-- V_Orders: orders with customer, employee, term, quote and purchase-order numbers (DALLS_Order.DeleteGetInfo.vb)
 CREATE VIEW V_Orders AS
 SELECT o.*, ob.s_Object_ID AS ObjectID, ob.s_Name AS ObjName, e.s_Name AS EmployeeName, t.s_Name AS TermName,
   q.s_Order_ID AS QuoteID, po.s_Order_ID AS PurchaseID, o.f_VAT AS f_VAT1, o.s_Col1 AS CounterID
 FROM V_FullOrder o LEFT JOIN LS_Objects ob ON o.s_ObjectID = ob.s_ID LEFT JOIN LS_Employees e ON o.s_EmployeeID = e.s_ID
   LEFT JOIN LS_PaymentTerm t ON o.i_TermID = t.s_ID LEFT JOIN LS_Quote q ON o.s_Quote_ID = q.s_ID LEFT JOIN LS_PurchaseOrders po ON o.s_PurchaseID = po.s_ID
 GO
--- V_FullInfoOrder: orders with their names for the order list (DALLS_Order.4.vb)
+-- V_FullInfoOrder: orders with their names for the order list (DALLS_Order.ExportQueries.vb)
 CREATE VIEW V_FullInfoOrder AS
 SELECT v.* FROM V_Orders v
 GO
@@ -467,7 +467,7 @@ SELECT o.s_ID, o.s_Order_ID, o.dt_OrderDate, o.s_ObjectID, o.ObjectName, o.s_Emp
   CAST(0 AS int) AS STT, d.m_Total AS SubTotal, CAST(0 AS float) AS Giavon, CAST(0 AS float) AS Tongvon, CAST(0 AS float) AS Loinhuan, CAST(0 AS float) AS tile
 FROM V_FullOrder o JOIN V_OrderDetail d ON d.s_OrderID = o.s_ID
 GO
--- V_NoidungHoadon: invoice contents of the orders, one row (xtype 1) per order line (DALLS_Order.4.vb)
+-- V_NoidungHoadon: invoice contents of the orders, one row (xtype 1) per order line (DALLS_Order.ExportQueries.vb)
 CREATE VIEW V_NoidungHoadon AS
 SELECT o.s_ID, o.s_Order_ID AS SoCT, o.dt_OrderDate, o.s_ObjectID, d.Product_IDchar, d.Product_Name, d.UnitName AS s_Unit,
   d.f_Quantity, d.m_Price, d.f_VAT, d.m_Total, o.dt_OrderDate AS NgayCT, 1 AS xtype, d.i_Ordinal
@@ -510,7 +510,7 @@ UNION ALL
 SELECT ob.s_ID, ob.s_ID, ob.s_ID, ob.s_ID, N'', CAST('1900-01-01' AS datetime), 0, N'', N'Đầu kỳ', N'', 0, 0, 0, ISNULL(ob.m_FirstIncome, 0), 0, 0
 FROM LS_Objects ob WHERE ISNULL(ob.m_FirstIncome, 0) <> 0
 GO
--- V_DebtSale2: customer ledger (same rows as V_DebtSale) (DALLS_Order.7.vb)
+-- V_DebtSale2: customer ledger (same rows as V_DebtSale) (DALLS_Order.TempOrders.vb)
 CREATE VIEW V_DebtSale2 AS
 SELECT v.* FROM V_DebtSale v
 GO
@@ -607,7 +607,7 @@ SELECT o.s_ID, o.s_Object_ID, o.s_Object_ID AS objID, o.s_Object_ID AS Object_ID
 FROM LS_Outcome o LEFT JOIN LS_Objects ob ON o.s_Object_ID = ob.s_ID
 WHERE ISNULL(o.i_PaymentReason, 0) = 0 AND (o.i_PaymentDebt IN (1, 2) OR ISNULL(o.m_PrepayNext, 0) <> 0)
 GO
--- V_OrderImportReturnPay: customer returns set against each order (DALLS_Order.6.vb)
+-- V_OrderImportReturnPay: customer returns set against each order (DALLS_Order.DiscountDebtSerial.vb)
 CREATE VIEW V_OrderImportReturnPay AS
 SELECT OrderID, SUM(m_Pay) AS m_totalpay FROM PR_OrderImportReturnPay GROUP BY OrderID
 GO
@@ -626,7 +626,7 @@ SELECT o.s_ID AS NumberID, o.s_ID, o.s_ID AS OrderID, o.s_Order_ID, o.s_Order_ID
     - ISNULL((SELECT SUM(p.m_Pay) FROM PR_OrderImportReturnPay p WHERE p.OrderID = o.s_ID), 0) AS TotalNew
 FROM V_FullOrder o LEFT JOIN LS_Objects ob ON o.s_ObjectID = ob.s_ID
 GO
--- V_NumberIncomeIDSort: orders with their sort number and what receipts left unpaid (Total; returns set against them are subtracted by the reader) (DALLS_Order.6.vb)
+-- V_NumberIncomeIDSort: orders with their sort number and what receipts left unpaid (Total; returns set against them are subtracted by the reader) (DALLS_Order.DiscountDebtSerial.vb)
 CREATE VIEW V_NumberIncomeIDSort AS
 SELECT v.NumberID, v.Object_ID, v.DayMonth, v.TotalNew + ISNULL(r.m_totalpay, 0) AS Total, v.TotalNew, v.i_IDSort, v.s_Order_ID
 FROM V_NumberIncomeNew v LEFT JOIN V_OrderImportReturnPay r ON v.NumberID = r.OrderID
@@ -729,7 +729,7 @@ CREATE VIEW V_ImportDetailDownload AS
 SELECT d.*, p.s_Product_ID AS Product_IDchar, d.m_Price AS GiavonVND, d.s_Unit AS UnitID
 FROM PR_ImportDetail d JOIN LS_Imports i ON d.s_Import_ID = i.s_ID LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID WHERE ISNULL(i.s_IDFromHQ, '') = ''
 GO
--- V_SerialNO: serial-number movements: ID the document, Manghiepvu NH import (QImport) or XH sale (QOrder, the serial in the order line's s_Col2); a serial is in stock when its QImport - QOrder is 1 (DALLS_Order.6.vb, DALLs_Imports.vb)
+-- V_SerialNO: serial-number movements: ID the document, Manghiepvu NH import (QImport) or XH sale (QOrder, the serial in the order line's s_Col2); a serial is in stock when its QImport - QOrder is 1 (DALLS_Order.DiscountDebtSerial.vb, DALLs_Imports.vb)
 CREATE VIEW V_SerialNO AS
 SELECT i.s_ID AS ID, N'NH' AS Manghiepvu, d.SerialNO, d.s_ID, i.s_ID AS s_Import_ID, i.s_Import_ID AS NumberID, i.dt_ImportDate AS dayMonth, i.s_Object_ID, d.s_Product_ID AS Product_ID, d.s_Store_ID AS Store_ID,
   d.f_Quantity * d.f_Convert AS QImport, CAST(0 AS float) AS QOrder, d.f_Quantity, d.f_Convert, d.m_Price AS m_UnitPurchase, d.f_Quantity * d.m_Price AS m_Total, CAST(NULL AS nvarchar(50)) AS s_GiftID, CAST(0 AS float) AS m_Value

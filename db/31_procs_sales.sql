@@ -31,7 +31,7 @@ BEGIN
   SELECT COUNT(*) AS c FROM V_FullOrder WHERE s_Order_ID = @s_Order_ID AND s_ID <> @s_ID
 END
 GO
--- DALLS_Order.5.vb: product totals of the saved order in base units (stock check before saving)
+-- DALLS_Order.LoadLists.vb: product totals of the saved order in base units (stock check before saving)
 CREATE PROCEDURE sp_getListDetail_OldOrder @s_ID nvarchar(50)
 AS
 BEGIN
@@ -39,7 +39,7 @@ BEGIN
   FROM V_FullOrderDetails d WHERE d.s_OrderID = @s_ID GROUP BY d.s_Product_ID, d.s_Store_ID
 END
 GO
--- DALLS_Order.5.vb, DALLS_ImportReturns.vb: the order's lines with product code and name
+-- DALLS_Order.LoadLists.vb, DALLS_ImportReturns.vb: the order's lines with product code and name
 CREATE PROCEDURE sp_getListDetail_Order @s_ID nvarchar(50)
 AS
 BEGIN
@@ -47,7 +47,7 @@ BEGIN
   FROM V_OrderDetail v WHERE v.s_OrderID = @s_ID ORDER BY v.i_Ordinal
 END
 GO
--- DALLS_Order.5.vb: the product's last sale before the date
+-- DALLS_Order.LoadLists.vb: the product's last sale before the date
 CREATE PROCEDURE sp_getLatest_Order @s_Product_ID nvarchar(50), @dt_OrderDate datetime
 AS
 BEGIN
@@ -57,7 +57,7 @@ BEGIN
   ORDER BY o.dt_OrderDate DESC, o.i_IDSort DESC
 END
 GO
--- DALLS_Order.5.vb, DALLS_PurchaseOrder.vb: valid quotes up to the date not yet turned into an order
+-- DALLS_Order.LoadLists.vb, DALLS_PurchaseOrder.vb: valid quotes up to the date not yet turned into an order
 CREATE PROCEDURE sp_getListQuote_PurchaseOrder @dt_OrderDate datetime
 AS
 BEGIN
@@ -67,7 +67,7 @@ BEGIN
   ORDER BY q.dt_CreateDate DESC
 END
 GO
--- DALLS_Order.5.vb
+-- DALLS_Order.LoadLists.vb
 CREATE PROCEDURE sp_getItemID_Order_1 @nCase int, @IDSort float
 AS
 BEGIN
@@ -77,7 +77,7 @@ BEGIN
   ELSE SELECT TOP 1 s_ID FROM V_FullOrder ORDER BY i_IDSort DESC
 END
 GO
--- DALLS_Order.5.vb
+-- DALLS_Order.LoadLists.vb
 CREATE PROCEDURE sp_countMaxNumber_Order @d_Date datetime
 AS
 BEGIN
@@ -85,7 +85,7 @@ BEGIN
   FROM V_FullOrder WHERE DATEDIFF(day, dt_OrderDate, @d_Date) = 0 AND CHARINDEX('-', s_Order_ID) > 1
 END
 GO
--- DALLS_Order.6.vb: the customer's orders still owing, paid in the currency given (s_Col4, CurrPayment)
+-- DALLS_Order.DiscountDebtSerial.vb: the customer's orders still owing, paid in the currency given (s_Col4, CurrPayment)
 CREATE PROCEDURE sp_GetDebtCurr @s_Object_ID nvarchar(50), @Curr nvarchar(50)
 AS
 BEGIN
