@@ -315,8 +315,8 @@
 --   V_DebtSale2  (DALLS_Order.TempOrders.vb)
 --   V_DebtBuy  (DAL_ReportOfImport.vb)
 --   V_DebtBuy2  (DAL_ReportOfImport.vb)
---   V_Debt  (DAL_ReportOfOrder.4.vb)
---   V_DebtCommission  (DAL_ReportOfOrder.10.vb)
+--   V_Debt  (DAL_ReportOfOrder.PurchaseOrdersIncome.vb)
+--   V_DebtCommission  (DAL_ReportOfOrder.CommissionDiscount.vb)
 --   V_FullObjects  (DALLS_Objects.vb)
 --   V_CustomerList  (FrmObject.MenuClicks.vb)
 --   V_SupplierList  (FrmObject.MenuClicks.vb)
@@ -392,7 +392,7 @@
 --   V_Enclose  (DALLS_Discount_Product.vb)
 --   V_EncloseSub  (DALLS_Discount_ProductSub.vb)
 --   V_Object_DiscountDetail  (DALPR_Object_DiscountDetail.vb)
---   V_rptDetailOrder  (DAL_ReportOfOrder.7.vb)
+--   V_rptDetailOrder  (DAL_ReportOfOrder.OverdueSalesDetail.vb)
 --   V_rptListOrder  (DAL_ReportOfOrder.vb)
 --   V_rptListIncome  (DAL_ReportOfOrder.vb)
 --   V_rptListImport  (DAL_ReportOfOrder.vb)
@@ -403,7 +403,7 @@
 --   V_rptInOutcome  (DAL_ReportOfOrder.vb)
 --   V_rptDetailProductOrder  (DAL_ReportOfImport.vb)
 --   V_rptPurImport  (DAL_ReportOfImport.vb)
---   V_rptPurOrder  (DAL_ReportOfOrder.3.vb)
+--   V_rptPurOrder  (DAL_ReportOfOrder.SalesByMonth.vb)
 --   V_EmployeeShift  (DAL_Salary.vb)
 --   V_Work4day  (DAL_ReportOfEmployee.vb)
 --   V_Salary  (DAL_ReportOfEmployee.vb)
@@ -535,7 +535,7 @@ GO
 CREATE VIEW V_DebtBuy2 AS
 SELECT v.* FROM V_DebtBuy v
 GO
--- V_Debt: both ledgers together (DAL_ReportOfOrder.4.vb)
+-- V_Debt: both ledgers together (DAL_ReportOfOrder.PurchaseOrdersIncome.vb)
 CREATE VIEW V_Debt AS
 SELECT s.ID, s.Object_ID, ob.s_ObjectGroup_ID AS ObjectGroup_ID, s.DayMonth, s.Ordinal, s.Number_ID, s.Description, ISNULL(s.Ghichu, N'') AS Ghichu, s.TypeDebt, s.[131], s.[Pay131], s.[331], s.[Pay331]
 FROM V_DebtSale s LEFT JOIN LS_Objects ob ON s.Object_ID = ob.s_ID
@@ -543,7 +543,7 @@ UNION ALL
 SELECT b.ID, b.Object_ID, ob.s_ObjectGroup_ID, b.DayMonth, b.Ordinal, b.Number_ID, b.Description, ISNULL(b.Ghichu, N''), b.TypeDebt, b.[131], b.[Pay131], b.[331], b.[Pay331]
 FROM V_DebtBuy b LEFT JOIN LS_Objects ob ON b.Object_ID = ob.s_ID
 GO
--- V_DebtCommission: commissions owed on orders (Debt) and paid by payments (Pay) (DAL_ReportOfOrder.10.vb)
+-- V_DebtCommission: commissions owed on orders (Debt) and paid by payments (Pay) (DAL_ReportOfOrder.CommissionDiscount.vb)
 CREATE VIEW V_DebtCommission AS
 SELECT o.s_ID AS ID, o.s_ObjectID AS Object_ID, o.dt_OrderDate AS DayMonth, o.s_Order_ID AS Number_ID, o.m_Commission AS [331], CAST(0 AS float) AS [Pay331],
   o.m_Commission AS Debt, CAST(0 AS float) AS Pay
@@ -1024,7 +1024,7 @@ CREATE VIEW V_Object_DiscountDetail AS
 SELECT d.*, ls.dt_FromDate, ls.dt_ToDate, ls.b_Valid, ls.s_Object_ID, p.s_Product_ID AS Product_IDchar, p.s_Name AS Product_Name
 FROM PR_Object_DiscountDetail d JOIN PR_Object_Discount ls ON d.s_Discount_ID = ls.s_ID LEFT JOIN LS_Products p ON d.s_Product_ID = p.s_ID
 GO
--- V_rptDetailOrder: sale lines with customer, employee and product (DAL_ReportOfOrder.7.vb)
+-- V_rptDetailOrder: sale lines with customer, employee and product (DAL_ReportOfOrder.OverdueSalesDetail.vb)
 CREATE VIEW V_rptDetailOrder AS
 SELECT o.s_ID, o.s_Order_ID AS NumberID, o.dt_OrderDate AS dtDate, o.s_EmployeeID AS Emp_ID, e.s_Name AS EmpName, o.s_ObjectID AS Object_ID,
   ob.s_Object_ID AS ObjectKey, ob.s_Name AS ObjectName, ob.s_ObjectGroup_ID AS ObjGroup_ID, d.s_Product_ID AS Product_ID, d.Product_IDchar AS ProductKey,
@@ -1117,7 +1117,7 @@ FROM LS_PurchaseImports pi JOIN PR_PurchaseImportDetails d ON d.s_OrderID = pi.s
   LEFT JOIN LS_ObjectGroups og ON ob.s_ObjectGroup_ID = og.s_ID LEFT JOIN PR_Product_Units u ON d.s_Unit = u.s_ID
 GO
 -- V_rptPurOrder: customer purchase order lines for reports, with the quantity sent (QtySend) and still to send
--- (QtyInStock) and the employee's name (DAL_ReportOfOrder.3.vb)
+-- (QtyInStock) and the employee's name (DAL_ReportOfOrder.SalesByMonth.vb)
 CREATE VIEW V_rptPurOrder AS
 SELECT po.s_ID, po.s_Order_ID, po.dt_OrderDate, po.s_Object_ID, ob.s_Name AS ObjectName, ob.s_ObjectGroup_ID, og.s_Name AS s_ObjectGroup_Name,
   d.s_Product_ID, p.s_Product_ID AS ProKey, p.s_Name AS ProName, p.s_ProductGroupID AS s_ProductGroup_ID, pg.s_Name AS s_ProductGroup_Name, ISNULL(u.s_Unit, d.s_Unit) AS s_Unit,
