@@ -294,7 +294,7 @@
 --   sp_LoadNewProduct_Object_Discount  (DALPR_Object_Discount.vb)
 --   sp_Salary  (DAL_Salary.vb)
 --   sp_test  (DALLS_PaymentTerm.vb)
---   sp_TinhLoiNhuanKinhDoanh  (DAL_ReportOfTotal.6.vb)
+--   sp_TinhLoiNhuanKinhDoanh  (DAL_ReportOfTotal.BusinessSummary.vb)
 --   sp_UpdateChangePrice_Products  (DALLS_Products.vb)
 --   sp_UpdateSalary  (DAL_Salary.vb)
 --   sp_UpdateState_PurchaseOrder  (DALLS_PurchaseOrder.vb)
@@ -377,7 +377,7 @@
 --   V_QuoteDetail  (DALLS_Quote.vb)
 --   V_SearchQuote  (DALLS_Objects.vb)
 --   V_Thekho  (DALLS_CheckStore.vb)
---   V_OLD_Thekho  (DAL_ReportOfTotal.8.vb)
+--   V_OLD_Thekho  (DAL_ReportOfTotal.EmployeeImportReturns.vb)
 --   V_TotalInstock  (DALLS_Products.vb)
 --   V_Level  (DALLS_Products.vb)
 --   V_DefaultUnitOrder  (DAL_ReportOfCounter.vb)
@@ -942,7 +942,7 @@ UNION ALL
 SELECT ps.s_ID, ps.s_ID, N'', ps.s_Product_ID, ps.s_Store_ID, CAST('1900-01-01' AS datetime), N'DK', ISNULL(ps.f_QuantityBegin, 0), 0, 1, ISNULL(ps.m_PriceBegin, 0), NULL, 0, 0, 0
 FROM PR_Product_Store ps WHERE ISNULL(ps.f_QuantityBegin, 0) <> 0
 GO
--- V_OLD_Thekho: stock card for the sales reports (DAL_ReportOfTotal.8.vb)
+-- V_OLD_Thekho: stock card for the sales reports (DAL_ReportOfTotal.EmployeeImportReturns.vb)
 CREATE VIEW V_OLD_Thekho AS
 SELECT v.* FROM V_Thekho v
 GO

@@ -145,7 +145,7 @@ BEGIN
 END
 GO
 
--- DAL_ReportOfTotal.6.vb: after the caller stored the closing capital parts, adds the opening capital
+-- DAL_ReportOfTotal.BusinessSummary.vb: after the caller stored the closing capital parts, adds the opening capital
 -- (opening cash and bank balances, opening receivables less payables, opening stock value)
 CREATE PROCEDURE sp_TinhLoiNhuanKinhDoanh @ID nvarchar(50)
 AS
