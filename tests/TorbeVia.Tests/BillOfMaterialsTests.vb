@@ -5,7 +5,7 @@ Imports TorbeVia.BLL
 Imports TorbeVia.Desktop
 Imports TorbeVia.Model
 
-' Issue 26: Sản xuất hàng hóa opens the bill-of-materials list, whose edited compositions are saved.
+' Sản xuất hàng hóa opens the bill-of-materials list, whose edited compositions are saved.
 <Collection("SqlServer")>
 Public Class BillOfMaterialsTests
     Inherits MainWindowTestBase

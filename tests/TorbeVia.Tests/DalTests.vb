@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports TorbeVia.DAL
 Imports TorbeVia.Model
 
-' The program's own data layer against the SQL Server stand-in (issues 5 and 6).
+' The program's own data layer against the SQL Server stand-in.
 <Collection("SqlServer")>
 Public Class DalTests
     Inherits DbTestBase
@@ -89,7 +89,7 @@ Public Class DalTests
     End Sub
 End Class
 
-' A round trip through the program's own DAL for a table of each area (issue 6).
+' A round trip through the program's own DAL for a table of each area.
 <Collection("SqlServer")>
 Public Class DalAreaTests
     Inherits DbTestBase

@@ -6,7 +6,7 @@ Imports TorbeVia.BLL
 Imports TorbeVia.Desktop
 Imports TorbeVia.Model
 
-' Jobs that stopped on the database's columns, types, numbering and first rows (issue 16), through
+' Jobs that stopped on the database's columns, types, numbering and first rows, through
 ' the screens where the fault showed on a screen, else the BLL calls the screens make.
 <Collection("SqlServer")>
 Public Class DbJobsTests

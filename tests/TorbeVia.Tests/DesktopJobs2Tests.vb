@@ -5,7 +5,7 @@ Imports TorbeVia.BLL
 Imports TorbeVia.Desktop
 Imports TorbeVia.Model
 
-' Everyday desktop jobs of issue 18 (points 5-8), each through its screen after admin's login.
+' Everyday desktop jobs, each through its screen after admin's login.
 <Collection("SqlServer")>
 Public Class DesktopJobs2Tests
     Inherits DbTestBase
@@ -18,7 +18,7 @@ Public Class DesktopJobs2Tests
         MyBase.New(fx)
     End Sub
 
-    ' Point 5: the base salary and working days entered on the employee form are what payroll pays.
+    ' The base salary and working days entered on the employee form are what payroll pays.
     <Fact>
     Public Sub Employee_SalaryEnteredOnTheFormComesOutOfPayroll()
         OnUiThread(Function()
@@ -43,7 +43,7 @@ Public Class DesktopJobs2Tests
         Assert.Equal({1.0, 100000.0}, {CDbl(row("n_Shift")), CDbl(row("m_Salary"))})
     End Sub
 
-    ' Point 6: the backup to the proposed path (the program folder's Backup) writes its file; a refused
+    ' The backup to the proposed path (the program folder's Backup) writes its file; a refused
     ' backup shows the server's reason.
     <Fact>
     Public Sub Backup_ToTheProposedPathWritesItsFile()
@@ -66,7 +66,7 @@ Public Class DesktopJobs2Tests
         Assert.Contains(dialogs, Function(d) d.Contains(Path.Combine(Fx.DataFolder, "none"))) ' the server's reason names the file
     End Sub
 
-    ' Point 7: Kết sổ carries forward what the program made: the order and the import still owed, the
+    ' Kết sổ carries forward what the program made: the order and the import still owed, the
     ' import whose goods are in stock, and the stock left.
     <Fact>
     Public Sub Ketso_CarriesForwardTheDebtsAndStockTheProgramMade()
@@ -113,7 +113,7 @@ Public Class DesktopJobs2Tests
         Assert.Equal(0, s.getInfoSalary(month).Rows.Count)
     End Sub
 
-    ' Point 8: a held ticket reopened at the counter (btnOrderTempList) and held again replaces the
+    ' A held ticket reopened at the counter (btnOrderTempList) and held again replaces the
     ' held one instead of adding a second ticket of the same number.
     <Fact>
     Public Sub PosHeldTicket_ReopenedAndHeldAgainIsKeptOnce()

@@ -5,7 +5,7 @@ Imports TorbeVia.BLL
 Imports TorbeVia.Desktop
 Imports TorbeVia.Model
 
-' Everyday jobs of issue 18 (points 1-4) run from the main window after login, against the SQL stand-in.
+' Everyday jobs run from the main window after login, against the SQL stand-in.
 <Collection("SqlServer")>
 Public Class DesktopJobsTests
     Inherits MainWindowTestBase
@@ -14,7 +14,7 @@ Public Class DesktopJobsTests
         MyBase.New(fx)
     End Sub
 
-    ' Point 1: with several branches in Ls_Chinhanh the main window offers the branch choice.
+    ' With several branches in Ls_Chinhanh the main window offers the branch choice.
     <Fact>
     Public Sub MultiBranch_BranchChoiceShownWithSeveralBranches()
         Dim b As New B_Chinhanh
@@ -34,7 +34,7 @@ Public Class DesktopJobsTests
         End Try
     End Sub
 
-    ' Point 2: a payment-order kind saved from its list (tool btnPTXK) closes its form and shows in the reloaded list.
+    ' A payment-order kind saved from its list (tool btnPTXK) closes its form and shows in the reloaded list.
     <Fact>
     Public Sub PaymentOrderKind_SavedAndListReloaded()
         Dim rows = InMain(Sub(f)
@@ -52,7 +52,7 @@ Public Class DesktopJobsTests
         Assert.Contains("Chuyển khoản DJ", rows)
     End Sub
 
-    ' Point 3: from the customer list (menu Định tuyến) two customers are assigned to an employee's route.
+    ' From the customer list (menu Định tuyến) two customers are assigned to an employee's route.
     <Fact>
     Public Sub RouteAssignment_TwoCustomersAssigned()
         Dim bo As New BObject
@@ -82,7 +82,7 @@ Public Class DesktopJobsTests
         Assert.True(2 = bo.getListByEmpId_RouterId(emp.s_ID, route).Rows.Count, String.Join(" | ", dialogs.Concat(errors)))
     End Sub
 
-    ' Point 4: Nhập dữ liệu từ Excel imports products, In mã vạch prints labels of the chosen ones,
+    ' Nhập dữ liệu từ Excel imports products, In mã vạch prints labels of the chosen ones,
     ' Truy vấn dữ liệu opens the search by condition and Dịch vụ sửa chữa the repair-service list.
     <Fact>
     Public Sub ExplorerItems_OpenTheirScreens()

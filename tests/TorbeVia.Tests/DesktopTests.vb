@@ -5,7 +5,7 @@ Imports Infragistics.Win.UltraWinExplorerBar
 Imports Infragistics.Win.UltraWinToolbars
 Imports TorbeVia.Desktop
 
-' The main window after login opens every screen of its toolbar and explorer bar (issue 10), against the SQL stand-in.
+' The main window after login opens every screen of its toolbar and explorer bar, against the SQL stand-in.
 <Collection("SqlServer")>
 Public Class DesktopTests
     Inherits DbTestBase

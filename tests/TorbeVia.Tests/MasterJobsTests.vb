@@ -19,7 +19,7 @@ Public Class MasterJobsTests
         Return m
     End Function
 
-    ' Job 1: a customer is saved with its addresses, its code and phone are then refused to another,
+    ' A customer is saved with its addresses, its code and phone are then refused to another,
     ' and it can be deleted only while nothing uses it.
     <Fact>
     Public Sub Object_SavedWithAddressesDuplicatesRefusedAndDeleteNeedsNoUse()
@@ -65,7 +65,7 @@ Public Class MasterJobsTests
         Assert.Equal("5 Hai Bà Trưng", CStr(New BObject().getAddress(id).Rows.Cast(Of DataRow).Single()("Address")))
     End Sub
 
-    ' Job 2: a customer group is saved, its code refused to another, and kept while a customer is in it.
+    ' A customer group is saved, its code refused to another, and kept while a customer is in it.
     <Fact>
     Public Sub ObjectGroup_SavedAndKeptWhileACustomerIsInIt()
         Dim b As New BObjectGroups
@@ -81,7 +81,7 @@ Public Class MasterJobsTests
         Assert.True(b.CheckDelete(g.s_ID))
     End Sub
 
-    ' Job 3: opening debts move what the partner owes by the change only, and the list shows them.
+    ' Opening debts move what the partner owes by the change only, and the list shows them.
     <Fact>
     Public Sub BeginDebt_OpeningDebtsMoveTheBalanceByTheirChange()
         Dim b As New BObject
@@ -98,7 +98,7 @@ Public Class MasterJobsTests
         Assert.Equal({0.0, 0.0}, paid.Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0))).ToArray())
     End Sub
 
-    ' Job 4: a product is saved with a second unit, read back, its code refused to another, and it
+    ' A product is saved with a second unit, read back, its code refused to another, and it
     ' can be deleted only while no document uses it.
     <Fact>
     Public Sub Product_SavedWithUnitsAndDeletedOnlyWhileUnused()
@@ -122,7 +122,7 @@ Public Class MasterJobsTests
         Assert.Equal(0, CInt(Col("Select count(*) from LS_Products where s_ID=@id", free)))
     End Sub
 
-    ' Job 5: a product group is saved, its code refused to another, and kept while a product is in it.
+    ' A product group is saved, its code refused to another, and kept while a product is in it.
     <Fact>
     Public Sub ProductGroup_SavedAndKeptWhileAProductIsInIt()
         Dim b As New BProductGroup
@@ -142,7 +142,7 @@ Public Class MasterJobsTests
         Assert.Equal("", b.getInfo(free.s_ID).s_ID)
     End Sub
 
-    ' Job 10: a price level with a custom price is saved, read back, and kept while a customer uses it.
+    ' A price level with a custom price is saved, read back, and kept while a customer uses it.
     <Fact>
     Public Sub PriceLevel_SavedWithItsPricesAndKeptWhileACustomerUsesIt()
         Dim pm As New MProduct With {.s_ID = "", .s_Product_ID = "MJ-SP10", .s_Name = "Bánh", .s_Unit = "Cái", .b_Visible = True, .m_UnitPrice = 10000D}
@@ -160,7 +160,7 @@ Public Class MasterJobsTests
         Assert.False(b.CheckDelete(m.s_ID))
     End Sub
 
-    ' Job 10, its pricing rule (by customer group): the level's own price when it has one, else the
+    ' A price level's pricing rule (by customer group): the level's own price when it has one, else the
     ' product's price raised by the level's percent.
     <Fact>
     Public Sub PriceLevel_AGroupGetsItsLevelsPriceOrTheBaseRaisedByItsPercent()
@@ -185,7 +185,7 @@ Public Class MasterJobsTests
         Assert.Equal(22000.0, CDbl(r("Price")), 6)
     End Sub
 
-    ' Job 10: a decrease level is saved with a negative percent (FrmNewPriceLevel) and lowers the price.
+    ' A decrease level is saved with a negative percent (FrmNewPriceLevel) and lowers the price.
     <Fact>
     Public Sub PriceLevel_ADecreaseLevelLowersTheBaseByItsPercent()
         Dim pm As New MProduct With {.s_ID = "", .s_Product_ID = "MJ-SP11B", .s_Name = "Bánh quy", .s_Unit = "Gói", .b_Visible = True, .m_UnitPrice = 20000D}
@@ -199,7 +199,7 @@ Public Class MasterJobsTests
         Assert.Equal(18000.0, CDbl(r("Price")), 6)
     End Sub
 
-    ' Job 12: a sales counter is saved with the next order number, its code refused to another.
+    ' A sales counter is saved with the next order number, its code refused to another.
     <Fact>
     Public Sub Counter_SavedInOrderAndItsCodeRefusedToAnother()
         Dim b As New BCounter
@@ -215,7 +215,7 @@ Public Class MasterJobsTests
         Assert.Equal("", b.getInfo(m.s_ID).s_ID)
     End Sub
 
-    ' Jobs 16-18: payment terms and other receipt / payment reasons, each with its code refused to another.
+    ' Payment terms and other receipt / payment reasons, each with its code refused to another.
     <Fact>
     Public Sub PaymentTerm_SavedAndKeptWhileACustomerUsesIt()
         Dim b As New BPaymentTerm
@@ -257,7 +257,7 @@ Public Class MasterJobsTests
         Assert.True(bo.CheckDelete(out.s_ID))
     End Sub
 
-    ' Jobs 22-23: a province and its district; the province is kept while the district is in it, the
+    ' A province and its district; the province is kept while the district is in it, the
     ' district while a customer lives in it.
     <Fact>
     Public Sub ProvinceAndDistrict_KeptWhileUsedBelowThem()
@@ -280,7 +280,7 @@ Public Class MasterJobsTests
         Assert.False(bd.CheckDelete(d.s_ID))
     End Sub
 
-    ' Job 24: a contact person of a partner is saved, listed under it, and its code refused to another.
+    ' A contact person of a partner is saved, listed under it, and its code refused to another.
     <Fact>
     Public Sub Contact_SavedUnderItsPartner()
         Dim obj = NewObject("MJ-KH24")
@@ -297,7 +297,7 @@ Public Class MasterJobsTests
         Assert.Equal("", b.getInfo(c.s_ID).s_ID)
     End Sub
 
-    ' Job 34: goods returned to the supplier leave the stock and come off the debt to it; an edit
+    ' Goods returned to the supplier leave the stock and come off the debt to it; an edit
     ' replaces the old return and a delete takes it back.
     <Fact>
     Public Sub OrderReturns_GoodsBackToTheSupplierLowerStockAndDebt()
@@ -327,7 +327,7 @@ Public Class MasterJobsTests
         Assert.True(b.DELETEDB(m.s_ID), LastError())
         Assert.Equal({1000000.0, 10.0}, {owed(), stock()})
     End Sub
-    ' Jobs 25-27: contact types, departments and positions are numbered one after another and kept
+    ' Contact types, departments and positions are numbered one after another and kept
     ' while a contact uses them.
     <Fact>
     Public Sub ContactTypeDepartmentPosition_NumberedAndKeptWhileAContactUsesThem()
@@ -360,7 +360,7 @@ Public Class MasterJobsTests
         Assert.Empty(bt.getList().Select("s_Name='MJ-LoaiA'"))
     End Sub
 
-    ' Job 28: routes are added, customers assigned to an employee's route, and a used route kept.
+    ' Routes are added, customers assigned to an employee's route, and a used route kept.
     <Fact>
     Public Sub Router_CustomersAssignedToAnEmployeesRoute()
         Dim b As New BObject
@@ -385,7 +385,7 @@ Public Class MasterJobsTests
         Assert.Single(b.getListByEmpId_RouterId(emp.s_ID, route).Rows.Cast(Of DataRow))
     End Sub
 
-    ' Jobs 7 and 9: a colour and a product level tree; each is kept while a product or a child uses it.
+    ' A colour and a product level tree; each is kept while a product or a child uses it.
     <Fact>
     Public Sub ColourAndLevel_KeptWhileUsed()
         Dim bc As New BLS_color
@@ -408,7 +408,7 @@ Public Class MasterJobsTests
         Assert.True(bl.CheckDelete(child.s_ID))
     End Sub
 
-    ' Jobs 6, 15, 21: product lines, currencies and countries, each kept while something below uses it.
+    ' Product lines, currencies and countries, each kept while something below uses it.
     <Fact>
     Public Sub BranchCurrencyNation_KeptWhileUsedBelowThem()
         Dim bb As New BBranchProduct
@@ -438,7 +438,7 @@ Public Class MasterJobsTests
         Assert.False(bn.CheckDelete(n.s_ID))
     End Sub
 
-    ' Jobs 19-20: other goods-receipt and goods-issue reasons, each with its code refused to another.
+    ' Other goods-receipt and goods-issue reasons, each with its code refused to another.
     <Fact>
     Public Sub PaymentImportAndOrder_ReasonsSavedAndTheirCodesRefused()
         Dim bi As New BPaymentImport
@@ -458,7 +458,7 @@ Public Class MasterJobsTests
         Assert.False(bo.CheckDelete(o.s_ID))
         Assert.True(bo.DELETEDB(o.s_ID), LastError())
     End Sub
-    ' Job 13: the branch list offered at login holds only the branches the user has a right to.
+    ' The branch list offered at login holds only the branches the user has a right to.
     <Fact>
     Public Sub Branch_UsersSeeOnlyTheBranchesTheyHaveARightTo()
         Dim b As New B_Chinhanh
@@ -473,7 +473,7 @@ Public Class MasterJobsTests
         Assert.Equal("Chi nhánh Vinh", b.getInfo(c.ID).Name)
     End Sub
 
-    ' Job 29: rows of a product sheet (code, name, short name, unit, purchase and sale price, group
+    ' Rows of a product sheet (code, name, short name, unit, purchase and sale price, group
     ' code) become products of the group named by its code; an existing code stops the import.
     <Fact>
     Public Sub ImportData_SheetRowsBecomeProductsOfTheirGroup()
@@ -496,7 +496,7 @@ Public Class MasterJobsTests
         Assert.Equal({7000.0, 9000.0}, {CDbl(back.m_UnitPurchase), CDbl(back.m_UnitPrice)})
         Assert.True(back.b_IsMaterial)
     End Sub
-    ' Job 34, its payment rule: a return not tied to one receipt pays the supplier's debts oldest
+    ' A supplier return's payment rule: a return not tied to one receipt pays the supplier's debts oldest
     ' first, and what exceeds the debt goes to the deposit.
     <Fact>
     Public Sub OrderReturns_RefundPaysOldestDebtsFirstAndTheRestIsDeposit()

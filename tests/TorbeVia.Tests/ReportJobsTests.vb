@@ -6,7 +6,7 @@ Imports TorbeVia.BLL
 Imports TorbeVia.Desktop
 Imports TorbeVia.Model
 
-' The report screens (issue 17): each lists its reports and runs every one of them from the screen
+' The report screens: each lists its reports and runs every one of them from the screen
 ' (grid and print) on data entered through the program's BLL, and the totals its report code gives
 ' agree with that data; a sales document prints through its template; the dashboard fills.
 <Collection("SqlServer")>
@@ -175,7 +175,7 @@ Public Class ReportJobsTests
         Assert.Contains("4 = " & D("order"), export)
     End Sub
 
-    ' Issue 23: a cash receipt of 50,000 and a cash payment of 100,000 saved as FrmNewIncome and FrmNewOutcome
+    ' A cash receipt of 50,000 and a cash payment of 100,000 saved as FrmNewIncome and FrmNewOutcome
     ' save them in the system currency: the fund total (1081) shows them in and out, the cash book (1080) as two lines.
     <Fact>
     Public Sub ReportOfIncomeOutcome_CashInAndOutShowInTheSystemCurrency()
@@ -238,7 +238,7 @@ Public Class ReportJobsTests
         Assert.True(counts.All(Function(c) c > 0), String.Join(",", counts))
     End Sub
 
-    ' Issue 32: the advance detail (2027) shows an advance paid out under Debt and its repayment under Pay,
+    ' The advance detail (2027) shows an advance paid out under Debt and its repayment under Pay,
     ' as the summary (2026) and the running balance count them.
     <Fact>
     Public Sub ReportOfEmployee_TheAdvanceDetailShowsAdvancesAsDebtAndRepaymentsAsPay()
@@ -254,7 +254,7 @@ Public Class ReportJobsTests
         Assert.Equal({300000.0, 100000.0, 200000.0}, {rows.Sum(Function(r) CDbl(IsNull(r("Debt")))), rows.Sum(Function(r) CDbl(IsNull(r("Pay")))), CDbl(rows.Last()("Instock"))})
     End Sub
 
-    ' Issue 32: the reconciliation of every supplier (2040 with no supplier chosen) keeps a supplier that has an
+    ' The reconciliation of every supplier (2040 with no supplier chosen) keeps a supplier that has an
     ' opening balance but nothing in the period, instead of failing as a whole.
     <Fact>
     Public Sub ReportOfImport_TheReconciliationOfAllSuppliersShowsOneWithOnlyAnOpeningBalance()

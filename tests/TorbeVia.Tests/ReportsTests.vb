@@ -2,7 +2,7 @@ Imports TorbeVia.DAL
 Imports TorbeVia.Model
 Imports TorbeVia.Reports
 
-' Procedures and views of the database through the program's own Reports and DAL code (issue 7).
+' Procedures and views of the database through the program's own Reports and DAL code.
 <Collection("SqlServer")>
 Public Class ReportsTests
     Inherits DbTestBase

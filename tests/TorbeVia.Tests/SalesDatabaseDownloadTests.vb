@@ -8,7 +8,7 @@ Imports TorbeVia.DAL
 Imports TorbeVia.Desktop
 Imports TorbeVia.Model
 
-' Issue 24: the receipt list's Download from the sales database, and the birthday alert's greeting, from the main window.
+' The receipt list's Download from the sales database, and the birthday alert's greeting, from the main window.
 <Collection("SqlServer")>
 Public Class SalesDatabaseDownloadTests
     Inherits MainWindowTestBase

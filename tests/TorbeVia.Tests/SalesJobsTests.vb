@@ -33,7 +33,7 @@ Public Class SalesJobsTests
         Return CDbl(Scalar("Select f_CurInstock from PR_Product_Store where s_Product_ID=@p and s_Store_ID=@s", New SqlParameter("@p", prod), New SqlParameter("@s", store)))
     End Function
 
-    ' Job 37: a quote is numbered, saved with its lines, refused under a taken number, and deleted.
+    ' A quote is numbered, saved with its lines, refused under a taken number, and deleted.
     <Fact>
     Public Sub Quote_NumberedSavedWithLinesAndDeleted()
         Dim day = #2031-02-10#
@@ -62,7 +62,7 @@ Public Class SalesJobsTests
         Assert.False(b.CheckDulicate(num, ""))
     End Sub
 
-    ' Job 38: a customer's sales order follows its deliveries: partly sent, then finished.
+    ' A customer's sales order follows its deliveries: partly sent, then finished.
     <Fact>
     Public Sub SalesOrder_DeliveriesAgainstItMoveItsState()
         Dim store = NewStore("SJ-KDH")
@@ -95,7 +95,7 @@ Public Class SalesJobsTests
         Assert.Equal(-4.0, Instock(prod, store))
     End Sub
 
-    ' Jobs 37-38: a sales order made from a quote marks the quote won; deleting the order gives the
+    ' A sales order made from a quote marks the quote won; deleting the order gives the
     ' quote back its open state.
     <Fact>
     Public Sub SalesOrder_FromAQuoteMarksItWonUntilTheOrderIsDeleted()
@@ -112,7 +112,7 @@ Public Class SalesJobsTests
         Assert.Equal({"0", "Đang báo giá"}, {CStr(bq.getInfo(q.s_ID).i_Status), bq.getInfo(q.s_ID).s_Status})
     End Sub
 
-    ' Job 43: a retail sale with a walk-in customer, paid in cash with change: order, receipt, stock.
+    ' A retail sale with a walk-in customer, paid in cash with change: order, receipt, stock.
     <Fact>
     Public Sub Pos_WalkInSalePaidInCashLeavesNoDebt()
         Dim store = NewStore("SJ-KBL")
@@ -140,7 +140,7 @@ Public Class SalesJobsTests
         Assert.Equal(-4.0, Instock(prod, store))
     End Sub
 
-    ' Job 44: a held ticket shows in the list with its lines' totals after discounts, and is removed.
+    ' A held ticket shows in the list with its lines' totals after discounts, and is removed.
     ' No code of the program writes held tickets (Ls_Orders / PR_OrderDetails): the rows are put in
     ' as the missing writer would, and the list form's BOrder calls are what is tested.
     <Fact>
@@ -159,7 +159,7 @@ Public Class SalesJobsTests
         Assert.Empty(b.getListTmp(#2031-03-05#, #2031-03-05#).Rows.Cast(Of DataRow))
     End Sub
 
-    ' Job 64: one consolidated receipt collects two invoices of a customer in one receipt; saved again
+    ' One consolidated receipt collects two invoices of a customer in one receipt; saved again
     ' it replaces its receipts, deleted it gives the debt back.
     <Fact>
     Public Sub IncomeTotal_CollectsInvoicesAndIsReplacedOnResave()
@@ -201,7 +201,7 @@ Public Class SalesJobsTests
         Assert.Equal(100000.0, bo.TienconlaiChuathu(o1.s_ID))
     End Sub
 
-    ' Job 65: a transfer between two bank accounts makes a payment out of one and a receipt into the
+    ' A transfer between two bank accounts makes a payment out of one and a receipt into the
     ' other; deleting the transfer removes both.
     <Fact>
     Public Sub TransCurr_TransferBooksAPaymentAndAReceiptDeletedWithIt()
@@ -235,7 +235,7 @@ Public Class SalesJobsTests
         Assert.Equal("", b.getInfo(m.s_ID).s_ID)
     End Sub
 
-    ' Job 66: settling an employee's advance lowers what the employee still owes.
+    ' Settling an employee's advance lowers what the employee still owes.
     <Fact>
     Public Sub Hoachtoan_SettlementLowersTheAdvanceStillOwed()
         Scalar("Update tblConfig set s_MethodTU='SJ-TU', s_ThuTamUng='SJ-TTU'")

@@ -5,7 +5,7 @@ Imports TorbeVia.DAL
 Imports TorbeVia.Model
 Imports TorbeVia.TransHQ
 
-' The jobs that talk to outside servers, run through the program's own code against the stand-ins (issue 11).
+' The jobs that talk to outside servers, run through the program's own code against the stand-ins.
 <Collection("SqlServer")>
 Public Class ServersTests
     Inherits DbTestBase
@@ -64,7 +64,7 @@ Public Class ServersTests
         End Try
     End Sub
 
-    ' Issue 32: a product's colour, taken from the colour list, arrives with the product in another branch.
+    ' A product's colour, taken from the colour list, arrives with the product in another branch.
     <Fact>
     Public Sub HeadOffice_AProductsColourArrivesWithIt()
         Fx.AddDatabase("Branch3")

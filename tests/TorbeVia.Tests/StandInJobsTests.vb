@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 Imports Infragistics.Win.UltraWinGrid
 Imports TorbeVia.Desktop
 
-' Everyday jobs that stopped in the grid, combo, Excel and head-office stand-ins (issue 15), each through its screen after login.
+' Everyday jobs that stopped in the grid, combo, Excel and head-office stand-ins, each through its screen after login.
 <Collection("SqlServer")>
 Public Class StandInJobsTests
     Inherits DbTestBase

@@ -4,7 +4,7 @@ Imports TorbeVia.BLL
 Imports TorbeVia.Desktop
 Imports TorbeVia.Model
 
-' Issue 22 (the repair and customers-not-buying statistics of point 1, points 2 and 3), each from the main window after login.
+' The repair and customers-not-buying statistics, the routes and the bank accounts, each from the main window after login.
 <Collection("SqlServer")>
 Public Class StatisticsRoutesBankTests
     Inherits MainWindowTestBase
@@ -13,7 +13,7 @@ Public Class StatisticsRoutesBankTests
         MyBase.New(fx)
     End Sub
 
-    ' Point 1: Thống kê sửa chữa lists the lines of two repair vouchers with cost and revenue, one technician's when chosen.
+    ' Thống kê sửa chữa lists the lines of two repair vouchers with cost and revenue, one technician's when chosen.
     <Fact>
     Public Sub RepairStatistics_ListsTheLinesAndOneTechniciansWhenChosen()
         Dim cus = NewObject("HB-KHS"), pro = NewProduct("HB-SPS", "Cái"), day = #2037-03-10#
@@ -40,7 +40,7 @@ Public Class StatisticsRoutesBankTests
         Assert.Equal({"NV HB-KTV2 50000 0"}, shown(1))
     End Sub
 
-    ' Point 1: Khách hàng không mua hàng lists a customer with no sale in the period (with the days since its last order) and leaves out one with a sale.
+    ' Khách hàng không mua hàng lists a customer with no sale in the period (with the days since its last order) and leaves out one with a sale.
     <Fact>
     Public Sub CustomersNotBuying_ListsTheOneWithoutASale()
         Dim idle = NewObject("HB-KH0"), buyer = NewObject("HB-KH1"), day = #2037-05-20#
@@ -58,7 +58,7 @@ Public Class StatisticsRoutesBankTests
         Assert.Equal({"HB-KH0 60"}, shown)
     End Sub
 
-    ' Point 2: in Định tuyến, "all routes" (the row with ID 0 put first) lists the two customers a salesman has on route 1.
+    ' In Định tuyến, "all routes" (the row with ID 0 put first) lists the two customers a salesman has on route 1.
     <Fact>
     Public Sub Routes_AllRoutesListsTheSalesmansCustomers()
         Dim bo As New BObject
@@ -84,7 +84,7 @@ Public Class StatisticsRoutesBankTests
         Assert.Equal({"HB-KHT1", "HB-KHT2"}, listed.OrderBy(Function(s) s))
     End Sub
 
-    ' Point 3: from the account list, an unused account's currency changes; a used account's stays locked, with its message.
+    ' From the account list, an unused account's currency changes; a used account's stays locked, with its message.
     <Fact>
     Public Sub BankAccount_UnusedChangesCurrencyUsedStaysLocked()
         Dim bc As New BCurrency

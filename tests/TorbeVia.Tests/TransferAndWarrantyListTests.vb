@@ -6,7 +6,7 @@ Imports TorbeVia.BLL
 Imports TorbeVia.Desktop
 Imports TorbeVia.Model
 
-' The list screens of issue 22 (point 1): money transfers and goods received back from a supplier's warranty,
+' The list screens of money transfers and goods received back from a supplier's warranty,
 ' each opened from the main window's explorer bar after admin's login.
 <Collection("SqlServer")>
 Public Class TransferAndWarrantyListTests
