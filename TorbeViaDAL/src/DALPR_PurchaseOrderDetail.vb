@@ -49,37 +49,37 @@ Partial Public Class DALPR_PurchaseOrderDetail
         ' Parameters are matched by name, so their order here does not follow the column list.
         ' @dtNear is supplied even when its placeholder is left out.
         Dim sqlArr(31) As SqlParameter
-        sqlArr(0) = New SqlParameter("@s_ID", CType(m.s_ID, String))
-        sqlArr(1) = New SqlParameter("@s_OrderID", CType(m.s_OrderID, String))
-        sqlArr(2) = New SqlParameter("@s_Product_ID", CType(m.s_Product_ID, String))
-        sqlArr(3) = New SqlParameter("@f_Quantity", CType(m.f_Quantity, Double))
-        sqlArr(4) = New SqlParameter("@f_QuantitySend", CType(m.f_QuantitySend, Double))
-        sqlArr(5) = New SqlParameter("@m_Price", CType(m.m_Price, Decimal))
-        sqlArr(6) = New SqlParameter("@f_Discount", CType(m.f_Discount, Double))
-        sqlArr(7) = New SqlParameter("@m_Discount", CType(m.m_Discount, Decimal))
-        sqlArr(8) = New SqlParameter("@f_VAT", CType(m.f_VAT, Double))
-        sqlArr(9) = New SqlParameter("@s_Store_ID", CType(m.s_Store_ID, String))
-        sqlArr(10) = New SqlParameter("@s_Unit", CType(m.s_Unit_ID, String))
-        sqlArr(11) = New SqlParameter("@f_Convert", CType(m.f_Convert, Double))
-        sqlArr(12) = New SqlParameter("@s_Note", CType(m.s_Note, String))
-        sqlArr(13) = New SqlParameter("@i_nDaySend", CType(m.i_nDaySend, Integer))
-        sqlArr(14) = New SqlParameter("@i_Ordinal", CType(m.i_Ordinal, Decimal))
-        sqlArr(15) = New SqlParameter("@b_isDiscountProduct", CType(m.b_isDiscountProduct, Boolean))
-        sqlArr(16) = New SqlParameter("@s_DiscountDetail_ID", CType(m.s_DiscountDetail_ID, String))
-        sqlArr(17) = New SqlParameter("@s_DiscountProductDetail_ID", CType(m.s_DiscountProductDetail_ID, String))
-        sqlArr(18) = New SqlParameter("@s_DiscountProductDetail_Level_ID", CType(m.s_DiscountProductDetail_Level_ID, String))
-        sqlArr(19) = New SqlParameter("@b_isEnclose", CType(m.b_isEnclose, Boolean))
-        sqlArr(20) = New SqlParameter("@f_QD1", CType(m.f_QD1, Double))
-        sqlArr(21) = New SqlParameter("@f_QD2", CType(m.f_QD2, Double))
-        sqlArr(22) = New SqlParameter("@f_QD3", CType(m.f_QD3, Double))
-        sqlArr(23) = New SqlParameter("@f_QD4", CType(m.f_QD4, Double))
-        sqlArr(24) = New SqlParameter("@f_QD5", CType(m.f_QD5, Double))
-        sqlArr(25) = New SqlParameter("@Note2", CType(m.Note2, String))
-        sqlArr(26) = New SqlParameter("@f_Discount2", CType(m.f_Discount2, Double))
-        sqlArr(27) = New SqlParameter("@dtNear", CType(dtNear, Date))
-        sqlArr(28) = New SqlParameter("@PriceNear", CType(m.PriceNear, Double))
-        sqlArr(29) = New SqlParameter("@DisNear", CType(m.DisNear, Double))
-        sqlArr(30) = New SqlParameter("@QtyNear", CType(m.QtyNear, Double))
+        sqlArr(0) = New SqlParameter("@s_ID", m.s_ID)
+        sqlArr(1) = New SqlParameter("@s_OrderID", m.s_OrderID)
+        sqlArr(2) = New SqlParameter("@s_Product_ID", m.s_Product_ID)
+        sqlArr(3) = New SqlParameter("@f_Quantity", m.f_Quantity)
+        sqlArr(4) = New SqlParameter("@f_QuantitySend", m.f_QuantitySend)
+        sqlArr(5) = New SqlParameter("@m_Price", m.m_Price)
+        sqlArr(6) = New SqlParameter("@f_Discount", m.f_Discount)
+        sqlArr(7) = New SqlParameter("@m_Discount", m.m_Discount)
+        sqlArr(8) = New SqlParameter("@f_VAT", m.f_VAT)
+        sqlArr(9) = New SqlParameter("@s_Store_ID", m.s_Store_ID)
+        sqlArr(10) = New SqlParameter("@s_Unit", m.s_Unit_ID)
+        sqlArr(11) = New SqlParameter("@f_Convert", m.f_Convert)
+        sqlArr(12) = New SqlParameter("@s_Note", m.s_Note)
+        sqlArr(13) = New SqlParameter("@i_nDaySend", m.i_nDaySend)
+        sqlArr(14) = New SqlParameter("@i_Ordinal", m.i_Ordinal)
+        sqlArr(15) = New SqlParameter("@b_isDiscountProduct", m.b_isDiscountProduct)
+        sqlArr(16) = New SqlParameter("@s_DiscountDetail_ID", m.s_DiscountDetail_ID)
+        sqlArr(17) = New SqlParameter("@s_DiscountProductDetail_ID", m.s_DiscountProductDetail_ID)
+        sqlArr(18) = New SqlParameter("@s_DiscountProductDetail_Level_ID", m.s_DiscountProductDetail_Level_ID)
+        sqlArr(19) = New SqlParameter("@b_isEnclose", m.b_isEnclose)
+        sqlArr(20) = New SqlParameter("@f_QD1", m.f_QD1)
+        sqlArr(21) = New SqlParameter("@f_QD2", m.f_QD2)
+        sqlArr(22) = New SqlParameter("@f_QD3", m.f_QD3)
+        sqlArr(23) = New SqlParameter("@f_QD4", m.f_QD4)
+        sqlArr(24) = New SqlParameter("@f_QD5", m.f_QD5)
+        sqlArr(25) = New SqlParameter("@Note2", m.Note2)
+        sqlArr(26) = New SqlParameter("@f_Discount2", m.f_Discount2)
+        sqlArr(27) = New SqlParameter("@dtNear", dtNear)
+        sqlArr(28) = New SqlParameter("@PriceNear", m.PriceNear)
+        sqlArr(29) = New SqlParameter("@DisNear", m.DisNear)
+        sqlArr(30) = New SqlParameter("@QtyNear", m.QtyNear)
         sqlArr(31) = New SqlParameter("@QuidoiDVT", m.QuidoiDVT)
         Return execSQL(cn, strSQL, sqlArr)
     End Function
@@ -105,7 +105,7 @@ Partial Public Class DALPR_PurchaseOrderDetail
     Public Function DELETEDB(ByVal s_Order_ID As String, ByVal cn As Model.M_Connection) As Boolean
         Dim strSQL As String = "Exec sp_Delete_PurchaseOrderDetails @s_Order_ID"
         Dim sqlArr(0) As SqlParameter
-        sqlArr(0) = New SqlParameter("@s_Order_ID", CType(s_Order_ID, String))
+        sqlArr(0) = New SqlParameter("@s_Order_ID", s_Order_ID)
         Return execSQL(cn, strSQL, sqlArr)
     End Function
 
@@ -116,7 +116,7 @@ Partial Public Class DALPR_PurchaseOrderDetail
     Public Function getInfo(ByVal s_Order_ID As String) As IList(Of TorbeVia.Model.MPR_PurchaseOrderDetail)
         Dim strSQL As String = "Exec sp_getInfo_PurchaseOrderDetails @s_Order_ID"
         Dim sqlArr(0) As SqlParameter
-        sqlArr(0) = New SqlParameter("@s_Order_ID", CType(s_Order_ID, String))
+        sqlArr(0) = New SqlParameter("@s_Order_ID", s_Order_ID)
 
         Dim dt As DataTable = getTableSQL(strSQL, sqlArr)
         Dim lst As IList(Of TorbeVia.Model.MPR_PurchaseOrderDetail) = New List(Of TorbeVia.Model.MPR_PurchaseOrderDetail)
@@ -194,7 +194,7 @@ Partial Public Class DALPR_PurchaseOrderDetail
     Public Function getInfoService(ByVal s_Order_ID As String) As IList(Of TorbeVia.Model.MPR_PurchaseOrderDetail)
         Dim strSQL As String = "Exec sp_getInfoService_PurchaseOrderDetails @s_Order_ID"
         Dim sqlArr(0) As SqlParameter
-        sqlArr(0) = New SqlParameter("@s_Order_ID", CType(s_Order_ID, String))
+        sqlArr(0) = New SqlParameter("@s_Order_ID", s_Order_ID)
 
         Dim dt As DataTable = getTableSQL(strSQL, sqlArr)
         Dim lst As IList(Of TorbeVia.Model.MPR_PurchaseOrderDetail) = New List(Of TorbeVia.Model.MPR_PurchaseOrderDetail)
