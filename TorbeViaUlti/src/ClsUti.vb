@@ -690,46 +690,46 @@ Public Class ClsUti
         sCurr = New String("0", 13 - Len(sCurr)) & sCurr
         tensotien = ""
 
-        If CStr(Mid(sCurr, 1, 1)) <> 0 Then
-            curr = readnum(CStr(Mid(sCurr, 1, 1))) & " ngàn "
+        If Mid(sCurr, 1, 1) <> 0 Then
+            curr = readnum(Mid(sCurr, 1, 1)) & " ngàn "
             kq = True
         End If
 
-        If CStr(Mid(sCurr, 2, 1)) <> 0 Or kq <> False Then
-            If CStr(Mid(sCurr, 2, 1)) <> 0 Then
-                curr = curr & readnum(CStr(Mid(sCurr, 2, 1))) & " trăm "
+        If Mid(sCurr, 2, 1) <> 0 Or kq <> False Then
+            If Mid(sCurr, 2, 1) <> 0 Then
+                curr = curr & readnum(Mid(sCurr, 2, 1)) & " trăm "
             Else
-                If CStr(Mid(sCurr, 3, 1)) <> 0 Or CStr(Mid(sCurr, 4, 1)) <> 0 Then
-                    curr = curr & readnum(CStr(Mid(sCurr, 2, 1))) & " trăm "
+                If Mid(sCurr, 3, 1) <> 0 Or Mid(sCurr, 4, 1) <> 0 Then
+                    curr = curr & readnum(Mid(sCurr, 2, 1)) & " trăm "
                 End If
             End If
             kq = True
         End If
 
-        If CStr(Mid(sCurr, 3, 1)) <> 0 Or kq <> False Then
-            If CStr(Mid(sCurr, 3, 1)) <> 0 Then
-                If CStr(Mid(sCurr, 3, 1)) = "1" Then
+        If Mid(sCurr, 3, 1) <> 0 Or kq <> False Then
+            If Mid(sCurr, 3, 1) <> 0 Then
+                If Mid(sCurr, 3, 1) = "1" Then
                     curr = curr & " mười "
                 Else
-                    curr = curr & readnum(CStr(Mid(sCurr, 3, 1))) & " mươi "
+                    curr = curr & readnum(Mid(sCurr, 3, 1)) & " mươi "
                 End If
             Else
-                If CStr(Mid(sCurr, 4, 1)) <> 0 Then
+                If Mid(sCurr, 4, 1) <> 0 Then
                     curr = curr & "lẻ "
                 End If
             End If
             kq = True
         End If
 
-        If CStr(Mid(sCurr, 4, 1)) <> 0 Or kq <> False Then
-            If CStr(Mid(sCurr, 4, 1)) <> 0 Then
-                If CStr(Mid(sCurr, 4, 1)) = "5" And CStr(Mid(sCurr, 3, 1)) Then
+        If Mid(sCurr, 4, 1) <> 0 Or kq <> False Then
+            If Mid(sCurr, 4, 1) <> 0 Then
+                If Mid(sCurr, 4, 1) = "5" And Mid(sCurr, 3, 1) Then
                     curr = curr & "lăm tỷ "
                 Else
-                    If CStr(Mid(sCurr, 4, 1)) = "1" And CStr(Mid(sCurr, 3, 1)) <> "1" And CStr(Mid(sCurr, 3, 1)) Then
+                    If Mid(sCurr, 4, 1) = "1" And Mid(sCurr, 3, 1) <> "1" And Mid(sCurr, 3, 1) Then
                         curr = curr & "mốt tỷ "
                     Else
-                        curr = curr & readnum(CStr(Mid(sCurr, 4, 1))) & " tỷ "
+                        curr = curr & readnum(Mid(sCurr, 4, 1)) & " tỷ "
                     End If
                 End If
             Else
@@ -738,132 +738,132 @@ Public Class ClsUti
             kq = True
         End If
 
-        If CStr(Mid(sCurr, 5, 1)) <> 0 Or kq <> False Then
-            If CStr(Mid(sCurr, 5, 1)) <> 0 Then
-                curr = curr & readnum(CStr(Mid(sCurr, 5, 1))) & " trăm "
+        If Mid(sCurr, 5, 1) <> 0 Or kq <> False Then
+            If Mid(sCurr, 5, 1) <> 0 Then
+                curr = curr & readnum(Mid(sCurr, 5, 1)) & " trăm "
             Else
-                If CStr(Mid(sCurr, 6, 1)) <> 0 Or CStr(Mid(sCurr, 7, 1)) <> 0 Then
-                    curr = curr & readnum(CStr(Mid(sCurr, 5, 1))) & " trăm "
+                If Mid(sCurr, 6, 1) <> 0 Or Mid(sCurr, 7, 1) <> 0 Then
+                    curr = curr & readnum(Mid(sCurr, 5, 1)) & " trăm "
                 End If
             End If
             kq = True
         End If
 
-        If CStr(Mid(sCurr, 6, 1)) <> 0 Or kq <> False Then
-            If CStr(Mid(sCurr, 6, 1)) <> 0 Then
-                If CStr(Mid(sCurr, 6, 1)) = "1" Then
+        If Mid(sCurr, 6, 1) <> 0 Or kq <> False Then
+            If Mid(sCurr, 6, 1) <> 0 Then
+                If Mid(sCurr, 6, 1) = "1" Then
                     curr = curr & "mười "
                 Else
-                    curr = curr & readnum(CStr(Mid(sCurr, 6, 1))) & " mươi "
+                    curr = curr & readnum(Mid(sCurr, 6, 1)) & " mươi "
                 End If
             Else
-                If CStr(Mid(sCurr, 7, 1)) <> 0 Then
+                If Mid(sCurr, 7, 1) <> 0 Then
                     curr = curr & "lẻ "
                 End If
             End If
             kq = True
         End If
 
-        If CStr(Mid(sCurr, 7, 1)) <> 0 Or kq <> False Then
-            If CStr(Mid(sCurr, 7, 1)) <> 0 Then
-                If CStr(Mid(sCurr, 7, 1)) = "5" And CStr(Mid(sCurr, 6, 1)) Then
+        If Mid(sCurr, 7, 1) <> 0 Or kq <> False Then
+            If Mid(sCurr, 7, 1) <> 0 Then
+                If Mid(sCurr, 7, 1) = "5" And Mid(sCurr, 6, 1) Then
                     curr = curr & " lăm triệu "
                 Else
-                    If CStr(Mid(sCurr, 7, 1)) = "1" And CStr(Mid(sCurr, 6, 1)) <> "1" And CStr(Mid(sCurr, 6, 1)) Then
+                    If Mid(sCurr, 7, 1) = "1" And Mid(sCurr, 6, 1) <> "1" And Mid(sCurr, 6, 1) Then
                         curr = curr & "mốt triệu "
                     Else
-                        curr = curr & readnum(CStr(Mid(sCurr, 7, 1))) & " triệu "
+                        curr = curr & readnum(Mid(sCurr, 7, 1)) & " triệu "
                     End If
                 End If
             Else
-                If CStr(Mid(sCurr, 5, 1)) <> 0 Or CStr(Mid(sCurr, 6, 1)) <> 0 Then
+                If Mid(sCurr, 5, 1) <> 0 Or Mid(sCurr, 6, 1) <> 0 Then
                     curr = curr & "triệu "
                 End If
             End If
             kq = True
         End If
 
-        If CStr(Mid(sCurr, 8, 1)) <> 0 Or kq <> False Then
-            If CStr(Mid(sCurr, 8, 1)) <> 0 Then
-                curr = curr & readnum(CStr(Mid(sCurr, 8, 1))) & " trăm "
+        If Mid(sCurr, 8, 1) <> 0 Or kq <> False Then
+            If Mid(sCurr, 8, 1) <> 0 Then
+                curr = curr & readnum(Mid(sCurr, 8, 1)) & " trăm "
             Else
-                If CStr(Mid(sCurr, 9, 1)) <> 0 Or CStr(Mid(sCurr, 10, 1)) <> 0 Then
-                    curr = curr & readnum(CStr(Mid(sCurr, 8, 1))) & " trăm "
+                If Mid(sCurr, 9, 1) <> 0 Or Mid(sCurr, 10, 1) <> 0 Then
+                    curr = curr & readnum(Mid(sCurr, 8, 1)) & " trăm "
                 End If
             End If
             kq = True
         End If
 
-        If CStr(Mid(sCurr, 9, 1)) <> 0 Or kq <> False Then
-            If CStr(Mid(sCurr, 9, 1)) <> 0 Then
-                If CStr(Mid(sCurr, 9, 1)) = "1" Then
+        If Mid(sCurr, 9, 1) <> 0 Or kq <> False Then
+            If Mid(sCurr, 9, 1) <> 0 Then
+                If Mid(sCurr, 9, 1) = "1" Then
                     curr = curr & " mười "
                 Else
-                    curr = curr & readnum(CStr(Mid(sCurr, 9, 1))) & " mươi "
+                    curr = curr & readnum(Mid(sCurr, 9, 1)) & " mươi "
                 End If
             Else
-                If CStr(Mid(sCurr, 10, 1)) <> 0 Then
+                If Mid(sCurr, 10, 1) <> 0 Then
                     curr = curr & "lẻ "
                 End If
             End If
             kq = True
         End If
 
-        If CStr(Mid(sCurr, 10, 1)) <> 0 Or kq <> False Then
-            If CStr(Mid(sCurr, 10, 1)) <> 0 Then
-                If CStr(Mid(sCurr, 10, 1)) = "5" And CStr(Mid(sCurr, 9, 1)) Then
+        If Mid(sCurr, 10, 1) <> 0 Or kq <> False Then
+            If Mid(sCurr, 10, 1) <> 0 Then
+                If Mid(sCurr, 10, 1) = "5" And Mid(sCurr, 9, 1) Then
                     curr = curr & "lăm ngàn "
                 Else
-                    If CStr(Mid(sCurr, 10, 1)) = "1" And CStr(Mid(sCurr, 9, 1)) <> "1" And CStr(Mid(sCurr, 9, 1)) Then
+                    If Mid(sCurr, 10, 1) = "1" And Mid(sCurr, 9, 1) <> "1" And Mid(sCurr, 9, 1) Then
                         curr = curr & "mốt ngàn "
                     Else
-                        curr = curr & readnum(CStr(Mid(sCurr, 10, 1))) & " ngàn "
+                        curr = curr & readnum(Mid(sCurr, 10, 1)) & " ngàn "
                     End If
                 End If
             Else
-                If CStr(Mid(sCurr, 8, 1)) <> 0 Or CStr(Mid(sCurr, 9, 1)) <> 0 Then
+                If Mid(sCurr, 8, 1) <> 0 Or Mid(sCurr, 9, 1) <> 0 Then
                     curr = curr & "ngàn "
                 End If
             End If
             kq = True
         End If
 
-        If CStr(Mid(sCurr, 11, 1)) <> 0 Or kq <> 0 Then
-            If CStr(Mid(sCurr, 11, 1)) <> 0 Then
-                curr = curr & readnum(CStr(Mid(sCurr, 11, 1))) & " trăm "
+        If Mid(sCurr, 11, 1) <> 0 Or kq <> 0 Then
+            If Mid(sCurr, 11, 1) <> 0 Then
+                curr = curr & readnum(Mid(sCurr, 11, 1)) & " trăm "
             Else
-                If CStr(Mid(sCurr, 12, 1)) <> 0 Or CStr(Mid(sCurr, 13, 1)) <> 0 Then
-                    curr = curr & readnum(CStr(Mid(sCurr, 11, 1))) & " trăm "
+                If Mid(sCurr, 12, 1) <> 0 Or Mid(sCurr, 13, 1) <> 0 Then
+                    curr = curr & readnum(Mid(sCurr, 11, 1)) & " trăm "
                 End If
             End If
             kq = True
         End If
 
-        If CStr(Mid(sCurr, 12, 1)) <> 0 Or kq <> 0 Then
-            If CStr(Mid(sCurr, 12, 1)) <> 0 Then
-                If CStr(Mid(sCurr, 12, 1)) = "1" Then
+        If Mid(sCurr, 12, 1) <> 0 Or kq <> 0 Then
+            If Mid(sCurr, 12, 1) <> 0 Then
+                If Mid(sCurr, 12, 1) = "1" Then
                     curr = curr & " mười "
                 Else
-                    curr = curr & readnum(CStr(Mid(sCurr, 12, 1))) & " mươi "
+                    curr = curr & readnum(Mid(sCurr, 12, 1)) & " mươi "
                 End If
             Else
-                If CStr(Mid(sCurr, 13, 1)) <> 0 Then
+                If Mid(sCurr, 13, 1) <> 0 Then
                     curr = curr & "lẻ "
                 End If
             End If
             kq = True
         End If
 
-        If CStr(Mid(sCurr, 13, 1)) <> 0 Or kq <> 0 Then
-            If CStr(Mid(sCurr, 13, 1)) <> 0 Then
-                If CStr(Mid(sCurr, 13, 1)) = "5" And CStr(Mid(sCurr, 12, 1)) Then
+        If Mid(sCurr, 13, 1) <> 0 Or kq <> 0 Then
+            If Mid(sCurr, 13, 1) <> 0 Then
+                If Mid(sCurr, 13, 1) = "5" And Mid(sCurr, 12, 1) Then
                     If tiente = "USD" Then
                         curr = curr & "lăm "
                     Else
                         curr = curr & "lăm "
                     End If
                 Else
-                    If CStr(Mid(sCurr, 13, 1)) = "1" And CStr(Mid(sCurr, 12, 1)) <> "1" And CStr(Mid(sCurr, 12, 1)) Then
+                    If Mid(sCurr, 13, 1) = "1" And Mid(sCurr, 12, 1) <> "1" And Mid(sCurr, 12, 1) Then
                         If tiente = "USD" Then
                             curr = curr & "mốt "
                         Else
@@ -871,9 +871,9 @@ Public Class ClsUti
                         End If
                     Else
                         If tiente = "USD" Then
-                            curr = curr & readnum(CStr(Mid(sCurr, 13, 1))) & "  "
+                            curr = curr & readnum(Mid(sCurr, 13, 1)) & "  "
                         Else
-                            curr = curr & readnum(CStr(Mid(sCurr, 13, 1))) & "  "
+                            curr = curr & readnum(Mid(sCurr, 13, 1)) & "  "
                         End If
                     End If
                 End If
