@@ -196,7 +196,7 @@ Public Class FrmFormatLangForm
         Try
             Dim tName = ctr.Name
             Dim obj As Object = ctr
-            tName = CType(obj, Object).GetType.ToString
+            tName = obj.GetType.ToString
             Dim textOri As String = ""
             Dim tooltipOri As String = ""
             Dim valid As Boolean = True

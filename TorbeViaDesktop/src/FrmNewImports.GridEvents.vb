@@ -320,7 +320,7 @@ Partial Public Class FrmNewImports
             Next
             grid.Rows.Refresh(Infragistics.Win.UltraWinGrid.RefreshRow.ReloadData)
         End If
-        txtTotalDiscount.Text = CStr(Format(dLineTotalRow, FormatTotal))
+        txtTotalDiscount.Text = Format(dLineTotalRow, FormatTotal)
         SubTotalVAT_Dis()
         Me.LabelCount.Visible = True
         Me.LabelCount.Text = TextMultiLang(m_Lang, "Tổng số lượng hàng", 1497) & ": " & fQty

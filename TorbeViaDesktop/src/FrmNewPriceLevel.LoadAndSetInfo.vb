@@ -443,15 +443,15 @@ Partial Public Class FrmNewPriceLevel
                     Case 1
                         If cboLowHight.SelectedIndex = 0 Then
                             If cboPrice.SelectedIndex = 0 Then
-                                detail.m_CustomPrice = CDbl(row.Cells("m_UnitPurchase").Value) - CDbl(x)
+                                detail.m_CustomPrice = CDbl(row.Cells("m_UnitPurchase").Value) - x
                             Else
-                                detail.m_CustomPrice = CDbl(row.Cells("m_UnitPrice").Value) - CDbl(x)
+                                detail.m_CustomPrice = CDbl(row.Cells("m_UnitPrice").Value) - x
                             End If
                         Else
                             If cboPrice.SelectedIndex = 0 Then
-                                detail.m_CustomPrice = CDbl(row.Cells("m_UnitPurchase").Value) + CDbl(x)
+                                detail.m_CustomPrice = CDbl(row.Cells("m_UnitPurchase").Value) + x
                             Else
-                                detail.m_CustomPrice = CDbl(row.Cells("m_UnitPrice").Value) + CDbl(x)
+                                detail.m_CustomPrice = CDbl(row.Cells("m_UnitPrice").Value) + x
                             End If
                         End If
                 End Select

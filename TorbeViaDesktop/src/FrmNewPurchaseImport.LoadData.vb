@@ -138,7 +138,7 @@ Partial Public Class FrmNewPurchaseImport
         Dim dtbObject As DataTable
         Dim r() As DataRow
         sObjectGroupID = "-1"
-        If Not CType(Me.CboObjectGroup.Value, Object) Is Nothing Then
+        If Not Me.CboObjectGroup.Value Is Nothing Then
             sObjectGroupID = Me.CboObjectGroup.Value
         End If
         dtbObject = bObject.getListByUser(False, m_UIDLogin, sObjectGroupID, "", False)

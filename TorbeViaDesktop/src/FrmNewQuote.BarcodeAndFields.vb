@@ -158,7 +158,7 @@ Partial Public Class FrmNewQuote
 
         ' The end total is always subtotal plus tax minus money discount, whichever field was
         ' typed.
-        txtEndTotal.Text = Format(CDbl(iSubtotal) + CDbl(txtTotalTax.Text) - CDbl(txtMPercent.Text), FormatTotal)
+        txtEndTotal.Text = Format(iSubtotal + CDbl(txtTotalTax.Text) - CDbl(txtMPercent.Text), FormatTotal)
     End Sub
     Private Sub txtTotal2_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEndTotal.Enter
     End Sub

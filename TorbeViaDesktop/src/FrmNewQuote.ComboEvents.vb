@@ -70,7 +70,7 @@ Partial Public Class FrmNewQuote
                             ' Each sale unit's price is the price-level unit price times the
                             ' unit's converted quantity, e.g. 5000 per base unit and
                             ' f_ConvertedQuantity 24 gives Giaban 120000.
-                            rowData("Giaban") = CDbl(UnitPrice) * rowData("f_ConvertedQuantity")
+                            rowData("Giaban") = UnitPrice * rowData("f_ConvertedQuantity")
                         Next
                     End If
                 End If

@@ -542,7 +542,7 @@ Partial Public Class FrmOrder
 
             ' The choice is saved before the custom-period dialog opens, so it is kept even if the
             ' dialog gives no reload.
-            My.Settings.FilterForGrid_Order = CInt(cboTime.SelectedIndex)
+            My.Settings.FilterForGrid_Order = cboTime.SelectedIndex
             My.Settings.Save()
             ' The custom period is index 7 after the offset. The list reloads only when
             ' FrmSelectTime sets b_Cance to True.

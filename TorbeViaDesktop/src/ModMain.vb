@@ -611,7 +611,7 @@ Public Module ModMain
         m_fDemo = c.getDemo()
         m_sVesion = c.getVersion()
         m_RecordLimit = c.getLimitRecord()
-        m_iVersion = CInt(My.Application.Info.Version.Major)
+        m_iVersion = My.Application.Info.Version.Major
         Formtitle = My.Application.Info.Title
     End Sub
 

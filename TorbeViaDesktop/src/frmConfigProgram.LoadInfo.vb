@@ -60,7 +60,7 @@ Partial Public Class frmConfigProgram
         txtPWSV.Text = m.Pwd
         txtQuidoidiem.Text = Format(m.Quidoidiem, m_strFormatCur)
         txtcantruno.Text = Format(m.Cantruno, m_strFormatCur)
-        cboUpType.SelectedIndex = CInt(m.UpgradeType)
+        cboUpType.SelectedIndex = m.UpgradeType
         chIsShowAll.Checked = m.isShowAll
         chIsSumQty.Checked = m.isSumQty
         chIsShowPOS.Checked = m.isShowPOS

@@ -64,7 +64,7 @@ Public Class frmInMaintenance_Supplier
         If fDeleting Then Return
         Dim irow As Infragistics.Win.UltraWinGrid.UltraGridRow = Me.Grid.ActiveRow
         Dim sID As String = ""
-        If Not irow Is Nothing AndAlso Not irow.IsGroupByRow AndAlso irow.Index <> -1 Then sID = CType(irow.Cells("s_ID").Value, Object).ToString
+        If Not irow Is Nothing AndAlso Not irow.IsGroupByRow AndAlso irow.Index <> -1 Then sID = irow.Cells("s_ID").Value.ToString
         LoadList(sID)
         Security()
     End Sub
@@ -147,7 +147,7 @@ Public Class frmInMaintenance_Supplier
         ' not found, the code falls through to row 0.
         If s_ID <> "" Then
             For Each oRow As Infragistics.Win.UltraWinGrid.UltraGridRow In Me.Grid.Rows.GetAllNonGroupByRows()
-                If CType(oRow.Cells("s_ID").Value, Object).ToString = s_ID Then
+                If oRow.Cells("s_ID").Value.ToString = s_ID Then
                     oRow.Activated = True
                     Exit Sub
                 End If
@@ -272,7 +272,7 @@ Public Class frmInMaintenance_Supplier
         Dim irow As Infragistics.Win.UltraWinGrid.UltraGridRow = Me.Grid.ActiveRow
         Dim ID As String = ""
         ' A missing row or a group-by row gives an empty ID, which clears the detail grid.
-        If Not irow Is Nothing AndAlso Not irow.IsGroupByRow AndAlso irow.Index <> -1 Then ID = CType(irow.Cells("s_ID").Value, Object).ToString
+        If Not irow Is Nothing AndAlso Not irow.IsGroupByRow AndAlso irow.Index <> -1 Then ID = irow.Cells("s_ID").Value.ToString
         LoadDetail(ID)
     End Sub
     ''' <summary>
@@ -601,7 +601,7 @@ Public Class frmInMaintenance_Supplier
         ElseIf irow.Index = -1 Then
             Exit Sub
         End If
-        Dim ParentID As String = CType(irow.Cells("s_ID").Value, Object).ToString
+        Dim ParentID As String = irow.Cells("s_ID").Value.ToString
         irow = Me.GridProduct.ActiveRow
         If irow Is Nothing Then
             Exit Sub
@@ -609,9 +609,9 @@ Public Class frmInMaintenance_Supplier
             Exit Sub
         End If
         Dim Frm As New frmNoteItem
-        Dim ID As String = CType(irow.Cells("s_ID").Value, Object).ToString
+        Dim ID As String = irow.Cells("s_ID").Value.ToString
         ' Code 5 is passed for a detail line; T_Note passes 4 for a whole receipt.
-        Dim rs As Boolean = Frm.Showform(5, ID, CType(irow.Cells("Note").Value, Object).ToString)
+        Dim rs As Boolean = Frm.Showform(5, ID, irow.Cells("Note").Value.ToString)
         If rs Then LoadDetail(ParentID, ID)
     End Sub
     Private Sub T_Note_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Note.Click
@@ -622,8 +622,8 @@ Public Class frmInMaintenance_Supplier
             Exit Sub
         End If
         Dim Frm As New frmNoteItem
-        Dim ID As String = CType(irow.Cells("s_ID").Value, Object).ToString
-        Dim rs As Boolean = Frm.Showform(4, ID, CType(irow.Cells("Note").Value, Object).ToString)
+        Dim ID As String = irow.Cells("s_ID").Value.ToString
+        Dim rs As Boolean = Frm.Showform(4, ID, irow.Cells("Note").Value.ToString)
         ' Reloads the list and reselects the same receipt so its note shows.
         If rs Then LoadList(ID)
     End Sub

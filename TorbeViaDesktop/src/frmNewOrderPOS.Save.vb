@@ -178,7 +178,7 @@ Partial Public Class frmNewOrderPOS
 		If m.MaThe <> "" Then
 			' Points are the total divided by the rate, to two decimals, e.g. 250000 / 10000 =
 			' 25.00. They are computed only with a card number and a nonzero rate.
-			If mbc.Quidoidiem <> 0 Then m.Diem = Format(CDec(m.m_Ordertotal) / mbc.Quidoidiem, "0.00")
+			If mbc.Quidoidiem <> 0 Then m.Diem = Format(m.m_Ordertotal / mbc.Quidoidiem, "0.00")
 		End If
 		Return m
 	End Function

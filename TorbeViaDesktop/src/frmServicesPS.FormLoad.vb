@@ -86,7 +86,7 @@ Partial Public Class frmServicesPS
         ' The group is saved only when one is selected, so closing with an empty combo keeps the
         ' previously saved choice.
         If Not cboGroup.Value Is Nothing Then
-            My.Settings.ChooseviewGroupOrder = CType(CType(cboGroup.Value, Object), String)
+            My.Settings.ChooseviewGroupOrder = CType(cboGroup.Value, String)
             My.Settings.Save()
         End If
     End Sub

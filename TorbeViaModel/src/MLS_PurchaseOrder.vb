@@ -102,7 +102,7 @@ Public Class MLS_PurchaseOrder
     End Property
     Public Property isMobile() As Boolean
         Get
-            Return CBool(_isMobile)
+            Return _isMobile
         End Get
         Set(ByVal value As Boolean)
             _isMobile = value
@@ -404,7 +404,7 @@ Public Class MLS_PurchaseOrder
     End Property
     Public Property ChangeTiencoc() As Boolean
         Get
-            Return CBool(_changecot)
+            Return _changecot
         End Get
         Set(ByVal value As Boolean)
             _changecot = value
