@@ -121,8 +121,8 @@ Public Class DALLS_Income
             sql &= " AND ls.i_PaymentDebt IN(0,1)"
             sql &= " AND ls.m_total+ls.m_Discount-ls.m_Diff<>isnull(pr.t,0)"
             sql &= " Order by ls.dt_DayMonth"
-            Dim tbldsd As DataTable = getTableSQL(sql)
-            If tbldsd Is Nothing Then Return False
+            Dim tblIncome As DataTable = getTableSQL(sql)
+            If tblIncome Is Nothing Then Return False
 
             sql = "Select ic.* from ls_Income ic"
             sql &= " Where Exists"
@@ -137,12 +137,12 @@ Public Class DALLS_Income
             For Each dr As DataRow In tbl.Rows
                 ' Overpaid-document receipts are merged in only when not already listed, so no
                 ' receipt is deleted or rebuilt twice.
-                If tbldsd.Select("s_ID='" & dr("s_ID").ToString & "'").Length = 0 Then
-                    tbldsd.ImportRow(dr)
+                If tblIncome.Select("s_ID='" & dr("s_ID").ToString & "'").Length = 0 Then
+                    tblIncome.ImportRow(dr)
                 End If
             Next
-            tbldsd.DefaultView.Sort = "dt_DayMonth"
-            tbldsd = tbldsd.DefaultView.ToTable()
+            tblIncome.DefaultView.Sort = "dt_DayMonth"
+            tblIncome = tblIncome.DefaultView.ToTable()
 
             Dim B_import As New DALLS_ImportReturns
             Dim listIm As New List(Of MLS_ImportReturns)
@@ -154,7 +154,7 @@ Public Class DALLS_Income
             Next
             Dim tbldoituongxoa As New DataTable
             tbldoituongxoa.Columns.Add("s_ID")
-            For Each dr As DataRow In tbldsd.Rows
+            For Each dr As DataRow In tblIncome.Rows
                 ' Each customer is collected once so its outstanding documents load only once. The
                 ' quote is doubled for the DataTable filter syntax.
                 If tbldoituongxoa.Select("s_ID='" & dr("s_Object_ID").ToString.Replace("'", "''") & "'").Length = 0 Then
@@ -182,7 +182,7 @@ Public Class DALLS_Income
             Next
             ' Receipts are replayed in dt_DayMonth order. Earlier receipts therefore claim the
             ' oldest debt first, exactly as the greedy loop below allocates it.
-            For Each dr As DataRow In tbldsd.Rows
+            For Each dr As DataRow In tblIncome.Rows
                 Dim minc As MLS_Income = setInfo(dr, False, Nothing)
                 minc.i_PaymentReason = 0
                 minc.s_PaymentReason = "Thu công nợ"

@@ -107,15 +107,15 @@ Partial Public Class DALLS_Order
                         Dim dts As DataSet = getDatasetSQL(sql)
                         If Not dts Is Nothing Then
                             '//tim danh sachthu tien tra hang
-                            Dim dttTt As DataTable
-                            dttTt = dts.Tables(0)
+                            Dim tbReturns As DataTable
+                            tbReturns = dts.Tables(0)
                             Dim r() As DataRow = Nothing
 
                             ' Returns are applied before receipts because the paid check below
                             ' adds m_TotalReturn. Each return row lowers Tienchuathu by m_Pay.
                             ' For example, returns of 100 and 50 on an order owing 1000 leave
                             ' 850, with both numbers and dates joined by ", ".
-                            For Each rw As DataRow In dttTt.Rows
+                            For Each rw As DataRow In tbReturns.Rows
                                 ' Quotes are doubled because the value is embedded in a
                                 ' DataTable filter expression.
                                 r = tbl.Select("s_ID='" + rw("OrderID").ToString.Replace("'", "''") + "'")
@@ -136,10 +136,10 @@ Partial Public Class DALLS_Order
                                 End If
                             Next
                             '//tim danh sach phieu thu
-                            Dim dttT As DataTable
-                            dttT = dts.Tables(1)
-                            If dttT.Rows.Count > 0 Then
-                                For Each rw As DataRow In dttT.Rows
+                            Dim tbReceipts As DataTable
+                            tbReceipts = dts.Tables(1)
+                            If tbReceipts.Rows.Count > 0 Then
+                                For Each rw As DataRow In tbReceipts.Rows
                                     r = tbl.Select("s_ID='" + rw("OrderID").ToString.Replace("'", "''") + "'")
                                     If r.Length > 0 Then
                                         Dim dtR As DataRow = r(0)

@@ -181,7 +181,7 @@ Public Class FrmContact
         Dim sID As String = ""
         Dim sName As String = ""
         Dim s As String = ""
-        Dim smesss As String = ""
+        Dim sMsg As String = ""
         Try
             ' With zero or one selected row, the active row is deleted, even if the selected row
             ' is a different one.
@@ -218,7 +218,7 @@ Public Class FrmContact
                     End If
                     If Not cls.DELETEDB(sID) Then
                         ShowMsg(m_DelError, m_MsgCaption)
-                        If smesss <> "" Then ShowMsg(smesss, m_MsgCaption)
+                        If sMsg <> "" Then ShowMsg(sMsg, m_MsgCaption)
                         LoadList()
                         Exit Sub
                     End If

@@ -292,8 +292,8 @@ Public Class FrmOtherImport
                         Dim SoHQ As String = Grid.Selected.Rows(i).Cells("s_NumberDownLoad").Value
 
                         Dim fr As New frmLydoHuy
-                        Dim sss As String = fr.showform()
-                        If sss = "" Then
+                        Dim sReason As String = fr.showform()
+                        If sReason = "" Then
                             Exit Sub
                         End If
                         ' DELHQ returns True when HQ sending is off, so this prompt only appears
@@ -308,7 +308,7 @@ Public Class FrmOtherImport
 
                         ' The event and the history are written before DELETEDB, so if the local
                         ' delete fails they are already recorded.
-                        If UpdateEvent(m_UIDLogin, "Xóa phiếu nhập khác số '" & Code & "'(" & sss & ")", TypeEvents.Store, mess, "NK") Then
+                        If UpdateEvent(m_UIDLogin, "Xóa phiếu nhập khác số '" & Code & "'(" & sReason & ")", TypeEvents.Store, mess, "NK") Then
                             If bEvent.WriteHisOtherImport(ID, mess) Then
                                 Dim b As Boolean = bo.DELETEDB(ID)
                                 If b Then

@@ -146,8 +146,8 @@ Partial Public Class frmMain
 
                 ' Rows left with an empty Product_ID are stamped with this detail's new ID, which
                 ' ties them to the line that produced them.
-                Dim rowBBBB() As DataRow = dtt.Select("Product_ID=''")
-                For Each rowB As DataRow In rowBBBB
+                Dim rowsNoProduct() As DataRow = dtt.Select("Product_ID=''")
+                For Each rowB As DataRow In rowsNoProduct
                     rowB("Product_ID") = tran.arrDetail(indexDT).s_ID
                 Next
             Next

@@ -131,12 +131,12 @@ Partial Public Class FrmNewOrder
 
             Dim tb As DataTable = cboObject.DataSource
             If m.s_ObjectID <> "" Then
-                Dim arrr() As DataRow
+                Dim found() As DataRow
                 ' Single quotes are doubled so the ID can sit inside the DataTable.Select filter.
-                arrr = tb.Select("s_ID='" & m.s_ObjectID.Replace("'", "''") & "'")
+                found = tb.Select("s_ID='" & m.s_ObjectID.Replace("'", "''") & "'")
                 ' A customer missing from the combo's table is first passed to LoadObject, then
                 ' selected.
-                If arrr.Length > 0 Then cboObject.Value = m.s_ObjectID Else LoadObject(m.s_ObjectID) : cboObject.Value = m.s_ObjectID
+                If found.Length > 0 Then cboObject.Value = m.s_ObjectID Else LoadObject(m.s_ObjectID) : cboObject.Value = m.s_ObjectID
             End If
             If m.MaThe <> "" Then Me.txtCardNo.Text = m.MaThe
             cboContact.Value = m.s_ContactID
