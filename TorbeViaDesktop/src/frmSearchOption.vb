@@ -120,6 +120,14 @@ Public Class frmSearchOption
         If iFind <> 0 Then Return True
         iFind = InStr(s.ToLower, "create", CompareMethod.Text)
         If iFind <> 0 Then Return True
+        iFind = InStr(s.ToLower, "into", CompareMethod.Text)
+        If iFind <> 0 Then Return True
+        iFind = InStr(s.ToLower, "grant", CompareMethod.Text)
+        If iFind <> 0 Then Return True
+        iFind = InStr(s.ToLower, "revoke", CompareMethod.Text)
+        If iFind <> 0 Then Return True
+        iFind = InStr(s.ToLower, "deny", CompareMethod.Text)
+        If iFind <> 0 Then Return True
         Return False
     End Function
 

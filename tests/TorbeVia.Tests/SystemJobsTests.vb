@@ -352,6 +352,10 @@ Public Class SystemJobsTests
         Assert.True(b.DelCondition(CStr(saved("s_ID"))), LastError())
         Assert.False(b.IsExistCondition("Khách tra cứu"))
         Assert.Null(b.ExcecCondition("Select * from LS_NoSuchTable"))
+        ' frmSearchOption asks for the system password before a query that writes a table or grants rights.
+        Dim check = GetType(TorbeVia.Desktop.frmSearchOption).GetMethod("checkQueryChangeData", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim asks = OnUiThread(Function() {"Select * into LS_Copy from LS_Objects", "Grant select on LS_Objects to guest", query}.Select(Function(q) CBool(check.Invoke(New TorbeVia.Desktop.frmSearchOption, {q}))).ToArray())
+        Assert.Equal({True, True, False}, asks)
     End Sub
 
     <Fact>
