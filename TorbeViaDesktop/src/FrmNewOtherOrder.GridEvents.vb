@@ -301,10 +301,10 @@ Partial Public Class FrmNewOtherOrder
                 grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.NextCell)
 
             ElseIf e.KeyCode = Keys.Up Then
-                grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.NextRow)
+                grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.PrevRow)
 
             ElseIf e.KeyCode = Keys.Down Then
-                grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.PrevRow)
+                grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.NextRow)
             End If
 
             ' After an arrow move the new cell enters edit mode. Handled stops the grid from also

@@ -356,6 +356,21 @@ Public Class StandInJobsTests
         Assert.True(qty.SequenceEqual({10.0}), String.Join(", ", qty) & " | " & String.Join(" | ", shown))
     End Sub
 
+    ' Job: in an other goods issue of two lines, Up in the grid goes to the line above and Down to the line below.
+    <Fact>
+    Public Sub NewOtherOrder_UpAndDownInTheGridMoveToTheLineAboveAndBelow()
+        NewProduct("SI-SPXK1", "Cái") : NewProduct("SI-SPXK2", "Cái")
+        Dim rows As New List(Of Integer)
+        OnScreen(Of FrmNewOtherOrder)(Sub(f)
+                                          Scan(f, "SI-SPXK1") : Scan(f, "SI-SPXK2")
+                                          Dim grid = Field(Of UltraGrid)(f, "grid")
+                                          grid.ActiveRow = grid.Rows(1)
+                                          Key(grid, Keys.Up) : rows.Add(grid.ActiveRow.Index)
+                                          Key(grid, Keys.Down) : rows.Add(grid.ActiveRow.Index)
+                                      End Sub)
+        Assert.True(rows.SequenceEqual({0, 1}), String.Join(", ", rows) & " | " & String.Join(" | ", shown))
+    End Sub
+
     ' Job: a saved receipt of 500,000 with a discount of 100,000 against an order of 1,000,000, opened for editing,
     ' shows what the customer owes without the receipt: the whole 1,000,000.
     <Fact>
