@@ -117,9 +117,9 @@ Partial Public Class FrmNewInstall
         If row Is Nothing OrElse row.Index = -1 Then Exit Sub
         Dim key As String = Grid.ActiveCell.Column.Key
         Dim strDataType As String
-        ' The column type is looked up in band 0 by key, even when the failing cell belongs to a
-        ' component row.
-        strDataType = Grid.DisplayLayout.Bands(0).Columns(key).DataType.ToString
+        ' The column type is looked up by key in the band of the active row, so a component row's
+        ' cell is read from the component band.
+        strDataType = row.Band.Columns(key).DataType.ToString
         e.RaiseErrorEvent = False
         ' Non-text columns show a message and get their previous value back. Text columns are
         ' cleared instead of reporting an error.

@@ -13,7 +13,7 @@ Partial Public Class FrmNewUnInstall
         Dim row As UltraGridRow = Grid.ActiveRow
         If row Is Nothing OrElse row.Index = -1 Then Exit Sub
         Dim sCol As String = Grid.ActiveCell.Column.Key
-        Dim sType As String = Grid.DisplayLayout.Bands(0).Columns(sCol).DataType.ToString
+        Dim sType As String = row.Band.Columns(sCol).DataType.ToString
         ' Non-string columns get a message and their old value back. String columns are simply
         ' cleared.
         e.RaiseErrorEvent = False
