@@ -52,7 +52,7 @@ Public Class DAL_ReportOfTax
         ' VAT 10 gives 150000 * 10 / 100 = 15000. A null or empty VAT gives 0 tax.
         sql += " case  when isnull(ls.VAT,'')='' then 0 else ls.VAT*(pr.Qty*pr.Price)/100 end as TienThueGTGT,pr.Note"
         ' With a left join, invoices that have no detail lines still appear, with null product
-        ' columns, unless the product filter below is applied.
+        ' columns, unless a product or product-group filter below is applied.
         sql += " from ls_DanhsachHD ls left join pr_ChiTietHoaDon pr on ls.s_ID=pr.MaHD"
         sql += " left join ls_Objects ob on ls.[Object_ID]=ob.s_ID"
         sql += " where isnull(ls.IsDel,0)=0 and Datediff(day,ls.NgayHoaDon,@fromDate)<=0 and Datediff(day,ls.NgayHoaDon,@toDate)>=0"
@@ -61,6 +61,10 @@ Public Class DAL_ReportOfTax
         ' case-insensitively, means no filter.
         If ProductID <> "" AndAlso ProductID.ToLower <> "Tất cả".ToLower Then
             sql += " and pr.Product_Name=@ProductID"
+        End If
+        ' An empty group means no filter. Invoice lines hold the product code, not its s_ID.
+        If ProductGroup <> "" AndAlso ProductGroup <> "-1" Then
+            sql += " and pr.Product_ID in (select s_Product_ID from ls_Products where s_ProductGroupID=@ProductGroup)"
         End If
         sql += " order by ls.STT asc"
         Dim param(4) As SqlClient.SqlParameter

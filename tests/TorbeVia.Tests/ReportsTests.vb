@@ -141,4 +141,21 @@ Public Class ReportsTests
         Assert.Equal(30000.0, dOrder.TienconlaiChuathu(o.s_ID))
         Assert.Equal(30000.0, CDbl(Scalar("Select m_PrepayCus from LS_Objects where s_ID=@id", New SqlClient.SqlParameter("@id", cus))))
     End Sub
+
+    ' The tax report by product, run for one product group with all its products, lists only that group's invoice lines.
+    <Fact>
+    Public Sub Tax_TheProductReportKeepsToTheChosenGroup()
+        Dim iv As New M_Hoadon With {.s_ID = "", .SoHieuHD = "AA/31E", .NgayHoadon = #2031-03-10#, .VAT = 10, .UserCreate = "admin", .ArrDetail = New List(Of M_ChitietHoadon)}
+        Dim groups As New List(Of String)
+        For Each code In {"SP-THUE1", "SP-THUE2"}
+            Dim g As New MLS_ProductGroups With {.s_ID = "", .s_ProductGroup_ID = "N" & code, .s_Name = "Nhóm " & code}
+            Assert.True(New DALLS_ProductGroups().UPDATEDB(g, False), LastError())
+            groups.Add(g.s_ID)
+            Assert.True(New DALLS_Products().UPDATEDB(New MProduct With {.s_ID = "", .s_Product_ID = code, .s_Name = "Hàng " & code, .s_Unit = "Cái", .s_ProductGroupID = g.s_ID}, False), LastError())
+            iv.ArrDetail.Add(New M_ChitietHoadon With {.Product_ID = code, .Product_Name = "Hàng " & code, .Unit = "Cái", .Qty = 1, .Price = 1000})
+        Next
+        Assert.True(New DAL_VAT().UPDATEDB(iv), LastError())
+        Dim rows = New DAL_ReportOfTax().rptThongKeHD_HH("CPU-THUE", groups(0), "Tất cả", #2031-03-10#, #2031-03-10#)
+        Assert.Equal({"SP-THUE1"}, rows.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Product_ID"))).ToArray())
+    End Sub
 End Class
