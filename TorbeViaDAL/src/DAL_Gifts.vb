@@ -13,6 +13,7 @@ Public Class DAL_Gifts
     ''' </summary>
     Public Function UpdateDB(ByVal m As MLS_Gifts) As Boolean
         Dim sql As String = ""
+        Dim isNew As Boolean = (m.s_ID = "")
         If m.s_ID <> "" Then
             sql &= " Update ls_gift set s_NumberID=@s_NumberID,dt_DayMonth=@dt_DayMonth,dtFrom=@dtFrom,dtTo=@dtTo,m_Value=@m_Value,isValue=@isValue,"
             sql &= " i_Qty=@i_Qty,s_UserEdit=@s_UserEdit,dt_LastUpdate=getdate(),s_Note=@s_Note where s_ID=@s_ID "
@@ -38,10 +39,10 @@ Public Class DAL_Gifts
         para(11) = New SqlParameter("@s_UserCreate", m.s_UserCreate)
         para(12) = New SqlParameter("@s_UserEdit", m.s_UserEdit)
         If execSQL(sql, para) Then
-            ' Old details are cleared before new ones are made. If the clear fails, the gift row
-            ' itself is deleted, including on an update.
+            ' Old details are cleared before new ones are made. If the clear fails, a new gift row
+            ' is deleted; an updated one is kept.
             If Not DELETEDB_DETAIL(m.s_ID) Then
-                DeleteDB(m.s_ID)
+                If isNew Then DeleteDB(m.s_ID)
                 Return False
             End If
             ' One detail per unit: i_Qty 3 gives 3 entries. An i_Qty of 0 or less gives none.
@@ -54,8 +55,8 @@ Public Class DAL_Gifts
                 obj.s_Number_ID = Now.Day & Now.Month & Now.Year & Now.Hour & Now.Minute & Now.Second & i
                 obj.s_Note = m.s_Note
                 If Not UpdateDB_DETAIL(obj) Then
-                    ' Only the gift row is deleted. Details inserted so far remain.
-                    DeleteDB(m.s_ID)
+                    ' Only a new gift row is deleted. Details inserted so far remain.
+                    If isNew Then DeleteDB(m.s_ID)
                     Return False
                 End If
             Next
