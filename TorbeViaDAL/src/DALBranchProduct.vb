@@ -38,7 +38,7 @@ Public Class DALBranchProduct
     End Function
     ''' <summary>
     ''' Insert or update as in DALBank.UPDATEDB_HQ. IsCheckCode makes s_BranchProduct_ID the match
-    ''' key, and the matched row's s_ID is then replaced.
+    ''' key, and a non-empty m.s_ID then replaces the matched row's s_ID.
     ''' </summary>
     Public Function UPDATEDB(ByVal m As MBranchProduct, ByVal IsCheckCode As Boolean, Optional ByRef sMsg As String = "") As Boolean
         Dim Exist As Boolean
@@ -54,7 +54,7 @@ Public Class DALBranchProduct
         Else
             Sql = "Update [LS_BranchProduct] set [s_BranchProduct_ID]=@s_BranchProduct_ID, [s_Name]=@s_Name, [s_Note]=@s_Note "
             If IsCheckCode Then
-                Sql += ",s_ID=@s_ID"
+                If m.s_ID <> "" Then Sql += ",s_ID=@s_ID"
                 Sql += " where [s_BranchProduct_ID]=@s_BranchProduct_ID "
             Else
                 Sql += " where [s_ID]=@s_ID"

@@ -294,4 +294,14 @@ Public Class DalAreaTests
         Assert.True(New DALLs_Imports().UPDATEDB(imp), LastError())
         Assert.True(d.checkDelete(s1))
     End Sub
+
+    ' A branch updated by its code from a model with no s_ID, as an import by code sends it, keeps its own s_ID.
+    <Fact>
+    Public Sub BranchProduct_UpdatedByCodeWithoutAnIdKeepsItsId()
+        Dim d As New DALBranchProduct
+        Dim m As New MBranchProduct With {.s_ID = "", .s_BranchProduct_ID = "NG-MA", .s_Name = "Ngành"}
+        Assert.True(d.UPDATEDB(m, False), LastError())
+        Assert.True(d.UPDATEDB(New MBranchProduct With {.s_ID = "", .s_BranchProduct_ID = "NG-MA", .s_Name = "Ngành mới"}, True), LastError())
+        Assert.Equal("Ngành mới", d.getInfo(m.s_ID).s_Name)
+    End Sub
 End Class
