@@ -60,14 +60,15 @@ Public Class DALPR_Object_Discount
 
     ''' <summary>
     ''' A Nothing list counts as success and Nothing items are skipped. The first failing discount
-    ''' is deleted, the loop stops, and earlier discounts stay saved.
+    ''' is deleted if it was new, the loop stops, and earlier discounts stay saved.
     ''' </summary>
     Public Function UPDATEARR(ByVal arr As IList(Of MPR_Object_Discount)) As Boolean
         If arr Is Nothing Then Return True
         For Each m As MPR_Object_Discount In arr
             If Not m Is Nothing Then
+                Dim isNew As Boolean = (m.s_ID = "")
                 If Not UPDATEDB(m) Then
-                    DELETEDB(m.s_ID)
+                    If isNew Then DELETEDB(m.s_ID)
                     Return False
                 End If
             End If
