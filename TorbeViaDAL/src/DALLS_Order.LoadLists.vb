@@ -65,11 +65,11 @@ Partial Public Class DALLS_Order
                 If tbl.Rows.Count > 0 Then
                     '//Nếu trả bằng thẻ thì chi hiển thị cột trả tiền mặt.
                     For Each rowData As DataRow In tbl.Rows
-                        ' A null Cash or Transfer fails this comparison and ends in the Catch.
-                        If rowData("Cash") > 0 Then
+                        ' A null Cash or Transfer counts as 0.
+                        If IsNull(rowData("Cash"), 0) > 0 Then
                             rowData("IsTM") = "x"
                         End If
-                        If rowData("Transfer") > 0 Then
+                        If IsNull(rowData("Transfer"), 0) > 0 Then
                             rowData("IsCK") = "x"
                         End If
                     Next

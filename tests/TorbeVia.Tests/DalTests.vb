@@ -304,4 +304,15 @@ Public Class DalAreaTests
         Assert.True(d.UPDATEDB(New MBranchProduct With {.s_ID = "", .s_BranchProduct_ID = "NG-MA", .s_Name = "Ngành mới"}, True), LastError())
         Assert.Equal("Ngành mới", d.getInfo(m.s_ID).s_Name)
     End Sub
+
+    ' An order paid by transfer whose cash column is NULL still shows its transfer mark in the order list.
+    <Fact>
+    Public Sub Order_ListMarksTheTransferOfAnOrderWithNoCash()
+        Dim o As New MLS_Order With {.TypeOrder = 4, .Store_ID = NewStore("K-ORDCK"), .m_Ordertotal = 50000D, .dt_OrderDate = #2031-04-10#, .Transfer = 50000}
+        Dim d As New DALLS_Order
+        Assert.True(d.UPDATEDB(o), LastError())
+        Scalar("Update [Ls_Orders_" & d.getIndexTable(o.dt_OrderDate) & "] set Cash=NULL where s_ID=@id", New SqlParameter("@id", o.s_ID))
+        Dim row = d.getList(7, #2031-04-10#, #2031-04-10#, "admin", "", "0", "").Select("s_ID='" & o.s_ID & "'").Single()
+        Assert.Equal("x", CStr(row("IsCK")))
+    End Sub
 End Class
