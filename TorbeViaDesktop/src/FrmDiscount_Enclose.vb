@@ -7,6 +7,10 @@ Public Class FrmDiscount_Enclose
 #Region "Declare"
     Private WithEvents b As New BLL.BDiscount_Product
     Private arrDisEnclose As IList(Of MPR_DiscountDetail_Enclose)
+    ''' <summary>
+    ''' The items the list held when the dialog opened, which Cancel puts back.
+    ''' </summary>
+    Private arrOpened As List(Of MPR_DiscountDetail_Enclose)
     Private MinRevenue As Double = 0 'Mức doanh số điều kiện để chiết khấu đặt hàng chính
     ''' <summary>
     ''' Cleared while Change rewrites cells, so AfterCellUpdate ignores those updates.
@@ -31,6 +35,7 @@ Public Class FrmDiscount_Enclose
     Public Sub New(ByVal m_arrDisEnclose As IList(Of MPR_DiscountDetail_Enclose), ByVal m_MinRevenue As Double)
         InitializeComponent()
         arrDisEnclose = m_arrDisEnclose
+        arrOpened = New List(Of MPR_DiscountDetail_Enclose)(m_arrDisEnclose)
         MinRevenue = m_MinRevenue
     End Sub
 #End Region
@@ -233,12 +238,17 @@ Public Class FrmDiscount_Enclose
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Dim r As Integer = 0
         ' r is never advanced. Each pass selects row 0 and relies on RemoveProduct to take it out,
-        ' so the loop ends only when Grid is empty. Esc reaches here through CancelButton; closing
-        ' from the title bar skips this, and the list keeps its edits.
+        ' so the loop ends only when Grid is empty; the items the list held when the dialog opened
+        ' are then put back. Esc reaches here through CancelButton; closing from the title bar
+        ' skips this, and the list keeps its edits.
         While r <= Grid.Rows.Count - 1
             Grid.Rows(r).Selected = True
             RemoveProduct()
         End While
+        For Each item As MPR_DiscountDetail_Enclose In arrOpened
+            item.b_isSelect = False
+            arrDisEnclose.Add(item)
+        Next
         Me.Close()
     End Sub
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click

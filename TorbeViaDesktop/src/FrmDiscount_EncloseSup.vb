@@ -7,6 +7,8 @@ Imports Infragistics.Win.UltraWinGrid
 Public Class FrmDiscount_EncloseSup
     Private WithEvents b As New BLL.BDiscount_Product
     Dim arrDisEnclose As IList(Of TorbeVia.Model.MPR_DiscountDetail_Enclose)
+    ' The items the list held when the dialog opened, which Cancel puts back.
+    Dim arrOpened As List(Of TorbeVia.Model.MPR_DiscountDetail_Enclose)
     Dim MinRevenue As Double = 0
     Dim f_CellUpdate As Boolean = True
 
@@ -24,6 +26,7 @@ Public Class FrmDiscount_EncloseSup
     Public Sub New(ByVal m_arrDisEnclose As IList(Of TorbeVia.Model.MPR_DiscountDetail_Enclose), ByVal m_MinRevenue As Double)
         InitializeComponent()
         arrDisEnclose = m_arrDisEnclose
+        arrOpened = New List(Of TorbeVia.Model.MPR_DiscountDetail_Enclose)(m_arrDisEnclose)
         MinRevenue = m_MinRevenue
     End Sub
     ''' <summary>
@@ -218,7 +221,8 @@ Public Class FrmDiscount_EncloseSup
     End Sub
     ''' <summary>
     ''' btnExit is the CancelButton, so Esc also lands here. Every enclosed item is moved back,
-    ''' which leaves the caller's list empty. Each pass relies on RemoveProduct shrinking Grid.Rows.
+    ''' then the items the caller's list held when the dialog opened are put back, so only this
+    ''' visit's adds and removals are dropped. Each pass relies on RemoveProduct shrinking Grid.Rows.
     ''' </summary>
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Dim i As Integer = 0
@@ -226,6 +230,10 @@ Public Class FrmDiscount_EncloseSup
             Grid.Rows(i).Selected = True
             RemoveProduct()
         End While
+        For Each item As TorbeVia.Model.MPR_DiscountDetail_Enclose In arrOpened
+            item.b_isSelect = False
+            arrDisEnclose.Add(item)
+        Next
         Close()
     End Sub
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click

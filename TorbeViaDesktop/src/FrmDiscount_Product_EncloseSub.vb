@@ -8,6 +8,8 @@ Imports Infragistics.Win
 Public Class FrmDiscount_Product_EncloseSub
     Private WithEvents b As New BLL.BDiscount_ProductSub
     Dim arrDisEnclose As IList(Of Model.MPR_Discount_ProductDetail_Enclose)
+    ' The items the list held when the dialog opened, which Cancel puts back.
+    Dim arrOpened As List(Of Model.MPR_Discount_ProductDetail_Enclose)
     Dim s_ProID As String
     Private Sub Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ClearMemoryUses()
@@ -23,6 +25,7 @@ Public Class FrmDiscount_Product_EncloseSub
     Public Sub New(ByVal m_arrDisEnclose As IList(Of Model.MPR_Discount_ProductDetail_Enclose), ByVal m_s_prodID As String)
         InitializeComponent()
         arrDisEnclose = m_arrDisEnclose
+        arrOpened = New List(Of Model.MPR_Discount_ProductDetail_Enclose)(m_arrDisEnclose)
         s_ProID = m_s_prodID
     End Sub
 
@@ -230,7 +233,8 @@ Public Class FrmDiscount_Product_EncloseSub
     ''' <summary>
     ''' Esc also lands here, because this is the CancelButton. i stays 0: each pass flags the
     ''' first item and RemoveProduct moves it back to the pick list. The loop ends only when Grid has
-    ''' no rows, which leaves the bound list empty.
+    ''' no rows; the items the list held when the dialog opened are then put back, so only this
+    ''' visit's adds and removals are dropped.
     ''' </summary>
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Dim i As Integer = 0
@@ -238,6 +242,10 @@ Public Class FrmDiscount_Product_EncloseSub
             arrDisEnclose(i).b_isSelect = True
             RemoveProduct()
         Loop
+        For Each mDE As Model.MPR_Discount_ProductDetail_Enclose In arrOpened
+            mDE.b_isSelect = False
+            arrDisEnclose.Add(mDE)
+        Next
         Me.Close()
     End Sub
 

@@ -209,6 +209,32 @@ Public Class StandInJobsTests
         Assert.Equal(chosen, added)
     End Sub
 
+    ' Jobs: the gift dialogs (of a level, a supplier's level and a product's discount line) left with Esc keep the gifts chosen before.
+    <Fact>
+    Public Sub DiscountGiftDialogs_EscKeepsTheGiftsChosenBefore()
+        Dim id = NewProduct("SI-SPQ1", "Cái")
+        Dim l1 As New List(Of TorbeVia.Model.MPR_DiscountDetail_Enclose) From {New TorbeVia.Model.MPR_DiscountDetail_Enclose With {.s_Product_ID = id, .Product_IDchar = "SI-SPQ1", .Product_Name = "Hàng SI-SPQ1", .f_Quantity = 1}}
+        Dim l2 As New List(Of TorbeVia.Model.MPR_DiscountDetail_Enclose) From {New TorbeVia.Model.MPR_DiscountDetail_Enclose With {.s_Product_ID = id, .Product_IDchar = "SI-SPQ1", .Product_Name = "Hàng SI-SPQ1", .f_Quantity = 1}}
+        Dim g As New List(Of TorbeVia.Model.MPR_Discount_ProductDetail_Enclose) From {New TorbeVia.Model.MPR_Discount_ProductDetail_Enclose With {.s_EncloseProduct_ID = id, .s_EncloseProduct_IDchar = "SI-SPQ1", .Product_Name = "Hàng SI-SPQ1", .f_EncloseQuantity = 1}}
+        Dim cwd = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Fx.DataFolder
+        Try
+            OnUi(Sub()
+                     Login()
+                     For Each f As Form In {New FrmDiscount_Enclose(l1, 0), New FrmDiscount_EncloseSup(l2, 0), New FrmDiscount_Product_EncloseSub(g, "")}
+                         Using f
+                             f.Show() : Application.DoEvents()
+                             Field(Of IButtonControl)(f, "btnExit").PerformClick()
+                             Application.DoEvents()
+                         End Using
+                     Next
+                 End Sub)
+        Finally
+            Environment.CurrentDirectory = cwd
+        End Try
+        Assert.Equal({id, id, id}, {String.Join(",", l1.Select(Function(x) x.s_Product_ID)), String.Join(",", l2.Select(Function(x) x.s_Product_ID)), String.Join(",", g.Select(Function(x) x.s_EncloseProduct_ID))})
+    End Sub
+
     ' Job: product discount lines (for customers, and a supplier's) keep the quantities typed; each edit formats the lines again.
     <Fact>
     Public Sub DiscountProduct_LinesKeepTypedQuantities()
