@@ -122,7 +122,7 @@ Public Class FrmNewUnitPrice
 
     End Sub
 
-    Private Sub txtUnitPrice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtUnitPrice.KeyDown, txtPriceImport.KeyDown
+    Private Sub txtUnitPrice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtUnitPrice.KeyDown
         If e.KeyCode = Keys.Enter Then
             If Me.txtPriceImport.Text = "" Then
                 Me.txtPriceImport.Text = 0

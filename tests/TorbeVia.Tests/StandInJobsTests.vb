@@ -235,6 +235,29 @@ Public Class StandInJobsTests
         Assert.Equal({id, id, id}, {String.Join(",", l1.Select(Function(x) x.s_Product_ID)), String.Join(",", l2.Select(Function(x) x.s_Product_ID)), String.Join(",", g.Select(Function(x) x.s_EncloseProduct_ID))})
     End Sub
 
+    ' Job: a product's sale price worked out on its price dialog from a percentage over the purchase price, typed and entered.
+    <Fact>
+    Public Sub UnitPrice_PercentageEnteredWorksOutThePrice()
+        Dim price = ""
+        Dim cwd = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Fx.DataFolder
+        Try
+            OnUi(Sub()
+                     Login()
+                     Using f As New FrmNewUnitPrice(New List(Of TorbeVia.Model.MPR_Product_UnitPrices), 100000D)
+                         f.Show() : Application.DoEvents()
+                         Dim percent = Field(Of Control)(f, "txtPriceImport")
+                         percent.Text = "20"
+                         Key(percent, Keys.Enter)
+                         price = Field(Of Control)(f, "txtUnitPrice").Text
+                     End Using
+                 End Sub)
+        Finally
+            Environment.CurrentDirectory = cwd
+        End Try
+        Assert.Equal(120000D, CDec(price))
+    End Sub
+
     ' Job: product discount lines (for customers, and a supplier's) keep the quantities typed; each edit formats the lines again.
     <Fact>
     Public Sub DiscountProduct_LinesKeepTypedQuantities()
