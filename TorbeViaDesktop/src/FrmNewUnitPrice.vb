@@ -162,7 +162,7 @@ Public Class FrmNewUnitPrice
                 End If
             End If
             If CDbl(Me.txtPriceImport.Text) = 0 Then
-                Me.txtUnitPrice.Text = Format(CDec(Me.txtUnitPrice.Text), m_strFormatCur)
+                Me.txtUnitPrice.Text = Format(Me.price, m_strFormatCur)
             Else
                 ' With a base of 100,000 and 20 percent, the price becomes 100000 + 100000 * 20 /
                 ' 100 = 120,000.

@@ -258,6 +258,30 @@ Public Class StandInJobsTests
         Assert.Equal(120000D, CDec(price))
     End Sub
 
+    ' Job: a product's sale price on its price dialog with a percentage of 0 entered is the purchase price.
+    <Fact>
+    Public Sub UnitPrice_ZeroPercentageEnteredGivesThePurchasePrice()
+        Dim price = ""
+        Dim cwd = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Fx.DataFolder
+        Try
+            OnUi(Sub()
+                     Login()
+                     Using f As New FrmNewUnitPrice(New List(Of TorbeVia.Model.MPR_Product_UnitPrices), 100000D)
+                         f.Show() : Application.DoEvents()
+                         Field(Of Control)(f, "txtUnitPrice").Text = "120000"
+                         Dim percent = Field(Of Control)(f, "txtPriceImport")
+                         percent.Text = "0"
+                         Key(percent, Keys.Enter)
+                         price = Field(Of Control)(f, "txtUnitPrice").Text
+                     End Using
+                 End Sub)
+        Finally
+            Environment.CurrentDirectory = cwd
+        End Try
+        Assert.Equal(100000D, CDec(price))
+    End Sub
+
     ' Job: product discount lines (for customers, and a supplier's) keep the quantities typed; each edit formats the lines again.
     <Fact>
     Public Sub DiscountProduct_LinesKeepTypedQuantities()
