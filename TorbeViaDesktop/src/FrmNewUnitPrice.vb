@@ -131,7 +131,8 @@ Public Class FrmNewUnitPrice
                     Me.txtPriceImport.Text = 0
                 End If
             End If
-            If CDbl(Me.txtUnitPrice.Text) = 0 Then
+            ' With no base price there is nothing to measure the percentage against.
+            If CDbl(Me.txtUnitPrice.Text) = 0 Or Me.price = 0 Then
                 Me.txtPriceImport.Text = Format(CDec(Me.txtPriceImport.Text), m_strFormatCur)
             Else
                 ' With a base of 100,000 and a price of 120,000, the field shows (120000 - 100000)

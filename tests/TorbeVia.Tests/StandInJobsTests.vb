@@ -282,6 +282,29 @@ Public Class StandInJobsTests
         Assert.Equal(100000D, CDec(price))
     End Sub
 
+    ' Job: a sale price typed and entered on the price dialog of a product with no purchase price yet.
+    <Fact>
+    Public Sub UnitPrice_EnteredWithNoPurchasePriceIsKept()
+        Dim price = ""
+        Dim cwd = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Fx.DataFolder
+        Try
+            OnUi(Sub()
+                     Login()
+                     Using f As New FrmNewUnitPrice(New List(Of TorbeVia.Model.MPR_Product_UnitPrices), 0D)
+                         f.Show() : Application.DoEvents()
+                         Dim box = Field(Of Control)(f, "txtUnitPrice")
+                         box.Text = "50000"
+                         Key(box, Keys.Enter)
+                         price = box.Text
+                     End Using
+                 End Sub)
+        Finally
+            Environment.CurrentDirectory = cwd
+        End Try
+        Assert.Equal(50000D, CDec(price))
+    End Sub
+
     ' Job: product discount lines (for customers, and a supplier's) keep the quantities typed; each edit formats the lines again.
     <Fact>
     Public Sub DiscountProduct_LinesKeepTypedQuantities()
