@@ -235,74 +235,31 @@ Public Class StandInJobsTests
         Assert.Equal({id, id, id}, {String.Join(",", l1.Select(Function(x) x.s_Product_ID)), String.Join(",", l2.Select(Function(x) x.s_Product_ID)), String.Join(",", g.Select(Function(x) x.s_EncloseProduct_ID))})
     End Sub
 
-    ' Job: a product's sale price worked out on its price dialog from a percentage over the purchase price, typed and entered.
+    ' Job: a product's sale price on its price dialog, worked out from a percentage over the purchase price
+    ' (20, then 0 over a typed price), and a price entered for a product with no purchase price yet.
     <Fact>
-    Public Sub UnitPrice_PercentageEnteredWorksOutThePrice()
-        Dim price = ""
+    Public Sub UnitPrice_PercentageAndPriceEnteredWorkOutEachOther()
+        Dim prices As New List(Of Decimal)
         Dim cwd = Environment.CurrentDirectory
         Environment.CurrentDirectory = Fx.DataFolder
         Try
             OnUi(Sub()
                      Login()
-                     Using f As New FrmNewUnitPrice(New List(Of TorbeVia.Model.MPR_Product_UnitPrices), 100000D)
-                         f.Show() : Application.DoEvents()
-                         Dim percent = Field(Of Control)(f, "txtPriceImport")
-                         percent.Text = "20"
-                         Key(percent, Keys.Enter)
-                         price = Field(Of Control)(f, "txtUnitPrice").Text
-                     End Using
+                     For Each c In {({100000D, 0D, 20D}), ({100000D, 120000D, 0D}), ({0D, 50000D, -1D})}
+                         Using f As New FrmNewUnitPrice(New List(Of TorbeVia.Model.MPR_Product_UnitPrices), c(0))
+                             f.Show() : Application.DoEvents()
+                             Dim price = Field(Of Control)(f, "txtUnitPrice"), percent = Field(Of Control)(f, "txtPriceImport")
+                             If c(1) <> 0 Then price.Text = c(1).ToString()
+                             If c(2) >= 0 Then percent.Text = c(2).ToString()
+                             Key(If(c(2) >= 0, percent, price), Keys.Enter)
+                             prices.Add(CDec(price.Text))
+                         End Using
+                     Next
                  End Sub)
         Finally
             Environment.CurrentDirectory = cwd
         End Try
-        Assert.Equal(120000D, CDec(price))
-    End Sub
-
-    ' Job: a product's sale price on its price dialog with a percentage of 0 entered is the purchase price.
-    <Fact>
-    Public Sub UnitPrice_ZeroPercentageEnteredGivesThePurchasePrice()
-        Dim price = ""
-        Dim cwd = Environment.CurrentDirectory
-        Environment.CurrentDirectory = Fx.DataFolder
-        Try
-            OnUi(Sub()
-                     Login()
-                     Using f As New FrmNewUnitPrice(New List(Of TorbeVia.Model.MPR_Product_UnitPrices), 100000D)
-                         f.Show() : Application.DoEvents()
-                         Field(Of Control)(f, "txtUnitPrice").Text = "120000"
-                         Dim percent = Field(Of Control)(f, "txtPriceImport")
-                         percent.Text = "0"
-                         Key(percent, Keys.Enter)
-                         price = Field(Of Control)(f, "txtUnitPrice").Text
-                     End Using
-                 End Sub)
-        Finally
-            Environment.CurrentDirectory = cwd
-        End Try
-        Assert.Equal(100000D, CDec(price))
-    End Sub
-
-    ' Job: a sale price typed and entered on the price dialog of a product with no purchase price yet.
-    <Fact>
-    Public Sub UnitPrice_EnteredWithNoPurchasePriceIsKept()
-        Dim price = ""
-        Dim cwd = Environment.CurrentDirectory
-        Environment.CurrentDirectory = Fx.DataFolder
-        Try
-            OnUi(Sub()
-                     Login()
-                     Using f As New FrmNewUnitPrice(New List(Of TorbeVia.Model.MPR_Product_UnitPrices), 0D)
-                         f.Show() : Application.DoEvents()
-                         Dim box = Field(Of Control)(f, "txtUnitPrice")
-                         box.Text = "50000"
-                         Key(box, Keys.Enter)
-                         price = box.Text
-                     End Using
-                 End Sub)
-        Finally
-            Environment.CurrentDirectory = cwd
-        End Try
-        Assert.Equal(50000D, CDec(price))
+        Assert.Equal({120000D, 100000D, 50000D}, prices)
     End Sub
 
     ' Job: product discount lines (for customers, and a supplier's) keep the quantities typed; each edit formats the lines again.
