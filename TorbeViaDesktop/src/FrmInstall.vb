@@ -24,17 +24,19 @@ Public Class FrmInstall
     Dim f_SecXemgiamua As Boolean = False
     Dim fGrid As Boolean = False
     Dim fGridProduct As Boolean = False
+    Dim fDeleting As Boolean = False
 
     Private Sub b__errorRaise(ByVal messege As String) Handles b._errorRaise
         MsgBox(messege, MsgBoxStyle.Critical)
     End Sub
     ''' <summary>
     ''' Rights and the list are refreshed every time the form regains focus, so changes made in
-    ''' other windows show up. Before Load has set cboTime, LoadList returns at once.
+    ''' other windows show up; the list is kept while a delete runs. Before Load has set cboTime,
+    ''' LoadList returns at once.
     ''' </summary>
     Private Sub FrmInstall_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Call Security()
-        Call LoadList()
+        If Not fDeleting Then Call LoadList()
     End Sub
     Private Sub Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ClearMemoryUses()
@@ -247,6 +249,7 @@ Public Class FrmInstall
         Dim DayMonth As Date = Now()
         Dim Number_id As String = ""
         Try
+            fDeleting = True
             ' With two or more rows selected, the user confirms once and then each row is handled
             ' in turn. Otherwise only the active row is deleted.
             If Me.Grid.Selected.Rows.Count > 1 Then
@@ -292,6 +295,8 @@ Public Class FrmInstall
             Call LoadList()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
+        Finally
+            fDeleting = False
         End Try
     End Sub
     Private Sub ViewReport()

@@ -23,11 +23,12 @@ Public Class FrmOtherImport
 
     ''' <summary>
     ''' Runs on every activation, so rights and the list are refreshed after returning from any
-    ''' dialog. LoadList does nothing until Frm_Load has set cboTime.
+    ''' dialog, except that the list is kept while a delete runs. LoadList does nothing until
+    ''' Frm_Load has set cboTime.
     ''' </summary>
     Private Sub FrmOtherImport_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Security()
-        LoadList()
+        If Not fDel Then LoadList()
     End Sub
 
     Private Sub Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -263,11 +264,11 @@ Public Class FrmOtherImport
         If row Is Nothing OrElse row.Index = -1 Then
             Exit Sub
         End If
-        fDel = True
         ' Group-by rows carry no slip cells.
         If row.IsGroupByRow Then Exit Sub
         Dim ID As String = "", Code As String = "", ImportDate As Date = Now
         Try
+            fDel = True
             ' With several rows selected, one confirmation covers them all and each slip is
             ' checked on its own. An empty reason or any failed step ends the loop without
             ' LoadList, so slips deleted earlier in the loop still show until the next refresh.
@@ -374,12 +375,13 @@ sp:
                     Exit Sub
                 End If
             End If
-            ' Only reached when every step succeeded. Every early exit above leaves fDel set to
-            ' True.
+            ' Only reached when every step succeeded. Every early exit above skips this reload.
             fDel = False
             LoadList()
         Catch ex As Exception
             ShowMsg(m_DelError, m_MsgCaption)
+        Finally
+            fDel = False
         End Try
     End Sub
 

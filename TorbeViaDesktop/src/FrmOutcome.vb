@@ -13,17 +13,18 @@ Public Class FrmOutcome
     Private fPageLoad As Boolean = False
     Private f_SecE, f_SecA, f_SecD, fFinish, f_DuyetPhieu As Boolean
     Private fGrid As Boolean = False
+    Private fDeleting As Boolean = False
 #Region "Khoi tao"
     Private Sub b__errorRaise(ByVal messege As String) Handles b._errorRaise
         MsgBox(messege, MsgBoxStyle.Critical)
     End Sub
     ''' <summary>
     ''' Runs on every activation, so permissions are re-read and the list is reloaded whenever the
-    ''' form regains focus, including after its own dialogs close.
+    ''' form regains focus, including after its own dialogs close, except while a delete runs.
     ''' </summary>
     Private Sub FrmOutcome_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Security()
-        LoadList("")
+        If Not fDeleting Then LoadList("")
 
     End Sub
     Private Sub Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -285,6 +286,7 @@ Public Class FrmOutcome
         Dim s_TransCurr As String = ""
         Dim s As String = ""
         Try
+            fDeleting = True
             ' Multi-row delete asks one count confirmation up front. After that, each voucher is
             ' either deleted, skipped with the user's consent, or the run stops.
             If Grid.Selected.Rows.Count > 1 Then
@@ -453,6 +455,8 @@ tt:             Next
             LoadList("")
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            fDeleting = False
         End Try
     End Sub
     Private Sub ViewReport()

@@ -42,11 +42,11 @@ Public Class FrmPurchaseOrder
     End Function
     Private Sub Frm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Permissions and the list are reloaded every time the form regains focus, so changes made
-        ' in child dialogs show up. The flag holds this back until Load has assigned cboTime and
-        ' cboStatus, which LoadList and FilterStat read.
+        ' in child dialogs show up; the list is kept while a delete runs. The flag holds this back
+        ' until Load has assigned cboTime and cboStatus, which LoadList and FilterStat read.
         If fPageLoad Then
             Security()
-            LoadList()
+            If Not fDel Then LoadList()
         End If
     End Sub
     Private Sub Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -454,6 +454,8 @@ Public Class FrmPurchaseOrder
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            fDel = False
         End Try
         fDel = False
         LoadList()

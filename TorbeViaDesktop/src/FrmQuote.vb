@@ -22,6 +22,7 @@ Public Class FrmQuote
     Private fObjectID As String = ""
     Private fOrderDate As DateTime = Now
     Private fSelect As Boolean = False
+    Private fDeleting As Boolean = False
     Private f_SecE, f_SecA, f_SecD As Boolean
 #End Region
 
@@ -68,10 +69,10 @@ Public Class FrmQuote
     End Function
     ''' <summary>
     ''' Activated fires every time the form regains focus, including after each child dialog closes,
-    ''' so outside picker mode the list is queried again each time.
+    ''' so outside picker mode the list is queried again each time, except while a delete runs.
     ''' </summary>
     Private Sub FrmQuote_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        If Not fSelect Then LoadList()
+        If Not fSelect AndAlso Not fDeleting Then LoadList()
     End Sub
 
 #Region " Su kien cua form"
@@ -386,6 +387,7 @@ Public Class FrmQuote
         Dim ID As String = ""
         Dim sOrderIDOld As String = ""
         Try
+            fDeleting = True
             ' Multi-row delete asks once, then checks each row. A failed CheckQuote stops the
             ' whole run, and earlier rows are already deleted. A closed-period row asks whether to
             ' go on, except the last row, which just stops. A converted row asks whether to go on.
@@ -487,6 +489,8 @@ Public Class FrmQuote
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            fDeleting = False
         End Try
         ' The single-row Exit Subs above return before this reload. A multi-row pass always ends
         ' here, even when it stops part way, so rows it already deleted leave the list.

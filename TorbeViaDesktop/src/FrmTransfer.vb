@@ -17,6 +17,7 @@ Public Class FrmTransfer
     Dim fPageLoad As Boolean = False
     Dim f_SecE As Boolean = False, f_SecA As Boolean = False, f_SecD As Boolean = False
     Dim fGrid As Boolean = False, fGridProduct As Boolean = False
+    Dim fDeleting As Boolean = False
 
     Dim tbProduct As DataTable = Nothing
 
@@ -26,12 +27,12 @@ Public Class FrmTransfer
 
     ''' <summary>
     ''' Security and LoadList run on every activation, so the list is reloaded each time the form
-    ''' regains focus. Rights are also rechecked each time, and the form closes if the read right is
-    ''' gone.
+    ''' regains focus, except while a delete runs. Rights are also rechecked each time, and the
+    ''' form closes if the read right is gone.
     ''' </summary>
     Private Sub Frm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Security()
-        LoadList()
+        If Not fDeleting Then LoadList()
     End Sub
 
     Private Sub FrmTransfer_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -307,6 +308,7 @@ Public Class FrmTransfer
         If rChild.Index = -1 Then Exit Sub
         Dim f As frmLydoHuy
         Try
+            fDeleting = True
 
             If Me.Grid.Selected.Rows.Count > 1 Then
 
@@ -389,6 +391,8 @@ Public Class FrmTransfer
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            fDeleting = False
         End Try
         ' Only reached after a finished run or a caught exception. After reloading, the detail
         ' grid shows the first slip's lines, or is cleared when the list is empty.

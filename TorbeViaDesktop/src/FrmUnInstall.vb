@@ -11,6 +11,7 @@ Public Class FrmUnInstall
     Private f_SecDIncome As Boolean = False
     Private fGrid As Boolean = False
     Private fGridProduct As Boolean = False
+    Private fDeleting As Boolean = False
 
 #Region "Form event"
 
@@ -20,11 +21,12 @@ Public Class FrmUnInstall
     End Sub
     ''' <summary>
     ''' Permissions and the list are refreshed each time the form is activated, so changes made in
-    ''' child dialogs show on return. Each activation costs one list query.
+    ''' child dialogs show on return; the list is kept while a delete runs. Each activation costs
+    ''' one list query.
     ''' </summary>
     Private Sub FrmUnInstall_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Security()
-        LoadList()
+        If Not fDeleting Then LoadList()
     End Sub
     Private Sub Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ClearMemoryUses()
@@ -225,6 +227,7 @@ Public Class FrmUnInstall
         Dim d As Date = Now
         Dim Number As String = ""
         Try
+            fDeleting = True
             ' With several rows selected, confirmation is asked once up front. Rows in a closed
             ' period are skipped without stopping the rest.
             If Grid.Selected.Rows.Count > 1 Then
@@ -268,6 +271,8 @@ Public Class FrmUnInstall
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             LoadList()
+        Finally
+            fDeleting = False
         End Try
     End Sub
     Private Sub ViewReport()

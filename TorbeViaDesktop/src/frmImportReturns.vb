@@ -33,11 +33,12 @@ Public Class frmImportReturns
 
     ''' <summary>
     ''' Permissions and the list are re-read each time the form is activated, so changes to rights
-    ''' or receipts made in other windows show up on return.
+    ''' or receipts made in other windows show up on return. The list is not reloaded while a
+    ''' delete, Ctrl+R or the export of the selected receipts runs through the selected rows.
     ''' </summary>
     Private Sub frmImportReturns_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Security()
-        LoadList()
+        If Not fDel Then LoadList()
     End Sub
 
     Private Sub Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -64,9 +65,11 @@ Public Class frmImportReturns
                     Dim r As UltraGridRow = Grid.ActiveRow
                     If Not r Is Nothing AndAlso r.Index <> -1 Then r.Selected = True
                     If Grid.Selected.Rows.Count > 0 Then
+                        fDel = True
                         For Each r In Grid.Selected.Rows
                             If b.CapnhatGiavonNhapkho(r.Cells("s_ID").Value.ToString) Then ShowMsgInfo("Done", "Thông báo")
                         Next
+                        fDel = False
                     Else
                         If b.CapnhatGiavonNhapkho("") Then ShowMsgInfo("Done", "Thông báo")
                     End If
@@ -318,13 +321,13 @@ Public Class frmImportReturns
         Dim row As UltraGridRow = Grid.ActiveRow
         If row Is Nothing OrElse row.Index = -1 Then Exit Sub
         Dim rowIndex As Integer = row.Index
-        fDel = True
         ' Group-by rows hold no receipt, so there is nothing to delete.
         If row.IsGroupByRow Then Exit Sub
         'Kiem tra xem co duoc xoa khong
         Dim strNumber As String, strMsg As String = "", DayMonth As Date = Now, b_IsDebt As Boolean = False
         Dim s_ID As String = ""
         Try
+            fDel = True
             ' With several rows selected there is one confirmation up front. A blocked receipt
             ' asks whether to go on with the rest, while one stopped by KiemTraChotHangton is
             ' skipped without asking.
@@ -423,6 +426,8 @@ Public Class frmImportReturns
             Call LoadList()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            fDel = False
         End Try
     End Sub
 
@@ -759,6 +764,7 @@ Public Class frmImportReturns
         Dim strIDNumber As String = ""
         ' Yes exports every receipt in the current period. No exports the selected ones, with the
         ' active row added to the selection.
+        fDel = True
         If ShowMsgMultiLangYesNo("Chọn YES nếu muốn xuất tất cả" & vbCrLf & "Chọn NO để xuất những phiếu đang chọn", 1) = Windows.Forms.DialogResult.No Then
             Dim row As UltraGridRow = Grid.ActiveRow
             If Not row Is Nothing AndAlso row.Index <> -1 Then row.Selected = True
@@ -771,6 +777,7 @@ Public Class frmImportReturns
                 End If
             Next
         End If
+        fDel = False
         Dim dt As DataTable = b.getListExport(cboTime.SelectedIndex + m_IndexFilterAll, dtFrom.Value, dtTo.Value, m_UIDLogin, strIDNumber)
         If Not dt Is Nothing Then
             Dim frm As New frmDataView(dt, "getListExport_ImportReturn", "Export báo giá")

@@ -165,6 +165,35 @@ Public Class DesktopJobs2Tests
         Assert.True(r(0) = 2 AndAlso r(1) = 0, String.Join(" | ", dialogs))
     End Sub
 
+    ' Two customer returns selected and deleted together are both deleted, though the list is activated again
+    ' each time a prompt or the reason dialog closes, as on a desktop.
+    <Fact>
+    Public Sub ImportReturns_TwoSelectedReceiptsDeletedTogetherAreBothDeleted()
+        Dim cus = NewObject("D2-KHTR"), store = NewStore("D2-KTR"), prod = NewProduct("D2-SPTR", "Cái")
+        Dim ids As New List(Of String)
+        For Each n In {"1-D2TR1", "1-D2TR2"}
+            Dim ret As New MLS_ImportReturns With {.s_Import_ID = n, .s_Object_ID = cus, .s_Store_ID = store, .dt_ImportDate = Now}
+            ret.arrDetail.Add(New MPR_ImportDetailReturn With {.s_Product_ID = prod, .s_Store_ID = store, .f_Quantity = 1, .f_Convert = 1, .s_Unit = "Cái", .m_PriceOrder = 10000})
+            Assert.True(New TorbeVia.DAL.DALLS_ImportReturns().UPDATEDB(ret), LastError())
+            ids.Add(ret.s_ID)
+        Next
+        answer = DialogResult.Yes : reason = "D2"
+        OnUiThread(Function()
+                       Dim f As New frmImportReturns
+                       f.Show() : Application.DoEvents()
+                       activated = f
+                       Dim grid = DirectCast(f.Controls.Find("Grid", True)(0), Infragistics.Win.UltraWinGrid.UltraGrid)
+                       Dim rows = grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Where(Function(x) ids.Contains(CStr(x.Cells("s_ID").Value))).ToList()
+                       grid.ActiveRow = rows(0)
+                       rows.ForEach(Sub(r) r.Selected = True)
+                       Field(Of ToolStripMenuItem)(f, "T_DEL").PerformClick() : Application.DoEvents()
+                       activated = Nothing
+                       f.Close()
+                       Return 0
+                   End Function)
+        Assert.True(0 = CInt(Scalar("Select count(*) from Ls_ImportReturns where s_Import_ID like '1-D2TR%'")), String.Join(" | ", dialogs))
+    End Sub
+
     Private Shared Sub Fill(ByVal f As Control, ByVal name As String, ByVal text As String)
         f.Controls.Find(name, True)(0).Text = text
     End Sub
@@ -200,8 +229,10 @@ Public Class DesktopJobs2Tests
         Return result
     End Function
 
-    ' The closer: each modal form is noted and closed from the message loop; a message box gets the answer.
+    ' The closer: each modal form is noted and closed from the message loop; a message box gets the answer, the
+    ' reason dialog the reason when one is set; the activated form is then activated again, as its dialog closes.
     Private ReadOnly closing As New HashSet(Of Form)
+    Private reason As String, activated As Form
     Private Sub CloseDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToList()
             If Not closing.Add(f) Then Continue For
@@ -209,7 +240,15 @@ Public Class DesktopJobs2Tests
             dialogs.Add(If(text IsNot Nothing, "message " & CStr(text.GetValue(f)), f.GetType().Name))
             Dim form = f
             f.BeginInvoke(Sub()
-                              If form.GetType().Name = "MessageBoxForm" Then form.DialogResult = answer Else form.Close()
+                              If form.GetType().Name = "MessageBoxForm" Then
+                                  form.DialogResult = answer
+                              ElseIf reason IsNot Nothing AndAlso TypeOf form Is frmLydoHuy Then
+                                  AllControls(form).OfType(Of TextBox)().First().Text = reason
+                                  AllControls(form).OfType(Of Button)().First(Function(b) b.Text = "Đồng ý").PerformClick()
+                              Else
+                                  form.Close()
+                              End If
+                              If activated IsNot Nothing Then activated.GetType().GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(activated, {EventArgs.Empty})
                           End Sub)
         Next
     End Sub
