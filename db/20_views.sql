@@ -1187,9 +1187,9 @@ SELECT r.MaThe, r.MaThe, r.dt_ImportDate, r.s_Import_ID, 0, ISNULL(r.Diem, 0), 0
 UNION ALL
 SELECT g.Card_ID, g.Card_ID, d.dtDate, g.Dot_ID, 0, ISNULL(g.TongDiemDoiQua, 0), 0, 0 FROM PR_DotTangqua g LEFT JOIN LS_DotTangqua d ON g.Dot_ID = d.ID
 GO
--- V_DanhsachHD: e-invoices not deleted (DAL_VAT.vb)
+-- V_DanhsachHD: e-invoices, the cancelled ones (IsDel) too, which frmVATPrints marks and filters by its state (DAL_VAT.vb)
 CREATE VIEW V_DanhsachHD AS
-SELECT h.*, h.NgayHoaDon AS dt_Date FROM LS_DanhsachHD h WHERE ISNULL(h.IsDel, 0) = 0
+SELECT h.*, h.NgayHoaDon AS dt_Date FROM LS_DanhsachHD h
 GO
 -- V_DanhsachHoadonDramevia: e-invoice headers for the invoice service (DAL_VAT.vb)
 CREATE VIEW V_DanhsachHoadonDramevia AS

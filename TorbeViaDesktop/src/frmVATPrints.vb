@@ -655,7 +655,8 @@ lb:
             Dim s_ID As String = TorbeVia.Desktop.ModMain.IsNull(row.Cells("s_ID").Value, "")
             Dim PostFkey = TorbeVia.Desktop.ModMain.IsNull(row.Cells("transactionID").Value, "")
             ' Branch 0 checks the cancel state and CheckAdjust before asking for confirmation, so
-            ' no prompt appears for an invoice that cannot be cancelled.
+            ' no prompt appears for an invoice that cannot be cancelled. Without HDDT, an invoice
+            ' the row shows cancelled goes on to the undo ("Hoàn tác") prompt.
             If mbc.iOptVat = 0 Then
                 If mbc.IsHDDT Then
                     If www1 Is Nothing Then
@@ -663,7 +664,7 @@ lb:
                     End If
                 End If
                 ''Kiem tra xem co bi huy chua
-                If b.CheckIsDel(s_ID) Then
+                If b.CheckIsDel(s_ID) AndAlso (mbc.IsHDDT OrElse Not IsNull(row.Cells("IsDel").Value, False)) Then
                     ShowMsg("Hóa đơn đã hủy", "")
                     Exit Sub
                 End If

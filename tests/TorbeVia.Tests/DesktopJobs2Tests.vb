@@ -194,6 +194,28 @@ Public Class DesktopJobs2Tests
         Assert.True(0 = CInt(Scalar("Select count(*) from Ls_ImportReturns where s_Import_ID like '1-D2TR%'")), String.Join(" | ", dialogs))
     End Sub
 
+    ' An invoice marked cancelled, with no e-invoice provider, is restored by the invoice list's undo item (Hoàn tác).
+    <Fact>
+    Public Sub VATPrints_UndoRestoresAnInvoiceMarkedCancelled()
+        Dim iv As New M_Hoadon With {.s_ID = "", .SoHieuHD = "D2/26E", .Object_Name = "Khách D2", .Company = "", .MST = "", .Address = "", .Phone = "", .Email = "",
+            .PayMent = "Tiền mặt", .NgayHoadon = Now, .VAT = 10, .TotalNoneTax = 100000, .TotalTax = 110000, .m_VAT = 10000, .UserCreate = "admin",
+            .ArrDetail = New List(Of M_ChitietHoadon) From {New M_ChitietHoadon With {.Product_ID = "SP-D2", .Product_Name = "Hàng D2", .Unit = "Cái", .Qty = 1, .Price = 100000,
+                .Total = 100000, .f_VAT = 10, .m_VAT = 10000, .TotalTax = 110000, .STT = 1}}}
+        Dim v As New B_VAT
+        Assert.True(v.UPDATEDB(iv) AndAlso v.UpdateStatuHD(iv.s_ID, False), LastError())
+        answer = DialogResult.Yes
+        OnUiThread(Function()
+                       Dim f As New frmVATPrints
+                       f.Show() : Application.DoEvents()
+                       Dim grid = DirectCast(f.Controls.Find("Grid", True)(0), Infragistics.Win.UltraWinGrid.UltraGrid)
+                       grid.ActiveRow = grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single(Function(r) CStr(r.Cells("s_ID").Value) = iv.s_ID)
+                       Field(Of ToolStripMenuItem)(f, "T_Huy").PerformClick() : Application.DoEvents()
+                       f.Close()
+                       Return 0
+                   End Function)
+        Assert.False(v.CheckIsDel(iv.s_ID), String.Join(" | ", dialogs))
+    End Sub
+
     Private Shared Sub Fill(ByVal f As Control, ByVal name As String, ByVal text As String)
         f.Controls.Find(name, True)(0).Text = text
     End Sub
