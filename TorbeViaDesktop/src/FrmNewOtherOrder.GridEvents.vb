@@ -220,7 +220,7 @@ Partial Public Class FrmNewOtherOrder
         e.Layout.Bands(0).Columns("DisNear").TabStop = False
         e.Layout.Bands(0).Columns("DisNear").CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.CellSelect
 
-        Me.grid.DisplayLayout.Override.FilterOperatorDefaultValue = Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue.NotLike
+        Me.grid.DisplayLayout.Override.FilterOperatorDefaultValue = Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue.Contains
         ' cho phep xoa dong
         Me.grid.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.True
         Me.grid.DisplayLayout.Override.RowAppearance.BorderColor = Color.CornflowerBlue
