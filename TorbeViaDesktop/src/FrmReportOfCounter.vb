@@ -146,6 +146,7 @@ Public Class FrmReportOfCounter
                 ' PathFile is joined straight onto StartupPath, which has no trailing separator.
                 ' PathFile must therefore begin with one.
                 rptDoc = clsRpt.InitReport(Application.StartupPath & strFileReport, True)
+                rptDoc.SetDataSource(ds)
                 clsRpt.SetParameter(rptDoc, m_CompanyName.ToUpper, m_CompanyAddress, Format(dtTo.Value, "yyyy-MM-dd"), m_CPUID, cfg.i_FormatNum, cfg.i_FormatCur, Format(dtFrom.Value, "yyyy-MM-dd"))
             Case 2015
                 Dim strCounter As String = ""
@@ -154,6 +155,7 @@ Public Class FrmReportOfCounter
                 End If
                 Dim ds As DataSet = cls.rptTotalOrderCounter(m_CPUID, dtFrom.Value, dtTo.Value, strCounter)
                 rptDoc = clsRpt.InitReport(Application.StartupPath & strFileReport, True)
+                rptDoc.SetDataSource(ds)
                 clsRpt.SetParameter(rptDoc, m_CompanyName.ToUpper, m_CompanyAddress, Format(dtTo.Value, "yyyy-MM-dd"), m_CPUID, cfg.i_FormatNum, cfg.i_FormatCur, Format(dtFrom.Value, "yyyy-MM-dd"))
             Case 2017
                 Dim strCounter As String = ""
@@ -167,6 +169,7 @@ Public Class FrmReportOfCounter
             Case 2018
                 Dim ds As DataSet = cls.rptTotalCounter(m_CPUID, dtFrom.Value, dtTo.Value)
                 rptDoc = clsRpt.InitReport(Application.StartupPath & strFileReport, True)
+                rptDoc.SetDataSource(ds)
                 clsRpt.SetParameter(rptDoc, m_CompanyName.ToUpper, m_CompanyAddress, Format(dtTo.Value, "yyyy-MM-dd"), m_CPUID, cfg.i_FormatNum, cfg.i_FormatCur, Format(dtFrom.Value, "yyyy-MM-dd"))
             Case 2019
                 rptDoc = clsRpt.InitReport(Application.StartupPath & strFileReport, True)

@@ -106,6 +106,23 @@ Public Class ReportJobsTests
         AssertRan(res, "2015,2016,2017,2018,2019,2020")
         Dim ds = New B_Report().rptDetailOrderCounter("CPU-RJ", D("store"), "", FromDay, ToDay, 0, "")
         Assert.Equal(80000.0, CDbl(ds.Tables(1).Rows.Cast(Of DataRow).Single()("Total")))
+        ' Printed, report 2016 carries the lines it fetched.
+        Dim printed = OnUiThread(Function()
+                                     Login()
+                                     Dim f As New FrmReportOfCounter
+                                     f.Show() : Application.DoEvents()
+                                     DirectCast(f.Controls.Find("lstFunc", True)(0), ListBox).SelectedValue = "2016"
+                                     DirectCast(f.Controls.Find("dtFrom", True)(0), DateTimePicker).Value = FromDay
+                                     DirectCast(f.Controls.Find("dtTo", True)(0), DateTimePicker).Value = ToDay
+                                     DirectCast(f.Controls.Find("bntPrint", True)(0), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                     Application.DoEvents()
+                                     Dim shown = Application.OpenForms.OfType(Of FrmReport)().Single()
+                                     Dim file = IO.Path.Combine(Fx.DataFolder, "counter-rj.txt")
+                                     DirectCast(DirectCast(shown.Controls.Find("rpt", True)(0), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, file)
+                                     shown.Close() : f.Close()
+                                     Return IO.File.ReadAllLines(file)
+                                 End Function)
+        Assert.Contains(printed, Function(l) l.Split(vbTab(0)).Contains("Hàng RJ"))
     End Sub
 
     ' Counter report 2019 on screen: the checked sales of the chosen dates only.
