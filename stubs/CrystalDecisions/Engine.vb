@@ -50,6 +50,8 @@ Namespace CrystalDecisions.CrystalReports.Engine
                     w.WriteLine()
                     w.WriteLine(String.Join(vbTab, t.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName)))
                     For Each r As DataRow In t.Rows
+                        ' A deleted row is not the report's, as a bound view leaves it out.
+                        If r.RowState = DataRowState.Deleted Then Continue For
                         w.WriteLine(String.Join(vbTab, r.ItemArray.Select(Function(v) Convert.ToString(v))))
                     Next
                 Next
