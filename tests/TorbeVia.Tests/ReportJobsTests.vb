@@ -109,13 +109,7 @@ Public Class ReportJobsTests
         ' Printed, report 2016 carries the lines it fetched.
         Dim printed = OnUiThread(Function()
                                      Login()
-                                     Dim f As New FrmReportOfCounter
-                                     f.Show() : Application.DoEvents()
-                                     DirectCast(f.Controls.Find("lstFunc", True)(0), ListBox).SelectedValue = "2016"
-                                     DirectCast(f.Controls.Find("dtFrom", True)(0), DateTimePicker).Value = FromDay
-                                     DirectCast(f.Controls.Find("dtTo", True)(0), DateTimePicker).Value = ToDay
-                                     DirectCast(f.Controls.Find("bntPrint", True)(0), Infragistics.Win.Misc.UltraButton).PerformClick()
-                                     Application.DoEvents()
+                                     Dim f = RunCounterReport("2016", "bntPrint")
                                      Dim shown = Application.OpenForms.OfType(Of FrmReport)().Single()
                                      Dim file = IO.Path.Combine(Fx.DataFolder, "counter-rj.txt")
                                      DirectCast(DirectCast(shown.Controls.Find("rpt", True)(0), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, file)
@@ -136,15 +130,8 @@ Public Class ReportJobsTests
                                               New SqlParameter("@id", Guid.NewGuid.ToString), New SqlParameter("@d", CDate(kv.Split("="c)(1))), New SqlParameter("@no", kv.Split("="c)(0)))
                                    Next
                                    Login()
-                                   Dim f As New FrmReportOfCounter
-                                   f.Show() : Application.DoEvents()
-                                   DirectCast(f.Controls.Find("lstFunc", True)(0), ListBox).SelectedValue = "2019"
-                                   DirectCast(f.Controls.Find("dtFrom", True)(0), DateTimePicker).Value = FromDay
-                                   DirectCast(f.Controls.Find("dtTo", True)(0), DateTimePicker).Value = ToDay
-                                   Application.DoEvents()
                                    Dim before = Application.OpenForms.Cast(Of Form)().ToList()
-                                   DirectCast(f.Controls.Find("bntRefresh", True)(0), Infragistics.Win.Misc.UltraButton).PerformClick()
-                                   Application.DoEvents()
+                                   Dim f = RunCounterReport("2019", "bntRefresh")
                                    Dim view = Application.OpenForms.Cast(Of Form)().Except(before).OfType(Of frmDataView)().Single()
                                    Dim grid = view.GetType().GetProperty("Grid", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(view)
                                    Dim tb = DirectCast(grid.GetType().GetProperty("DataSource").GetValue(grid), DataTable)
@@ -361,6 +348,19 @@ Public Class ReportJobsTests
     ''' (supplier on the purchase screen), employee and bank picked and the data's month: first the
     ''' listed IDs, then "id button: what it raised, logged or showed" for each that did not run clean.
     ''' </summary>
+    ''' <summary>Opens the counter report screen, picks report id for the test month and clicks btn.</summary>
+    Private Function RunCounterReport(ByVal id As String, ByVal btn As String) As FrmReportOfCounter
+        Dim f As New FrmReportOfCounter
+        f.Show() : Application.DoEvents()
+        DirectCast(f.Controls.Find("lstFunc", True)(0), ListBox).SelectedValue = id
+        DirectCast(f.Controls.Find("dtFrom", True)(0), DateTimePicker).Value = FromDay
+        DirectCast(f.Controls.Find("dtTo", True)(0), DateTimePicker).Value = ToDay
+        Application.DoEvents()
+        DirectCast(f.Controls.Find(btn, True)(0), Infragistics.Win.Misc.UltraButton).PerformClick()
+        Application.DoEvents()
+        Return f
+    End Function
+
     Private Function RunScreen(ByVal f As Form, Optional ByVal configure As Action = Nothing) As List(Of String)
         Data_()
         Login()
